@@ -1,0 +1,77 @@
+Namespace ObnoNia
+Partial Class frm_DE_NS_DESIGN
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Cb거래처_검색 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents TB현장명검색 As System.Windows.Forms.TextBox
+    Friend WithEvents TB견적서번호검색 As System.Windows.Forms.TextBox
+    Friend WithEvents bt검색 As System.Windows.Forms.Button
+    Friend WithEvents 설계서번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents BT신규등록 As System.Windows.Forms.Button
+    Friend WithEvents cbAND검색 As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents 화면정리 As System.Windows.Forms.Button
+    Friend WithEvents BT출력 As System.Windows.Forms.Button
+    Friend WithEvents 작성일자 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents 거래처 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents BT_UPDATE As System.Windows.Forms.Button
+    Friend WithEvents BT_OPEN As System.Windows.Forms.Button
+    Friend WithEvents 현장명 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents 설치장소 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents 장비번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents 용도 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents TB작성자_검색 As System.Windows.Forms.TextBox
+    Public WithEvents 검토자 As System.Windows.Forms.TextBox
+    Public WithEvents _Label1_15 As System.Windows.Forms.Label
+    Public WithEvents 승인자 As System.Windows.Forms.TextBox
+    Public WithEvents 작성자 As System.Windows.Forms.TextBox
+    Public WithEvents _Label1_13 As System.Windows.Forms.Label
+    Public WithEvents _Label1_14 As System.Windows.Forms.Label
+    Public WithEvents _Label2_11 As System.Windows.Forms.Label
+    Public WithEvents 수량 As System.Windows.Forms.TextBox
+    Public WithEvents 비고 As System.Windows.Forms.TextBox
+    Public WithEvents _Label1_11 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Public WithEvents 토출구_가로 As System.Windows.Forms.TextBox
+    Public WithEvents 흡입구 As System.Windows.Forms.TextBox
+    Public WithEvents 온도 As System.Windows.Forms.TextBox
+    Public WithEvents 정압 As System.Windows.Forms.TextBox
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label16 As System.Windows.Forms.Label
+    Public WithEvents Label15 As System.Windows.Forms.Label
+    Public WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents FAN_TYPE As System.Windows.Forms.ComboBox
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents 풍량 As System.Windows.Forms.TextBox
+    Public WithEvents Label25 As System.Windows.Forms.Label
+    Public WithEvents 모터_VOLT As System.Windows.Forms.TextBox
+    Friend WithEvents 모터_HZ As System.Windows.Forms.ComboBox
+    Public WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents 모터_POLE As System.Windows.Forms.ComboBox
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents Label22 As System.Windows.Forms.Label
+    Public WithEvents 안전율 As System.Windows.Forms.TextBox
+End Class
+End Namespace

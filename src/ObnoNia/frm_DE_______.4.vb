@@ -1,0 +1,240 @@
+Imports System.Data.OleDb
+Namespace ObnoNia
+Partial Public Class frm_DE_도면자동생성
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents TB_Customer_DISP As System.Windows.Forms.TextBox
+
+    Private Sub 현재도면만_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Any error jumps to ERR_ROW. The normal path also falls through to it, where Err.Number
+        ' is 0, so no message is shown.
+        On Error GoTo ERR_ROW
+
+        Dim sSql As String
+        Dim oCmd
+
+        ' Val of an empty or non-numeric drawing number is 0, so such rows are rejected here.
+        Dim 도면번호 As String = DataGridViewList.Item(DataGridViewList.Columns("도면번호").Index, DataGridViewList.CurrentRow.Index).Value
+        If Val(도면번호) <= 0 Then
+            MsgBox("도면번호가 없습니다." & vbCrLf & "버튼 '자동생성요청으로 도면을 생성하세요.")
+            Exit Sub
+        End If
+
+        ' Rows whose 자동생성 value is null or empty are left alone without any message.
+        If TypeOf (DataGridViewList.Item(DataGridViewList.Columns("자동생성").Index, DataGridViewList.CurrentRow.Index).Value) Is DBNull Then
+            Exit Sub
+        End If
+
+        If CStr(DataGridViewList.Item(DataGridViewList.Columns("자동생성").Index, DataGridViewList.CurrentRow.Index).Value) = "" Then
+            Exit Sub
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim 라인번호 As String = DataGridViewList.Item(DataGridViewList.Columns("LINE_NO").Index, DataGridViewList.CurrentRow.Index).Value
+        sSql = "UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1"
+        sSql = sSql & " where [견적서번호] = ?" &
+            " AND [Revision] = ?" &
+            " and [LINE_NO] = ?"
+
+        ' The grid cell is set before the update runs, so a failed update leaves it showing True
+        ' until the list is reloaded.
+        DataGridViewList.Item(DataGridViewList.Columns("자동생성").Index, DataGridViewList.CurrentRow.Index).Value = True
+
+
+        ' OLE DB binds "?" placeholders by position, not by name, so parameters must be added in
+        ' placeholder order.
+        oCmd = New OleDbCommand(sSql, PROJECT_CNN)
+        oCmd.Parameters.AddWithValue("@견적서번호", TB견적서번호.Text)
+        oCmd.Parameters.AddWithValue("@Revision", TBRevision.Text)
+        oCmd.Parameters.AddWithValue("@LINE_NO", 라인번호)
+        oCmd.ExecuteNonQuery()
+
+ERR_ROW:
+
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
+                   "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "현재도면만_재생성하기")
+        End If
+    End Sub
+
+    Private Sub 전체도면_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        On Error GoTo ERR_ROW
+
+        If MsgBox("전체도면 및 승인서류를 재생성 하시겠습니까?", vbYesNo) <> vbYes Then Exit Sub
+        Dim sSql As String
+        Dim oCmd
+
+
+
+        sSql = "UPDATE  [_AUTO_APPROVAL_DWG_T] SET  "
+        sSql = sSql & " [자동생성] = 1, [도면수량] = ?"
+
+        ' 도면자동등록 is only ever set to 1 here and never cleared. SHEET and DWG are always written as
+        ' 0 or 1.
+        If CB_도면자동등록.Checked = True Then
+            sSql = sSql & ", [도면자동등록] = 1 "
+        End If
+
+        If SHEET_CHECK.Checked = True Then
+            sSql = sSql & ", [SHEET] = 1 "
+        Else
+            sSql = sSql & ", [SHEET] = 0 "
+        End If
+
+        If DWG_CHECK.Checked = True Then
+            sSql = sSql & ", [DWG] = 1 "
+        Else
+            sSql = sSql & ", [DWG] = 0 "
+        End If
+
+        sSql = sSql & " where [IDX ] = " & IDX
+
+        oCmd = New OleDbCommand(sSql, PROJECT_CNN)
+        oCmd.Parameters.AddWithValue("@도면수량", TB_도면수량.Text)
+        oCmd.ExecuteNonQuery()
+
+ERR_ROW:
+
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
+                   "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "전체도면_재생성하기")
+        End If
+    End Sub
+
+    Private Sub 자동생성체크한내용만도면재생성하기ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        On Error GoTo ERR_ROW
+
+        Dim 도면번호 As String
+        Dim 자동생성 As String
+        Dim 모터 As String
+        Dim 토출 As String
+        Dim 라인번호 As String
+
+
+        If MsgBox("자동생성 체크한 내용만 도면 및 승인서류를 재생성 하시겠습니까?", vbYesNo) <> vbYes Then Exit Sub
+        Dim sSql As String
+        Dim oCmd As OleDbCommand
+
+
+        ' The drawing-number check runs before unchecked rows are skipped, so a blank number on
+        ' any row stops the loop. Rows already updated stay updated.
+        For i = 0 To DataGridViewList.RowCount - 1
+            도면번호 = DataGridViewList.Item(DataGridViewList.Columns("도면번호").Index, i).Value
+            자동생성 = DataGridViewList.Item(DataGridViewList.Columns("자동생성").Index, i).Value
+            If Val(도면번호) <= 0 Then
+                MsgBox("도면번호가 없습니다." & vbCrLf & "버튼 '자동생성요청으로 도면을 생성하세요.")
+                Exit Sub
+            End If
+            모터 = DataGridViewList.Item(DataGridViewList.Columns("모터").Index, i).Value
+            토출 = DataGridViewList.Item(DataGridViewList.Columns("토출").Index, i).Value
+            ' Only the text "False", in any case, marks an unchecked row.
+            If UCase(자동생성) = "FALSE" Then Continue For
+            라인번호 = DataGridViewList.Item(DataGridViewList.Columns("LINE_NO").Index, i).Value
+            sSql = "UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1,"
+
+            sSql = sSql & "[토출] = ?, "
+            sSql = sSql & "[모터] = ? "
+            sSql = sSql & " where [견적서번호] = ?" &
+                " AND [Revision] = ?" &
+                " and [LINE_NO] = ?"
+
+            ' Parameter order must match the placeholders: 토출, 모터, 견적서번호, Revision, LINE_NO.
+            oCmd = New OleDbCommand(sSql, PROJECT_CNN)
+            ' A missing value is stored as an empty string.
+            oCmd.Parameters.AddWithValue("@토출", If(토출, ""))
+            oCmd.Parameters.AddWithValue("@모터", If(모터, ""))
+            oCmd.Parameters.AddWithValue("@견적서번호", TB견적서번호.Text)
+            oCmd.Parameters.AddWithValue("@Revision", TBRevision.Text)
+            oCmd.Parameters.AddWithValue("@LINE_NO", 라인번호)
+            oCmd.ExecuteNonQuery()
+        Next
+
+        ' The grid is reloaded so it shows what was written.
+        DataGridViewList_DISP()
+
+ERR_ROW:
+
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
+                   "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "자동생성체크한내용만도면재생성하기")
+        End If
+    End Sub
+
+    Private Sub 발주처출력변경_Click(sender As Object, e As EventArgs)
+        On Error GoTo ERR_ROW
+        Dim 검색문구 As String
+        If DataGridViewList.RowCount <= 0 Then Exit Sub
+
+        If MsgBox("발주처출력변경을 하시겠습니까?", vbYesNo) = vbYes Then
+
+            검색문구 = " UPDATE _PrjInfo SET Customer_Disp = ?"
+            검색문구 = 검색문구 & vbCrLf & "where PrjNo in ( "
+            검색문구 = 검색문구 & vbCrLf & "SELECT PrjNo FROM [DORRIVIO].[dbo].[견적서관리_자동검색_T]"
+            검색문구 = 검색문구 & vbCrLf & "where [견적서번호] = ? and [Revision] = ? )"
+
+            Dim oCmd = New OleDbCommand(검색문구, PROJECT_CNN)
+            oCmd.Parameters.AddWithValue("@Customer_Disp", Me.TB_Customer_DISP.Text)
+            oCmd.Parameters.AddWithValue("@견적서번호", TB견적서번호.Text)
+            oCmd.Parameters.AddWithValue("@Revision", TBRevision.Text)
+            oCmd.ExecuteNonQuery()
+            MsgBox("발주처출력변경을 완료하였습니다.")
+        End If
+
+ERR_ROW:
+
+        Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
+                   "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "발주처출력변경")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Both events call the preview, so one click may run it twice. It only reads the current row.
+    ''' </summary>
+    Private Sub DataGridViewList_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+        외장_화면표시()
+    End Sub
+
+    Private Sub DataGridViewList_SelectionChanged(sender As Object, e As EventArgs)
+        외장_화면표시()
+    End Sub
+
+    Public Sub 외장_화면표시()
+
+        If DataGridViewList.RowCount <= 0 Then Exit Sub
+        Grid_Data(OUT_W, DataGridViewList, "OUT_W", -1)
+        Grid_Data(OUT_E, DataGridViewList, "OUT_E", -1)
+        Grid_Data(OUT_D, DataGridViewList, "OUT_D", -1)
+        Grid_Data(OUT_H_CNT, DataGridViewList, "OUT_H_CNT", -1)
+        Grid_Data(OUT_축간거리, DataGridViewList, "OUT_축간거리", -1)
+        ' Val strips trailing text, e.g. "1200mm" becomes "1200".
+        OUT_W = Val(OUT_W)
+        OUT_E = Val(OUT_E)
+        OUT_D = Val(OUT_D)
+        OUT_H_CNT = Val(OUT_H_CNT)
+        OUT_축간거리 = Val(OUT_축간거리)
+
+        ' The size preview shows only when all five values are positive. Otherwise it is hidden.
+        If Val(OUT_W) > 0 And Val(OUT_E) > 0 And Val(OUT_D) > 0 And Val(OUT_H_CNT) > 0 And Val(OUT_축간거리) > 0 Then
+
+            Dim 표준도면코드 As String = ""
+            Grid_Data(표준도면코드, DataGridViewList, "표준도면코드", -1)
+            표준도면코드 = Val(표준도면코드.Substring(3, 3)) / 10
+
+            frm_외장_SIZE.AUTO_SET_DATA(표준도면코드, OUT_W, OUT_E, OUT_D, OUT_H_CNT, OUT_축간거리)
+            frm_외장_SIZE.Show()
+        Else
+            frm_외장_SIZE.Hide()
+
+        End If
+
+
+    End Sub
+
+
+End Class
+End Namespace

@@ -1,0 +1,303 @@
+Imports System.Data.OleDb
+
+Namespace ObnoNia
+Partial Public Class frm_DE_기술의뢰서관리
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Returns False without touching any file when the grid is empty or 접수번호 is blank. Otherwise
+    ''' it returns True, whatever the user picks.
+    ''' </summary>
+    Public Function 기술의뢰서_OPEN(Optional ByVal OPEN As Boolean = False) As Boolean
+        기술의뢰서_OPEN = True
+        If DataGridView.RowCount <= 0 Or TB접수번호.Text = "" Then
+            기술의뢰서_OPEN = False
+            Exit Function
+        End If
+        '화일 저장
+        If Val(TB_REVISION.Text) = 0 Then
+            ' An empty or zero revision (Val gives 0 for both) gets no suffix. Otherwise the text
+            ' is appended, e.g. 접수번호 "A123-7" with revision "02" gives ...\A123\A123-7_02.XLS.
+            ' 접수번호 needs at least four characters or Substring throws.
+            TB기술의뢰서화일 = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & ".XLS"
+        Else
+            TB기술의뢰서화일 = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & TB_REVISION.Text & ".XLS"
+        End If
+        Dim TEMP_FILE As String
+        Dim temp_action As Boolean
+        temp_action = False
+        '화일 파일로 열기
+        If OPEN Then
+            TEMP_FILE = App_Path & "\DOC\기술의뢰서_160123.XLS"
+            ' This CopyFile overload does not overwrite, so with OPEN True the target file must
+            ' not exist yet.
+            FileIO.FileSystem.CopyFile(TEMP_FILE, Me.TB기술의뢰서화일)
+            temp_action = True
+        Else
+            If FileIO.FileSystem.GetFileInfo(TB기술의뢰서화일).Exists Then
+                ' Yes refills the existing file in place without recopying the template, so cells
+                ' this routine does not write keep their old values. No only opens the file, and
+                ' nothing is saved.
+                If MsgBox("화일이 등록되어 있습니다." & vbCrLf & "다시 작성하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    temp_action = True
+                Else
+                    '화일 오픈
+                    ExcelApp = START_EXCELL()
+                    ExcelApp.visible = True
+                    ExcelApp.Workbooks.Open(Me.TB기술의뢰서화일)
+                End If
+            Else
+                If MsgBox("화일이 등록되지 않았습니다" & vbCrLf & "작성하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                    TEMP_FILE = App_Path & "\DOC\기술의뢰서_160123.XLS"
+                    FileIO.FileSystem.CopyFile(TEMP_FILE, Me.TB기술의뢰서화일)
+                    temp_action = True
+                End If
+            End If
+        End If
+        If temp_action = True Then
+            ExcelApp = START_EXCELL()
+            ExcelApp.visible = True
+            ExcelApp.Workbooks.Open(Me.TB기술의뢰서화일)
+            xlBook = ExcelApp.Workbooks
+            mysheet = ExcelApp.ActiveSheet
+            ' B3 shows the revision whenever the text box is not empty, so "00" shows as "-00"
+            ' although the file name has no suffix.
+            If TB_REVISION.Text <> "" Then
+                EXCELL_CELL_EDIT("B", 3, TB접수번호.Text & "-" & TB_REVISION.Text, ExcelApp, mysheet)
+            Else
+                EXCELL_CELL_EDIT("B", 3, TB접수번호.Text, ExcelApp, mysheet)
+            End If
+            Dim TEMP_STR As String = ""
+            '견적용
+            If 견적용.Checked = False Then
+                TEMP_STR = "□ 견적용  "
+            Else
+                TEMP_STR = "■ 견적용  "
+            End If
+            '승인용
+            If 승인용.Checked = False Then
+                TEMP_STR = TEMP_STR & "□ 승인용   "
+            Else
+                TEMP_STR = TEMP_STR & "■ 승인용   "
+            End If
+            '참고용
+            If 참고용.Checked = False Then
+                TEMP_STR = TEMP_STR & "□ 참고용"
+            Else
+                TEMP_STR = TEMP_STR & "■ 참고용"
+            End If
+            EXCELL_CELL_EDIT("B", 5, TEMP_STR, ExcelApp, mysheet)
+            '날자
+            EXCELL_CELL_EDIT("L", 1, TB작성일자.Text.Substring(0, 4) & "/" & TB작성일자.Text.Substring(4, 2) & "/" & TB작성일자.Text.Substring(6, 2), ExcelApp, mysheet)
+            '작성자
+            EXCELL_CELL_EDIT("I", 1, CB작성자.Text, ExcelApp, mysheet)
+            '요청일자
+            If TB요청일자.Text.Length >= 8 Then
+                TEMP_STR = TB요청일자.Text.Substring(0, 4) & "/" & TB요청일자.Text.Substring(4, 2) & "/" & TB요청일자.Text.Substring(6, 2)
+                EXCELL_CELL_EDIT("B", 7, TEMP_STR, ExcelApp, mysheet)
+            End If
+            EXCELL_CELL_EDIT("B", 9, Cb발주처.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 12, Cb원청사.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 8, TB현장명.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 10, "성명:" & CB고객명.Text & " HP:" & TBHP.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 11, "e.mail:" & TB고객이메일.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 13, "성명:" & Cb고객명_원청.Text & " HP:" & TBHP_원청.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 14, "e.mail:" & TB고객이메일_원청.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 4, cb구분.Text, ExcelApp, mysheet)
+            If TB접수일자.Text.Length >= 8 Then
+                TEMP_STR = TB접수일자.Text.Substring(0, 4) & "/" & TB접수일자.Text.Substring(4, 2) & "/" & TB접수일자.Text.Substring(6, 2)
+                EXCELL_CELL_EDIT("L", 2, TEMP_STR, ExcelApp, mysheet)
+            End If
+            EXCELL_CELL_EDIT("I", 2, TB접수자.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("B", 15, TB담당자.Text, ExcelApp, mysheet)
+            If TB처리완료일자.Text.Length >= 8 Then
+                TEMP_STR = TB처리완료일자.Text.Substring(0, 4) & "/" & TB처리완료일자.Text.Substring(4, 2) & "/" & TB처리완료일자.Text.Substring(6, 2)
+                EXCELL_CELL_EDIT("B", 16, TEMP_STR, ExcelApp, mysheet)
+            End If
+
+            If TB견적서번호.Text <> "" Then
+                EXCELL_CELL_EDIT("B", 17, TB견적서번호.Text, ExcelApp, mysheet)
+                ' Only one status is written, checked in the order 생성, 대기, 검색.
+                If 생성.Checked = True Then
+                    EXCELL_CELL_EDIT("D", 17, "■검색■생성", ExcelApp, mysheet)
+                ElseIf 대기.Checked = True Then
+                    EXCELL_CELL_EDIT("D", 17, "■검색■대기", ExcelApp, mysheet)
+                ElseIf 검색.Checked = True Then
+                    EXCELL_CELL_EDIT("D", 17, "■검색", ExcelApp, mysheet)
+                Else
+                    EXCELL_CELL_EDIT("D", 17, "□검색□생성", ExcelApp, mysheet)
+                End If
+            End If
+
+            If TB_주문서번호.Text <> "" Then
+                EXCELL_CELL_EDIT("B", 18, TB_주문서번호.Text, ExcelApp, mysheet)
+                If Me.승인접수.Checked = True Then
+                    EXCELL_CELL_EDIT("D", 18, "□승인접수", ExcelApp, mysheet)
+                Else
+                    EXCELL_CELL_EDIT("H", 8, "■승인접수", ExcelApp, mysheet)
+                End If
+            End If
+            EXCELL_CELL_EDIT("B", 19, "도면번호:" & TB도면번호.Text, ExcelApp, mysheet)
+
+            Dim J_TEXT As String
+            Dim ADD_TEXT As String = ""
+            '첨부화일
+            If TB첨부서류.Text <> "" Then
+                J_TEXT = TB첨부서류.Text & Chr(13) & Chr(10)
+                ' The bare prefix "견적서번호 : " counts as no note at all.
+                If TB첨부서류.Text = "견적서번호 : " Then J_TEXT = ""
+            Else
+                J_TEXT = ""
+            End If
+            ' The first six attachments (index 0 to 5) go to F3 after the attachment note, and the
+            ' rest go to J3, one per line. With eight files, six land in F3 and two in J3.
+            For i As Integer = 0 To My_UPLOAD_FILE.LB_첨부화일.Items.Count - 1
+                If i >= 6 Then
+                    If i > 6 Then ADD_TEXT = ADD_TEXT & Chr(13) & Chr(10)
+                    ADD_TEXT = ADD_TEXT & My_UPLOAD_FILE.LB_첨부화일.Items(i).ToString
+                Else
+                    If i > 0 Then J_TEXT = J_TEXT & Chr(13) & Chr(10)
+                    J_TEXT = J_TEXT & My_UPLOAD_FILE.LB_첨부화일.Items(i).ToString
+                End If
+            Next
+            EXCELL_CELL_EDIT("F", 3, J_TEXT, ExcelApp, mysheet)
+            If ADD_TEXT <> "" Then EXCELL_CELL_EDIT("J", 3, ADD_TEXT, ExcelApp, mysheet)
+            '특기사항
+            EXCELL_CELL_EDIT("F", 7, TB특기사항.Text, ExcelApp, mysheet)
+            EXCELL_CELL_EDIT("J", 7, TB기타사항.Text, ExcelApp, mysheet)
+            '화일 저장
+            ExcelApp.ActiveWorkbook.Save()
+        End If
+        ' This is shown whenever the 접수번호 check passed, including when the user declined or only
+        ' opened the file.
+        MsgBox("기술의뢰서를 작성하였습니다." & vbCrLf & "확인바랍니다.")
+    End Function
+
+    Private Sub BT_접수등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_접수등록.Click
+        If BT_접수등록.Text = "접수등록" Then
+            ' Dates are kept as yyyyMMdd text, which is the form the Substring(0,4)/(4,2)/(6,2)
+            ' splits in 기술의뢰서_OPEN expect.
+            TB접수일자.Text = Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00")
+            _수정등록(False)
+        Else
+            _수정등록(True)
+        End If
+    End Sub
+
+    Private Sub BT_처리완료_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_처리완료.Click
+        ' An existing completion date of eight or more characters is kept as it is.
+        If TB처리완료일자.Text.Length < 8 Then TB처리완료일자.Text = Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00")
+        _수정등록(False)
+    End Sub
+
+    Private Sub BT출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Any error shows its number and description instead of propagating.
+        On Error GoTo ERROR_PROCESS
+        If DataGridView.RowCount <= 0 Then Exit Sub
+
+        If MsgBox("입력하신 내용을 저장하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        _수정등록(False)
+        기술의뢰서_OPEN()
+        Exit Sub
+ERROR_PROCESS:
+        If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+    End Sub
+
+    Private Sub BT_REVISION_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_REVISION.Click
+        On Error GoTo ERROR_PROCESS
+        If CB작성자.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            CB작성자.Focus()
+            Exit Sub
+        ElseIf Cb원청사.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            Cb원청사.Focus()
+            Exit Sub
+        ElseIf TB요청일자.Text = "" Then
+            MsgBox("요청일자를 등록하세요.")
+            TB요청일자.Focus()
+            Exit Sub
+        ElseIf TB접수번호.Text <> "" Then
+            If MsgBox("REVISION으로 등록하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        End If
+
+        Dim MyDataReader As OleDbDataReader
+        Dim SQL, OLD_RE, NEW_RE As String
+        ' OLD_RE keeps the revision shown before the bump. The row copy and the folder copy below
+        ' read from it after the text box already holds NEW_RE.
+        OLD_RE = TB_REVISION.Text
+        NEW_RE = TB_REVISION.Text
+        SQL = "SELECT TOP 1 [REVISION] FROM [__기술의뢰서_T] " & _
+              "WHERE 접수번호 = ? ORDER BY [REVISION] DESC "
+        Dim MyCommand As OleDbCommand = New OleDbCommand(SQL, GS_금성외부만적용.PROJECT_CNN)
+        MyCommand.Parameters.AddWithValue("@접수번호", TB접수번호.Text)
+        MyDataReader = MyCommand.ExecuteReader()
+        If MyDataReader.Read Then
+            ' The next revision is the highest stored one plus one, padded to two digits: "03"
+            ' gives "04", 9 gives "10". With no stored row it counts up from the text box, so ""
+            ' gives "01".
+            NEW_RE = Format(Val(MyDataReader("REVISION")) + 1, "00")
+        Else
+            NEW_RE = Format(Val(TB_REVISION.Text) + 1, "00")
+        End If
+        Me.TB_REVISION.Text = NEW_RE
+        MyDataReader.Close()
+
+        ' REVISION_ is True only while _추가등록 runs.
+        Me.REVISION_ = True
+        _추가등록()
+        Me.REVISION_ = False
+
+        '화일복사
+        If Me.LB_첨부화일.Items.Count > 0 Then
+            ' Declining here, or finishing the copy, leaves without the completion message, so
+            ' that message shows only when there are no attachments.
+            If MsgBox("첨부화일도 복사하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            SQL = "INSERT INTO [__기술의뢰서_FILE_T] ([접수번호],[REVISION],[SEQ_NO],[FILE_NAME])"
+            SQL = SQL & "SELECT [접수번호], ?, SEQ_NO, [FILE_NAME] FROM [__기술의뢰서_FILE_T] WHERE [접수번호] = ? AND [REVISION] = ?"
+            MyCommand = New OleDbCommand(SQL, GS_금성외부만적용.PROJECT_CNN)
+            ' OleDb binds the ? markers by position, not by name, so these three must stay in the
+            ' order the SQL uses: NEW_RE, then 접수번호, then OLD_RE.
+            MyCommand.Parameters.AddWithValue("@NEW_RE", NEW_RE)
+            MyCommand.Parameters.AddWithValue("@접수번호", TB접수번호.Text)
+            MyCommand.Parameters.AddWithValue("@OLD_RE", OLD_RE)
+            MyCommand.ExecuteNonQuery()
+
+            ' Attachment folders always take the "_" suffix, even for an empty or zero revision,
+            ' unlike the spreadsheet name. An empty OLD_RE gives a folder name ending in "_".
+            Dim NEW_PATH As String = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & NEW_RE
+            Dim OLD_PATH As String = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & OLD_RE
+            FileIO.FileSystem.CreateDirectory(NEW_PATH)
+            ' CreateDirectory does nothing if the folder exists, and files already in NEW_PATH are
+            ' overwritten. An error here goes to ERROR_PROCESS after the copied rows were already
+            ' inserted.
+            FileIO.FileSystem.CopyDirectory(OLD_PATH, NEW_PATH, True)
+            Exit Sub
+        End If
+        MsgBox("리비젼등록이 완료되었습니다.")
+        Exit Sub
+ERROR_PROCESS:
+        If Err.Number <> 0 Then MsgBox("첨부화일 등록 오류")
+    End Sub
+
+    Private Sub LB_첨부화일_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LB_첨부화일.MouseDoubleClick
+        If Me.LB_첨부화일.Items.Count <= 0 Then Exit Sub
+        첨부화일_PATH = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & Me.TB_REVISION.Text & "\"
+        첨부화일_FILE_NAME = 첨부화일_PATH & Me.LB_첨부화일.Text
+        ' Items marked "New File =>" take their full path from 첨부화일_FILE_NAME_ADD, indexed by the
+        ' number the item text starts with (Val reads only the leading digits).
+        If Me.LB_첨부화일.Text.Contains("New File =>") Then 첨부화일_FILE_NAME = 첨부화일_FILE_NAME_ADD(CInt(Val(Me.LB_첨부화일.Text)))
+        Process.Start(첨부화일_FILE_NAME)
+    End Sub
+
+    Private Sub BT_전체열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_전체열기.Click
+        If Me.LB_첨부화일.Items.Count <= 0 Then Exit Sub
+        첨부화일_PATH = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & Me.TB_REVISION.Text & "\"
+        For i As Integer = 0 To Me.LB_첨부화일.Items.Count - 1
+            첨부화일_FILE_NAME = 첨부화일_PATH & Me.LB_첨부화일.Items(i).ToString
+            If Me.LB_첨부화일.Items(i).ToString.Contains("New File =>") Then 첨부화일_FILE_NAME = 첨부화일_FILE_NAME_ADD(CInt(Val(Me.LB_첨부화일.Items(i).ToString) - 1))
+            Process.Start(첨부화일_FILE_NAME)
+        Next
+    End Sub
+End Class
+End Namespace

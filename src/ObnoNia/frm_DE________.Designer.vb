@@ -1,0 +1,72 @@
+Namespace ObnoNia
+Partial Class frm_DE_기술의뢰서관리
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BT_접수등록 As System.Windows.Forms.Button
+    Friend WithEvents BT_처리완료 As System.Windows.Forms.Button
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents TB첨부서류 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TB특기사항 As System.Windows.Forms.TextBox
+    Friend WithEvents TB담당자 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TB요청일자 As System.Windows.Forms.TextBox
+    Friend WithEvents cb구분 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents TB도면번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents TB견적서번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents BT_견적서열기 As System.Windows.Forms.Button
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents TB_REVISION As System.Windows.Forms.TextBox
+    Friend WithEvents BT_REVISION As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents LB_첨부화일 As System.Windows.Forms.ListBox
+    Friend WithEvents BT_전체열기 As System.Windows.Forms.Button
+    Friend WithEvents BT_첨부화일추가 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents BT_첨부화일저장 As System.Windows.Forms.Button
+    Friend WithEvents BT_첨부화일삭제 As System.Windows.Forms.Button
+    Friend WithEvents BT_첨부폴더 As System.Windows.Forms.Button
+    Friend WithEvents BT_주문서열기 As System.Windows.Forms.Button
+    Friend WithEvents TB_주문서번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents BT_자동생성요청 As System.Windows.Forms.Button
+    Friend WithEvents 자동생성여부 As System.Windows.Forms.Label
+    Friend WithEvents CB_업무구분 As System.Windows.Forms.ComboBox
+    Friend WithEvents TB접수자 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Cb발주처 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents 참고용 As System.Windows.Forms.CheckBox
+    Friend WithEvents 승인용 As System.Windows.Forms.CheckBox
+    Friend WithEvents 견적용 As System.Windows.Forms.CheckBox
+    Friend WithEvents BT_OPEN As System.Windows.Forms.Button
+    Friend WithEvents 생성 As System.Windows.Forms.CheckBox
+    Friend WithEvents 검색 As System.Windows.Forms.CheckBox
+    Friend WithEvents 승인접수 As System.Windows.Forms.CheckBox
+    Friend WithEvents 대기 As System.Windows.Forms.CheckBox
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents TB고객부서_원청 As System.Windows.Forms.Label
+    Friend WithEvents TB고객연락처_원청 As System.Windows.Forms.Label
+    Friend WithEvents TBFAX_원청 As System.Windows.Forms.Label
+    Friend WithEvents TBHP_원청 As System.Windows.Forms.Label
+    Friend WithEvents TB고객이메일_원청 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Cb고객명_원청 As System.Windows.Forms.ComboBox
+    Friend WithEvents TB직급_원청 As System.Windows.Forms.Label
+    Friend WithEvents UploadPannel As System.Windows.Forms.Panel
+    Friend WithEvents Cb담당자검색 As System.Windows.Forms.ComboBox
+End Class
+End Namespace

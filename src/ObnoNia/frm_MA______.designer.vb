@@ -1,0 +1,77 @@
+Namespace ObnoNia
+Partial Class frm_MA_방진계산서
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Public WithEvents _Frame1_1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtBktWeight As System.Windows.Forms.TextBox
+    Public WithEvents txtConcWeight As System.Windows.Forms.TextBox
+    Public WithEvents txtSize2 As System.Windows.Forms.TextBox
+    Public WithEvents txtSize1 As System.Windows.Forms.TextBox
+    Public WithEvents txtBaseWeight As System.Windows.Forms.TextBox
+    Public WithEvents _Label5_8 As System.Windows.Forms.Label
+    Public WithEvents _Label5_7 As System.Windows.Forms.Label
+    Public WithEvents _Label5_6 As System.Windows.Forms.Label
+    Public WithEvents _Label5_5 As System.Windows.Forms.Label
+    Public WithEvents _Label5_4 As System.Windows.Forms.Label
+    Public WithEvents _Label5_3 As System.Windows.Forms.Label
+    Public WithEvents _Label5_2 As System.Windows.Forms.Label
+    Public WithEvents _Label5_1 As System.Windows.Forms.Label
+    Public WithEvents _Label5_0 As System.Windows.Forms.Label
+    Public WithEvents _Frame1_0 As System.Windows.Forms.GroupBox
+    Public WithEvents cbo_delta2 As System.Windows.Forms.ComboBox
+    Public WithEvents txtQty As System.Windows.Forms.TextBox
+    Public WithEvents cbo_Delta1 As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_Model As System.Windows.Forms.ComboBox
+    Public WithEvents cbo_Maker As System.Windows.Forms.ComboBox
+    Public WithEvents _Label6_4 As System.Windows.Forms.Label
+    Public WithEvents _Label6_3 As System.Windows.Forms.Label
+    Public WithEvents _Label6_2 As System.Windows.Forms.Label
+    Public WithEvents _Label6_1 As System.Windows.Forms.Label
+    Public WithEvents _Label6_0 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+    Public WithEvents lbl_MDL_F As System.Windows.Forms.Label
+    Public WithEvents _Label3_16 As System.Windows.Forms.Label
+    Public WithEvents lbl_MDL_M As System.Windows.Forms.Label
+    Public WithEvents Line5 As System.Windows.Forms.Label
+    Public WithEvents _Line1_14 As System.Windows.Forms.Label
+    Public WithEvents _Label4_14 As System.Windows.Forms.Label
+    Public WithEvents _Label4_13 As System.Windows.Forms.Label
+    Public WithEvents _Label4_12 As System.Windows.Forms.Label
+    Public WithEvents _Label4_11 As System.Windows.Forms.Label
+    Public WithEvents _Label4_10 As System.Windows.Forms.Label
+    Public WithEvents _Label4_9 As System.Windows.Forms.Label
+    Public WithEvents _Label4_8 As System.Windows.Forms.Label
+    Public WithEvents _Label4_6 As System.Windows.Forms.Label
+    Public WithEvents _Label4_5 As System.Windows.Forms.Label
+    Public WithEvents _Label4_4 As System.Windows.Forms.Label
+    Public WithEvents _Label4_3 As System.Windows.Forms.Label
+    Public WithEvents _Label4_2 As System.Windows.Forms.Label
+    Public WithEvents _Label4_1 As System.Windows.Forms.Label
+    Public WithEvents _Label4_0 As System.Windows.Forms.Label
+    Public WithEvents lbl_deltaV As System.Windows.Forms.Label
+    Public WithEvents lbl_TR As System.Windows.Forms.Label
+    Public WithEvents lbl_E As System.Windows.Forms.Label
+    Public WithEvents lbl_fn As System.Windows.Forms.Label
+    Public WithEvents lbl_fd As System.Windows.Forms.Label
+    Public WithEvents lbl_d As System.Windows.Forms.Label
+    Public WithEvents lbl_K As System.Windows.Forms.Label
+    Public WithEvents _Label3_7 As System.Windows.Forms.Label
+    Public WithEvents lbl_EAWT As System.Windows.Forms.Label
+    Public WithEvents lbl_n As System.Windows.Forms.Label
+    Public WithEvents lbl_TOWT As System.Windows.Forms.Label
+    Public WithEvents lbl_f As System.Windows.Forms.Label
+    Public WithEvents lbl_EIWT As System.Windows.Forms.Label
+    Public WithEvents lbl_BOWT As System.Windows.Forms.Label
+    Public WithEvents _Label3_0 As System.Windows.Forms.Label
+    Public WithEvents Line4 As System.Windows.Forms.Label
+    Public WithEvents Line3 As System.Windows.Forms.Label
+    Public WithEvents _Label2_14 As System.Windows.Forms.Label
+    Public WithEvents _Label2_13 As System.Windows.Forms.Label
+    Public WithEvents _Label2_12 As System.Windows.Forms.Label
+    Public WithEvents _Label2_11 As System.Windows.Forms.Label
+    Public WithEvents _Label2_10 As System.Windows.Forms.Label
+End Class
+End Namespace

@@ -1,0 +1,76 @@
+Namespace ObnoNia
+Partial Class frm_QA_고객불만관리
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents LB메일 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents BT수정등록 As System.Windows.Forms.Button
+    Friend WithEvents BT신규등록 As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents TB거래처 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TB접수번호 As System.Windows.Forms.TextBox
+    Friend WithEvents TB현장명 As System.Windows.Forms.TextBox
+    Friend WithEvents TB거래처담당자 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents TB현장담당자 As System.Windows.Forms.TextBox
+    Friend WithEvents TB제품명 As System.Windows.Forms.TextBox
+    Friend WithEvents TB주문번호 As System.Windows.Forms.TextBox
+    Friend WithEvents TB영업담당 As System.Windows.Forms.ComboBox
+    Friend WithEvents TB주문서선택 As System.Windows.Forms.Button
+    Friend WithEvents TB작성일 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents RB유상처리 As System.Windows.Forms.RadioButton
+    Friend WithEvents TB모터기타 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터소음 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터진동 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터벨트교체 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터풀리교체 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터베아링교체 As System.Windows.Forms.TextBox
+    Friend WithEvents TB모터전체교체 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TB작업자 As System.Windows.Forms.TextBox
+    Friend WithEvents BT문서열기 As System.Windows.Forms.Button
+    Friend WithEvents 화면정리btn As System.Windows.Forms.Button
+    Friend WithEvents TB수량 As System.Windows.Forms.TextBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents TB송풍기기타 As System.Windows.Forms.TextBox
+    Friend WithEvents TB송풍기소음 As System.Windows.Forms.TextBox
+    Friend WithEvents TB송풍기진동 As System.Windows.Forms.TextBox
+End Class
+End Namespace

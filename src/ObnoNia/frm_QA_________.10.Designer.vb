@@ -1,0 +1,79 @@
+Namespace ObnoNia
+Partial Class frm_QA_부적합보고서관리
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox47 As System.Windows.Forms.TextBox
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox52 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents TextBox49 As System.Windows.Forms.TextBox
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents TextBox50 As System.Windows.Forms.TextBox
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents TextBox51 As System.Windows.Forms.TextBox
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents TextBox52 As System.Windows.Forms.TextBox
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents 조치기한_검색 As System.Windows.Forms.TextBox
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents 적용_기타 As System.Windows.Forms.CheckBox
+    Friend WithEvents 적용_규격 As System.Windows.Forms.CheckBox
+    Friend WithEvents 적용_시방서 As System.Windows.Forms.CheckBox
+    Friend WithEvents 적용_표준 As System.Windows.Forms.CheckBox
+    Friend WithEvents 적용_절차서 As System.Windows.Forms.CheckBox
+    Friend WithEvents 적용_메뉴얼 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label152 As System.Windows.Forms.Label
+    Friend WithEvents 조치기한 As System.Windows.Forms.TextBox
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents 책임부서 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label149 As System.Windows.Forms.Label
+    Friend WithEvents 동기_기타 As System.Windows.Forms.RadioButton
+    Friend WithEvents 동기_현장감시 As System.Windows.Forms.RadioButton
+    Friend WithEvents 동기_품질검사 As System.Windows.Forms.RadioButton
+    Friend WithEvents 시정조치번호 As System.Windows.Forms.TextBox
+    Friend WithEvents Label150 As System.Windows.Forms.Label
+    Friend WithEvents 제목 As System.Windows.Forms.TextBox
+    Friend WithEvents Label151 As System.Windows.Forms.Label
+    Friend WithEvents Label155 As System.Windows.Forms.Label
+    Friend WithEvents Label154 As System.Windows.Forms.Label
+    Friend WithEvents 지적내용 As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridView시정조치_LIST As System.Windows.Forms.DataGridView
+    Friend WithEvents 완료내용 As System.Windows.Forms.TextBox
+    Friend WithEvents 확인부서 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents 확인일자 As System.Windows.Forms.TextBox
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents 결과_불만족 As System.Windows.Forms.RadioButton
+    Friend WithEvents 결과_만족 As System.Windows.Forms.RadioButton
+    Friend WithEvents 회신부서명 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents 회신일자 As System.Windows.Forms.TextBox
+    Friend WithEvents Label126 As System.Windows.Forms.Label
+    Friend WithEvents BT_출력 As System.Windows.Forms.Button
+    Friend WithEvents 시정조치작성 As System.Windows.Forms.Button
+    Friend WithEvents BTN_DELETE As System.Windows.Forms.Button
+    Friend WithEvents BT_UPDATE As System.Windows.Forms.Button
+    Friend WithEvents btADD As System.Windows.Forms.Button
+    Friend WithEvents TabPage19 As System.Windows.Forms.TabPage
+    Friend WithEvents BTN_DELETE_시정조치 As System.Windows.Forms.Button
+    Friend WithEvents BT_UPDATE_시정조치 As System.Windows.Forms.Button
+    Friend WithEvents btADD_시정조치 As System.Windows.Forms.Button
+
+    Friend WithEvents 부적합_첨부화일추가 As System.Windows.Forms.Button
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents 부적합_첨부화일저장 As System.Windows.Forms.Button
+    Friend WithEvents 부적합_전체열기 As System.Windows.Forms.Button
+    Friend WithEvents 부적합_첨부화일 As System.Windows.Forms.ListBox
+    Friend WithEvents 부적합_첨부폴더 As System.Windows.Forms.Button
+    Friend WithEvents 부적합_첨부화일삭제 As System.Windows.Forms.Button
+    Friend WithEvents TabPage20 As System.Windows.Forms.TabPage
+    Friend WithEvents BT_첨부화일추가 As System.Windows.Forms.Button
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+End Class
+End Namespace

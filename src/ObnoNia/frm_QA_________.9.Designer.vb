@@ -1,0 +1,86 @@
+Namespace ObnoNia
+Partial Class frm_QA_부적합보고서관리
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label79 As Label
+    Friend WithEvents TextBox34 As TextBox
+    Friend WithEvents Label80 As Label
+    Friend WithEvents TextBox35 As TextBox
+    Friend WithEvents Label81 As Label
+    Friend WithEvents TextBox36 As TextBox
+    Friend WithEvents Label82 As Label
+    Friend WithEvents ComboBox35 As ComboBox
+    Friend WithEvents Label83 As Label
+    Friend WithEvents TextBox37 As TextBox
+    Friend WithEvents Label84 As Label
+    Friend WithEvents TextBox38 As TextBox
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Button2 As Button
+    Friend WithEvents SplitContainer6 As SplitContainer
+    Friend WithEvents DataGridView2 As DataGridView
+    Friend WithEvents TabControl4 As TabControl
+    Friend WithEvents TabPage12 As TabPage
+    Friend WithEvents Label86 As Label
+    Friend WithEvents TextBox39 As TextBox
+    Friend WithEvents TextBox40 As TextBox
+    Friend WithEvents ComboBox36 As ComboBox
+    Friend WithEvents Label87 As Label
+    Friend WithEvents Label88 As Label
+    Friend WithEvents ComboBox37 As ComboBox
+    Friend WithEvents Label89 As Label
+    Friend WithEvents Label90 As Label
+    Friend WithEvents ComboBox38 As ComboBox
+    Friend WithEvents ComboBox39 As ComboBox
+    Friend WithEvents Label91 As Label
+    Friend WithEvents TabPage13 As TabPage
+    Friend WithEvents RadioButton21 As RadioButton
+    Friend WithEvents RadioButton22 As RadioButton
+    Friend WithEvents RadioButton23 As RadioButton
+    Friend WithEvents RadioButton24 As RadioButton
+    Friend WithEvents Label92 As Label
+    Friend WithEvents TextBox41 As TextBox
+    Friend WithEvents TextBox42 As TextBox
+    Friend WithEvents ComboBox40 As ComboBox
+    Friend WithEvents Label93 As Label
+    Friend WithEvents Label94 As Label
+    Friend WithEvents ComboBox41 As ComboBox
+    Friend WithEvents Label95 As Label
+    Friend WithEvents Label96 As Label
+    Friend WithEvents ComboBox42 As ComboBox
+    Friend WithEvents ComboBox43 As ComboBox
+    Friend WithEvents Label97 As Label
+    Friend WithEvents TabPage14 As TabPage
+    Friend WithEvents RadioButton25 As RadioButton
+    Friend WithEvents RadioButton26 As RadioButton
+    Friend WithEvents RadioButton27 As RadioButton
+    Friend WithEvents RadioButton28 As RadioButton
+    Friend WithEvents Label98 As Label
+    Friend WithEvents TextBox43 As TextBox
+    Friend WithEvents TextBox44 As TextBox
+    Friend WithEvents ComboBox44 As ComboBox
+    Friend WithEvents Label99 As Label
+    Friend WithEvents Label100 As Label
+    Friend WithEvents ComboBox45 As ComboBox
+    Friend WithEvents Label101 As Label
+    Friend WithEvents Label102 As Label
+    Friend WithEvents ComboBox46 As ComboBox
+    Friend WithEvents ComboBox47 As ComboBox
+    Friend WithEvents Label103 As Label
+    Friend WithEvents TabPage15 As TabPage
+    Friend WithEvents RadioButton29 As RadioButton
+    Friend WithEvents RadioButton30 As RadioButton
+    Friend WithEvents Label104 As Label
+    Friend WithEvents TextBox45 As TextBox
+    Friend WithEvents TextBox46 As TextBox
+    Friend WithEvents ComboBox48 As ComboBox
+    Friend WithEvents Label105 As Label
+    Friend WithEvents Label106 As Label
+    Friend WithEvents ComboBox49 As ComboBox
+    Friend WithEvents Label107 As Label
+    Friend WithEvents Label108 As Label
+    Friend WithEvents ComboBox50 As ComboBox
+    Friend WithEvents ComboBox51 As ComboBox
+    Friend WithEvents Label109 As Label
+
+End Class
+End Namespace
