@@ -17,7 +17,6 @@ Imports System.DirectoryServices
 
 Namespace ObnoNia
 Partial Module Mod_Upgrade
-    Public UpdateFtp               As clsFTP
     ''=======================================
     '' 다운로드 ...
     ''=======================================
@@ -87,7 +86,6 @@ ErrFound:
 
     '''''''''''''''''''''''''''''''''''''''''''''''''
     ''''''''''''''''''''''''''''''''''''''''''''''''' 파일 텍스트 인식
-    Public GetFileFromUrl_DownLoad() As Double
     '---------------------------------------------------------------------
     Public Function GetFileFromUrl(ByVal url As String, ByVal FILE_NAME As String, Optional ByRef BUFFERING As String = Nothing) As Boolean
         On Error GoTo ErrFound
@@ -137,7 +135,6 @@ ErrFound:
 
     ''''''''''''''''''''''''''''''
     '''''''''''''''''''''''''''''' THREAD 
-    Public THREAD_PROCESS As Integer
     Public Sub UpgradeThread()
         Dim vCNT As Integer = 0
         Dim vOK As Boolean

@@ -3,7 +3,6 @@ Imports _Gs설정
 Namespace ObnoNia
 Partial Module _GS_DATA_Define
 
-    Public FAN_TYPE_STRING() As String
 
     '전동기
 

@@ -387,7 +387,6 @@ Partial Module _GS_DATA_Define
 
     End Sub
 #Region "Noise"
-    Public Noise_Array(,) As Double
 
     Private SOUND_IDX_CHECK As Integer
 

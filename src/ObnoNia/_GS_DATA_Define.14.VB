@@ -797,6 +797,8 @@ Partial Module _GS_DATA_Define
     End Structure
 
     Public Structure MIN_MAX_정압_전압_STRUCT
+        Dim 최소값 As Double
+        Dim 최대값 As Double
         Dim MAX풍량 As Double
         Dim MIN풍량 As Double
         Dim MAX전압 As Double
@@ -937,6 +939,7 @@ Partial Module _GS_DATA_Define
     End Structure
 
     Public Structure GraphControlVar
+        Dim 풍량배율 As Double
         Dim 풍량표시 As Double
         Dim 정압표시 As Double
         Dim 축동력표시 As Double
@@ -1287,6 +1290,8 @@ Partial Module _GS_DATA_Define
     End Structure
 
     Public Structure _제품그룹코드
+        Dim 제품그룹코드 As Integer
+        Dim 제품그룹 As String
         Dim 그룹번호 As Integer
         Dim SEQ_NO As Integer
         Dim 코드그룹 As String

@@ -6,7 +6,6 @@ Partial Module _GS_DATA_Define
     '/////////////////////////////////////////////////////////////////////
     Public SelectedModelIndex As Integer
     Public CurFanInfo As FanInfo
-    Public SearchData() As 검색정보
 
     Public BASICINFO As _BasicInfo
     Public RESULTINFO As _ResultInfo
@@ -226,7 +225,6 @@ Error_Renamed:
 
     End Sub
 
-    Public 축동력배율(,) As Double
     Public 축동력배율MAX As Integer
 
 #Region " 그래프 관련 설정 및 동작 함수 및 프로시져 "
@@ -315,15 +313,6 @@ Error_Renamed:
 
         Return SET_GraphControlVar
     End Function
-    Public Structure GraphControlVar
-        Dim 풍량배율 As Double
-        Dim 풍량표시 As Double
-        Dim 정압배율 As Double
-        Dim 정압표시 As Double
-        Dim 축동력배율 As Double
-        Dim 축동력표시 As Double
-        Dim PressSet As Double
-    End Structure
 
 
     Public MotorHP() As Double

@@ -3,8 +3,6 @@ Imports System.Runtime.InteropServices
 
 Namespace ObnoNia
 Partial Module _GS_DATA_Define
-    Public LOG_ARRAY() As Double
-    Public LOG_ARRAY_축동력() As Double
     Public MIN_MAX_REC As MIN_MAX_정압_전압_STRUCT
 
     ''' <summary>

@@ -6,19 +6,14 @@ Partial Module _GS_DATA_Define
     Public WATER_MARK As Boolean
     '프로그램의 영역이나, 화면을 제어하기 위한 변수................................................
 
-    Public 풍량단위비율() As Double
     Public 정압단위비율 As Double
     ''' <summary>
     ''' Added to every x coordinate drawn here, so the whole chart can be moved as one block.
     ''' </summary>
-    Public X_SHIFT As Single
-    Public Y_SHIFT As Single
 
     ''' <summary>
     ''' Multiplier applied to the 26 x 27 watermark image size.
     ''' </summary>
-    Public MARK_Biyool As Double
-    Public PRINT_DIRECT_IMAGE As Boolean
     ''' <summary>
     ''' Draws the static chart layer only: grid, three left-hand scales (efficiency, shaft power,
     ''' pressure), the airflow scale, captions and design-point markers. In print mode the passed

@@ -16,7 +16,6 @@ Partial Module _GS_DATA_Define
 
     Public CATALOG_EFF As String
     Public CATALOG_RPM As String
-    Public GRAPH_TEXT As String
 
     Public Sub DrawCurve_OLD(ByVal pts() As PointF,
                   ByVal aPen As Pen,

@@ -7,16 +7,12 @@ Partial Module _GS_DATA_Define
     ''' <summary>
     ''' This flag is set only by HOST_IP_ADDRESS.
     ''' </summary>
-    Public INET_CONNECT As Boolean '인터넷 연결여부
     Public _분리형_기초자료_LST() As _분리형_기초자료_ '_분리형_기본자료_T
     Public _분리형_계산자료_CAL As _분리형_계산자료_
 
     '======================================================================================
     '소음, 본체두께, 풀리두께
     '======================================================================================
-    Public SoundArray(,) As Double '[모터출력공칭, 주파수] '소음테이블
-    Public TypePulleyWidth(,) As Double '[모터출력, 타입] '풀리 너비 테이블
-    Public TypePulleyHeight(,) As Double '[모터출력, 타입] '풀리 높이 테이블
     Public _제품그룹() As _제품그룹코드
 
     Public Sub _분리형_기초자료_LST_INIT()

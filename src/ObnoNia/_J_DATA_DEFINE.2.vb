@@ -394,7 +394,6 @@ ERROR_RTN:
 
 
     '------------------ 모터 건 하나?
-    Public Motor_KW_HP(,) As Double
     Public Sub 모터P_INIT()
         Dim I As Integer
         Dim RS As OleDbDataReader

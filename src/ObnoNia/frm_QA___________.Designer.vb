@@ -53,6 +53,7 @@ Partial Class frm_QA_시험성적서_실테스트
     Friend WithEvents Label67 As System.Windows.Forms.Label
     Public WithEvents lvModel As System.Windows.Forms.ListView
     Friend WithEvents BTN_DELETE As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents BTN_사양점출력 As System.Windows.Forms.Button
     Friend WithEvents BTN_입력화면정리 As System.Windows.Forms.Button
     Friend WithEvents BTN_추가 As System.Windows.Forms.Button

@@ -3,7 +3,7 @@ Imports _GS_GESAN.Mod_MsSql
 Imports _ObnoNia
 Imports System.Threading
 Imports System.Reflection
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module Mod_Upgrade
     Public THMain As Threading.Thread '작업용 스레드 설정
     Public UpdateFtp As New clsFTP

@@ -1,4 +1,4 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
 
     ''' <summary>

@@ -1,6 +1,6 @@
 Imports System
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
     ''' <summary>
     ''' ANSI entry point of the urlmon download call; it returns zero when the download succeeds.

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Imports ICSharpCode
 '2015-04-21 '2015-06-14 2020-12-02
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
     Public INTERNET_CONNECT As Boolean = False
     Public AlvaVanUserVer As String = "20120216"
@@ -10,9 +10,7 @@ Partial Module _GS_DATA_Define
     Public DB_FILE_NAME As String = "W:\AlvavanFan\GS_DB.DAT"
     Public PJ_FILE_NAME As String = "W:\AlvavanFan\GS_DB.DAT"
     Public USER_VERSION As String
-    Public USER_FILE_NAME As String
     Public STD_FILE_NAME As String
-    Public USER_CON As OleDbConnection
     Public USER_TABLE_NAME() As String
     Public MY_CON_고정 As OleDbConnection
     Public MY_CON_IN As OleDbConnection
@@ -103,7 +101,6 @@ Partial Module _GS_DATA_Define
     Public FTP_USER As String
     Public FTP_PW As String = "FTP_PASSWORD_PLACEHOLDER"
     Public PROGRAMTYPE As String = "본사용"
-    Public SelectedModelIndex As Integer
     Public SelectedModelIndex_OPEN As Integer
     Public SelectedModeIMAGE As String = ""
     Public Upgrade_DAT As String
@@ -124,7 +121,6 @@ Partial Module _GS_DATA_Define
     Public License_Key_Str As String
     Public License_Key_DB As String
     Public Device_No As String
-    Public WATER_MARK As Boolean
     Public COMAPNY_PRINT As Boolean
     Public COMAPNY_PRINT_TEXT As String = ""
     ''' <summary>
@@ -142,33 +138,18 @@ Partial Module _GS_DATA_Define
     ''' </summary>
     Public Combo_Set(,) As String = {{"출고대장입력", "0"}, {"작업지시", "1"}, {"작업완료", "2"}, {"출고", "3"}, {"제작보류", "4"}}
     Public INET_CONNECT As Boolean = False
-    Public _분리형_기초자료_LST() As _분리형_기초자료_
-    Public _분리형_계산자료_CAL As _분리형_계산자료_
     Public HELP_() As _HELP_MASTER_
     Public _푸리_REC() As _푸리
     Public _ERPCODE_REC() As _ERPCODE
     Public Direct_FanRec() As Direct_FanInfo
-    Public SplineData() As SplineInfo
-    Public FSplineData() As SplineInfo
-    Public TempData As 임시자료
-    Public CurFanInfo As FanInfo
     ''' <summary>
     ''' 21 entries, indices 0 to 20.
     ''' </summary>
     Public SearchData(20) As 검색정보
-    Public SelectedData As 검색정보
-    Public SplineData_Direct() As SplineInfo_Direct_curve
     Public TOLLALANCE_CONSTANT() As Double = {0.058398, -0.404055, 2.249039, -6.227258, 9.03796, -6.527091, 1.854642}
-    Public VSplineData() As 베지어스플라인정보
-    Public VFSplineData() As 베지어스플라인정보
     Public 자동생성도면 As _자동생성도면
     Public 도면내용변환내용 As _도면내용변환내용
-    Public BASICINFO As _BasicInfo
     Public ISOINFO As _IsoInfo
-    Public PROJECTINFO As _ProjectInfo
-    Public RESULTINFO As _ResultInfo
-    Public SHAFTINFO As _ShaftInfo
-    Public SOUNDINFO As _SoundInfo
     Public MODELINFO As _ModelInfo
     ''' <summary>
     ''' Sizes are upper bounds, so SoundArray is 4 by 20 and the pulley tables are 3 by 21 and 3 by
@@ -185,7 +166,6 @@ Partial Module _GS_DATA_Define
     Public PRE_PROJECTINFO As _ProjectInfo
     Public PRE_RESULTINFO As _ResultInfo
     Public PRE_BASICINFO As _BasicInfo
-    Public SoundETCData As SoundETC
     Public NO_INTERNET As Boolean = False
     Public WORK_ITEM_T_REC() As WORK_ITEM_T_RECORD
     Public WORK_STOCK_T_REC() As WORK_STOCK_T_RECORD

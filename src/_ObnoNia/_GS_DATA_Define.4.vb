@@ -1,16 +1,12 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
-    Public AMCA_성능_M As AMCA_MASTER
-    Public AMCA_소음_M As AMCA_MASTER
     ''' <summary>
     ''' Unsized arrays here stay Nothing until ReDim gives them bounds.
     ''' </summary>
-    Public AMCA_마스터() As AMCA_MASTER
     '
     Public AMCA_성능() As _AMCA_성능
     Public AMCA_소음_D() As _AMCA_소음
 
-    Public AMCA_SEARCH() As _AMCA_SEARCH
     Public AMCA_CURVE() As _AMCA_CURVE
     Public AMCA_CATALOG() As _AMCA_CATALOG
 End Module

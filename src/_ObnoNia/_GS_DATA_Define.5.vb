@@ -1,4 +1,4 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
     Public CMM_STR As String
     Public mmAq_STR As String
@@ -6,13 +6,7 @@ Partial Module _GS_DATA_Define
     ''' Two elements, indices 0 and 1, both starting at zero.
     ''' </summary>
     Public 풍량단위비율() As Double = New Double(1) {}
-    Public 정압단위비율 As Double
     Public 축동력_LOG(20) As Double '배속방식만 사용함 ''' 축동력 계산 배율 선택
-    Public Structure _제품그룹코드
-        Dim 제품그룹코드 As Integer
-        Dim 제품그룹 As String
-    End Structure
-    Public _제품그룹() As _제품그룹코드
     Public X_SHIFT As Single = 0
     Public Y_SHIFT As Single = 0
     Public DGraphData As 베지어스플라인정보
@@ -20,10 +14,7 @@ Partial Module _GS_DATA_Define
     ''' A 2 by 2 table, indices 0 to 1 in each dimension.
     ''' </summary>
     Public 축동력배율(1, 1) As Double
-    Public 축동력배율MAX As Integer
     Public MARK_Biyool As Double = 7.5
-    Public CATALOG_EFF As String
-    Public CATALOG_RPM As String
     Public 축동력MAX_CATALOG As Double
     Public PRINT_DIRECT_IMAGE As Boolean = False
 End Module

@@ -1,7 +1,7 @@
 Imports System
 Imports System.IO 'Full Path, Directory, File Names
 Imports System.Globalization 'ex) CultureInfo.InvariantCulture 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
     Public GRAPH_TEXT As String = ""
     ''' <summary>
@@ -15,11 +15,6 @@ Partial Module _GS_DATA_Define
     Public LOG_ARRAY_축동력() As Double = New Double() {0.01, 0.05, 0.1, 0.15, 0.2, 0.3, 0.4, 0.5, 0.75, 1.1, 1.5, 2.2, 3.7, 5.5, 7.5, 11, 15, 18.5, 22, 30, 37, 45, 55, 75, 93, 110, 132, 200, 225, 250, 275, 300, 325, 360, 375}
     '
     Public X_START As Integer = 40
-    Public Structure MIN_MAX_정압_전압_STRUCT
-        Dim 최소값 As Double
-        Dim 최대값 As Double
-    End Structure
-    Public MIN_MAX_REC As MIN_MAX_정압_전압_STRUCT
 
 End Module
 End Namespace

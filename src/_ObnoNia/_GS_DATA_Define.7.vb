@@ -1,4 +1,4 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _GS_DATA_Define
     ''' <summary>
     ''' 12 rows by 11 columns, since both sizes are upper bounds.
@@ -8,7 +8,6 @@ Partial Module _GS_DATA_Define
     ''' <summary>
     ''' Unsized; both stay Nothing until ReDim gives them bounds.
     ''' </summary>
-    Public MotorHP() As Double
     Public MotorKW() As Double
 
 End Module

@@ -1,7 +1,6 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Module _J_DATA_DEFINE
     Public _기술의뢰서_REC As _기술의뢰서_T_DEFINE
-    Public _E_MESSAGE_TYPE_REC() As _E_MESSAGE_TYPE_T_DEFINE
     Public _COST_OPTION_REC() As _FanCost_OPTION_NAME_DEFINE
     Public _COST_REC() As _FanCost_T_DEFINE
     Public _COST_REC_EDIT() As _FanCost_T_DEFINE
@@ -21,19 +20,15 @@ Partial Module _J_DATA_DEFINE
     Public 송풍기자동검색_검색어() As String
 
     ' 송풍기 회전비율
-    Public _송풍기_회전_REC() As _송풍기_회전_T_DEFINE
     ' 송풍기 효율 커브
-    Public QA_FEG_CURVE_REC() As QA_FEG_CURVE_T_DEFINE
     'TECHINFO.MDB
     Public FAN_REC As _FAN_TYPE_DEFINE
     'TECHINFO.MDB
     '기타 FAN (케양식)
-    Public _J_ETC_FAN_REC() As _J_ETC_FAN_T
     ' 상업용 견적가 입력용 변수
     Public _견적서일괄_REC() As _견적서일괄등록_
     Public _견적서일괄_테스트_REC() As _견적서일괄등록_테스트
 
-    Public _견적서_자동검색_REC() As _견적서_자동검색
     Public _견적서_자동검색_REC_AUTO() As _견적서_자동검색
     Public _견적서_자동검색_REC_AUTO_NOW_NO As Integer
     Public _견적서_자동검색_REC_AUTO_CUSTOMER As String
@@ -46,22 +41,17 @@ Partial Module _J_DATA_DEFINE
     Public 표준재질_SHAFT As String = "SM45C"
     Public 표준재질_BR_HOUSING As String = "GC200"
 
-    Public _FAN_INFO_REC() As _FAN_INFO
-    Public _FAN_INFO_ETC_REC() As _FAN_INFO_ETC
-    Public FAN_AIR_SELECT_REC() As _FAN_AIR_SELECT_T
 
     ''' <summary>
     ''' 31 rows by 2 columns.
     ''' </summary>
     Public Motor_KW_HP(30, 1) As Double
-    Public _CODE_REC() As _CODE_T_RECORD
 
     ''' <summary>
     ''' Read once at startup and stored upper-case.
     ''' </summary>
     Public CUMPUTER_NAME As String = UCase(Net.Dns.GetHostName())
 
-    Public _모타금액_REC() As _모타금액_RECORD
 
     Public Function GET_COST_REC_FROM_GRID(ByVal DataGridViewList As DataGridView) As Boolean
 

@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class ControlCaption
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class CubicSpline
+End Class
+End Namespace

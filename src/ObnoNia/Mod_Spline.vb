@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class Mod_Spline
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class MyDataTreeVIew
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class Polygon
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace SKYENcomponents.Controls
+Public Class SKYENList
+    Inherits ListView
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace SkyCalendar_NS
+Public Class SkyCalendar
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace SkyComboBox_
+Public Class SkyComboBox
+    Inherits ComboBox
+End Class
+End Namespace

@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Structure _IsoDATA
+End Structure
+End Namespace

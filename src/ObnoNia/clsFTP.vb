@@ -1,0 +1,4 @@
+Namespace ObnoNia
+Public Class clsFTP
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace ObnoNia
+Public Class frmSearchHelp
+    Inherits Form
+End Class
+End Namespace
