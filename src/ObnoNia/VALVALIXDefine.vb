@@ -1,4 +1,0 @@
-Namespace VALVALIXDefine
-Public Structure 베지어스플라인정보
-End Structure
-End Namespace
