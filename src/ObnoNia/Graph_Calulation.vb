@@ -775,13 +775,13 @@ Function HEAD_TITLE_PRINT(ByVal Graphic As Graphics, ByVal NO As Integer, Option
     If WATER_MARK And MARK_P = 1 Then
         If NO = 6 Or NO = 7 Then
             projSize = Graphic.MeasureString(Trim(Mid(IMSI_Text, 1, 60)), pfont)
-            Graphic.DrawImage(MarkTEXTImage, projSize.Width - (23 * MARK_Biyool / 2), (41 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2), (26 * MARK_Biyool), (27 * MARK_Biyool))
+            Graphic.DrawImage(MarkTEXTImage, CSng(projSize.Width - (23 * MARK_Biyool / 2)), CSng((41 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2)), CSng((26 * MARK_Biyool)), CSng((27 * MARK_Biyool)))
         ElseIf NO = 3 And CurFanInfo.FanNo > 1000 Then
             projSize = Graphic.MeasureString(Trim(Mid(IMSI_Text, 1, 60)), pfont)
-            Graphic.DrawImage(MarkTEXTImage, projSize.Width - (23 * MARK_Biyool / 2), (35 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2), (26 * MARK_Biyool), (27 * MARK_Biyool))
+            Graphic.DrawImage(MarkTEXTImage, CSng(projSize.Width - (23 * MARK_Biyool / 2)), CSng((35 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2)), CSng((26 * MARK_Biyool)), CSng((27 * MARK_Biyool)))
         Else
             projSize = Graphic.MeasureString(Trim(Mid(IMSI_Text, 1, 60)), pfont)
-            Graphic.DrawImage(MarkTEXTImage, projSize.Width - (23 * MARK_Biyool / 2), (37 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2), (26 * MARK_Biyool), (27 * MARK_Biyool))
+            Graphic.DrawImage(MarkTEXTImage, CSng(projSize.Width - (23 * MARK_Biyool / 2)), CSng((37 * projSize.Height * 1.2) - (27 * MARK_Biyool / 2)), CSng((26 * MARK_Biyool)), CSng((27 * MARK_Biyool)))
         End If
     End If
 
@@ -796,13 +796,13 @@ Function HEAD_TITLE_PRINT(ByVal Graphic As Graphics, ByVal NO As Integer, Option
         If SearchData(SelectedModelIndex).MARK_AMCA <> 0 Then
             Ah = ProjLine * projSize.Height
             Aw = Ah * M_Frm.AMCA_PictureBox.Width / M_Frm.AMCA_PictureBox.Height
-            Graphic.DrawImage(M_Frm.AMCA_PictureBox.Image, projSize.Width, ProjTxt * projSize.Height, Aw, Ah)
+            Graphic.DrawImage(M_Frm.AMCA_PictureBox.Image, CSng(projSize.Width), CSng(ProjTxt * projSize.Height), CSng(Aw), CSng(Ah))
             ProjCol += Aw
         End If
         If SearchData(SelectedModelIndex).MARK_HIGH <> 0 Then
             Ah = ProjLine * projSize.Height
             Aw = Ah * M_Frm.HIGH_PictureBox.Width / M_Frm.HIGH_PictureBox.Height
-            Graphic.DrawImage(M_Frm.HIGH_PictureBox.Image, ProjCol, ProjTxt * projSize.Height, Aw, Ah)
+            Graphic.DrawImage(M_Frm.HIGH_PictureBox.Image, CSng(ProjCol), CSng(ProjTxt * projSize.Height), CSng(Aw), CSng(Ah))
         End If
     End If
 
@@ -865,6 +865,36 @@ Function Alvavan_User_WaterMark() As Boolean
         유저_접속_RS.Close()
     End If
 
+End Function
+
+''' <summary>
+''' This machine's device id: the physical address of its first network card that is up, as
+''' "00-11-22-33-44-55" when FORMAT_ is True, else as plain hex digits.
+''' </summary>
+Function GET_장치(ByVal FORMAT_ As Boolean) As String
+    GET_장치 = ""
+    For Each NIC As System.Net.NetworkInformation.NetworkInterface In System.Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()
+        If NIC.OperationalStatus = System.Net.NetworkInformation.OperationalStatus.Up And NIC.GetPhysicalAddress().GetAddressBytes().Length > 0 Then
+            GET_장치 = BitConverter.ToString(NIC.GetPhysicalAddress().GetAddressBytes())
+            Exit For
+        End If
+    Next
+    If Not FORMAT_ Then GET_장치 = GET_장치.Replace("-", "")
+End Function
+
+''' <summary>
+''' The licence key issued for a device id: nine digits taken from the id's MD5 hash.
+''' </summary>
+Function GET_권한생성(ByVal 장치 As String) As String
+    Dim HASH() As Byte = System.Security.Cryptography.MD5.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(장치))
+    Return Format(BitConverter.ToUInt64(HASH, 0) Mod 1000000000UL, "000000000")
+End Function
+
+''' <summary>
+''' The site name as quotations and data sheets print it.
+''' </summary>
+Function 현장명_견적서(ByVal PrjName As String) As String
+    Return Trim(PrjName)
 End Function
 #End Region
 End Module

@@ -627,6 +627,14 @@ SearchSPLINE_Error:
         Return ReturnHP
     End Function
 
+    ''' <summary>
+    ''' kW to HP when TO_HP, else HP to kW (1 HP = 0.746 kW).
+    ''' </summary>
+    Public Function HP_KW_CONVERT(ByVal VALUE As Double, Optional ByVal TO_HP As Boolean = True) As Double
+        If TO_HP Then Return VALUE / 0.746
+        Return VALUE * 0.746
+    End Function
+
 
     ''' <summary>
     ''' Skipped when no motor rating is set, the connection is closed or M_Frm is Nothing. The list

@@ -4,6 +4,10 @@ Imports System.Runtime.InteropServices
 Namespace ObnoNia
 Partial Module _GS_DATA_Define
     Public MIN_MAX_REC As MIN_MAX_정압_전압_STRUCT
+    ''' <summary>
+    ''' True while the catalogue curve is also written to the drawing (DWG_LINE_WRITE).
+    ''' </summary>
+    Public 카다로그_DWG_ As Boolean = False
 
     ''' <summary>
     ''' Draws the catalogue grid from MIN_MAX_REC. It also rewrites CMS, PT, BKW, their split arrays

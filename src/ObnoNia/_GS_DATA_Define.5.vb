@@ -65,7 +65,7 @@ Partial Module _GS_DATA_Define
         If PRTMode And WATER_MARK = True Then
             ' Centres the watermark in the area right of GX. The 38 keeps it clear of the caption
             ' band at the bottom.
-            graphic.DrawImage(MarkTEXTImage, (pbGraph_Width - GX) / 2 - 26 * MARK_Biyool / 2 + X_SHIFT + GX, (pbGraph_Height - 38) / 2 - 27 * MARK_Biyool / 2 + Y_SHIFT, 26 * MARK_Biyool, 27 * MARK_Biyool)
+            graphic.DrawImage(MarkTEXTImage, CSng((pbGraph_Width - GX) / 2 - 26 * MARK_Biyool / 2 + X_SHIFT + GX), CSng((pbGraph_Height - 38) / 2 - 27 * MARK_Biyool / 2 + Y_SHIFT), CSng(26 * MARK_Biyool), CSng(27 * MARK_Biyool))
         End If
         ' 16 grid lines spaced 10 units apart upward from the baseline GY.
         For i = 1 To 16

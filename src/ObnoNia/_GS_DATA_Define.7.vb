@@ -45,7 +45,7 @@ Partial Module _GS_DATA_Define
         If PRTMode And WATER_MARK Then
             ' Centers the 26x27 mark, scaled by MARK_Biyool, in the plot area right of GX and
             ' above the 38-pixel label band. For example, MARK_Biyool = 2 draws it at 52x54.
-            graphic.DrawImage(MarkTEXTImage, (((pbGraph_Width - GX) / 2) - (26 * MARK_Biyool) / 2) + X_SHIFT + GX, ((pbGraph_Height - 38) / 2 - (27 * MARK_Biyool) / 2) + Y_SHIFT, 26 * MARK_Biyool, 27 * MARK_Biyool)
+            graphic.DrawImage(MarkTEXTImage, CSng((((pbGraph_Width - GX) / 2) - (26 * MARK_Biyool) / 2) + X_SHIFT + GX), CSng(((pbGraph_Height - 38) / 2 - (27 * MARK_Biyool) / 2) + Y_SHIFT), CSng(26 * MARK_Biyool), CSng(27 * MARK_Biyool))
 
         End If
 

@@ -6,6 +6,12 @@ Imports System.Data.SqlClient
 
 Namespace ObnoNia
 Partial Module _J_DATA_DEFINE
+    ''' <summary>
+    ''' The in-house file server that keeps the quotation workbooks (견적서/<first four characters>/...).
+    ''' </summary>
+    Public 금성내부서버주소 As String = "files.example"
+    Public 금성내부서버ID As String = "<FTP_USER>"
+    Public 금성내부서버PW As String = "<FTP_PASSWORD>"
 
     Public Function 견적서_UPLOAD_FUNCTION(ByVal 견적서번호 As String, ByVal REVISION As String, ByVal FILE_NAME As String) As Boolean
 

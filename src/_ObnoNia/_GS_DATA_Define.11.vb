@@ -190,7 +190,7 @@ ErrorHandler:
         GridBrush = New SolidBrush(Color.Black)
 
         GridPen.Width = 0.002
-        graphic.DrawRectangle(GridPen, CurveGrid.X_POS(0), CurveGrid.Y_POS(1), (CurveGrid.X_POS(1) - CurveGrid.X_POS(0)), (CurveGrid.Y_POS(0) - CurveGrid.Y_POS(1)))
+        graphic.DrawRectangle(GridPen, CSng(CurveGrid.X_POS(0)), CSng(CurveGrid.Y_POS(1)), CSng((CurveGrid.X_POS(1) - CurveGrid.X_POS(0))), CSng((CurveGrid.Y_POS(0) - CurveGrid.Y_POS(1))))
         graphic.DrawString(CStr(CurveGrid.X_VALUE(0)), G_ResultFont, GridBrush, CurveGrid.X_POS(0), CurveGrid.Y_POS(0))
         graphic.DrawString(CStr(CurveGrid.X_VALUE(1)), G_ResultFont, GridBrush, CurveGrid.X_POS(1), CurveGrid.Y_POS(0))
         LenTemp = graphic.MeasureString(CStr(CurveGrid.Y_VALUE(0)), G_ResultFont)
@@ -202,7 +202,7 @@ ErrorHandler:
 
 
         ' Second box shares the X span but uses the Y1 positions.
-        graphic.DrawRectangle(GridPen, CurveGrid.X_POS(0), CurveGrid.Y1_POS(1), (CurveGrid.X_POS(1) - CurveGrid.X_POS(0)), (CurveGrid.Y1_POS(0) - CurveGrid.Y1_POS(1)))
+        graphic.DrawRectangle(GridPen, CSng(CurveGrid.X_POS(0)), CSng(CurveGrid.Y1_POS(1)), CSng((CurveGrid.X_POS(1) - CurveGrid.X_POS(0))), CSng((CurveGrid.Y1_POS(0) - CurveGrid.Y1_POS(1))))
 
         LenTemp = graphic.MeasureString(CStr(CurveGrid.Y1_VALUE(0)), G_ResultFont)
         graphic.DrawString(CStr(CurveGrid.Y1_VALUE(0)), G_ResultFont, GridBrush, CurveGrid.X_POS(0) - LenTemp.Width, CurveGrid.Y1_POS(0) - LenTemp.Height)

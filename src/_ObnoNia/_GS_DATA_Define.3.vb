@@ -220,6 +220,18 @@ ERR_RTN:
     End Sub
 
     ''' <summary>
+    ''' Maps the share to the drive letter with NetworkDrive; True when the drive is there afterwards.
+    ''' </summary>
+    Public Function MapDrive_Drive(ByVal SHARE_NAME As String, ByVal DRIVE As String, ByVal USER_NAME As String, ByVal PASSWORD As String) As Boolean
+        On Error Resume Next
+        Dim ND As New NetworkDrive
+        ND.LocalDrive = DRIVE
+        ND.ShareName = SHARE_NAME
+        ND.MapDrive(USER_NAME, PASSWORD)
+        Return FileIO.FileSystem.DirectoryExists(ND.LocalDrive & "\")
+    End Function
+
+    ''' <summary>
     ''' Returns the DATE read for GS_DATA.DAT from the update table. The value starts as "0" and
     ''' stays so when no reader comes back; errors are shown in a message box.
     ''' </summary>
