@@ -1,4 +1,4 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Class _frm_Main_GS
     Inherits System.Windows.Forms.Form
 

@@ -7,29 +7,9 @@ Imports ICSharpCode.SharpZipLib.Zip
 Imports System.Drawing.Printing
 Imports Microsoft.VisualBasic
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class _frm_Main_GS
     Inherits System.Windows.Forms.Form
-
-    Public DATA_LOAD As Boolean '최초 데이터 로더이나 콤부 체인지 적용을 피하기위한 기능... 항상 FLASE이다...
-    Dim MainLoadOK As Boolean '로더 로딩을 완료후 계산진행함으로 수정.... 용량 콤보적용오류 때문...
-    Dim SearchRPM As Double
-    Public Loading_STS As Boolean '데이터 읽기를 시행중
-    Public CMM_CHANGE As Boolean '용량단위 변경시에는 .CHANGE빠지도록 조사기능추가
-    Private _DOWNLOAD_REC() As _DOWNLOAD_FILE
-    Private DOWN_COUNT As Integer
-
-    Public WithEvents rbTempAt As System.Windows.Forms.RadioButton
-    Public WithEvents tbPressSuct As System.Windows.Forms.TextBox
-    Public WithEvents tbPressDish As System.Windows.Forms.TextBox
-    Public WithEvents tbTemp As System.Windows.Forms.TextBox
-    Public WithEvents tbCapacityM As System.Windows.Forms.TextBox
-    Friend WithEvents cbommAq As System.Windows.Forms.ComboBox
-    Friend WithEvents cboCMH As System.Windows.Forms.ComboBox
-    Public WithEvents tbCapacityH As System.Windows.Forms.TextBox
-    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
-    Public WithEvents tbCapacityCMM As System.Windows.Forms.TextBox
-    Public WithEvents tbCapacitymmAq As System.Windows.Forms.TextBox
 
     Sub CAPACITY_CHANGE_CMH()
         If CMM_CHANGE Or DATA_LOAD Then Exit Sub
