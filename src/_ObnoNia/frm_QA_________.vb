@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_QA_암카카다로그생성
 	Inherits System.Windows.Forms.Form
 

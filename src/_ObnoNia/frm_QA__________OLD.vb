@@ -1,39 +1,10 @@
 Imports System.Data.SqlClient
 Imports System.Security.Cryptography
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_QA_암카카다로그생성_OLD
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents TB흡입방법 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB송풍기종류 As System.Windows.Forms.ComboBox
-    Friend WithEvents SearchDataGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents CurveDataGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents pbGraph_Total As System.Windows.Forms.PictureBox
-    Friend WithEvents CATGRID_T As System.Windows.Forms.DataGridView
-    Friend WithEvents DataGridCatalog_SHEET_T As System.Windows.Forms.DataGridView
-    Friend WithEvents cbZoom As System.Windows.Forms.CheckBox
-    Friend WithEvents TB날개경 As System.Windows.Forms.TextBox
-    Friend WithEvents TBRPM As System.Windows.Forms.TextBox
-    Friend WithEvents DataGrid소음 As System.Windows.Forms.DataGridView
-    Friend WithEvents pbGraph_Total_SHP As System.Windows.Forms.PictureBox
-    Friend WithEvents pbGraph_Total_SOUND As System.Windows.Forms.PictureBox
-    Friend WithEvents StatusStrip6 As System.Windows.Forms.StatusStrip
-    Friend WithEvents TOTAL_CATALOG_MAKE_LABEL As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents CB소음_추가 As System.Windows.Forms.CheckBox
-
-    Dim AMCA_성능 As _JalraLix.AMCA_MASTER
-    Dim AMCA_소음 As _JalraLix.AMCA_MASTER
-    Dim AMCA_DATA As Module_AMCA_CALCULATION.AMCA_성능_CACULATION
-    Dim MIN_MAX(,) As Double
-    Dim ALL_CATALOG_MAKE As Boolean
-    Dim ALL_CATALOG_MAKE_NO As Integer
-    Dim ALL_CATALOG_MAKE_ROW_NO As Integer
-    Dim NOW_CHART_MAKE_CHK As Boolean
-    Dim NOW_EXCELL_MAKE_CHK As Boolean
-    '엑셀변수
-    Dim ExcelApp As Object
-    Dim mysheet As Object
 
     Private Sub btTOExcell_Click(sender As Object, e As EventArgs)
         On Error GoTo ErrTrap
@@ -377,7 +348,6 @@ ErrTrap:
     End Function
 
 
-    Dim RPM_ARRAY() As Double
     Public Function GET_RPM_SELECT_DB(ByVal NO As Double, ByVal DB As Double) As Double
         Dim BottomValue As Double
         Dim rpm As Double
@@ -416,12 +386,6 @@ ErrTrap:
         Loop
     End Function
 
-    Dim 송풍기모델 As String
-    Dim NOW_CAT_NO As String
-    Dim CreateCancel As Boolean
-    Dim RPM As Int32()
-    Dim CATALOG_MASTER_DISPLAY As Boolean
-    Dim LOADING_DATA As Boolean
 
     Private Sub CB축동력영역표시_CheckedChanged(sender As Object, e As EventArgs)
         If CATALOG_MASTER_DISPLAY = True Then
