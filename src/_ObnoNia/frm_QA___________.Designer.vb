@@ -1,13 +1,9 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Class frm_QA_시험성적서_이력관리
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FanNoise2 As System.Windows.Forms.TextBox
-    Friend WithEvents PulleyNoise1 As System.Windows.Forms.TextBox
-    Friend WithEvents FanNoise1 As System.Windows.Forms.TextBox
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label
-    Public WithEvents lvData1 As System.Windows.Forms.ListView
     Friend WithEvents No3 As System.Windows.Forms.ColumnHeader
     Friend WithEvents No4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents No5 As System.Windows.Forms.ColumnHeader
@@ -17,23 +13,8 @@ Partial Class frm_QA_시험성적서_이력관리
     Public WithEvents No9 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Coupling As System.Windows.Forms.TextBox
-    Friend WithEvents BeltSize As System.Windows.Forms.TextBox
-    Friend WithEvents MotorPulley As System.Windows.Forms.TextBox
-    Friend WithEvents FanPulley As System.Windows.Forms.TextBox
-    Friend WithEvents BeltType As System.Windows.Forms.TextBox
-    Friend WithEvents BeltYeul As System.Windows.Forms.TextBox
-    Friend WithEvents MotorManufacturer As System.Windows.Forms.TextBox
-    Friend WithEvents MortorSerialNo As System.Windows.Forms.TextBox
-    Friend WithEvents RatedAmpare1 As System.Windows.Forms.TextBox
-    Friend WithEvents RatedAmpare As System.Windows.Forms.TextBox
-    Friend WithEvents VoltETC1 As System.Windows.Forms.TextBox
-    Friend WithEvents VoltETC As System.Windows.Forms.TextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Phase As System.Windows.Forms.Label
-    Friend WithEvents Pole As System.Windows.Forms.Label
-    Friend WithEvents RatedOutput As System.Windows.Forms.Label
     Friend WithEvents Label53 As System.Windows.Forms.Label
     Friend WithEvents Label52 As System.Windows.Forms.Label
     Friend WithEvents Label51 As System.Windows.Forms.Label
@@ -43,41 +24,19 @@ Partial Class frm_QA_시험성적서_이력관리
     Friend WithEvents LabelMotorSerial As System.Windows.Forms.Label
     Friend WithEvents LblPowerFactor As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Efficiency As System.Windows.Forms.Label
-    Friend WithEvents MotorEff As System.Windows.Forms.Label
-    Friend WithEvents Cycle As System.Windows.Forms.ComboBox
-    Friend WithEvents MotorType As System.Windows.Forms.Label
-    Friend WithEvents PowerFactor As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
     Friend WithEvents Label43 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents MotorEfficeincy As System.Windows.Forms.TextBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents Insulation As System.Windows.Forms.Label
-    Friend WithEvents color_4 As System.Windows.Forms.Label
-    Friend WithEvents color_3 As System.Windows.Forms.Label
-    Friend WithEvents color_2 As System.Windows.Forms.Label
-    Friend WithEvents color_1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents CB_RPM As System.Windows.Forms.CheckBox
-    Friend WithEvents CB_AT As System.Windows.Forms.CheckBox
-    Friend WithEvents CB_20 As System.Windows.Forms.CheckBox
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents PulleyNoise4 As System.Windows.Forms.TextBox
-    Friend WithEvents FanNoise4 As System.Windows.Forms.TextBox
-    Friend WithEvents NoiseLevel As System.Windows.Forms.TextBox
-    Friend WithEvents PulleyNoise3 As System.Windows.Forms.TextBox
-    Friend WithEvents FanNoise3 As System.Windows.Forms.TextBox
-    Friend WithEvents PulleyNoise2 As System.Windows.Forms.TextBox
     Friend WithEvents Panel9 As System.Windows.Forms.Panel
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
 End Class
 End Namespace

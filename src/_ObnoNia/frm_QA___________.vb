@@ -1,4 +1,4 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frm_QA_시험성적서_이력관리
     Inherits System.Windows.Forms.Form
@@ -95,73 +95,22 @@ Partial Public Class frm_QA_시험성적서_이력관리
     Friend WithEvents No1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents No2 As System.Windows.Forms.ColumnHeader
 
-    Private 정보목록_table As DataTable
 
     ''' <summary>
     ''' Public Double fields start at 0. Code that divides by or scales with BaseRPM, SettingRPM or
     ''' Set_Temp needs them assigned first.
     ''' </summary>
     Public BaseRPM As Double
-    Public SettingRPM As Double
-    Public SettingRPM수정 As Double
-    ''' <summary>
-    ''' Arrays declared with empty parentheses are Nothing until a ReDim sizes them. Indexing one
-    ''' before that raises a NullReferenceException. This also applies to penCuves, the point
-    ''' arrays, Test_RPM, Test_VOLT, GASU_PT and TITLE_STR.
-    ''' </summary>
-    Public SetRPM() As Double
-    Public penCuves() As Pen
-    Public Set_Temp As Double
     Public SelectedPoint As Integer
-    Public SelectedCurveName As String
-    ''' <summary>
-    ''' A Graphics object is valid only while the device context it came from exists. After the
-    ''' paint or print call that supplied it returns, drawing through this reference fails.
-    ''' </summary>
-    Public printGRP As Graphics
-    Dim Print_Mode As Boolean
 
     '========= 그래프 좌표 관련 ================================
-    Dim VGraphData() As _GS_DATA_Define.베지어스플라인정보
-    ''' <summary>
-    ''' These arrays have two dimensions, so they need a ReDim that gives both bounds before use.
-    ''' ReDim Preserve can change only the last dimension, and changing the first one throws at run
-    ''' time.
-    ''' </summary>
-    Dim T_VGraphData(,) As _GS_DATA_Define.베지어스플라인정보
-    ''' <summary>
-    ''' The same two-dimensional sizing rule applies here as for T_VGraphData.
-    ''' </summary>
-    Dim P_VGraphData(,) As _GS_DATA_Define.베지어스플라인정보
-    Dim PT_MAX As Integer       '========== 계산값
-    Dim PT_MAX_CHK As Integer       '========== 계산값
-    Dim PT_POSITION As Integer  '========== 총노림 범위의 위치 500 RPM 단위
     Dim DinamicData As _GS_DATA_Define.베지어스플라인정보
     Dim MAX_XPT As Integer      '========= 계산값, pt도 일치되어야 정확한 계산값 산출 될 수 있음
-    Dim ScaleX As Double        '========= 정압 출력 선형변환 변수
-    Dim ScaleY As Double        '========== y축 변환 변수
-    Dim OrgX As Double
 
-    ''' <summary>
-    ''' The same lifetime rule as printGRP applies to this Graphics reference.
-    ''' </summary>
-    Dim graphic As Graphics     '========== 그래프 객체
-    Dim GX As Single
-    Dim GY As Single
     Dim TempPress As Double   '계산된 Static pressure
 
-    ''' <summary>
-    ''' All of these start at 0. A minimum search has to seed MIN풍량 and MIN축동력 from the first data
-    ''' point, because starting at 0 keeps any positive minimum from ever being found.
-    ''' </summary>
-    Dim MAX풍량 As Double
-    Dim MIN풍량 As Double
 
-    Dim MAX정압 As Double
-    Dim MAX축동력 As Double
-    Dim MIN축동력 As Double
 
-    Dim GVar As _GS_DATA_Define.GraphControlVar
     Dim AxGVar As _GS_DATA_Define.GraphControlVar
     Dim Graph_Init As Integer                '========= 2014-02-04 수정, 좌표계산 로직 수정시에 변경되도록 함수에서 지정된 변수, 숫자가 변경될 될때마다 자동으로 그래프 좌표를 다시 계산해야 함, 수정완료
     '========= 그래프 좌표 관련 ================================
@@ -174,35 +123,11 @@ Partial Public Class frm_QA_시험성적서_이력관리
     Dim ptTPressEff() As PointF
     Dim ptTSystem() As PointF
 
-    ''' <summary>
-    ''' Color is a structure, so each of these is Color.Empty until it is assigned.
-    ''' </summary>
-    Dim color1 As Color
-    Dim color2 As Color
-    Dim color3 As Color
-    Dim color4 As Color
-    Dim color5 As Color
 
     '2013-01-09, 화면 체크 배열변수
-    Dim CHK() As Integer
 
-    ''' <summary>
-    ''' Both flags start False. Nothing in this declaration sets them, so whatever code relies on
-    ''' them must set them explicitly.
-    ''' </summary>
-    Dim FORM_INIT As Boolean
-    ''' <summary>
-    ''' Test_RPM holds Integers, so any Double stored here is rounded, with halves going to the even
-    ''' number: 1450.5 becomes 1450 and 1451.5 becomes 1452. Test_VOLT keeps its fractions.
-    ''' </summary>
-    Dim Test_RPM() As Integer
-    Dim Test_VOLT() As Double
 
-    Dim PRINT_MAX As Integer    '인쇄가능 포인트 계산변수
-    Dim LOAD_FORM_CHK As Boolean
 
-    Dim GASU_PT() As Double
-    Dim TITLE_STR() As String
 
     'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
     <System.Diagnostics.DebuggerNonUserCode()> _
