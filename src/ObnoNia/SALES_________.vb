@@ -47,7 +47,7 @@ Partial Public Class frm_QA_부적합보고서관리
 
         If INSERT_BOOL = True Then
             If MsgBox("추가등록 하시겠습니까?", MsgBoxStyle.YesNo, "추가등록") = vbNo Then Exit Sub
-            부적합번호.Text = GET_일련번호(TABLE_NAME, "")
+            부적합번호.Text = GET_일련번호(TABLE_NAME, "부적합번호")
 
             Dim Sql_1 As String = "INSERT INTO [" & TABLE_NAME & "] ("
             SQL = ""

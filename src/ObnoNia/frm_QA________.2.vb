@@ -83,7 +83,7 @@ ERR_:
 
         If INSERT_BOOL = True Then
             If MsgBox("추가등록 하시겠습니까?", vbYesNo, "추가등록") = vbNo Then Exit Sub
-            관리번호.Text = GET_일련번호(TABLE_NAME, "")
+            관리번호.Text = GET_일련번호(TABLE_NAME, "관리번호")
             SQL = "INSERT INTO [" & TABLE_NAME & "] ([관리번호], [시작년도], [완료년도], [과제명], [주관기관], [진행현황], [채택여부], [진행율], [현상태], [완료여부], [비고])"
             SQL = SQL & vbCrLf & " VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
         Else

@@ -29,7 +29,7 @@ Partial Public Class frm_QA_부적합보고서관리
             If MsgBox("추가등록 하시겠습니까?", vbYesNo, "추가등록") = vbNo Then Exit Sub
 
             '자동 관리번호 부여..**************
-            시정조치번호.Text = GET_일련번호(TABLE_NAME_시정조치)
+            시정조치번호.Text = GET_일련번호(TABLE_NAME_시정조치, "시정조치번호")
 
             Save_Field_Name = "INSERT INTO [" & TABLE_NAME_시정조치 & "] ("
             SQL = ""
