@@ -1,51 +1,12 @@
 Imports ICSharpCode.SharpZipLib.Zip
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_DE_기술의뢰서관리
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
-    Friend WithEvents CB고객명 As System.Windows.Forms.ComboBox
-    Friend WithEvents CB작성자 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB현장명 As System.Windows.Forms.TextBox
-    Friend WithEvents TB접수번호 As System.Windows.Forms.TextBox
-    Friend WithEvents Cb원청사 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB기타사항 As System.Windows.Forms.TextBox
-    Friend WithEvents TB영업직급 As System.Windows.Forms.Label
-    Friend WithEvents TB고객이메일 As System.Windows.Forms.Label
-    Friend WithEvents TBHP As System.Windows.Forms.Label
-    Friend WithEvents TBFAX As System.Windows.Forms.Label
-    Friend WithEvents TB고객연락처 As System.Windows.Forms.Label
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents TB작성일자 As System.Windows.Forms.TextBox
-    Friend WithEvents TB처리완료일자 As System.Windows.Forms.TextBox
-    Friend WithEvents TB접수일자 As System.Windows.Forms.TextBox
-    Friend WithEvents TB첨부서류 As System.Windows.Forms.TextBox
-    Friend WithEvents TB특기사항 As System.Windows.Forms.TextBox
-    Friend WithEvents TB담당자 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB요청일자 As System.Windows.Forms.TextBox
-    Friend WithEvents cb구분 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB도면번호 As System.Windows.Forms.TextBox
-    Friend WithEvents TB견적서번호 As System.Windows.Forms.TextBox
-    Friend WithEvents TB_REVISION As System.Windows.Forms.TextBox
-    Friend WithEvents TB_주문서번호 As System.Windows.Forms.TextBox
-    Friend WithEvents CB_업무구분 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB접수자 As System.Windows.Forms.ComboBox
-    Friend WithEvents Cb발주처 As System.Windows.Forms.ComboBox
-    Friend WithEvents 참고용 As System.Windows.Forms.CheckBox
-    Friend WithEvents 승인용 As System.Windows.Forms.CheckBox
-    Friend WithEvents 견적용 As System.Windows.Forms.CheckBox
-    Friend WithEvents 승인접수 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB고객연락처_원청 As System.Windows.Forms.Label
-    Friend WithEvents TB고객이메일_원청 As System.Windows.Forms.Label
-    Friend WithEvents Cb고객명_원청 As System.Windows.Forms.ComboBox
 
-    Dim mysheet
-    Dim 정보목록_table As DataTable
 
-    Public SELECT_STR As String
 
-    Private REVISION_ As Boolean
     Public Sub _수정등록(Optional ByVal 접수자수정 As Boolean = False)
         ' Any failure jumps to ERR_Renamed and skips the message and the grid refresh. A normal
         ' run also falls through the label, but Err.Number is then 0.

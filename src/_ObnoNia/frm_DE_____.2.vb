@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_DE_도면관리
     Inherits System.Windows.Forms.Form
 

@@ -1,57 +1,8 @@
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_DE_도면검색
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
-    Friend WithEvents TB도면선등록 As System.Windows.Forms.TextBox
-    Friend WithEvents TBREVISION As System.Windows.Forms.TextBox
-    Friend WithEvents TBDRIVER As System.Windows.Forms.ComboBox
-    Friend WithEvents TBM_BEARING As System.Windows.Forms.ComboBox
-    Friend WithEvents TBF_BEARING As System.Windows.Forms.ComboBox
-    Friend WithEvents TB모델 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB소음기 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB조인트 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB댐퍼 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB기타도면4 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB기타도면3 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB기타도면2 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB기타도면1 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB기타도면명4 As System.Windows.Forms.TextBox
-    Friend WithEvents TB기타도면명3 As System.Windows.Forms.TextBox
-    Friend WithEvents TB기타도면명2 As System.Windows.Forms.TextBox
-    Friend WithEvents TBEQUIP As System.Windows.Forms.TextBox
-    Friend WithEvents TB기타도면명1 As System.Windows.Forms.TextBox
-    Friend WithEvents TB주문서번호 As System.Windows.Forms.TextBox
-    Friend WithEvents TBM_BASE도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TBMOTOR도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TBBOSS도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB거래처 As System.Windows.Forms.ComboBox
-    Friend WithEvents TB축도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB날개도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB도면번호 As System.Windows.Forms.TextBox
-    Friend WithEvents TB케이싱도면 As System.Windows.Forms.CheckBox
-    Friend WithEvents TB주문일련번호 As System.Windows.Forms.TextBox
-    Friend WithEvents TB방향 As System.Windows.Forms.TextBox
-    Friend WithEvents TB비고3 As System.Windows.Forms.TextBox
-    Friend WithEvents TB비고2 As System.Windows.Forms.TextBox
-    Friend WithEvents TB규격 As System.Windows.Forms.TextBox
-    Friend WithEvents TB비고1 As System.Windows.Forms.TextBox
-    Friend WithEvents TB풍량 As System.Windows.Forms.TextBox
-    Friend WithEvents TBIVD As System.Windows.Forms.CheckBox
-    Friend WithEvents TB정압 As System.Windows.Forms.TextBox
-    Friend WithEvents TB온도 As System.Windows.Forms.TextBox
-    Friend WithEvents TB방진 As System.Windows.Forms.CheckBox
-    Friend WithEvents TBHP As System.Windows.Forms.TextBox
-    Friend WithEvents TBP As System.Windows.Forms.TextBox
-    Friend WithEvents TBPROJECT As System.Windows.Forms.TextBox
-    Friend WithEvents TBHZ As System.Windows.Forms.TextBox
-    Friend WithEvents TBVOLT As System.Windows.Forms.TextBox
-    Friend WithEvents TBRPM As System.Windows.Forms.TextBox
 
-    Dim SQL As String
-    Dim DB_LOAD As Boolean
-    Public Result_DWGNO As String
-    Public REVISION_ADD As Boolean
 
     Private Sub 도면선등록_Click(sender As System.Object, e As System.EventArgs)
         ' Any failed INSERT jumps to the handler and skips the remaining numbers. Rows already

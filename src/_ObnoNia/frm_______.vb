@@ -1,14 +1,10 @@
 Imports System.ComponentModel
 Imports System.Data.OleDb
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_출고대장관리
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
-    Private WithEvents OUTPUT_EXCELL As SKYENcomponents.Controls.SKYENList
-    Friend WithEvents 작업지시서번호 As System.Windows.Forms.Label
-    Friend WithEvents 출고대장번호 As System.Windows.Forms.TextBox
 
     Public Sub OUTPUT_EXCELL_SELECT()
         Dim nSelIndex As Integer = -1

@@ -2,54 +2,10 @@ Imports _ObnoNia.ModListView
 Imports _ObnoNia.Module_영업관리
 Imports _ObnoNia.__Db_Process_
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_작업지시서관리
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
-    Friend WithEvents 작업지시서번호 As System.Windows.Forms.Label
-    Friend WithEvents 출고대장번호 As System.Windows.Forms.TextBox
-    Friend WithEvents 도면번호 As System.Windows.Forms.TextBox
-    Friend WithEvents 작성일 As System.Windows.Forms.TextBox
-    Friend WithEvents 비고 As System.Windows.Forms.TextBox
-    Friend WithEvents 출하일자 As System.Windows.Forms.TextBox
-    Friend WithEvents 납품예정 As System.Windows.Forms.TextBox
-    Friend WithEvents 발주일 As System.Windows.Forms.TextBox
-    Friend WithEvents RPM As System.Windows.Forms.TextBox
-    Friend WithEvents 모터풀리 As System.Windows.Forms.TextBox
-    Friend WithEvents 펜풀리 As System.Windows.Forms.TextBox
-    Friend WithEvents 베어링 As System.Windows.Forms.TextBox
-    Friend WithEvents 축 As System.Windows.Forms.TextBox
-    Friend WithEvents 임펠라 As System.Windows.Forms.TextBox
-    Friend WithEvents 케이싱 As System.Windows.Forms.TextBox
-    Friend WithEvents SER번호 As System.Windows.Forms.TextBox
-    Friend WithEvents MOTOR As System.Windows.Forms.TextBox
-    Friend WithEvents 온도 As System.Windows.Forms.TextBox
-    Friend WithEvents 정압 As System.Windows.Forms.TextBox
-    Friend WithEvents 풍량 As System.Windows.Forms.TextBox
-    Friend WithEvents 방향 As System.Windows.Forms.TextBox
-    Friend WithEvents 수량 As System.Windows.Forms.TextBox
-    Friend WithEvents 품명 As System.Windows.Forms.TextBox
-    Friend WithEvents 제품코드 As System.Windows.Forms.TextBox
-    Friend WithEvents 장단축 As System.Windows.Forms.TextBox
-    Friend WithEvents 납품처 As System.Windows.Forms.TextBox
-    Friend WithEvents 현장명 As System.Windows.Forms.TextBox
-    Friend WithEvents NO As System.Windows.Forms.TextBox
-    Friend WithEvents 주문서번호 As System.Windows.Forms.TextBox
-    Friend WithEvents 작업진행 As System.Windows.Forms.ComboBox
-    Friend WithEvents 방향_LIST As System.Windows.Forms.TextBox
-    Friend WithEvents 출고대장번호_LIST As System.Windows.Forms.TextBox
-    Friend WithEvents 완료일자 As System.Windows.Forms.TextBox
-    Friend WithEvents 명판각인 As System.Windows.Forms.CheckBox
-    Friend WithEvents 장비번호 As System.Windows.Forms.TextBox
-    Friend WithEvents 장비번호_LIST As System.Windows.Forms.TextBox
-    Friend WithEvents 형강 As System.Windows.Forms.TextBox
-    Friend WithEvents 철판 As System.Windows.Forms.TextBox
-    Friend WithEvents 벨트 As System.Windows.Forms.TextBox
-    Friend WithEvents 도면검토 As System.Windows.Forms.CheckBox
-    Friend WithEvents 비표준 As System.Windows.Forms.TextBox
-    Friend WithEvents 도면 As System.Windows.Forms.TextBox
-    Friend WithEvents DataGridView발주 As System.Windows.Forms.DataGridView
 
 
     ''' <summary>
