@@ -1,5 +1,3 @@
-Imports ObnoNia.Graph_Calulation
-
 ''' <summary>
 ''' The curve and unit calculations that fan selection and the data sheets rest on.
 ''' </summary>
