@@ -48,7 +48,7 @@ Partial Public Class _frm_Main_GS
          Dim ChildWin As New frm_CurveManager
          ChildWin.Show()
       ElseIf NM2 = "특성커브만들기" Or NM = "특성커브만들기ToolStripMenuItem" Then
-         Dim ChildWin As New Frm_Curve생성
+         Dim ChildWin As New frm_Curve생성2
          ChildWin.Show()
       ElseIf NM2 = "상품Spec관리" Or NM = "상품Spec관리ToolStripMenuItem" Then
          Dim ChildWin As New Frm_GoodSpec_Manager
@@ -97,7 +97,7 @@ Partial Public Class _frm_Main_GS
          RUNAutoDWG_주문서()
          TimerAutoDWG.Enabled = 1
       ElseIf NM2 = "특성커브만들기1" Or NM = "커브생성유틸ToolStripMenuItem" Then
-         Dim ChildWin As New Frm_Curve생성1
+         Dim ChildWin As New frm_Curve생성2
          ChildWin.Show()
       ElseIf NM2 = "특성커브만들기2" Or NM = "특성커브만들기2ToolStripMenuItem" Then
          Dim ChildWin As New frm_Curve생성2
@@ -397,6 +397,41 @@ Partial Public Class _frm_Main_GS
                                      "[에러내용]:[" & Err.Description & "]")
 
 
+   End Sub
+
+   ''' <summary>
+   ''' Hands every menu item without sub-items, at any depth of the main menu, to Main_Menu_Excute.
+   ''' </summary>
+   Private Sub Main_Menu_Join(ByVal Items As ToolStripItemCollection)
+      For Each Item As ToolStripItem In Items
+         If TypeOf Item Is ToolStripMenuItem AndAlso CType(Item, ToolStripMenuItem).DropDownItems.Count > 0 Then
+            Main_Menu_Join(CType(Item, ToolStripMenuItem).DropDownItems)
+         ElseIf TypeOf Item Is ToolStripMenuItem Then
+            AddHandler Item.Click, AddressOf Main_Menu_Excute
+         End If
+      Next
+   End Sub
+
+   Private Sub Main_Menu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+      Main_Menu_Join(MenuStrip1.Items)
+   End Sub
+
+   ''' <summary>
+   ''' Asks for a login; 1 when the user is logged in afterwards, else 0.
+   ''' </summary>
+   Private Function USER_LOGIN_CHECK() As Integer
+      Dim ChildWin As New frm_로그인
+      ChildWin.ShowDialog()
+      Return If(USER_INFO.LOGIN_YES, 1, 0)
+   End Function
+
+   ''' <summary>
+   ''' Shows the project window, made anew once it has been closed.
+   ''' </summary>
+   Private Sub frmMainProject_show()
+      If frmMainProject.IsDisposed Then frmMainProject = New frm_MainProject
+      frmMainProject.Show()
+      frmMainProject.Activate()
    End Sub
 
 

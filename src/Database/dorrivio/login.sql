@@ -1,0 +1,18 @@
+-- Users who log in (frm_로그인, frm_Login_User_id_Manager, frm_Login_PW_Change) and the staff lists of Module_영업관리.
+CREATE TABLE IF NOT EXISTS __USER_T (
+    USER_ID TEXT PRIMARY KEY,
+    USER_NAME TEXT,
+    COMPANY TEXT,
+    POSITION TEXT,
+    PASSWORD TEXT,
+    DEPT_NAME TEXT,
+    TEL TEXT,
+    HP TEXT,
+    MAIL_ADDR TEXT,
+    LAST_LOGIN TEXT,
+    USE_FLAG INTEGER DEFAULT 0,
+    DB_DESIGN INTEGER DEFAULT 0,
+    DB_USER INTEGER DEFAULT 0,
+    DB_DEVELOP INTEGER DEFAULT 0,
+    DB_AGENCY INTEGER DEFAULT 0
+);
