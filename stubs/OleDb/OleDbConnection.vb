@@ -1,0 +1,182 @@
+' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite); Mono has no working OleDb and no
+' SQL Server runs here. A SQLOLEDB Initial Catalog X is the file <x in lower case>.db in the folder
+' that the environment variable DB_FOLDER names (default: "data" beside App.exe); a Jet Data Source
+' is its own file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name
+' order. Data Source hosts are never dialled. All connections to one file share one SQLite connection.
+Imports System.Collections.Generic
+Imports System.Data.Common
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+Namespace System.Data.OleDb
+
+    Public NotInheritable Class OleDbConnection
+        Inherits DbConnection
+
+        Private Shared ReadOnly Files As New Dictionary(Of String, SqliteConnection)(StringComparer.Ordinal)
+        Private Shared ReadOnly Attached As New HashSet(Of String)(StringComparer.Ordinal)
+
+        Private _connectionString As String = ""
+        Private _state As ConnectionState = ConnectionState.Closed
+        Friend Sqlite As SqliteConnection
+        Private _file As String = ""
+        ''' <summary>The catalog: Initial Catalog, or the Jet file's name, in lower case.</summary>
+        Friend Catalog As String = ""
+
+        Shared Sub New()
+            TSql.RegisterFunctions()
+        End Sub
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(connectionString As String)
+            Me.ConnectionString = connectionString
+        End Sub
+
+        Public Overrides Property ConnectionString As String
+            Get
+                Return _connectionString
+            End Get
+            Set(value As String)
+                _connectionString = If(value, "")
+            End Set
+        End Property
+
+        Public Overrides ReadOnly Property Database As String
+            Get
+                Return Catalog
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property DataSource As String
+            Get
+                Return _file
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property ServerVersion As String
+            Get
+                Return "SQLite"
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property State As ConnectionState
+            Get
+                Return _state
+            End Get
+        End Property
+
+        ''' <summary>The folder of the catalog files: DB_FOLDER, else "data" beside App.exe.</summary>
+        Friend Shared ReadOnly Property DataFolder As String
+            Get
+                Dim folder = Environment.GetEnvironmentVariable("DB_FOLDER")
+                If String.IsNullOrEmpty(folder) Then folder = Path.Combine(AppFolder, "data")
+                Return Path.GetFullPath(folder)
+            End Get
+        End Property
+
+        Private Shared ReadOnly Property AppFolder As String
+            Get
+                Return Path.GetDirectoryName(GetType(OleDbConnection).Assembly.Location)
+            End Get
+        End Property
+
+        Public Overrides Sub Open()
+            If _state = ConnectionState.Open Then Throw New InvalidOperationException("The connection is already open.")
+            Dim b As New DbConnectionStringBuilder With {.ConnectionString = _connectionString}
+            Dim file As String
+            If b.ContainsKey("Initial Catalog") Then
+                Catalog = CStr(b("Initial Catalog")).ToLowerInvariant()
+                file = Path.Combine(DataFolder, Catalog & ".db")
+            ElseIf b.ContainsKey("Data Source") Then
+                file = Path.GetFullPath(CStr(b("Data Source")).Replace("\"c, Path.DirectorySeparatorChar))
+                Catalog = Path.GetFileNameWithoutExtension(file).ToLowerInvariant()
+            Else
+                Throw New InvalidOperationException("No Initial Catalog or Data Source in the connection string.")
+            End If
+            Sqlite = OpenFile(file, Catalog)
+            _file = file
+            _state = ConnectionState.Open
+        End Sub
+
+        ''' <summary>The shared SQLite connection of a file; a missing file is made from its catalog's scripts.</summary>
+        Private Shared Function OpenFile(file As String, catalog As String) As SqliteConnection
+            SyncLock Files
+                Dim con As SqliteConnection = Nothing
+                Dim exists = IO.File.Exists(file)
+                If Files.TryGetValue(file, con) AndAlso exists Then Return con
+                If con IsNot Nothing Then con.Dispose()
+                Files.Remove(file)
+                Attached.RemoveWhere(Function(k) k.StartsWith(file & "|"))
+                Directory.CreateDirectory(Path.GetDirectoryName(file))
+                con = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = file}.ConnectionString)
+                con.Open()
+                If Not exists Then
+                    Try
+                        Dim scripts = Path.Combine(AppFolder, "Database", catalog)
+                        If Directory.Exists(scripts) Then
+                            Dim names = Directory.GetFiles(scripts, "*.sql")
+                            Array.Sort(names, StringComparer.Ordinal)
+                            Using tx = con.BeginTransaction(), cmd = con.CreateCommand()
+                                For Each name In names
+                                    cmd.CommandText = IO.File.ReadAllText(name)
+                                    cmd.ExecuteNonQuery()
+                                Next
+                                tx.Commit()
+                            End Using
+                        End If
+                    Catch ex As Exception
+                        con.Dispose()
+                        IO.File.Delete(file)
+                        Throw New InvalidOperationException("Creating " & file & ": " & ex.Message, ex)
+                    End Try
+                End If
+                Files(file) = con
+                Return con
+            End SyncLock
+        End Function
+
+        ''' <summary>Attaches another catalog that a [db].[dbo].[table] name reaches, under its own name.</summary>
+        Friend Sub Attach(other As String)
+            Dim key = _file & "|" & other
+            SyncLock Files
+                If Attached.Contains(key) Then Return
+                Dim file = Path.Combine(DataFolder, other & ".db")
+                OpenFile(file, other)
+                Using cmd = Sqlite.CreateCommand()
+                    cmd.CommandText = "ATTACH DATABASE ? AS [" & other & "]"
+                    cmd.Parameters.Add(New SqliteParameter With {.Value = file})
+                    cmd.ExecuteNonQuery()
+                End Using
+                Attached.Add(key)
+            End SyncLock
+        End Sub
+
+        Public Overrides Sub Close()
+            _state = ConnectionState.Closed
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            _state = ConnectionState.Closed
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Public Overrides Sub ChangeDatabase(databaseName As String)
+            Throw New NotSupportedException()
+        End Sub
+
+        Public Shadows Function CreateCommand() As OleDbCommand
+            Return New OleDbCommand("", Me)
+        End Function
+
+        Protected Overrides Function CreateDbCommand() As DbCommand
+            Return CreateCommand()
+        End Function
+
+        Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As DbTransaction
+            Throw New NotSupportedException("The program sends no transactions.")
+        End Function
+    End Class
+
+End Namespace
