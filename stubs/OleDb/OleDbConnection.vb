@@ -2,7 +2,9 @@
 ' SQL Server runs here. A SQLOLEDB Initial Catalog X is the file <x in lower case>.db in the folder
 ' that the environment variable DB_FOLDER names (default: "data" beside App.exe); a Jet Data Source
 ' is its own file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name
-' order. Data Source hosts are never dialled. All connections to one file share one SQLite connection.
+' order, one statement at a time; an ALTER TABLE ADD of a column that is already there is passed
+' over, so parts that share a table each add their own columns. Data Source hosts are never
+' dialled. All connections to one file share one SQLite connection.
 Imports System.Collections.Generic
 Imports System.Data.Common
 Imports System.IO
@@ -120,8 +122,14 @@ Namespace System.Data.OleDb
                             Array.Sort(names, StringComparer.Ordinal)
                             Using tx = con.BeginTransaction(), cmd = con.CreateCommand()
                                 For Each name In names
-                                    cmd.CommandText = IO.File.ReadAllText(name)
-                                    cmd.ExecuteNonQuery()
+                                    For Each statement In TSql.Statements(IO.File.ReadAllText(name))
+                                        cmd.CommandText = statement
+                                        Try
+                                            cmd.ExecuteNonQuery()
+                                        Catch ex As SqliteException When ex.Message.Contains("duplicate column name")
+                                            ' a column that another part's file already added
+                                        End Try
+                                    Next
                                 Next
                                 tx.Commit()
                             End Using

@@ -43,6 +43,22 @@ Namespace System.Data.OleDb
             Return root.ToString()
         End Function
 
+        ''' <summary>The statements of a script, split at the semicolons outside literals and parentheses.</summary>
+        Public Shared Function Statements(script As String) As List(Of String)
+            Dim list As New List(Of String)
+            Dim sb As New StringBuilder
+            For Each n In Parse(script)
+                If n.Text = ";" Then
+                    list.Add(sb.ToString())
+                    sb.Clear()
+                Else
+                    sb.Append(n.ToString())
+                End If
+            Next
+            If sb.ToString().Trim() <> "" Then list.Add(sb.ToString())
+            Return list
+        End Function
+
         Private Shared Function Parse(sql As String) As List(Of Node)
             Dim root As New List(Of Node)
             Dim stack As New Stack(Of List(Of Node))
