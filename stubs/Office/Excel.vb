@@ -109,7 +109,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Function
 
         Public Function Open(ByVal Filename As String, Optional ByVal UpdateLinks As Object = Nothing) As Workbook
-            Dim book As New Workbook(App, Path.GetFileName(Filename.Replace("\", "/")), Filename)
+            Dim book As New Workbook(App, Path.GetFileName(Filename), Filename)
             If Not book.Load() Then
                 book.Sheets.Append(New Worksheet(book, "Sheet1"))
             End If
@@ -165,7 +165,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Sub SaveAs(ByVal FileName As String)
             FullName = FileName
-            Name = Path.GetFileName(FileName.Replace("\", "/"))
+            Name = Path.GetFileName(FileName)
             Write()
         End Sub
 
