@@ -8,7 +8,7 @@ Partial Public Class frm_DB_표준커브관리
     Inherits System.Windows.Forms.Form
 
 #Region "표준 데이터 추가"
-    Private Sub BT_MODEL_ADD_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BT_MODEL_ADD_Click(sender As System.Object, e As System.EventArgs) Handles BT_MODEL_ADD.Click
         On Error GoTo ERR_
 
         If CMM_CHECK() = False Then Exit Sub
@@ -340,6 +340,186 @@ ERR_:
 
 ERR_:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+    End Sub
+#End Region
+
+#Region "표준 커브 화면"
+    ''' <summary>
+    ''' Fills the fan list, and takes a working key for the CURVE_TEMP and SEARCH_TEMP rows of this
+    ''' window (computer name and time), which Disposed removes again.
+    ''' </summary>
+    Private Sub frm_DB_표준커브관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim cmd As New OleDbCommand("SELECT DISTINCT FanName, FanID FROM FANInfo ORDER BY FanID ", PROJECT_CNN)
+        Dim dr As OleDbDataReader = cmd.ExecuteReader
+        Temp_Seq_No(0) = System.Net.Dns.GetHostName & Format(Now, "yyyyMMddHHmmss")
+        Temp_Seq_No(1) = Temp_Seq_No(0) & "_1"
+        cboFan.Items.Clear()
+        While dr.Read
+            cboFan.Items.Add(dr.GetValue(0))
+        End While
+        dr.Close()
+        If CB커브선택.Items.Count = 0 Then CB커브선택.Items.AddRange(New Object() {"정압", "축동력"})
+        CB커브선택.SelectedIndex = 0
+        FORM_LOAD = True
+        If cboFan.Items.Count > 0 Then cboFan.SelectedIndex = 0
+    End Sub
+
+    Private Sub frm_DB_표준커브관리_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        Dim cmd As OleDbCommand
+        For Each T As String In New String() {"CURVE_TEMP", "SEARCH_TEMP"}
+            cmd = New OleDbCommand("DELETE FROM " & T & " WHERE Non_Name = ? OR Non_Name = ?", PROJECT_CNN)
+            cmd.Parameters.AddWithValue("?", Temp_Seq_No(0) & "") : cmd.Parameters.AddWithValue("?", Temp_Seq_No(1) & "")
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    Private Sub cboFan_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFan.SelectedIndexChanged
+        Dim cmd As New OleDbCommand("SELECT DISTINCT FanDName, FanNo, FanDNo FROM FANInfo WHERE FANNAME = ? ORDER BY FanDNo ", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", cboFan.Text)
+        Dim dr As OleDbDataReader = cmd.ExecuteReader, i As Integer = 0
+        cboFanDetail.Items.Clear()
+        While dr.Read
+            cboFanDetail.Items.Add(dr.GetValue(0))
+            FanDNo(i) = dr.GetValue(1)
+            i = i + 1
+        End While
+        dr.Close()
+        If cboFanDetail.Items.Count > 0 Then cboFanDetail.SelectedIndex = 0
+    End Sub
+
+    Private Sub cboFanDetail_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFanDetail.SelectedIndexChanged
+        FAN_DATA_DISPLAY()
+    End Sub
+
+    ''' <summary>Lists the 정보목록 models of the chosen fan type and keeps their numbers in FANNO.</summary>
+    Sub FAN_DATA_DISPLAY()
+        If cboFanDetail.SelectedIndex < 0 Then Exit Sub
+        d_Adapter = New OleDbDataAdapter("SELECT * FROM 정보목록 WHERE FanType = " & FanDNo(cboFanDetail.SelectedIndex) & " ORDER BY NO", PROJECT_CNN)
+        정보목록_table = New DataTable
+        d_Adapter.Fill(정보목록_table)
+        ReDim FANNO(Math.Max(정보목록_table.Rows.Count - 1, 0))
+        For i As Integer = 0 To 정보목록_table.Rows.Count - 1
+            FANNO(i) = Val(정보목록_table.Rows(i)("NO") & "")
+        Next
+        DataGridView.DataSource = 정보목록_table
+    End Sub
+
+    Private Sub DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.SelectionChanged
+        If FORM_LOAD And DataGridView.CurrentRow IsNot Nothing Then Draw_Data()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the chosen model: its 정보목록 fields in the boxes, its CURVE points copied into CURVE_TEMP
+    ''' under this window's key and shown in CurveDataGrid, and the drawing.
+    ''' </summary>
+    Sub Draw_Data()
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
+        Dim B() As TextBox = {tbBOX01, tbBOX02, tbBOX03, tbBOX04, tbBOX05, tbBOX06, tbBOX07, tbBOX08, tbBOX09, tbBOX10, tbBOX11, tbBOX12, tbBOX13, tbBOX14, tbBOX15, tbBOX16}
+        Dim F() As String = {"날개깃수", "날개중량", "팬중량", "방진갯수", "SEARCHRPM", "TEST_TUBE", "날개경", "DIA", "X", "Y", "안전율", "출구유속", "GD2", "검색시작풍량", "검색종료풍량", "날개각도"}
+        Dim NO As String = "", USE As String = ""
+        For i As Integer = 0 To B.GetUpperBound(0)
+            Grid_Data(B(i).Text, DataGridView, F(i), -1)
+        Next
+        Grid_Data(TB_MODEL_NO.Text, DataGridView, "Model", -1)
+        Grid_Data(NO, DataGridView, "NO", -1)
+        Grid_Data(USE, DataGridView, "사용유무", -1)
+        cbUse.Checked = (Val(USE) <> 0 Or USE = "True")
+        SEARCHRPM.Text = tbBOX05.Text
+
+        Dim cmd As New OleDbCommand("DELETE FROM CURVE_TEMP WHERE Non_Name = ?", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", Temp_Seq_No(0)) : cmd.ExecuteNonQuery()
+        cmd = New OleDbCommand("INSERT INTO CURVE_TEMP ( Non_Name, 풍량, 정압, 축동력 ) SELECT ?, 풍량, 정압, 축동력 FROM CURVE WHERE FANTYPE = ? AND MODEL = ? ORDER BY 풍량", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", Temp_Seq_No(0)) : cmd.Parameters.AddWithValue("?", FanDNo(cboFanDetail.SelectedIndex)) : cmd.Parameters.AddWithValue("?", Val(NO))
+        cmd.ExecuteNonQuery()
+        CURVE_FIRST = True
+        STD_DataGrid_Disp()
+        DrawGraph_ALL()
+    End Sub
+
+    ''' <summary>Shows the CURVE_TEMP points of this window in CurveDataGrid (풍량, 정압, 축동력 first, as Data_Make reads them).</summary>
+    Sub STD_DataGrid_Disp()
+        Dim cmd As New OleDbCommand("SELECT 풍량, 정압, 축동력 FROM CURVE_TEMP WHERE Non_Name = ? ORDER BY 풍량", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", Temp_Seq_No(0))
+        T_table = New DataTable
+        Call New OleDbDataAdapter(cmd).Fill(T_table)
+        CurveDataGrid.DataSource = T_table
+    End Sub
+
+    ''' <summary>Writes the numeric rows of GRID (풍량, 정압, 축동력) to TABLE under Temp_Seq_No(ROW), replacing what was there.</summary>
+    Sub DataGrid_SAVE(ByVal TABLE As String, ByVal GRID As DataGridView, ByVal ROW As Integer)
+        Dim cmd As New OleDbCommand("DELETE FROM " & TABLE & " WHERE Non_Name = ?", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", Temp_Seq_No(ROW)) : cmd.ExecuteNonQuery()
+        For i As Integer = 0 To GRID.RowCount - 1
+            If GRID.Rows(i).IsNewRow OrElse Not (IsNumeric(GRID.Item(0, i).Value) And IsNumeric(GRID.Item(1, i).Value) And IsNumeric(GRID.Item(2, i).Value)) Then Continue For
+            cmd = New OleDbCommand("INSERT INTO " & TABLE & " ( Non_Name, 풍량, 정압, 축동력 ) VALUES ( ?, ?, ?, ? )", PROJECT_CNN)
+            cmd.Parameters.AddWithValue("?", Temp_Seq_No(ROW))
+            cmd.Parameters.AddWithValue("?", CDbl(GRID.Item(0, i).Value)) : cmd.Parameters.AddWithValue("?", CDbl(GRID.Item(1, i).Value)) : cmd.Parameters.AddWithValue("?", CDbl(GRID.Item(2, i).Value))
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Makes the search table of the curve: SEARCH_CNT + 1 points evenly spaced from 검색시작풍량 to
+    ''' 검색종료풍량 (tbBOX14, tbBOX15; the curve's own ends when blank), pressure and power read off
+    ''' the curve. With SAVE it replaces the SEARCH_TEMP rows of this window.
+    ''' </summary>
+    Sub 서치작성(ByVal SAVE As Boolean)
+        Dim I As Integer, Q(MAX_PT), P(MAX_PT), K(MAX_PT) As Double, Q0, Q1 As Double
+        Data_Make()
+        If MAX_PT < 2 Then Exit Sub
+        For I = 0 To MAX_PT - 1
+            Q(I + 1) = SplineData(I).풍량 : P(I + 1) = SplineData(I).정압 : K(I + 1) = SplineData(I).축동력
+        Next
+        Q(0) = Q(1) : P(0) = P(1) : K(0) = K(1)
+        Q0 = IIf(Val(tbBOX14.Text) > 0, Math.Max(Val(tbBOX14.Text), Q(1)), Q(1))
+        Q1 = IIf(Val(tbBOX15.Text) > 0, Math.Min(Val(tbBOX15.Text), Q(MAX_PT)), Q(MAX_PT))
+        ReDim SearchData(SEARCH_CNT)
+        For I = 0 To SEARCH_CNT
+            SearchData(I).풍량 = Q0 + (Q1 - Q0) * I / SEARCH_CNT
+            SearchData(I).정압 = getCurvePt(SearchData(I).풍량, Q, P)
+            SearchData(I).축동력 = getCurvePt(SearchData(I).풍량, Q, K)
+        Next
+        If Not SAVE Then Exit Sub
+        Dim cmd As New OleDbCommand("DELETE FROM SEARCH_TEMP WHERE Non_Name = ?", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", Temp_Seq_No(0)) : cmd.ExecuteNonQuery()
+        For I = 0 To SEARCH_CNT
+            cmd = New OleDbCommand("INSERT INTO SEARCH_TEMP ( Non_Name, 풍량, 정압, 축동력 ) VALUES ( ?, ?, ?, ? )", PROJECT_CNN)
+            cmd.Parameters.AddWithValue("?", Temp_Seq_No(0))
+            cmd.Parameters.AddWithValue("?", Math.Round(SearchData(I).풍량, 4)) : cmd.Parameters.AddWithValue("?", Math.Round(SearchData(I).정압, 4)) : cmd.Parameters.AddWithValue("?", Math.Round(SearchData(I).축동력, 4))
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
+
+    ''' <summary>A standard curve needs a fan type, a model name and at least two numeric points of airflow, pressure and power.</summary>
+    Function CMM_CHECK() As Boolean
+        CMM_CHECK = False
+        If cboFanDetail.SelectedIndex < 0 Then MsgBox("송풍기 종류를 선택하세요.") : Exit Function
+        If Trim(TB_MODEL_NO.Text) = "" Then MsgBox("모델번호를 입력하세요.") : TB_MODEL_NO.Focus() : Exit Function
+        CURVE_FIRST = True
+        Data_Make()
+        If MAX_PT < 2 Then MsgBox("풍량, 정압, 축동력 자료를 2점 이상 입력하세요.") : Exit Function
+        CMM_CHECK = True
+    End Function
+
+    ''' <summary>Draws the static pressure, shaft power and static efficiency of the points in SplineData.</summary>
+    Sub DrawGraph_ALL()
+        Data_Make()
+        Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double))
+        If MAX_PT > 0 Then
+            Dim PP(MAX_PT - 1), PK(MAX_PT - 1), PE(MAX_PT - 1) As PointF
+            For I As Integer = 0 To MAX_PT - 1
+                PP(I) = New PointF(SplineData(I).풍량, SplineData(I).정압) : PK(I) = New PointF(SplineData(I).풍량, SplineData(I).축동력) : PE(I) = New PointF(SplineData(I).풍량, SplineData(I).정압효율)
+            Next
+            If CB_PTDISP.Checked Or Not CB_KWDISP.Checked Then LINES.Add(Tuple.Create(New Pen(Color.Black, 2), PP, MAX정압 * 1.1))
+            If CB_KWDISP.Checked Then LINES.Add(Tuple.Create(New Pen(Color.Red, 2), PK, MAX축동력 * 1.1))
+            If CB_EFDISP1.Checked Then LINES.Add(Tuple.Create(New Pen(Color.Green, 2), PE, 100.0))
+        End If
+        pbGraph.BackgroundImage = frm_CurveManager.CURVE_BITMAP(pbGraph.Width, pbGraph.Height, MAX풍량 * 1.1, LINES)
+    End Sub
+
+    Private Sub BT_GRAPH_DRAW_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_GRAPH_DRAW.Click
+        CURVE_FIRST = True
+        DrawGraph_ALL()
     End Sub
 #End Region
 
