@@ -6,8 +6,9 @@ Partial Public Class frm_SA_주문서관리
     Dim ExcelApp_List, xlBook, mysheet As Object
 
     Private Sub TB인수자_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TB인수자.SelectedIndexChanged
+        Dim 직급 As String = "", HP As String = "", FAX As String = "", 메일주소 As String = "", 부서명 As String = ""
         LOAD_고객담당전화번호(TB발주처.Text, TB인수자.Text, _
-                                , TBTEL1.Text, , , , , True)
+                                직급, TBTEL1.Text, HP, FAX, 메일주소, 부서명, True)
     End Sub
 
     Private Sub DataGrieView1_ColumnAdded(sender As Object, e As DataGridViewColumnEventArgs)

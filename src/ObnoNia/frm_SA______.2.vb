@@ -6,8 +6,31 @@ Partial Public Class frm_SA_견적서관리
     Inherits Form
 
     Sub 자동생성_테스트(Optional ByVal 도면작성_ As Boolean = False)
-        _J_DATA_DEFINE._견적서일괄_테스트_REC = Nothing
-        Dim _견적서일괄등록_테스트 As New _J_DATA_DEFINE._견적서일괄등록_테스트
+        Dim i As Integer
+        Dim TMP_20 As String
+        자동생성_견적서()
+        _DWG_BATCH_JOB = True
+        _DWG_BATCH_JOB_CNT = 0
+        For i = 0 To _J_DATA_DEFINE._견적서_자동검색_REC.GetUpperBound(0)
+            TMP_20 = ""
+            M_Frm._견적일괄등록_도면작성_테스트(i, TMP_20, 도면작성_)
+            mysheet.Cells(_J_DATA_DEFINE._견적서_자동검색_REC(i).LINE_NO, 17).Value = TMP_20
+            ' Keeps the form responsive while each drawing is created.
+            Application.DoEvents()
+            If TMP_20 = "" Then
+                '작도미입력
+            Else
+                '작도입력완료
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 견적서을지 (또는 갑지) 의 줄을 읽어 _견적서_자동검색_REC 를 만든다. 줄이 없으면 Nothing 이다.
+    ''' </summary>
+    Sub 자동생성_견적서()
+        _J_DATA_DEFINE._견적서_자동검색_REC = Nothing
+        Dim _견적서일괄등록_테스트 As New _J_DATA_DEFINE._견적서_자동검색
 
         Dim 단위 As String = ""
         Dim 단가_문자 As String
@@ -155,20 +178,6 @@ Partial Public Class frm_SA_견적서관리
             End If
             i = i + 1
         Loop
-        _DWG_BATCH_JOB = True
-        _DWG_BATCH_JOB_CNT = 0
-        For i = 0 To _J_DATA_DEFINE._견적서일괄_테스트_REC.GetUpperBound(0)
-            TMP_20 = ""
-            M_Frm._견적일괄등록_도면작성_테스트(i, TMP_20, 도면작성_)
-            mysheet.Cells(_J_DATA_DEFINE._견적서일괄_테스트_REC(i).LINE_NO, 17).Value = TMP_20
-            ' Keeps the form responsive while each drawing is created.
-            Application.DoEvents()
-            If TMP_20 = "" Then
-                '작도미입력
-            Else
-                '작도입력완료
-            End If
-        Next
     End Sub
 
     Private Sub _견적서일괄_테스트_REC_ADD(ByVal _견적서일괄등록_ADD As _J_DATA_DEFINE._견적서_자동검색)

@@ -276,7 +276,7 @@ ERROR_PROC:
             "[에러내용]:[" & Err.Description & "]", , "UPDATE_PROCESS")
         End If
     End Sub
-    Private Sub PROCESS_CHANGED_3(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PROCESS_CHANGED_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check발송.CheckedChanged
         ' Only checking the box writes 발송; unchecking it writes nothing.
         If NOW_SEARCH Then Exit Sub
         If Check발송.Checked Then
@@ -286,7 +286,7 @@ ERROR_PROC:
 
 #End Region
 
-    Private Sub Check작성_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Check작성_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Check작성.CheckedChanged, Check설계.CheckedChanged, Check완료.CheckedChanged, Check발송.CheckedChanged
         ' Works on whichever CheckBox raised the event. Unchecked boxes are highlighted yellow.
         Dim tmpSender As CheckBox = sender
         If tmpSender.Checked Then

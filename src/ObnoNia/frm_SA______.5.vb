@@ -7,7 +7,7 @@ Namespace ObnoNia
 Partial Public Class frm_SA_견적서관리
     Inherits Form
 
-    Private Sub BTN_자동생성_견적서_Click(sender As Object, e As EventArgs)
+    Private Sub BTN_자동생성_견적서_Click(sender As Object, e As EventArgs) Handles BTN_자동생성_견적서.Click
 
 ' Any runtime error jumps to EVENT_ERR. That block also runs after normal completion with
 ' Err.Number 0, so the interface is restored and PrjNo reset either way.

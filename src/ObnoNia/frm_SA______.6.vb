@@ -5,18 +5,18 @@ Namespace ObnoNia
 Partial Public Class frm_SA_견적서관리
     Inherits System.Windows.Forms.Form
 
-    Private Sub 하자이행_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 하자이행_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 하자이행.SelectedIndexChanged
         If 하자이행.Text = "없음" Then
             하자이행율.Text = "없음"
         End If
     End Sub
 
-    Private Sub 견적적용_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 견적적용_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 견적적용.SelectedIndexChanged
         ' Non-numeric text gives 0 and is also reset to 1.
         If Val(견적비율.Text) <= 0 Then 견적비율.Text = 1
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 기술의뢰서작성_BTN.Click
         Dim F As New frm_DE_기술의뢰서관리
         ' Without a quotation number the request form opens with no quotation context.
         If TB견적서번호.Text = "" Then
@@ -45,7 +45,7 @@ Partial Public Class frm_SA_견적서관리
         기술의뢰서확인()
     End Sub
 
-    Private Sub DataGridView_Sorted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridView_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.Sorted
         중요견적표시()
     End Sub
 

@@ -4,7 +4,7 @@ Partial Public Class frm_SA_견적서관리
 
     '엑셀 워크시트 변수
 
-    Private Sub BT엑셀로_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub BT엑셀로_Click(sender As System.Object, e As System.EventArgs) Handles BT엑셀로.Click
         Dim Icol As Integer, Irow As Integer, NextRow As Integer
         Dim s As String
         Dim mtrow As Integer

@@ -6,7 +6,7 @@ Imports _Db._Db_Process_
 Imports _MultiLanguageGS._MultiLanguageGS
 Imports _Common_Lib._Common_Lib
 
-Namespace _ObnoNia
+Namespace ObnoNia
 Partial Public Class frm_SA_주문서관리
     Inherits System.Windows.Forms.Form
 
