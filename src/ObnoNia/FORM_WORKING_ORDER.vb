@@ -336,4 +336,13 @@ ERR_PRO:
         End If
     End Sub
 End Class
+
+''' <summary>Values of 작업진행 (progress) of a work order row, as Combo_Set numbers them.</summary>
+Public Module WORKING_ORDER_SUB
+    Public Enum e작업진행
+        완료 = 2
+        출하 = 3
+    End Enum
+End Module
+
 End Namespace

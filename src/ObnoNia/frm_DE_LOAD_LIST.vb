@@ -626,5 +626,79 @@ ERROR_RTN:
 
     End Sub
 
+
+    ''' <summary>True when the text is a sheet column name: one to three letters A to Z.</summary>
+    Function ALPHABET_CHECK(ByVal COLUMN As String) As Boolean
+        If COLUMN = "" Or Len(COLUMN) > 3 Then Return False
+        For Each C As Char In UCase(COLUMN)
+            If C < "A"c Or C > "Z"c Then Return False
+        Next
+        Return True
+    End Function
 End Class
+
+Partial Module _GS_DATA_Define
+    Partial Public Class _LOAD_LIST_PROPERTY
+        ''' <summary>
+        ''' One entry a field of the equipment grid: PRO_LIST holds the column name, PROPERTY_LIST the
+        ''' sheet column it goes to, PRO_FORMAT the number format (empty writes the value as it is).
+        ''' Entry 0 is the equipment number, which finds the sheet row.
+        ''' </summary>
+        Public Sub New()
+            PRO_LIST = New String() {"EQUIPNO", "Model", "ModelName", "풍량", "정압", "tbAreaSuct", "tbSpeedSuct", "tbDimDish", "tbAreaDish", "tbSpeedArea", "cboOption", "cbo공기", "공기압력"}
+            PRO_FORMAT = New String() {"", "", "", "#,##0", "#,##0", "", "", "", "", "", "", "", ""}
+            ReDim PROPERTY_LIST(PRO_LIST.GetUpperBound(0))
+            For i As Integer = 0 To PROPERTY_LIST.GetUpperBound(0)
+                PROPERTY_LIST(i) = ""
+            Next
+        End Sub
+
+        ''' <summary>Index of a field name in PRO_LIST.</summary>
+        Public Function POSITION(ByVal NAME As String) As Integer
+            Return Array.IndexOf(PRO_LIST, NAME)
+        End Function
+
+        <System.ComponentModel.DisplayName("장비번호")> Public Property 장비번호_() As String
+            Get
+                Return PROPERTY_LIST(POSITION("EQUIPNO"))
+            End Get
+            Set(ByVal value As String)
+                PROPERTY_LIST(POSITION("EQUIPNO")) = value
+            End Set
+        End Property
+        <System.ComponentModel.DisplayName("모델번호")> Public Property Model_() As String
+            Get
+                Return PROPERTY_LIST(POSITION("Model"))
+            End Get
+            Set(ByVal value As String)
+                PROPERTY_LIST(POSITION("Model")) = value
+            End Set
+        End Property
+        <System.ComponentModel.DisplayName("모델명")> Public Property ModelName_() As String
+            Get
+                Return PROPERTY_LIST(POSITION("ModelName"))
+            End Get
+            Set(ByVal value As String)
+                PROPERTY_LIST(POSITION("ModelName")) = value
+            End Set
+        End Property
+        <System.ComponentModel.DisplayName("풍량")> Public Property 풍량_() As String
+            Get
+                Return PROPERTY_LIST(POSITION("풍량"))
+            End Get
+            Set(ByVal value As String)
+                PROPERTY_LIST(POSITION("풍량")) = value
+            End Set
+        End Property
+        <System.ComponentModel.DisplayName("정압")> Public Property 정압_() As String
+            Get
+                Return PROPERTY_LIST(POSITION("정압"))
+            End Get
+            Set(ByVal value As String)
+                PROPERTY_LIST(POSITION("정압")) = value
+            End Set
+        End Property
+    End Class
+End Module
+
 End Namespace

@@ -1,3 +1,5 @@
+Imports System.Data.OleDb
+
 Namespace ObnoNia
 Partial Public Class frm_출고대장관리
     Inherits System.Windows.Forms.Form
@@ -221,6 +223,269 @@ ERR_:
             Exit Sub
         End If
         ExcelApp.visible = True
+    End Sub
+
+
+    ''' <summary>
+    ''' Fills COMBO from an n×2 table, one MethodItem a row; with TOTAL, "전체" comes first.
+    ''' </summary>
+    Public Sub COMBO_INIT(ByVal COMBO As ComboBox, ByVal Combo_Set(,) As String, Optional ByVal TOTAL As Boolean = False)
+        Dim i As Integer
+        If TOTAL Then COMBO.Items.Add(New _GS_DATA_Define.MethodItem("전체", "전체"))
+        For i = 0 To Combo_Set.GetUpperBound(0)
+            COMBO.Items.Add(New _GS_DATA_Define.MethodItem(Combo_Set(i, 0), Combo_Set(i, 1)))
+        Next
+        COMBO.ValueMember = "Value"
+        COMBO.DisplayMember = "Name"
+    End Sub
+
+    ''' <summary>
+    ''' Lists the work order rows of WORKING_ORDER_T that match the search boxes, joined by AND or
+    ''' OR, and the chosen progress (index 0 is all), sorted by the SORTING column, and the same
+    ''' rows in OUTPUT_EXCELL.
+    ''' </summary>
+    Public Sub 출고대장검색()
+        Dim And_OR As String = IIf(cbAND검색.Checked, " and ", " or ")
+        Dim t_Str As String = ""
+        Dim 조건값 As New List(Of String)
+        If Cb납품처_검색.Text <> "" Then t_Str = "납품처 like ? " : 조건값.Add("%" & Cb납품처_검색.Text & "%")
+        If TB작업지시서번호검색.Text <> "" Then
+            If t_Str <> "" Then t_Str = t_Str & And_OR
+            t_Str = t_Str & "작업지시서번호 like ? " : 조건값.Add("%" & TB작업지시서번호검색.Text & "%")
+        End If
+        If TB현장명검색.Text <> "" Then
+            If t_Str <> "" Then t_Str = t_Str & And_OR
+            t_Str = t_Str & "[현장명] like ? " : 조건값.Add("%" & TB현장명검색.Text & "%")
+        End If
+        If TB작성시작일.Text <> "" Then
+            If t_Str <> "" Then t_Str = t_Str & And_OR
+            t_Str = t_Str & "( 납품예정 >= ? ) " : 조건값.Add(TB작성시작일.Text)
+        End If
+        If TB작성종료일.Text <> "" Then
+            If t_Str <> "" Then t_Str = t_Str & And_OR
+            t_Str = t_Str & "( 납품예정 <= ? ) " : 조건값.Add(TB작성종료일.Text & "9")
+        End If
+        If CB_WORK.SelectedIndex > 0 Then
+            If t_Str <> "" Then t_Str = "(" & t_Str & ") AND "
+            t_Str = t_Str & "( 작업진행 = " & CB_WORK.SelectedIndex - 1 & " )"
+        End If
+        If t_Str <> "" Then t_Str = " WHERE (" & t_Str & ") "
+        Dim 정렬 As String = IIf(SORTING.Text = "", "출고대장번호", SORTING.Text)
+        Dim 어댑터 As New OleDbDataAdapter(" SELECT * FROM WORKING_ORDER_T " & t_Str & " ORDER BY [" & 정렬 & "], 작업지시서번호, NO", CNN())
+        For Each 값 As String In 조건값
+            어댑터.SelectCommand.Parameters.AddWithValue("?", 값)
+        Next
+        Dim 테이블 As New DataTable
+        테이블.Locale = System.Globalization.CultureInfo.InvariantCulture
+        어댑터.Fill(테이블)
+        DataGridView.DataSource = 테이블
+        OUTPUT_EXCELL.Items.Clear()
+        For Each 행 As DataRow In 테이블.Rows
+            OUTPUT_EXCELL.Items.Add("" & 행("출고대장번호") & " " & 행("현장명") & " " & 행("NO"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the current row in the detail boxes: each box or check box named as a column of the
+    ''' grid takes that column's value.
+    ''' </summary>
+    Private Sub DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.SelectionChanged
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
+        Dim 값 As String = ""
+        For Each 컬럼 As DataGridViewColumn In DataGridView.Columns
+            For Each 컨트롤 As Control In Me.Controls.Find(컬럼.Name, True)
+                Grid_Data(값, DataGridView, 컬럼.Name, -1)
+                If TypeOf 컨트롤 Is CheckBox Then
+                    CType(컨트롤, CheckBox).Checked = (UCase(값) = "TRUE" Or 값 = "1")
+                ElseIf TypeOf 컨트롤 Is TextBox Or TypeOf 컨트롤 Is Label Then
+                    컨트롤.Text = 값
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub 도면출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 도면출력.Click
+
+        On Error GoTo ERR_PRO
+        Dim CMD As OleDb.OleDbCommand
+        Dim READER As OleDb.OleDbDataReader
+        Dim SQL As String
+        Dim 주문서번호LIST, DWG_NAME, DWG_NAME01, 문자 As String
+        Dim i, k As Integer
+        Dim 리스트() As String
+        Dim UPDATE_WORK_RECORD() As WORKING_ORDER_RECORD
+        ReDim UPDATE_WORK_RECORD(Me.DataGridView.RowCount - 1)
+
+        SQL = "SELECT count(*) as cnt FROM 제작도면 WHERE 주문서번호 in ( " & 주문서번호LIST & ")"
+        If MsgBox("검색된 전체 리스트의 도면을 OPEN할까요?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            주문서번호LIST = ""
+            For i = 0 To Me.DataGridView.RowCount - 1
+                Grid_Data(UPDATE_WORK_RECORD(i).출고대장번호, Me.DataGridView, "출고대장번호", i)
+                Grid_Data(UPDATE_WORK_RECORD(i).주문서번호, Me.DataGridView, "주문서번호", i)
+                Grid_Data(UPDATE_WORK_RECORD(i).NO, Me.DataGridView, "NO", i)
+                If UPDATE_WORK_RECORD(i).NO.Contains("~") Then
+                    UPDATE_WORK_RECORD(i).일련번호 = UPDATE_WORK_RECORD(i).NO.Split("~")
+                Else
+                    ReDim UPDATE_WORK_RECORD(i).일련번호(0)
+                    UPDATE_WORK_RECORD(i).일련번호(0) = Val(UPDATE_WORK_RECORD(i).NO)
+                End If
+
+                ' An order number is appended only if its text is not already in the list. The
+                ' list is built as quoted, comma-separated values for the IN clause.
+                If 주문서번호LIST.Contains(UPDATE_WORK_RECORD(i).주문서번호) = False Then
+                    If 주문서번호LIST <> "" Then
+                        주문서번호LIST = 주문서번호LIST & ","
+                    End If
+                    주문서번호LIST = 주문서번호LIST & "'" & Replace(UPDATE_WORK_RECORD(i).주문서번호, "'", "''") & "'"
+                End If
+
+            Next
+
+            SQL = "SELECT count(*) as cnt FROM 제작도면 WHERE 주문서번호 in ( " & 주문서번호LIST & ")"
+            CMD = New OleDb.OleDbCommand(SQL, CNN())
+            READER = CMD.ExecuteReader()
+
+            If READER.Read Then
+                ' The count is read into the loop variable i. i is reset to 0 before the rows are
+                ' read.
+                DATA_READ_DB(READER, "cnt", i)
+                If i <= 0 Then
+                    READER.Close()
+                    MsgBox("출고대장 리스트에 등록된 도면이 없습니다.")
+                    Exit Sub
+                Else
+                    ' ReDim without Preserve throws away the grid values gathered above. Only
+                    ' 주문서번호LIST is kept, and the array gets one slot per 제작도면 row counted, so the
+                    ' SELECT below fills it from index 0.
+                    ReDim UPDATE_WORK_RECORD(i - 1)
+                End If
+            Else
+                READER.Close()
+                Exit Sub
+            End If
+        Else
+            주문서번호LIST = "'" & Replace(Me.주문서번호.Text, "'", "''") & "'"
+            ' Only the order number in the text box is queried, with a single record slot.
+            ReDim UPDATE_WORK_RECORD(0)
+        End If
+
+        SQL = "SELECT * FROM 제작도면 WHERE 주문서번호 in ( " & 주문서번호LIST & ")"
+        CMD = New OleDb.OleDbCommand(SQL, CNN())
+        READER = CMD.ExecuteReader()
+        i = 0
+        Do Until READER.Read = False
+            Call DATA_READ_DB(READER, "도면번호", UPDATE_WORK_RECORD(i).도면번호)
+            Call DATA_READ_DB(READER, "REVISION", UPDATE_WORK_RECORD(i).REVISION)
+            Call DATA_READ_DB(READER, "주문서번호", UPDATE_WORK_RECORD(i).주문서번호)
+            Call DATA_READ_DB(READER, "주문일련번호", UPDATE_WORK_RECORD(i).NO)
+
+            If UPDATE_WORK_RECORD(i).NO.Contains("~") Then
+                UPDATE_WORK_RECORD(i).일련번호 = UPDATE_WORK_RECORD(i).NO.Split("~")
+            Else
+                ReDim UPDATE_WORK_RECORD(i).일련번호(0)
+                UPDATE_WORK_RECORD(i).일련번호(0) = Val(UPDATE_WORK_RECORD(i).NO)
+            End If
+            Call DATA_READ_DB(READER, "제작도진행", UPDATE_WORK_RECORD(i).도면)
+            i = i + 1
+        Loop
+        READER.Close()
+
+        ' The suffixes are checked in this order, so ListDwg lists the matching files in the same
+        ' order.
+        Dim DWG_ORDER(9) As String
+        DWG_ORDER(0) = "C"
+        DWG_ORDER(1) = "W"
+        DWG_ORDER(2) = "S"
+        DWG_ORDER(3) = "B"
+        DWG_ORDER(4) = "M"
+        DWG_ORDER(5) = "MB"
+        DWG_ORDER(6) = "1"
+        DWG_ORDER(7) = "2"
+        DWG_ORDER(8) = "3"
+        DWG_ORDER(9) = "4"
+
+
+        DWG_NAME01 = ""
+        For i = 0 To UPDATE_WORK_RECORD.GetUpperBound(0)
+            ' Gives the base path without an extension. For example, 도면번호 "ABCD1234" with REVISION
+            ' 3 gives App_Path\DOC\DWG\ABCD\ABCD1234-R03. A revision of 0 or a non-numeric one
+            ' adds no suffix.
+            If Val(UPDATE_WORK_RECORD(i).REVISION) > 0 Then
+                DWG_NAME = App_Path & "\DOC\DWG\" & Mid(UPDATE_WORK_RECORD(i).도면번호, 1, 4) & "\" & UPDATE_WORK_RECORD(i).도면번호 & "-R" & Format(Val(UPDATE_WORK_RECORD(i).REVISION), "00")
+            Else
+                DWG_NAME = App_Path & "\DOC\DWG\" & Mid(UPDATE_WORK_RECORD(i).도면번호, 1, 4) & "\" & UPDATE_WORK_RECORD(i).도면번호
+            End If
+            문자 = DWG_NAME & ".DWG"
+            If FileIO.FileSystem.GetFileInfo(문자).Exists = True Then
+                ' Paths are joined with commas and split again below, one entry per path.
+                If DWG_NAME01 <> "" Then DWG_NAME01 = DWG_NAME01 & ","
+                DWG_NAME01 = DWG_NAME01 & 문자
+            End If
+            문자 = DWG_NAME & "\" & UPDATE_WORK_RECORD(i).도면번호
+            If FileIO.FileSystem.DirectoryExists(문자) Then
+                If DWG_NAME01 <> "" Then DWG_NAME01 = DWG_NAME01 & ","
+                DWG_NAME01 = DWG_NAME01 & 문자
+            End If
+            For k = 0 To DWG_ORDER.GetUpperBound(0)
+                문자 = DWG_NAME & "_" & DWG_ORDER(k) & ".DWG"
+                If FileIO.FileSystem.GetFileInfo(문자).Exists = True Then
+                    If DWG_NAME01 <> "" Then DWG_NAME01 = DWG_NAME01 & ","
+                    DWG_NAME01 = DWG_NAME01 & 문자
+                End If
+            Next
+        Next
+
+        ' Clearing ListDwg keeps both open buttons from acting. DWG_FILE_NAMES still holds the
+        ' previous result, and the buttons check only the list's item count.
+        If DWG_NAME01 = "" Then
+            Me.ListDwg.Items.Clear()
+            Exit Sub
+        End If
+
+        리스트 = DWG_NAME01.Split(",")
+        ' Column 0 holds the name shown in ListDwg and column 1 the full path. The row index
+        ' matches the ListDwg item index that BT_DWG_OPEN_Click uses.
+        ReDim DWG_FILE_NAMES(리스트.GetUpperBound(0), 1)
+
+        For i = 0 To 리스트.GetUpperBound(0)
+            ' Entries without ".DWG" come from the folder check and are shown under a fixed label.
+            If UCase(리스트(i)).Contains(".DWG") Then
+                DWG_FILE_NAMES(i, 0) = FileIO.FileSystem.GetFileInfo(리스트(i)).Name
+                DWG_FILE_NAMES(i, 1) = 리스트(i)
+            Else
+                DWG_FILE_NAMES(i, 0) = "첨부화일폴더"
+                DWG_FILE_NAMES(i, 1) = 리스트(i)
+            End If
+        Next
+        Me.ListDwg.Items.Clear()
+        For i = 0 To 리스트.GetUpperBound(0)
+            Me.ListDwg.Items.Add(DWG_FILE_NAMES(i, 0))
+        Next
+        Exit Sub
+ERR_PRO:
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & ControlChars.NewLine & "[에러내용]:[" & Err.Description & "]")
+        End If
+    End Sub
+
+
+    Private Sub BT_DWG_OPEN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_DWG_OPEN.Click
+        Dim i As Integer
+        If Me.ListDwg.Items.Count <= 0 Then Exit Sub
+        i = Me.ListDwg.SelectedIndex
+        If i < 0 Then Exit Sub
+        ' Process.Start opens the file with its associated program, or opens the folder in
+        ' Explorer.
+        Process.Start(DWG_FILE_NAMES(i, 1))
+    End Sub
+
+    Private Sub BT_DWG_OPEN_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_DWG_OPEN_ALL.Click
+        Dim i As Integer
+        If Me.ListDwg.Items.Count <= 0 Then Exit Sub
+
+        For i = 0 To DWG_FILE_NAMES.GetUpperBound(0)
+            Process.Start(DWG_FILE_NAMES(i, 1))
+        Next
     End Sub
 
 End Class

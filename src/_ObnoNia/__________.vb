@@ -1046,7 +1046,7 @@ ERR_:
             SqlString = SqlString & vbCrLf & " " & TB_자동생성.SelectedIndex & ","
             SqlString = SqlString & vbCrLf & "'" & TB_설계담당자.Text.Replace("'", "''") & "',"
             ' 작성일 is stored as yyyyMMdd text.
-            SqlString = SqlString & vbCrLf & "'" & Format(Year(Now), "0000") & Format(Month(Now), "00") & Format(Day(Now), "00") & "',"
+            SqlString = SqlString & vbCrLf & "'" & Format(Year(Now), "0000") & Format(Month(Now), "00") & Format(DateAndTime.Day(Now), "00") & "',"
             SqlString = SqlString & vbCrLf & "'" & PAINT1.Text.Replace("'", "''") & "',"
             SqlString = SqlString & vbCrLf & "'" & PAINT2.Text.Replace("'", "''") & "',"
             SqlString = SqlString & vbCrLf & " " & 도면수량 & ","
