@@ -186,5 +186,46 @@ Partial Public Class frm_DE_NS_DESIGN
     Private Sub FAN_TYPE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles FAN_TYPE.SelectedIndexChanged
         Label_Fan_Type.Text = "( " & Me.FAN_TYPE.Text & " )"
     End Sub
+
+    ''' <summary>
+    ''' Lists in NS_CURVE_TYPE_LIST (comma separated) and NS_CURVE_TYPE_ARRAY the curve types of
+    ''' NS_CURVE_T whose specific speed range NS_MIN to NS_MAX holds G28; the list stays empty
+    ''' when none does.
+    ''' </summary>
+    Private Sub NS_CURVE_SELECT_(ByRef REC As _DESIGN_FAN_RECORD)
+        Dim CMD As New OleDb.OleDbCommand("SELECT NS_CURVE_TYPE FROM NS_CURVE_T WHERE NS_MIN <= ? AND NS_MAX >= ? ORDER BY NS_CURVE_TYPE", CNN())
+        CMD.Parameters.AddWithValue("@NS_MIN", REC.G28)
+        CMD.Parameters.AddWithValue("@NS_MAX", REC.G28)
+        Dim DR As OleDb.OleDbDataReader = CMD.ExecuteReader
+        Dim 형식 As String = ""
+        REC.NS_CURVE_TYPE_LIST = ""
+        Do While DR.Read
+            DATA_READ_DB(DR, "NS_CURVE_TYPE", 형식)
+            If REC.NS_CURVE_TYPE_LIST <> "" Then REC.NS_CURVE_TYPE_LIST = REC.NS_CURVE_TYPE_LIST & ","
+            REC.NS_CURVE_TYPE_LIST = REC.NS_CURVE_TYPE_LIST & 형식
+        Loop
+        DR.Close()
+        REC.NS_CURVE_TYPE_ARRAY = REC.NS_CURVE_TYPE_LIST.Split(",")
+    End Sub
+
+    ''' <summary>
+    ''' Takes from NS_CURVE_T the figures of the curve type chosen by INDEX: pressure coefficient
+    ''' (I30), total efficiency (I36) and safety factor (안전율). A record without a matching curve
+    ''' keeps its figures.
+    ''' </summary>
+    Private Sub FAN_DESIGN_CALCULATION_CURVER(ByRef REC As _DESIGN_FAN_RECORD, ByVal INDEX As Integer)
+        If REC.NS_CURVE_TYPE_ARRAY Is Nothing OrElse INDEX < 0 OrElse INDEX > REC.NS_CURVE_TYPE_ARRAY.GetUpperBound(0) Then Exit Sub
+        REC.NS_CURVE_TYPE = REC.NS_CURVE_TYPE_ARRAY(INDEX)
+        Dim CMD As New OleDb.OleDbCommand("SELECT * FROM NS_CURVE_T WHERE NS_CURVE_TYPE = ?", CNN())
+        CMD.Parameters.AddWithValue("@NS_CURVE_TYPE", REC.NS_CURVE_TYPE)
+        Dim DR As OleDb.OleDbDataReader = CMD.ExecuteReader
+        If DR.Read Then
+            DATA_READ_DB(DR, "PSI", REC.I30)
+            DATA_READ_DB(DR, "EFF", REC.I36)
+            DATA_READ_DB(DR, "안전율", REC.안전율)
+        End If
+        DR.Close()
+    End Sub
+
 End Class
 End Namespace

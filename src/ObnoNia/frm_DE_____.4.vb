@@ -136,5 +136,11 @@ ERR_Renamed:
         Me.Close()
 
     End Sub
+
+    Private Sub frm_DE_도면검색_Load(sender As Object, e As EventArgs) Handles Me.Load
+        LOAD_거래처(TB거래처_검색, False, False)
+        Call GRID_DISP()
+    End Sub
+
 End Class
 End Namespace

@@ -236,5 +236,30 @@ ERR_ROW:
     End Sub
 
 
+
+    Private Sub frm_DE_도면자동생성_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Module_영업관리.LOAD_사내담당자(TB_설계담당자, False, Module_영업관리._담당자구분.기술담당)
+        Module_영업관리.LOAD_사내담당자(TB_영업담당자, False, Module_영업관리._담당자구분.영업담당)
+        Module_영업관리.LOAD_거래처(TB_업체명검색, False, False)
+        DataGridViewList_DISP()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the lines of the quotation in TB견적서번호 and TBRevision from [견적서관리_자동검색_T], in
+    ''' line order, each with its standard drawing check.
+    ''' </summary>
+    Public Sub DataGridViewList_DISP()
+        Dim 어댑터 As New OleDb.OleDbDataAdapter("SELECT * FROM [견적서관리_자동검색_T] WHERE [견적서번호] = ? AND [Revision] = ? ORDER BY [LINE_NO]", CNN())
+        어댑터.SelectCommand.Parameters.AddWithValue("@견적서번호", TB견적서번호.Text)
+        어댑터.SelectCommand.Parameters.AddWithValue("@Revision", TBRevision.Text)
+        Dim 테이블 As New DataTable
+        테이블.Locale = System.Globalization.CultureInfo.InvariantCulture
+        어댑터.Fill(테이블)
+        DataGridViewList.DataSource = 테이블
+        For i As Integer = 0 To DataGridViewList.RowCount - 1
+            표준도면체크(i)
+        Next
+    End Sub
+
 End Class
 End Namespace

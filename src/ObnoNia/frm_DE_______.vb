@@ -299,5 +299,44 @@ Public Class frm_DE_도면내용복사
         DataGridViewOrg.FirstDisplayedScrollingRowIndex = DataGridViewOrg.RowCount - 1
         DataGridViewOrg.CurrentCell = DataGridViewOrg.Rows(DataGridViewOrg.RowCount - 1).Cells(0)
     End Sub
+
+    ''' <summary>A typed name that matches a list entry but for case takes that entry.</summary>
+    Private Sub Combo_LostFocus(sender As Object, e As EventArgs)
+        Dim CB As ComboBox = CType(sender, ComboBox)
+        Dim I As Integer = CB.FindStringExact(CB.Text)
+        If I >= 0 Then CB.Text = CB.Items(I).ToString
+    End Sub
+
+    ''' <summary>Runs a statement on the drawing database; False when it fails.</summary>
+    Function S_SQL_EXE(ByVal SQL As String) As Boolean
+        Try
+            Dim CMD As New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+            CMD.ExecuteNonQuery()
+            Return True
+        Catch ex As Exception
+            MsgBox("[에러내용]:[" & ex.Message & "]", MsgBoxStyle.OkOnly, "S_SQL_EXE")
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Statement that raises the running number of one kind (GUBUN) and prefix in [번호관리] by
+    ''' STEP.
+    ''' </summary>
+    Function MAKE_NEW_NUM_SQL(ByVal GUBUN As String, ByVal STEP_ As String, ByVal PREFIX As String) As String
+        Return "UPDATE [번호관리] SET [번호] = [번호] + " & Val(STEP_) & " WHERE [구분] = '" & GUBUN.Replace("'", "''") & "' AND [접두] = '" & PREFIX.Replace("'", "''") & "'"
+    End Function
+
+    ''' <summary>A message box that closes itself after TIMEOUT milliseconds.</summary>
+    Sub MsgBoxEx(ByVal MSG As String, ByVal STYLE As Integer, ByVal TITLE As String, ByVal TIMEOUT As Integer)
+        Dim 창 As New Form With {.Text = TITLE, .Width = 360, .Height = 120, .StartPosition = FormStartPosition.CenterParent}
+        창.Controls.Add(New Label With {.Text = MSG, .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter})
+        Dim 타이머 As New Timer With {.Interval = Math.Max(TIMEOUT, 1)}
+        AddHandler 타이머.Tick, Sub() 창.Close()
+        타이머.Start()
+        창.ShowDialog(Me)
+        타이머.Dispose()
+    End Sub
+
 End Class
 End Namespace
