@@ -127,7 +127,7 @@ Module Module_영업관리
         Return RT
     End Function
     Public Function MAKE_DocumentName(ByVal TITLE As String)
-        MAKE_DocumentName = M_Frm.tbCustomer.Text & "-" & M_Frm.tbPrjName.Text & "-" & M_Frm.tbEquipNo.Text & "-"
+        MAKE_DocumentName = M_Frm.tbCustomer_Text & "-" & M_Frm.tbPrjName.Text & "-" & M_Frm.tbEquipNo.Text & "-"
         If M_Frm.cbFAN_TYPE1.Checked = True Then
             MAKE_DocumentName = MAKE_DocumentName + M_Frm.cbFAN_TYPE1.Text
         ElseIf M_Frm.cbFAN_TYPE2.Checked = True Then

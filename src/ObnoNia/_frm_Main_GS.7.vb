@@ -12,6 +12,14 @@ Partial Public Class _frm_Main_GS
     Public WithEvents tbReference As System.Windows.Forms.TextBox
     Public WithEvents tbPrjName As System.Windows.Forms.TextBox
     Private WithEvents tbCustomer As SkyComboBox_.SkyComboBox
+    ''' <summary>
+    ''' The customer as typed or picked, for callers outside the form.
+    ''' </summary>
+    Public ReadOnly Property tbCustomer_Text As String
+        Get
+            Return tbCustomer.Text
+        End Get
+    End Property
 
     Public Function 도면확인(Optional ByVal AUTODWG As Boolean = False) As Boolean
         Dim ii As Integer
