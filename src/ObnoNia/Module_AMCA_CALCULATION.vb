@@ -109,7 +109,7 @@ Module Module_AMCA_CALCULATION
     End Class
 
     ''' <summary>
-    ''' 시험점 하나를 RPM, 날개경에서의 성능으로 옮깁니다. Q m³/s, Ps/Pt/Pv Pa, BKw kW, etat 전압효율(비),
+    ''' 시험점 하나를 RPM, 날개경에서의 성능으로 옮깁니다. Q m³/s, Ps/Pt/Pv Pa, BKw kW, etat/etas 전압/정압효율(비),
     ''' 전압효율/정압효율 %, dB 그 풍량에서의 LwA.
     ''' </summary>
     Public Class AMCA_성능_CACULATION
@@ -120,6 +120,7 @@ Module Module_AMCA_CALCULATION
         Public Pv As Double
         Public BKw As Double
         Public etat As Double
+        Public etas As Double
         Public 전압효율 As Double
         Public 정압효율 As Double
         Public dB As Double
@@ -179,6 +180,7 @@ Module Module_AMCA_CALCULATION
             Pv = 동압 * N ^ 2 * D ^ 2 * 밀도비
             BKw = 축동력 * N ^ 3 * D ^ 5 * 밀도비 / 1000
             Me.etat = ETAT
+            Me.etas = ETAS
             전압효율 = ETAT * 100
             정압효율 = ETAS * 100
             If 소음_D Is Nothing OrElse 소음_D.Length = 0 Then Exit Sub
