@@ -132,6 +132,11 @@ Public Class SKYENList
         End Get
     End Property
 
+    ''' <summary>행만 지웁니다. 열(머리글)은 디자이너가 정한 그대로 둡니다.</summary>
+    Public Shadows Sub Clear()
+        _Items.Clear()
+    End Sub
+
     Protected Overrides Sub OnColumnWidthChanging(e As ColumnWidthChangingEventArgs)
         If Not AllowColumnResize Then
             e.Cancel = True
