@@ -2,12 +2,13 @@
 ' SQL Server runs here. A SQLOLEDB Initial Catalog X is the file <x in lower case>.db in the folder
 ' that the environment variable DB_FOLDER names (default: "data" beside App.exe); a Jet Data Source
 ' is its own file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name
-' order, one statement at a time; an ALTER TABLE ADD of a column that is already there is passed
-' over, so parts that share a table each add their own columns. Data Source hosts are never
-' dialled. All connections to one file share one SQLite connection.
+' order; a CREATE TABLE of a table that an earlier file made adds the columns that it lacks, so
+' the parts that share a table each name their own columns. Data Source hosts are never dialled.
+' All connections to one file share one SQLite connection.
 Imports System.Collections.Generic
 Imports System.Data.Common
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 Namespace System.Data.OleDb
@@ -123,12 +124,13 @@ Namespace System.Data.OleDb
                             Using tx = con.BeginTransaction(), cmd = con.CreateCommand()
                                 For Each name In names
                                     For Each statement In TSql.Statements(IO.File.ReadAllText(name))
-                                        cmd.CommandText = statement
-                                        Try
+                                        Dim table = CreateTable.Match(statement)
+                                        If table.Success AndAlso TableColumns(con, "main", table.Groups(1).Value).Count > 0 Then
+                                            AddColumns(con, table.Groups(1).Value, statement.Substring(table.Length - 1))
+                                        Else
+                                            cmd.CommandText = statement
                                             cmd.ExecuteNonQuery()
-                                        Catch ex As SqliteException When ex.Message.Contains("duplicate column name")
-                                            ' a column that another part's file already added
-                                        End Try
+                                        End If
                                     Next
                                 Next
                                 tx.Commit()
@@ -144,6 +146,39 @@ Namespace System.Data.OleDb
                 Return con
             End SyncLock
         End Function
+
+        Private Shared ReadOnly CreateTable As New Regex("^(?:\s|--[^\n]*\n)*CREATE\s+TABLE\s+(?:IF\s+NOT\s+EXISTS\s+)?\[?([^\]\s(]+)\]?\s*\(", RegexOptions.IgnoreCase)
+
+        ''' <summary>Names and declared types of a table's columns.</summary>
+        Private Shared Function TableColumns(con As SqliteConnection, schema As String, table As String) As Dictionary(Of String, String)
+            Dim columns As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "PRAGMA " & schema & ".table_info([" & table & "])"
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        columns(CStr(r("name"))) = CStr(r("type"))
+                    End While
+                End Using
+            End Using
+            Return columns
+        End Function
+
+        ''' <summary>A table that an earlier file made gets the columns of this file's definition that it lacks.</summary>
+        Private Shared Sub AddColumns(con As SqliteConnection, table As String, definition As String)
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "CREATE TEMP TABLE [__columns] " & definition
+                cmd.ExecuteNonQuery()
+                Dim have = TableColumns(con, "main", table)
+                For Each column In TableColumns(con, "temp", "__columns")
+                    If Not have.ContainsKey(column.Key) Then
+                        cmd.CommandText = "ALTER TABLE [" & table & "] ADD COLUMN [" & column.Key & "] " & column.Value
+                        cmd.ExecuteNonQuery()
+                    End If
+                Next
+                cmd.CommandText = "DROP TABLE temp.[__columns]"
+                cmd.ExecuteNonQuery()
+            End Using
+        End Sub
 
         ''' <summary>Attaches another catalog that a [db].[dbo].[table] name reaches, under its own name.</summary>
         Friend Sub Attach(other As String)

@@ -164,10 +164,6 @@ CREATE TABLE IF NOT EXISTS [__LOAD_LIST_MASTER_T] (
     [접수번호] TEXT
 );
 
-CREATE TABLE IF NOT EXISTS [__USER_T] (
-    [USER_NAME] TEXT, [DEPT_NAME] TEXT, [USE_FLAG] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] (
     [발주번호] TEXT, [REVISION] TEXT
 );
@@ -195,10 +191,6 @@ CREATE TABLE IF NOT EXISTS [shaft] (
 
 CREATE TABLE IF NOT EXISTS [견적서관리] (
     [고객담당자] TEXT, [거래처] TEXT, [견적서번호] TEXT, [담당자] TEXT, [Revision] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [고객불만_T] (
-    [접수번호] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [공용문서관리] (
