@@ -1,0 +1,110 @@
+''' <summary>
+''' The program's database jobs over the OleDb stand-in (stubs/OleDb): a project saved and loaded by
+''' ModuleProject_Sql, and program queries that SQLite runs only once their T-SQL is rewritten,
+''' each giving the rows SQL Server would.
+''' </summary>
+<Collection("Database")>
+Public Class OleDbTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "oledbtests-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
+        Dispose()
+    End Sub
+
+    ''' <summary>The program keeps its connections in module variables; fresh ones reach this folder.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MY_CON = Nothing
+        MY_CON_IDC = Nothing
+        MY_CON_IDC_USER = Nothing
+        PJ_CON = Nothing
+    End Sub
+
+    Private Shared Sub Execute(sql As String, connection As OleDb.OleDbConnection, ParamArray values() As Object)
+        Dim cmd As New OleDb.OleDbCommand(sql, connection)
+        For Each v In values
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    <Fact> Public Sub ProjectSavedByUpdateProjectLoadsBack()
+        AlvaVanUser = True
+        Execute("INSERT INTO CUST_ALL_T (거래처) VALUES (?)", CNN(), "한빛건설")
+        READ_CUSTOME_LIST()
+        PROJECTINFO = New _ProjectInfo With {.Customer = "한빛건설", .PrjName = "본관 공조", .EquipNo = "AHU-1", .FAN_TYPE = "SIROCCO", .Qty = 2}
+        ReDim RESULTINFO.정압입력(2)
+        TestSheet = New _TestSheetInfo With {.Save = True, .Test_Temp = "20", .Test_RPM0 = 1450, .Test_VOLT0 = 380.5, .FanSerial = "S-0001"}
+
+        Assert.True(UpdateProject(True))
+        Assert.True(프로젝트저장, 프로젝트STR)
+        Dim saved = PROJECTINFO.PrjNo
+        Assert.Equal(CInt(Now.ToString("yyMMdd") & "001"), saved)
+
+        TestSheet = New _TestSheetInfo
+        LoadTestSheet()
+        Assert.Equal("20", TestSheet.Test_Temp)
+        Assert.Equal(1450, TestSheet.Test_RPM0)
+        Assert.Equal(380.5, TestSheet.Test_VOLT0)
+        Assert.Equal("S-0001", TestSheet.FanSerial)
+
+        ' Saving again finds the same project; a new one takes the next number of the day.
+        Assert.True(UpdateProject(True))
+        Assert.Equal(saved, PROJECTINFO.PrjNo)
+        Assert.Equal(CStr(saved + 1), GET_PROJECT_NO())
+    End Sub
+
+    <Fact> Public Sub TopGivesTheContactOfTheLatestOrder()
+        Execute("INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", CNN(), "한빛건설", "김민수", "과장")
+        Execute("INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", CNN(), "한빛건설", "이지은", "대리")
+        For Each order In {({"2401001", "김민수"}), ({"2403002", "이지은"}), ({"2402001", "김민수"})}
+            Execute("INSERT INTO 주문서 (주문서번호, 발주처, 고객담당자) VALUES (?, ?, ?)", CNN(), order(0), "한빛건설", order(1))
+        Next
+        Dim combo As New ComboBox
+        LOAD_거래처담당자("한빛건설", combo, 1)
+        Assert.Equal("이지은", combo.SelectedItem)
+    End Sub
+
+    <Fact> Public Sub ThreePartNameReachesTheErpCatalog()
+        Assert.False(ERP_품목코드_체크("FAN-100"))
+        Dim erp As New OleDb.OleDbConnection("Provider=SQLOLEDB;Data Source=db.example;Initial Catalog=DZICUBE")
+        erp.Open()
+        Execute("INSERT INTO SITEM (ITEM_CD) VALUES (?)", erp, "FAN-100")
+        Assert.True(ERP_품목코드_체크("FAN-100"))
+        Assert.False(ERP_품목코드_체크("FAN-200"))
+    End Sub
+
+    ''' <summary>The sums per product of frm_SA_월간실적 (CONVERT) and the months of frm_SA_계약매출현황 (string +).</summary>
+    <Fact> Public Sub ConvertAndStringPlusGiveSqlServersRows()
+        Execute("CREATE TABLE IF NOT EXISTS [_ERP_매출_T] (품목코드 TEXT, 수량 TEXT, 공급가액 TEXT, 전표일자 TEXT)", PROJECT_CNN())
+        For Each sale In {({"SAF-100", "2", "3000000000", "20240105"}), ({"SAF-200", "3", "1500", "20240210"}), ({"TAB-100", "1", "700", "20231231"})}
+            Execute("INSERT INTO [_ERP_매출_T] (품목코드, 수량, 공급가액, 전표일자) VALUES (?, ?, ?, ?)", PROJECT_CNN(), sale)
+        Next
+        Dim sql = "select SUBSTRING(품목코드,1,3) AS 제품, SUM(CONVERT(INT,수량)) AS 수량, SUM(CONVERT(BIGINT, 공급가액)) as 매출액 "
+        sql = sql & vbNewLine & "		from [_ERP_매출_T] "
+        sql = sql & vbNewLine & "		where	전표일자 between '20240101' and '20241231'"
+        sql = sql & vbNewLine & "		GROUP BY SUBSTRING(품목코드,1,3)"
+        Dim sums As New DataTable
+        Call New OleDb.OleDbDataAdapter(sql, PROJECT_CNN()).Fill(sums)
+        Assert.Equal(1, sums.Rows.Count)
+        Assert.Equal("SAF", sums.Rows(0)("제품"))
+        Assert.Equal(5L, sums.Rows(0)("수량"))
+        Assert.Equal(3000001500L, sums.Rows(0)("매출액"))
+
+        Execute("CREATE TABLE IF NOT EXISTS [계매수] ([YM] TEXT, [계약] REAL, [매출] REAL)", PROJECT_CNN())
+        For Each month In {({"2403", 100, 40}), ({"2403", 50, 10}), ({"2411", 7, 0})}
+            Execute("INSERT INTO [계매수] ([YM], [계약], [매출]) VALUES (?, ?, ?)", PROJECT_CNN(), month)
+        Next
+        sql = "SELECT Left([YM],2) + '-' + SUBSTRING([YM],3,2) AS 연월, Sum(계약) AS 계약합계, Sum(매출) AS [매출합계]"
+        sql = sql & " FROM 계매수"
+        sql = sql & " GROUP BY [YM]"
+        sql = sql & " ORDER BY YM"
+        Dim months As New DataTable
+        Call New OleDb.OleDbDataAdapter(sql, PROJECT_CNN()).Fill(months)
+        Assert.Equal({"24-03", "24-11"}, months.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("연월"))).ToArray())
+        Assert.Equal(150.0, months.Rows(0)("계약합계"))
+    End Sub
+
+End Class
