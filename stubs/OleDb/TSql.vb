@@ -1,7 +1,8 @@
 ' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite): turns the T-SQL that the program
 ' sends into SQLite, and registers the T-SQL functions that SQLite lacks. Only what the program's
 ' queries use is rewritten: TOP n, CONVERT(type, x), [db].[dbo].[table] and dbo.table names,
-' LEFT(...), ON [PRIMARY] after CREATE TABLE, N'..' literals and + between strings.
+' LEFT(...) and ISNULL(...), DELETE without FROM, INSERT ... (SELECT ...), ON [PRIMARY] after
+' CREATE TABLE, N'..' literals and + between strings.
 Imports System.Collections.Generic
 Imports System.Globalization
 Imports System.Text
@@ -201,6 +202,14 @@ Namespace System.Data.OleDb
                         at -= 1
                     End If
                     items.Insert(at, New Node With {.Pre = " ", .Text = "LIMIT " & n})
+                    Continue While
+                ElseIf w = "DELETE" AndAlso i + 1 < items.Count AndAlso IsName(items(i + 1)) Then
+                    items.Insert(i + 1, New Node With {.Pre = " ", .Text = "FROM"}) ' DELETE table -> DELETE FROM table
+                ElseIf IsGroup(items, i) AndAlso i > 0 AndAlso IsGroup(items, i - 1) AndAlso Word(items(i).Items(1)) = "SELECT" Then
+                    ' INSERT INTO t (columns) (SELECT ...) -> INSERT INTO t (columns) SELECT ...
+                    Dim g = items(i).Items
+                    items.RemoveAt(i)
+                    items.InsertRange(i, g.GetRange(1, g.Count - 2))
                     Continue While
                 ElseIf w = "ON" AndAlso i + 1 < items.Count AndAlso Word(items(i + 1)) = "[PRIMARY]" Then
                     items.RemoveRange(i, 2)
