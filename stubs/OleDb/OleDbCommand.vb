@@ -85,7 +85,7 @@ Namespace System.Data.OleDb
             For Each p As OleDbParameter In _parameters
                 Dim v = p.Value
                 If v Is Nothing Then v = DBNull.Value
-                If TypeOf v Is Single Then v = CDbl(CSng(v))
+                If TypeOf v Is Single OrElse TypeOf v Is Decimal Then v = Convert.ToDouble(v) ' SQLite would bind a Decimal as text
                 cmd.Parameters.Add(New SqliteParameter With {.Value = v})
             Next
             Return cmd
