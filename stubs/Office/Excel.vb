@@ -320,11 +320,11 @@ Namespace Microsoft.Office.Interop.Excel
             Return value
         End Function
 
-        ' As in Excel, text that reads as a number is kept as a number.
+        ' As in Excel, text that reads as a number is kept as a number, and a null leaves the cell empty.
         Friend Sub SetValue(ByVal row As Integer, ByVal column As Integer, ByVal value As Object)
             Dim number As Double
             If TypeOf value Is String AndAlso Double.TryParse(CStr(value), NumberStyles.Float, CultureInfo.InvariantCulture, number) Then value = number
-            If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
+            If value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
                 Values.Remove(New Drawing.Point(column, row))
             Else
                 Values(New Drawing.Point(column, row)) = value
