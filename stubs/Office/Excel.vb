@@ -95,7 +95,6 @@ Namespace Microsoft.Office.Interop.Excel
 
         Default Public ReadOnly Property Item(ByVal Index As Object) As Workbook
             Get
-                If TypeOf Index Is String Then Return Books.Find(Function(b) String.Equals(b.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
                 Return Books(CInt(Index) - 1)
             End Get
         End Property
@@ -134,7 +133,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Workbook
         Friend ReadOnly App As Application
         Public Name As String
-        Public FullName As String
+        Friend FullName As String
         Public ReadOnly Sheets As Sheets
         Friend Active As Worksheet
         ' A template that could not be read gets the sheets it is asked for by name.
