@@ -272,5 +272,22 @@ ERROR_:
         End Select
 
     End Sub
+    ''' <summary>Marks region NOW_SEQ_NO of the help image with POS_Panel and shows its subject and remark;
+    ''' while the pointer only moves over the image, the texts go to the tooltips.</summary>
+    Sub RECT_DISP(ByVal Moving As Boolean)
+        If NOW_IDX < 1 Or NOW_SEQ_NO < 1 Then Exit Sub
+        If NOW_IDX > HELP_.Length OrElse HELP_(NOW_IDX - 1).SUB_ Is Nothing OrElse NOW_SEQ_NO > HELP_(NOW_IDX - 1).SUB_.Length Then Exit Sub
+        Dim R As _HELP_SUB = HELP_(NOW_IDX - 1).SUB_(NOW_SEQ_NO - 1)
+        POS_Panel.SetBounds(R.X * BIYOOL.X, R.Y * BIYOOL.Y, R.W * BIYOOL.X, R.H * BIYOOL.Y)
+        POS_Panel.Visible = True
+        POS_Panel.BringToFront()
+        If Moving Then
+            ToolTip1.SetToolTip(POS_Panel, R.SUBJECT)
+            ToolTip2.SetToolTip(POS_Panel, R.REMARK)
+        Else
+            SUBJECT.Text = R.SUBJECT : SUBJECT.Visible = True
+            REMARK.Text = R.REMARK : REMARK.Visible = True
+        End If
+    End Sub
 End Class
 End Namespace

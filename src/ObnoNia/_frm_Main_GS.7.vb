@@ -11,7 +11,7 @@ Partial Public Class _frm_Main_GS
     Public WithEvents cboMotorType2 As System.Windows.Forms.ComboBox
     Public WithEvents tbReference As System.Windows.Forms.TextBox
     Public WithEvents tbPrjName As System.Windows.Forms.TextBox
-    Private WithEvents tbCustomer As SkyComboBox_.SkyComboBox
+    Friend WithEvents tbCustomer As SkyComboBox_.SkyComboBox
 
     Public Function 도면확인(Optional ByVal AUTODWG As Boolean = False) As Boolean
         Dim ii As Integer

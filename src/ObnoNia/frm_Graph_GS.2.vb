@@ -155,7 +155,7 @@ Partial Public Class frm_Graph_GS
             Me.PowerFactor.Text = _GS_DATA_Define.RESULTINFO.Motor역률 * 100
             ' Same "0" format as the dropdown items, e.g. 3.0 gives "3", so the default lines up
             ' with a listed tube.
-            Me.TestTube.Text = Format((_GS_DATA_Define.RESULTINFO.Test_Tube), "0")
+            Me.TestTube.Text = Strings.Format((_GS_DATA_Define.RESULTINFO.Test_Tube), "0")
             Me.HZ_EDIT.Text = ""
             Me.TEST_SETTING.Checked = True
 
@@ -175,7 +175,7 @@ Partial Public Class frm_Graph_GS
         Do While 소켓연결_데이타.Read
             ' The "0" format rounds to a whole number, e.g. 2.6 becomes "3". The new-sheet default
             ' is formatted the same way so its text can match an entry.
-            Me.TestTube.Items.Add(Format(소켓연결_데이타.GetValue(0), "0"))
+            Me.TestTube.Items.Add(Strings.Format(소켓연결_데이타.GetValue(0), "0"))
         Loop
         소켓연결_데이타.Close()
     End Sub

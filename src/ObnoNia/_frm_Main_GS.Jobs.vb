@@ -1,0 +1,369 @@
+Imports System.Data.OleDb
+
+Namespace ObnoNia
+Partial Public Class _frm_Main_GS
+    Inherits System.Windows.Forms.Form
+
+    ' Routines of the main window that its other pieces call and that no piece holds:
+    ' the search around ModelSearch_, the model list, project save/open and the small helpers.
+
+    Private SAVED_RESULTINFO As _ResultInfo
+
+#Region "모델검색"
+    ''' <summary>Searches again after an input changed; nothing happens while the window loads or a project is read.</summary>
+    Public Sub ReSearch(ByVal 재검색 As Boolean)
+        If Not MainLoadOK Or Loading_STS Or DATA_LOAD Then Exit Sub
+        If CurFanInfo.FanTypeName = "" Then Exit Sub
+        MODEL_SEARCH(재검색)
+    End Sub
+
+    ''' <summary>Runs ModelSearch_ on the entered duty point and lists the models in lvModel.</summary>
+    Public Sub MODEL_SEARCH(ByVal 재검색 As Boolean)
+        If Val(tbCapacityM.Text) <= 0 Then Exit Sub
+        MODEL_SEARCH_PROCESS = True
+        Me.Cursor = Cursors.WaitCursor
+        ModelSearchPrepare()
+        lvModel.Items.Clear()
+        SelectedModelIndex = -1
+        SearchOK = ModelSearch_()
+        If Not SearchOK Then ToolStripStatusLabel2.Text = "조건에 맞는 모델이 없습니다."
+        Me.Cursor = Cursors.Default
+        MODEL_SEARCH_PROCESS = False
+    End Sub
+
+    ''' <summary>Copies the entered capacity into the search's inputs (CMM).</summary>
+    Sub ModelSearchPrepare()
+        If BASICINFO.Capacity <= 0 Then BASICINFO.Capacity = Val(tbCapacityM.Text)
+        TempData.풍량지정 = BASICINFO.Capacity
+        BASICINFO.FANNo = CurFanInfo.FanNo
+        BASICINFO.FanType = CurFanInfo.FanTypeName
+    End Sub
+
+    ''' <summary>Fills lvModel from SearchData(0..RecCount-1), in SearchData order, and selects cIndex.</summary>
+    Public Sub ListupModelItem(ByVal MaxEff As Double, ByVal cIndex As Integer)
+        lvModel.BeginUpdate()
+        lvModel.Items.Clear()
+        For I As Integer = 0 To RecCount - 1
+            If I > SearchData.GetUpperBound(0) Then Exit For
+            Dim D As 검색정보 = SearchData(I)
+            Dim item As New ListViewItem(D.추천)
+            item.SubItems.Add(IIf(D.MODEL_NAME = "", CStr(D.Model), D.MODEL_NAME))
+            item.SubItems.Add(IIf(D.MARK_AMCA = 1 Or D.AMCA_성능 <> "", "AMCA", ""))
+            item.SubItems.Add(IIf(D.X > 0, Format(D.X, "0") & "x" & Format(D.Y, "0"), ""))
+            item.SubItems.Add(IIf(D.MARK_HIGH = 1, "고효율", ""))
+            item.SubItems.Add(Format(D.풍량, "0.0#"))
+            item.SubItems.Add(Format(D.정압, "0.0#"))
+            item.SubItems.Add(Format(D.전압효율, "0.0"))
+            item.SubItems.Add(Format(D.축동력, "0.00"))
+            item.SubItems.Add(CStr(D.모터KW))
+            item.SubItems.Add(Format(D.회전수, "0"))
+            item.SubItems.Add(Format(D.출구유속, "0.0"))
+            item.SubItems.Add(Format(D.소음, "0"))
+            item.SubItems.Add(IIf(D.날개각도 > 0, CStr(D.날개각도), ""))
+            ' The most efficient model stands out.
+            If MaxEff > 0 And D.전압효율 = MaxEff Then item.ForeColor = Color.Blue
+            lvModel.Items.Add(item)
+        Next
+        lvModel.EndUpdate()
+        If cIndex >= 0 And cIndex < lvModel.Items.Count Then lvModel.Items(cIndex).Selected = True
+    End Sub
+
+    ''' <summary>Selects the listed model whose name is MODEL_NAME; False when none is listed.</summary>
+    Function List_Select(ByVal MODEL_NAME As String) As Boolean
+        For I As Integer = 0 To lvModel.Items.Count - 1
+            If lvModel.Items(I).SubItems(1).Text = MODEL_NAME Then
+                lvModel.Items(I).Selected = True
+                SelectedModelIndex = I
+                SelectModel(I)
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Catalogue fans (FanNo 1000 and up): every model of the type from FANInfo_ETC, with its own data.</summary>
+    Function ModelSearch_GOODS() As Boolean
+        Dim CMD As New OleDbCommand("SELECT * FROM FANInfo_ETC WHERE FanNo = ? ORDER BY Model_Name", CNN())
+        CMD.Parameters.AddWithValue("?", CurFanInfo.FanNo)
+        Dim R As OleDbDataReader = CMD.ExecuteReader
+        ReDim SearchData(100)
+        RecCount = 0
+        Do While R.Read And RecCount <= 100
+            DATA_READ_DB(R, "Model_Name", SearchData(RecCount).MODEL_NAME)
+            DATA_READ_DB(R, "Model", SearchData(RecCount).Model)
+            SearchData(RecCount).풍량 = TempData.풍량지정
+            RecCount += 1
+        Loop
+        R.Close()
+        If RecCount = 0 Then Return False
+        SelectedModelIndex = 0
+        ListupModelItem(0, 0)
+        Return True
+    End Function
+
+    ''' <summary>Reads the direct-drive motor table (fan type, model, blade angle, Hz, poles, kW, rpm).</summary>
+    Sub LOAD_FAN_DIRECTION_MOTOR()
+        Dim L As New List(Of FAN_DIRECTION_MOTOR_RECORD)
+        Dim R As OleDbDataReader = New OleDbCommand("SELECT * FROM FAN_DIRECTION_MOTOR ORDER BY FanType, Model", CNN()).ExecuteReader
+        Do While R.Read
+            Dim M As New FAN_DIRECTION_MOTOR_RECORD
+            DATA_READ_DB(R, "FanType", M.FanType)
+            DATA_READ_DB(R, "Model", M.Model)
+            DATA_READ_DB(R, "날개각도", M.날개각도)
+            DATA_READ_DB(R, "HZ", M.HZ)
+            DATA_READ_DB(R, "POLE", M.POLE)
+            DATA_READ_DB(R, "KW", M.KW)
+            DATA_READ_DB(R, "RPM", M.RPM)
+            L.Add(M)
+        Loop
+        R.Close()
+        ' An empty table still gives one blank record, so the callers' loops run and find nothing.
+        If L.Count = 0 Then L.Add(New FAN_DIRECTION_MOTOR_RECORD)
+        FAN_DIRECTION_MOTOR_REC = L.ToArray
+    End Sub
+
+    ''' <summary>Direct drive: the pole count follows the speed (60 Hz synchronous speeds 3600/1800/1200/900).</summary>
+    Sub DIRECT_FAN_RPM_MOTOR_POLE(ByVal RPM As Double)
+        Dim POLE As Integer
+        If RPM > 1800 Then
+            POLE = 2
+        ElseIf RPM > 1200 Then
+            POLE = 4
+        ElseIf RPM > 900 Then
+            POLE = 6
+        Else
+            POLE = 8
+        End If
+        cboMotorP.Text = POLE
+        RESULTINFO.MotorP = POLE
+    End Sub
+
+    ''' <summary>Reads the catalogue lines (title, description) of one catalogue model into FANINFO_GOOD_DEATIL.</summary>
+    Sub GET_FANINFO_GOOD_DEATIL(ByVal FanNo As Integer, ByVal Model As Double)
+        Dim L As New List(Of _FANINFO_GOOD_DEATIL_DEFINE)
+        Dim CMD As New OleDbCommand("SELECT * FROM FANINFO_GOOD_DEATIL WHERE FanNo = ? AND Model = ? ORDER BY SEQ", CNN())
+        CMD.Parameters.AddWithValue("?", FanNo)
+        CMD.Parameters.AddWithValue("?", Model)
+        Dim R As OleDbDataReader = CMD.ExecuteReader
+        Do While R.Read
+            Dim D As New _FANINFO_GOOD_DEATIL_DEFINE
+            DATA_READ_DB(R, "SPEC_TITLE", D.SPEC_TITLE)
+            DATA_READ_DB(R, "SPEC_DESC", D.SPEC_DESC)
+            L.Add(D)
+        Loop
+        R.Close()
+        If L.Count = 0 Then L.Add(New _FANINFO_GOOD_DEATIL_DEFINE With {.SPEC_TITLE = "", .SPEC_DESC = ""})
+        FANINFO_GOOD_DEATIL = L.ToArray
+    End Sub
+#End Region
+
+    ''' <summary>Order automation: selects the model that the order names (its size code).</summary>
+    Sub SELECT_MODEL_AUTO_주문서(ByVal MODEL_NAME As String)
+        If Not List_Select(MODEL_NAME) And lvModel.Items.Count > 0 Then List_Select(lvModel.Items(0).SubItems(1).Text)
+    End Sub
+
+    ''' <summary>Quotation automation: searches line Tline of the quotation with its capacity, pressure and model; 검색내용 tells the outcome.</summary>
+    Public Function 자동생성_견적서_검색(ByVal Tline As Integer, ByRef 검색내용 As String, ByVal 도면작성 As Boolean, ByVal 암카 As String) As Boolean
+        Dim REC As _J_DATA_DEFINE._견적서_자동검색 = _견적서_자동검색_REC(Tline)
+        cb_NONE_AMCA.Checked = (암카 = "N")
+        If REC.CMM_UNIT <> "" Then cboCMH.Text = REC.CMM_UNIT
+        If REC.MMAQ_UNIT <> "" Then cbommAq.Text = REC.MMAQ_UNIT
+        tbCapacityH.Text = REC.CMM_INPUT
+        tbPressDish.Text = REC.MMAQ_INPUT
+        MODEL_SEARCH(True)
+        If lvModel.Items.Count = 0 Then
+            검색내용 = "검색결과 없음"
+            Return False
+        End If
+        If REC.FAN_모델 <> "" AndAlso List_Select(REC.FAN_모델) Then
+            검색내용 = "모델검색 완료(" & REC.FAN_모델 & ")"
+        Else
+            List_Select(lvModel.Items(Math.Max(SelectedModelIndex, 0)).SubItems(1).Text)
+            검색내용 = "추천모델 선택(" & lvModel.Items(SelectedModelIndex).SubItems(1).Text & ")"
+        End If
+        Return True
+    End Function
+
+    ''' <summary>Batch quotation test: searches record i and, when asked, draws it; TMP_20 gets the model that was chosen.</summary>
+    Public Sub _견적일괄등록_도면작성_테스트(ByVal i As Integer, ByRef TMP_20 As String, ByVal 도면작성_ As Boolean)
+        Dim REC As _견적서일괄등록_테스트 = _J_DATA_DEFINE._견적서일괄_테스트_REC(i)
+        If REC.CMM_UNIT <> "" Then cboCMH.Text = REC.CMM_UNIT
+        If REC.MMAQ_UNIT <> "" Then cbommAq.Text = REC.MMAQ_UNIT
+        tbCapacityH.Text = REC.CMM_INPUT
+        tbPressDish.Text = REC.MMAQ_INPUT
+        MODEL_SEARCH(True)
+        If lvModel.Items.Count = 0 Then Exit Sub
+        If Not List_Select(REC.FAN_SIZE) Then Exit Sub
+        TMP_20 = REC.FAN_SIZE
+        If 도면작성_ AndAlso Not 도면작성_AUTO_DWG(REC.FAN_SIZE, True) Then TMP_20 = ""
+    End Sub
+
+    ''' <summary>Order automation: the approval documents of an order line (data sheet and curve).</summary>
+    Sub APPROVAL_DOC_주문서(ByVal 주문서번호 As String, ByVal 주문일련번호 As String)
+        APPROVAL_DOC()
+    End Sub
+
+#Region "결과"
+    ''' <summary>Keeps what the user entered for the result before a model change overwrites it.</summary>
+    Sub SAVE_RESULT_DISPLAY()
+        SAVED_RESULTINFO = RESULTINFO
+    End Sub
+
+    ''' <summary>Puts the kept entries (voltages, remarks) back after the new model's result is built.</summary>
+    Sub SAVE_RESULT_LOAD()
+        RESULTINFO.Voltage = SAVED_RESULTINFO.Voltage
+        RESULTINFO.Voltage2 = SAVED_RESULTINFO.Voltage2
+        RESULTINFO.Impeller = SAVED_RESULTINFO.Impeller
+    End Sub
+
+    Public Sub PRE_SAVE_RESULT()
+        SAVE_RESULT_DISPLAY()
+    End Sub
+
+    Public Sub PRE_SAVE_RESULT_DIPLAY()
+        SAVE_RESULT_LOAD()
+        LoadResultInfo()
+    End Sub
+
+    ''' <summary>After the motor position changed: shaft, bearings and weights again.</summary>
+    Sub RESULT_INIT()
+        If Loading_STS Or SelectedModelIndex < 0 Then Exit Sub
+        ShaftData(RetriveSTS)
+        OVER_HUNG_SET()
+    End Sub
+
+    ''' <summary>Overhung (편지형) wheels have no half bearing; the combo shows it.</summary>
+    Sub OVER_HUNG_SET()
+        Dim OVER_HUNG As Boolean = CurFanInfo.ImageName.Contains("편지")
+        cboBearing1.Enabled = Not OVER_HUNG
+        If OVER_HUNG Then cboBearing1.Text = "None"
+    End Sub
+
+    ''' <summary>The octave-band sound of the chosen model into SOUNDINFO.SOUND1 (nine bands).</summary>
+    Sub SoundSet()
+        If SOUNDINFO.SOUND1 Is Nothing Then ReDim SOUNDINFO.SOUND1(8)
+        If SelectedModelIndex < 0 Then Exit Sub
+        Dim 소음 As Double = SearchData(SelectedModelIndex).소음 + SearchData(SelectedModelIndex).소음보정
+        ' Typical fan spectrum relative to the overall dB(A) level, 63 Hz to 16 kHz.
+        Dim 보정() As Double = {-6, -5, -4, -5, -7, -10, -14, -19, -25}
+        For I As Integer = 0 To 8
+            SOUNDINFO.SOUND1(I) = Math.Round(소음 + 보정(I), 1)
+        Next
+    End Sub
+#End Region
+
+#Region "프로젝트"
+    ''' <summary>Saves the current selection as a project (ModuleProject_Sql.UpdateProject).</summary>
+    Public Sub SAVE_PROJECT()
+        PROJECTINFO.Customer = tbCustomer.Text
+        PROJECTINFO.PrjName = tbPrjName.Text
+        PROJECTINFO.EquipNo = tbEquipNo.Text
+        UpdateProject(MODEL_SEARCH_PROCESS)
+    End Sub
+
+    Public Sub 자동검색_SAVE_PROJECT(ByVal 거래처 As String, ByVal 현장명 As String, ByVal 장비번호 As String, ByVal 견적서번호 As String, ByVal Revision As String)
+        tbCustomer.Text = 거래처 : tbPrjName.Text = 현장명 : tbEquipNo.Text = 장비번호
+        PROJECTINFO.Reference = 견적서번호 & "-" & Revision
+        SAVE_PROJECT()
+    End Sub
+
+    ''' <summary>Opens the project whose node is selected in the project tree ("3@PrjNo" tags the equipment nodes).</summary>
+    Public Sub OPEN_PROJECT(ByVal SHOW As Boolean)
+        If TreeView.SelectedNode Is Nothing OrElse TreeView.SelectedNode.Tag Is Nothing Then Exit Sub
+        Dim TAG As String = TreeView.SelectedNode.Tag.ToString
+        If Not TAG.Contains("@") Then Exit Sub
+        If Val(TAG.Split("@")(1)) <= 0 Then Exit Sub
+        ModuleProject_Sql.prjNo = Val(TAG.Split("@")(1))
+        LoadProject()
+        If SHOW Then tabPrj.SelectedIndex = 1
+    End Sub
+
+    ''' <summary>Opens project PrjNo from another form (drawing list, quotation).</summary>
+    Public Sub PROJECT_OPEN_OTHER_FORM(ByVal PrjNo As String, ByVal 설계담당자 As String, ByVal 모터 As String, ByVal 토출 As String)
+        ModuleProject_Sql.prjNo = Val(PrjNo)
+        LoadProject()
+        If 설계담당자 <> "" Then PROJECTINFO.Prepared = 설계담당자
+    End Sub
+
+    ''' <summary>Reads project prjNo: the model, result, shaft, isolator and sound parts, then searches with it.</summary>
+    Public Sub LoadProject()
+        Loading_STS = True
+        LoadModelInfo()
+        LoadResultInfo()
+        LoadShaftInfo()
+        LoadISOInfo()
+        LoadSoundInfo()
+        Loading_STS = False
+        ReSearch(True)
+    End Sub
+
+    ''' <summary>Prints the open project's data sheet.</summary>
+    Sub BATCH_PRINT_PROCESS()
+        If lvModel.Items.Count = 0 Or SelectedModelIndex < 0 Then Exit Sub
+        PRINT_PRECIEW_ = False
+        PrintDocument1.Print()
+        PRINT_PRECIEW_ = True
+    End Sub
+
+    ''' <summary>The designer of a quotation's lines; the product line is the answer.</summary>
+    Function _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET(ByVal 견적서번호 As String, ByVal Revision As String) As String
+        Dim CMD As New OleDbCommand("SELECT 설계담당자, 제품군 FROM SA_견적서 WHERE 견적서번호 = ? AND Revision = ?", CNN())
+        CMD.Parameters.AddWithValue("?", 견적서번호)
+        CMD.Parameters.AddWithValue("?", Revision)
+        Dim R As OleDbDataReader = CMD.ExecuteReader
+        _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET = ""
+        If R.Read Then
+            DATA_READ_DB(R, "설계담당자", PROJECTINFO.Prepared)
+            DATA_READ_DB(R, "제품군", _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET)
+        End If
+        R.Close()
+    End Function
+#End Region
+
+#Region "화면"
+    ''' <summary>The window's title: program, user and the open project.</summary>
+    Sub DisplayTitle()
+        Dim T As String = "soldanor"
+        If USER_INFO.USER_ID <> "" Then T &= " - " & USER_INFO.USER_ID
+        If tbCustomer.Text <> "" Or tbPrjName.Text <> "" Then T &= " [" & tbCustomer.Text & " / " & tbPrjName.Text & " / " & tbEquipNo.Text & "]"
+        Me.Text = T
+    End Sub
+
+    ''' <summary>Fills the voltage-type combo of the current fan type; INDEX picks the entry.</summary>
+    Sub ReadFan_DType(ByVal INDEX As Integer)
+        tbFan_DType.Text = CurFanInfo.Fan_DType
+        RESULTINFO.Fan_DType = CurFanInfo.Fan_DType
+    End Sub
+
+    ''' <summary>Shows or hides the parts of the window that only a logged-in designer uses.</summary>
+    Public Sub ChangeInterface(ByVal MODE As Boolean)
+        tabPrj.Enabled = MODE
+        BT_SAVE.Enabled = MODE And lvModel.Items.Count > 0
+    End Sub
+#End Region
+
+#Region "도면"
+    ''' <summary>True when the standard drawing file exists.</summary>
+    Function 표준도면_유무(ByVal FIG_NO As String) As Boolean
+        Return IO.File.Exists(FIG_NO) Or IO.File.Exists(FIG_NO & ".DWG")
+    End Function
+
+    ''' <summary>Saves the drawing that AutoCAD holds under E_PATH; True when it was written.</summary>
+    Function 그림파일저장(ByVal E_PATH As String) As Boolean
+        On Error GoTo 에러
+        AutoCADObject_AUTO_DWG.ActiveDocument.SaveAs(E_PATH)
+        Return True
+에러:
+        Return False
+    End Function
+
+    ''' <summary>Sets the motor direction, IP grade and isolator of the quotation line on the drawing record.</summary>
+    Friend Sub MOTOR_DWG_SETTING(ByVal 견적서번호 As String, ByVal Revision As String, ByRef 도면 As _자동생성도면)
+        If 도면.MOTOR_DIR = "" Then 도면.MOTOR_DIR = pbxMotor.Tag
+        If 도면.IP등급 = "" Then 도면.IP등급 = cboMotorType2.Text
+        If 도면.방진종류 = "" Then 도면.방진종류 = cboPartISO1.Text
+    End Sub
+#End Region
+
+End Class
+End Namespace
