@@ -17,6 +17,20 @@ Partial Public Class _frm_Main_GS
         MODEL_SEARCH(재검색)
     End Sub
 
+    ''' <summary>Converts a capacity entered in UNIT (CMH, NCMH, CFH, L/h) to TO_UNIT ("CMM"); NCMH is taken at 0 ℃ and brought
+    ''' to the working temperature (20 ℃ unless AT_TEMP gives TEMP), as 풍량_CON converts back.</summary>
+    Function UNIT_CHANGE(ByVal UNIT As String, ByVal TO_UNIT As String, ByVal VALUE As String, ByVal AT_TEMP As Boolean, ByVal TEMP As Double) As Double
+        Dim V As Double = Val(VALUE)
+        Select Case UNIT
+            Case "CMH" : V = V / 60
+            Case "NCMH"
+                V = V / 60 * (273.15 + IIf(AT_TEMP, TEMP, 20)) / 273.15
+            Case "CFH" : V = V / 35.317 / 60
+            Case "L/h" : V = V / 1000 / 60
+        End Select
+        Return Math.Round(V, 3)
+    End Function
+
     ''' <summary>Runs ModelSearch_ on the entered duty point and lists the models in lvModel.</summary>
     Public Sub MODEL_SEARCH(ByVal 재검색 As Boolean)
         If Val(tbCapacityM.Text) <= 0 Then Exit Sub
@@ -202,6 +216,55 @@ Partial Public Class _frm_Main_GS
     Sub APPROVAL_DOC_주문서(ByVal 주문서번호 As String, ByVal 주문일련번호 As String)
         APPROVAL_DOC()
     End Sub
+
+#Region "데이터시트"
+    ''' <summary>The data sheet's curve box: static pressure and shaft power of the selected model over the flow, and the duty point.</summary>
+    Sub DrawCurve_DataSheet(ByVal graphic As Graphics, ByVal x5pos As Integer, ByVal y5pos As Integer, ByVal x7pos As Integer, ByVal xsize As Integer, ByVal ysize As Integer)
+        If SplineData IsNot Nothing AndAlso SplineData.Length > 1 Then
+            DrawCurve_Box(graphic, SplineData, x5pos, y5pos, xsize, ysize)
+        ElseIf SelectedModelIndex >= 0 AndAlso SearchData(SelectedModelIndex).VSplineData IsNot Nothing Then
+            Dim V() As 베지어스플라인정보 = SearchData(SelectedModelIndex).VSplineData
+            Dim S(V.Length - 1) As SplineInfo
+            For I As Integer = 0 To V.Length - 1
+                S(I).풍량 = V(I).풍량 : S(I).정압 = V(I).정압 : S(I).축동력 = V(I).축동력 : S(I).효율 = V(I).전압효율
+            Next
+            DrawCurve_Box(graphic, S, x5pos, y5pos, xsize, ysize)
+        Else
+            graphic.DrawRectangle(Pens.Black, x5pos, y5pos, xsize, ysize)
+        End If
+    End Sub
+
+    ''' <summary>The same box for catalogue fans, from the curve READ_CURVE_GOOD read.</summary>
+    Sub DrawCurve_DataSheet_GOODS(ByVal graphic As Graphics, ByVal x5pos As Integer, ByVal y5pos As Integer, ByVal x7pos As Integer, ByVal xsize As Integer, ByVal ysize As Integer)
+        DrawCurve_Box(graphic, SplineData, x5pos, y5pos, xsize, ysize)
+    End Sub
+
+    Private Sub DrawCurve_Box(ByVal graphic As Graphics, ByVal PTS() As SplineInfo, ByVal X0 As Integer, ByVal Y0 As Integer, ByVal W As Integer, ByVal H As Integer)
+        graphic.DrawRectangle(Pens.Black, X0, Y0, W, H)
+        If PTS Is Nothing OrElse PTS.Length < 2 Then Exit Sub
+        Dim MAXQ, MAXP, MAXK As Double
+        For Each P As SplineInfo In PTS
+            MAXQ = Math.Max(MAXQ, P.풍량) : MAXP = Math.Max(MAXP, P.정압) : MAXK = Math.Max(MAXK, P.축동력)
+        Next
+        MAXP = Math.Max(MAXP, RESULTINFO.정압)
+        If MAXQ <= 0 Or MAXP <= 0 Then Exit Sub
+        If MAXK <= 0 Then MAXK = 1
+        Dim 정압(PTS.Length - 1), 축동력(PTS.Length - 1) As PointF
+        For I As Integer = 0 To PTS.Length - 1
+            Dim X As Single = X0 + PTS(I).풍량 / MAXQ / 1.1 * W
+            정압(I) = New PointF(X, Y0 + H - PTS(I).정압 / MAXP / 1.1 * H)
+            축동력(I) = New PointF(X, Y0 + H - PTS(I).축동력 / MAXK / 1.1 * H)
+        Next
+        graphic.DrawLines(New Pen(Color.Blue, 1.5), 정압)
+        graphic.DrawLines(New Pen(Color.Red, 1.5), 축동력)
+        Dim QX As Single = X0 + RESULTINFO.풍량 / MAXQ / 1.1 * W
+        Dim PY As Single = Y0 + H - RESULTINFO.정압 / MAXP / 1.1 * H
+        graphic.FillEllipse(Brushes.Black, QX - 3, PY - 3, 6, 6)
+        Dim F As New Font("Arial", 7)
+        graphic.DrawString("Q (CMM)", F, Brushes.Black, X0 + W - 40, Y0 + H + 2)
+        graphic.DrawString("Ps (mmAq) / kW", F, Brushes.Black, X0 + 2, Y0 + 2)
+    End Sub
+#End Region
 
 #Region "결과"
     ''' <summary>Keeps what the user entered for the result before a model change overwrites it.</summary>
