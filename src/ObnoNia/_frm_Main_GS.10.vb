@@ -164,7 +164,7 @@ errHandle:
 
     End Sub
 
-    Private Sub BTN_BATCH_PRINT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BTN_BATCH_PRINT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_일괄출력.Click
         If Not HelpWin Is Nothing Then HelpWin.Close()
         On Error GoTo errHandle
         If TreeView.Nodes.Count < 1 Then Exit Sub
@@ -220,7 +220,7 @@ errHandle:
 
     End Sub
 
-    Private Sub TreeView_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TreeView_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeView.DoubleClick
         ' The flag is true only while this call runs. Batch printing opens items with it false.
         TreeView_DoubleClick_BOOL = True
         OPEN_PROJECT(True)

@@ -302,16 +302,19 @@ Partial Public Class _frm_Main_GS
         If OVER_HUNG Then cboBearing1.Text = "None"
     End Sub
 
-    ''' <summary>The octave-band sound of the chosen model into SOUNDINFO.SOUND1 (nine bands).</summary>
+    ''' <summary>The sound of the chosen model into SOUNDINFO.SOUND1: octave bands 63 Hz to 8 kHz in 0..7 (a typical fan
+    ''' spectrum around its listed level), their energy sum in 8.</summary>
     Sub SoundSet()
-        If SOUNDINFO.SOUND1 Is Nothing Then ReDim SOUNDINFO.SOUND1(8)
+        If SOUNDINFO.SOUND1 Is Nothing OrElse SOUNDINFO.SOUND1.Length < 9 Then ReDim SOUNDINFO.SOUND1(8)
         If SelectedModelIndex < 0 Then Exit Sub
         Dim 소음 As Double = SearchData(SelectedModelIndex).소음 + SearchData(SelectedModelIndex).소음보정
-        ' Typical fan spectrum relative to the overall dB(A) level, 63 Hz to 16 kHz.
-        Dim 보정() As Double = {-6, -5, -4, -5, -7, -10, -14, -19, -25}
-        For I As Integer = 0 To 8
+        Dim 보정() As Double = {-6, -5, -4, -5, -7, -10, -14, -19}
+        Dim 합 As Double = 0
+        For I As Integer = 0 To 7
             SOUNDINFO.SOUND1(I) = Math.Round(소음 + 보정(I), 1)
+            합 += 10 ^ (SOUNDINFO.SOUND1(I) / 10)
         Next
+        SOUNDINFO.SOUND1(8) = Math.Round(10 * Math.Log10(합), 1)
     End Sub
 #End Region
 
@@ -334,9 +337,8 @@ Partial Public Class _frm_Main_GS
     Public Sub OPEN_PROJECT(ByVal SHOW As Boolean)
         If TreeView.SelectedNode Is Nothing OrElse TreeView.SelectedNode.Tag Is Nothing Then Exit Sub
         Dim TAG As String = TreeView.SelectedNode.Tag.ToString
-        If Not TAG.Contains("@") Then Exit Sub
-        If Val(TAG.Split("@")(1)) <= 0 Then Exit Sub
-        ModuleProject_Sql.prjNo = Val(TAG.Split("@")(1))
+        If Not TAG.StartsWith("3@") Then Exit Sub
+        ModuleProject_Sql.prjNo = Val(Mid(TAG, 3))
         LoadProject()
         If SHOW Then tabPrj.SelectedIndex = 1
     End Sub

@@ -313,5 +313,48 @@ Partial Public Class frm_Graph_GS
         If CurveName <> "" Then graphic.DrawString(CurveName, Me.Font, New SolidBrush(COLOR_NO), 정압(0).X, 정압(0).Y - 14)
     End Sub
 
+    ''' <summary>Takes the selected model's curve, brought from BaseRPM (the search speed) to SettingRPM수정 by the fan laws,
+    ''' as the design data T_VGraphData(4), loads the project's test sheet and draws.</summary>
+    Private Sub frm_Graph_GS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        Dim COLORS() As Color = {Color.Blue, Color.Red, Color.Green, Color.Magenta, Color.Orange, Color.Brown, Color.Purple, Color.Teal, Color.Olive, Color.Navy, Color.Gray}
+        For I As Integer = 0 To penCuves.GetUpperBound(0)
+            penCuves(I) = New Pen(COLORS(I), 2)
+        Next
+        If SettingRPM수정 <= 0 Then SettingRPM수정 = SettingRPM
+        PT_MAX = 0
+        If SelectedModelIndex >= 0 AndAlso SelectedModelIndex <= SearchData.GetUpperBound(0) AndAlso SearchData(SelectedModelIndex).VSplineData IsNot Nothing Then
+            Dim V() As 베지어스플라인정보 = SearchData(SelectedModelIndex).VSplineData
+            Dim N As Double = IIf(BaseRPM > 0 And SettingRPM수정 > 0, SettingRPM수정 / BaseRPM, 1)
+            PT_MAX = Math.Min(V.Length, T_VGraphData.GetUpperBound(1) + 1)
+            For pt As Integer = 0 To PT_MAX - 1
+                T_VGraphData(4, pt) = V(pt)
+                T_VGraphData(4, pt).풍량 = V(pt).풍량 * N
+                T_VGraphData(4, pt).정압 = V(pt).정압 * N ^ 2
+                T_VGraphData(4, pt).축동력 = V(pt).축동력 * N ^ 3
+            Next
+            MAX풍량 = T_VGraphData(4, PT_MAX - 1).풍량 : MIN풍량 = T_VGraphData(4, 0).풍량
+        End If
+        ReDim VGraphData(Math.Max(PT_MAX - 1, 0))
+        DATA_LOAD()
+        Dim HISTORY As New DataTable
+        Call New OleDbDataAdapter("SELECT * FROM [_TestSheetInfo_History]", PROJECT_CNN()).Fill(HISTORY)
+        DataGridView.DataSource = HISTORY
+        LOAD_FORM_CHK = True
+        FORM_INIT = True
+        DrawGraph_ALL()
+    End Sub
+
+    Private Sub frm_Graph_GS_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+        If FORM_INIT And Me.WindowState <> FormWindowState.Minimized Then DrawGraph_ALL()
+    End Sub
+
+    ''' <summary>A history row shows the screen image that was kept when that sheet was printed.</summary>
+    Private Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView.CellDoubleClick
+        If e.RowIndex < 0 OrElse Not DataGridView.Columns.Contains("화면이미지") Then Exit Sub
+        Dim FILE As String = DataGridView.Rows(e.RowIndex).Cells("화면이미지").Value.ToString
+        If IO.File.Exists(FILE) Then pbGraph2.BackgroundImage = Image.FromFile(FILE)
+    End Sub
+
+
 End Class
 End Namespace
