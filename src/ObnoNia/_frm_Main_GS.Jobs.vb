@@ -370,16 +370,17 @@ Partial Public Class _frm_Main_GS
         PRINT_PRECIEW_ = True
     End Sub
 
-    ''' <summary>The designer of a quotation's lines; the product line is the answer.</summary>
+    ''' <summary>Sets the customer of the quotation being worked (_견적서_자동검색_REC_AUTO_CUSTOMER, the approval folder) and
+    ''' returns the quotation's writer, who is the design contact of its projects.</summary>
     Function _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET(ByVal 견적서번호 As String, ByVal Revision As String) As String
-        Dim CMD As New OleDbCommand("SELECT 설계담당자, 제품군 FROM SA_견적서 WHERE 견적서번호 = ? AND Revision = ?", CNN())
+        Dim CMD As New OleDbCommand("SELECT 거래처, 작성자 FROM [견적서관리] WHERE 견적서번호 = ? AND Revision = ?", CNN())
         CMD.Parameters.AddWithValue("?", 견적서번호)
         CMD.Parameters.AddWithValue("?", Revision)
         Dim R As OleDbDataReader = CMD.ExecuteReader
         _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET = ""
         If R.Read Then
-            DATA_READ_DB(R, "설계담당자", PROJECTINFO.Prepared)
-            DATA_READ_DB(R, "제품군", _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET)
+            DATA_READ_DB(R, "거래처", _J_DATA_DEFINE._견적서_자동검색_REC_AUTO_CUSTOMER)
+            DATA_READ_DB(R, "작성자", _설계담당자__견적서_자동검색_REC_AUTO_CUSTOMER_SET)
         End If
         R.Close()
     End Function
