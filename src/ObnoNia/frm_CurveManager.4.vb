@@ -162,11 +162,11 @@ Partial Public Class frm_CurveManager
 
     ''' <summary>
     ''' The plain curve chart of this part: a 10 x 10 grid inside the picture, X from 0 to MAX_X,
-    ''' each line scaled to its own Y maximum (Item3).
+    ''' each line scaled to its own Y maximum (Item3); AREA, when given, is the plotting rectangle.
     ''' </summary>
-    Friend Shared Function CURVE_BITMAP(ByVal W As Integer, ByVal H As Integer, ByVal MAX_X As Double, ByVal LINES As List(Of Tuple(Of Pen, PointF(), Double))) As Bitmap
+    Friend Shared Function CURVE_BITMAP(ByVal W As Integer, ByVal H As Integer, ByVal MAX_X As Double, ByVal LINES As List(Of Tuple(Of Pen, PointF(), Double)), Optional ByVal AREA As RectangleF = Nothing) As Bitmap
         Dim BMP As New Bitmap(Math.Max(W, 100), Math.Max(H, 100)), G As Graphics = Graphics.FromImage(BMP), i As Integer
-        Dim R As RectangleF = CURVE_AREA(BMP.Size)
+        Dim R As RectangleF = IIf(AREA.IsEmpty, CURVE_AREA(BMP.Size), AREA)
         G.Clear(Color.White)
         For i = 0 To 10
             G.DrawLine(Pens.LightGray, R.Left + R.Width * i / 10, R.Top, R.Left + R.Width * i / 10, R.Bottom)

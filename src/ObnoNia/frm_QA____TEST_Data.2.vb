@@ -130,7 +130,7 @@ ErrorHandle:
 
 
 
-    Private Sub btADD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btADD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btADD.Click
         DATA_SAVE(True)
     End Sub
 
@@ -346,7 +346,7 @@ ErrorHandle:
 
     End Sub
 
-    Private Sub btDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btDelete.Click
         On Error GoTo ErrorHandle
         '----------------------------------------------------------
         'SQL 명령문 작성-DELETE
@@ -380,7 +380,7 @@ ErrorHandle:
 #End Region
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         DATA_SAVE(False)
 
     End Sub
@@ -388,7 +388,7 @@ ErrorHandle:
     ''' <summary>
     ''' Only the listed boxes are reset; the unit selection keeps its value.
     ''' </summary>
-    Private Sub BT_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_clear.Click
         Dim i As Integer
         For i = 0 To tbBOX_NAME.GetUpperBound(0)
 
@@ -397,7 +397,7 @@ ErrorHandle:
     End Sub
 
 
-    Private Sub TBInletArea_dia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TBInletArea_dia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBInletArea_dia_inch.TextChanged
 
         If IsNumeric(TBInletArea_dia_inch.Text) = True Then
             ' Inches to millimetres, e.g. 10 in gives 254 mm; non-numeric text leaves the mm box
@@ -490,10 +490,10 @@ ErrorHandle:
     End Sub
 
 
-    Private Sub BT_CURVE확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_CURVE확인_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_CURVE확인.Click
         DrawGraph_ALL(False)
     End Sub
-    Private Sub pbGraph_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbGraph_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbGraph.MouseClick
         ' The pointer is only tracked once curves have been drawn.
         If DRAW_ON = False Then Return
         ' A click also sets the tooltip; a mouse move only updates the labels.
@@ -501,7 +501,7 @@ ErrorHandle:
     End Sub
 
     '마우스 이동시
-    Private Sub pbGraph_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbGraph_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbGraph.MouseMove
         If DRAW_ON = False Then Return
 
         UpdatePointer(e.X, False)
@@ -601,8 +601,65 @@ ErrorHandle:
     ''' <summary>
     ''' Pixel positions depend on the picture box height, so the curves are redrawn on resize.
     ''' </summary>
-    Private Sub pbGraph_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pbGraph_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbGraph.SizeChanged
         DrawGraph_ALL(False)
     End Sub
+    ''' <summary>Pairs each name of tbBOX_NAME with its TB-prefixed text box and keeps the designer's text as the default.</summary>
+    Sub PrePareScreen()
+        For i As Integer = 0 To tbBOX_NAME.GetUpperBound(0)
+            tbBOX_(i) = CType(Me.Controls.Find("TB" & tbBOX_NAME(i), True)(0), TextBox)
+            tbBOX_DEFAULT(i) = tbBOX_(i).Text
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Draws the AMCA test points of the grids (Q against Ps, Pt, H, ηs, ηt and the sound LWA) in
+    ''' their own units, plotted from 120 px left and 40 px above the bottom as POINT_DISP_UPDATE
+    ''' reads them back, and builds the curves the pointer follows. PRINT also shows the drawing
+    ''' in pbGraph_Total.
+    ''' </summary>
+    Sub DrawGraph_ALL(ByVal PRINT As Boolean)
+        Dim Q, PS, PT, H, ES, ET, SQ, SL As New List(Of Single), i As Integer
+        For i = 0 To AMCA_성능_T.RowCount - 1
+            If AMCA_성능_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_성능_T.Item("Q", i).Value) Then Continue For
+            Q.Add(AMCA_성능_T.Item("Q", i).Value) : PS.Add(Val(AMCA_성능_T.Item("Ps", i).Value & "")) : PT.Add(Val(AMCA_성능_T.Item("Pt", i).Value & ""))
+            H.Add(Val(AMCA_성능_T.Item("H", i).Value & "")) : ES.Add(Val(AMCA_성능_T.Item("etas", i).Value & "")) : ET.Add(Val(AMCA_성능_T.Item("etat", i).Value & ""))
+        Next
+        For i = 0 To AMCA_소음_T.RowCount - 1
+            If AMCA_소음_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_소음_T.Item("풍량", i).Value) Then Continue For
+            SQ.Add(AMCA_소음_T.Item("풍량", i).Value) : SL.Add(Val(AMCA_소음_T.Item("LWA", i).Value & ""))
+        Next
+        MAX_PT = Q.Count : 소음MAX_PT = SQ.Count
+        LBL_MAX_PT.Text = MAX_PT
+        If MAX_PT = 0 Then pbGraph.BackgroundImage = Nothing : DRAW_ON = False : Exit Sub
+        MAX풍량 = Math.Max(Q.Max, IIf(SQ.Count > 0, SQ.DefaultIfEmpty.Max, 0)) * 1.1 : MIN풍량 = Q.Min
+        MAX정압 = Math.Max(PT.Max, PS.Max) * 1.1 : MAX축동력 = H.Max * 1.1
+        Dim 효율MAX As Double = Math.Max(1, Math.Max(ES.Max, ET.Max)) * 1.1
+        ScaleX = (pbGraph.Width - 160) / MAX풍량
+        GVar.정압배율 = (pbGraph.Height - 80) / Math.Max(MAX정압, 0.0001)
+        GVar.축동력배율 = (pbGraph.Height - 80) / Math.Max(MAX축동력, 0.0001)
+        GVar.소음배율 = (pbGraph.Height - 80) / Math.Max(SL.DefaultIfEmpty.Max * 1.1, 1)
+        Scale효율 = (pbGraph.Height - 80) / 효율MAX
+
+        Dim ZIP = Function(A As List(Of Single), B As List(Of Single)) Enumerable.Range(0, A.Count).Select(Function(k) New PointF(A(k), B(k))).ToArray
+        pt정압 = ZIP(Q, PS) : pt전압 = ZIP(Q, PT) : pt축동력 = ZIP(Q, H) : pt정압효율 = ZIP(Q, ES) : pt전압효율 = ZIP(Q, ET) : pt소음 = ZIP(SQ, SL)
+        Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)) From {
+            Tuple.Create(New Pen(Color.Black, 2), pt정압, MAX정압), Tuple.Create(New Pen(Color.Blue, 2), pt전압, MAX정압),
+            Tuple.Create(New Pen(Color.Red, 2), pt축동력, MAX축동력), Tuple.Create(New Pen(Color.Green, 2), pt정압효율, 효율MAX),
+            Tuple.Create(New Pen(Color.DarkGreen, 2), pt전압효율, 효율MAX), Tuple.Create(New Pen(Color.Purple, 2), pt소음, (pbGraph.Height - 80) / GVar.소음배율)}
+        pbGraph.BackgroundImage = frm_CurveManager.CURVE_BITMAP(pbGraph.Width, pbGraph.Height, MAX풍량, LINES, New RectangleF(120, 40, pbGraph.Width - 160, pbGraph.Height - 80))
+
+        Dim CURVES() As List(Of Polygon) = {CURVE_정압, CURVE_전압, CURVE_축동력, CURVE_정압효율, CURVE_전압효율, CURVE_소음}
+        Dim SUPPORTS() As List(Of DrawPoint) = {_정압SupportPoints, _전압SupportPoints, _축동력SupportPoints, _정압효율SupportPoints, _전압효율SupportPoints, _소음SupportPoints}
+        Dim RATES() As Double = {GVar.정압배율, GVar.정압배율, GVar.축동력배율, Scale효율, Scale효율, GVar.소음배율}
+        For i = 0 To CURVES.GetUpperBound(0)
+            If CURVES(i).Count = 0 Then CURVES(i).Add(New Mod_Spline) : CURVES(i)(0).Control(pbGraph).Pen(LINES(i).Item1)
+            If LINES(i).Item2.Length > 0 Then 커브생성(LINES(i).Item2, SUPPORTS(i), RATES(i), LINES(i).Item1.Color, CURVES(i), False)
+        Next
+        _ToInterpolate = CURVE_정압(0)
+        DRAW_ON = True
+        If PRINT Then pbGraph_Total.BackgroundImage = pbGraph.BackgroundImage : pbGraph_Total.Visible = True
+    End Sub
+
 End Class
 End Namespace

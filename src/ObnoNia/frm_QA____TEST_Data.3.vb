@@ -274,7 +274,7 @@ error_:
     End Sub
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' The file name is fixed, so each save overwrites the previous AMCA1.BMP.
         SAVE_화일명칭 = Application_Dir & "\" & "AMCA1" & ".BMP"
         If (FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists = True) Then
@@ -284,19 +284,19 @@ error_:
         pbGraph.BackgroundImage.Save(SAVE_화일명칭, System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 
-    Private Sub pbGraph_Total_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pbGraph_Total_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbGraph_Total.Click
         pbGraph_Total.Visible = False
     End Sub
 
-    Private Sub AMCA_MASTER_T_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AMCA_MASTER_T_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AMCA_MASTER_T.SelectionChanged
         DISP_AMCA_MASTER_T()
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
         PASTE_GRID_DATA(AMCA_성능_T)
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         PASTE_GRID_DATA(AMCA_소음_T)
     End Sub
 End Class
