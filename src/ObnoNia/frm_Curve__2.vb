@@ -815,5 +815,51 @@ err_debug:
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
     End Sub
+    ''' <summary>
+    ''' Places the grid's points on the picture through the calibration boxes (Y, or Y1 when the
+    ''' second curve is chosen) as support points, and lays the curves through them.
+    ''' </summary>
+    Sub DrawGraph_ALL()
+        If Not loadINIT Then Exit Sub
+        Call Data_Make()
+        If Not CurveGrid_Cal() Then Exit Sub
+        For Each P As DrawPoint In _SupportPoints
+            P.Dispose()
+        Next
+        _SupportPoints.Clear()
+        Dim Y1 As Boolean = (CB커브선택.SelectedIndex = 1), pt As DrawPoint
+        For i As Integer = 0 To MAX_PT - 1
+            pt = New DrawPoint
+            pt.Control(pbGraph).CreatePen(Color.Black, 2.0!)
+            pt.Radius(5).Location(New PointF(CurveGrid.X_POS(0) + (SplineData(i).X_PT - CurveGrid.X_VALUE(0)) * CurveGrid.X_SCALE,
+                IIf(Y1, CurveGrid.Y1_POS(0) - (SplineData(i).Y1_PT - CurveGrid.Y1_VALUE(0)) * CurveGrid.Y1_SCALE,
+                        CurveGrid.Y_POS(0) - (SplineData(i).Y_PT - CurveGrid.Y_VALUE(0)) * CurveGrid.Y_SCALE))).Visible = True
+            _SupportPoints.Add(pt)
+        Next
+        UpdateAll(_Pointer.Location.X)
+        pbGraph.Invalidate()
+    End Sub
+
+    ''' <summary>Shows the values under a point that was just placed or dragged.</summary>
+    Sub POINT_DISP_UPDATE(ByVal LOCATION As PointF)
+        If CurveGrid_Cal() Then POINT_DISP(LOCATION)
+    End Sub
 End Class
+
+''' <summary>Swaps two items of a list in place (support points kept in X order while dragging).</summary>
+Friend Module CollectionX
+    Sub Swap(Of T)(ByVal LIST As IList(Of T), ByVal A As Integer, ByVal B As Integer)
+        Dim ITEM As T = LIST(A)
+        LIST(A) = LIST(B)
+        LIST(B) = ITEM
+    End Sub
+End Module
+
+''' <summary>Keeps a dragged point inside the picture.</summary>
+Friend Module DrawingX
+    Function ClipIn(ByVal PT As Point, ByVal R As Rectangle) As Point
+        Return New Point(Math.Min(Math.Max(PT.X, R.Left), R.Right - 1), Math.Min(Math.Max(PT.Y, R.Top), R.Bottom - 1))
+    End Function
+End Module
 End Namespace
+
