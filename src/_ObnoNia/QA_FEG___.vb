@@ -272,4 +272,33 @@ Label1_DblClick_Error:
         X2.Columns("A:H").EntireColumn.AutoFit()
     End Sub
 End Class
+''' <summary>Fan efficiency grade of a wheel from the QA_FEG_CURVE_T curves that QA_FEG_CURVE_REC_INIT reads.</summary>
+Public Module QA_FEG_CALCULATION
+    ''' <summary>
+    ''' The highest grade whose curve, read at the wheel diameter DIA (linear between its points,
+    ''' held flat beyond its ends), lies at or below the peak total efficiency EFF; "" when none.
+    ''' </summary>
+    Public Function FEG_CALCULATION(ByVal DIA As Double, ByVal EFF As Double) As String
+        FEG_CALCULATION = ""
+        If QA_FEG_CURVE_REC Is Nothing Then QA_FEG_CURVE_REC_INIT()
+        If QA_FEG_CURVE_REC Is Nothing Or EFF <= 0 Then Exit Function
+        Dim BEST As Double = -1, LIMIT As Double, k As Integer
+        For Each G As QA_FEG_CURVE_T_DEFINE In QA_FEG_CURVE_REC
+            If G._CURVE Is Nothing OrElse G._CURVE.Length = 0 Then Continue For
+            With G
+                If DIA <= ._CURVE(0).DIA Then
+                    LIMIT = ._CURVE(0).EFF
+                ElseIf DIA >= ._CURVE(._CURVE.GetUpperBound(0)).DIA Then
+                    LIMIT = ._CURVE(._CURVE.GetUpperBound(0)).EFF
+                Else
+                    k = 1
+                    Do While ._CURVE(k).DIA < DIA : k += 1 : Loop
+                    LIMIT = ._CURVE(k - 1).EFF + (._CURVE(k).EFF - ._CURVE(k - 1).EFF) * (DIA - ._CURVE(k - 1).DIA) / (._CURVE(k).DIA - ._CURVE(k - 1).DIA)
+                End If
+            End With
+            If EFF >= LIMIT And LIMIT > BEST Then BEST = LIMIT : FEG_CALCULATION = G.FEG
+        Next
+    End Function
+End Module
 End Namespace
+

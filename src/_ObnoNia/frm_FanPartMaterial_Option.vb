@@ -512,5 +512,9 @@ err_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
 
     End Sub
+    ''' <summary>Keeps the chosen anti-vibration maker for the order (방진업체명_선택).</summary>
+    Sub GET_방진업체(ByVal MAKER As String)
+        방진업체명_선택 = MAKER
+    End Sub
 End Class
 End Namespace
