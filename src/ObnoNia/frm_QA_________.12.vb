@@ -217,7 +217,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
         Next
     End Sub
 
-    Private Sub BTN_DWG_MAKE_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub BTN_DWG_MAKE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BTN_DWG_MAKE.Click
         Dim i As Integer
 
         카다로그_DWG_ = True

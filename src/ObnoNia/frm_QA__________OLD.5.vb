@@ -97,11 +97,11 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
         ReDim RPM_ARRAY(TEMP_MOTOR.GetUpperBound(0))
         번호 = 7
         For pp = 0 To RPM_ARRAY.GetUpperBound(0)
-            ReDim Graph_X(AMCA_성능.RowCount - 1)
-            ReDim Graph_Y(AMCA_성능.RowCount - 1)
-            ReDim Graph_Y_ORGINAL(AMCA_성능.RowCount - 1)
-            ReDim Graph_Y_MUN2(AMCA_성능.RowCount - 1)
-            ReDim Graph_Y_MUN3(AMCA_성능.RowCount - 1)
+            ReDim Graph_X(CurveDataGrid.RowCount - 1)
+            ReDim Graph_Y(CurveDataGrid.RowCount - 1)
+            ReDim Graph_Y_ORGINAL(CurveDataGrid.RowCount - 1)
+            ReDim Graph_Y_MUN2(CurveDataGrid.RowCount - 1)
+            ReDim Graph_Y_MUN3(CurveDataGrid.RowCount - 1)
             RPM_ARRAY(pp) = Val(TEMP_MOTOR(pp))
 
             If pp Mod 2 = 0 Then
@@ -112,7 +112,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             ' Two speeds share each six-row block, with even entries from column 22 and odd
             ' entries from column 29. For example, pp=3 starts at row 13, column 29.
             j = 7 + Fix((pp) / 2) * 6
-            For i = 0 To AMCA_성능.RowCount - 1
+            For i = 0 To CurveDataGrid.RowCount - 1
                 ' Only rows 1 to 6 are written, which matches the six-row step above.
                 If i = 0 Or i >= 7 Then GoTo Line248
                 AMCA_CACULATION_CLASS = New Module_AMCA_CALCULATION.AMCA_성능_CACULATION(AMCA_성능, AMCA_소음, RPM_ARRAY(pp), Val(TB날개경.Text), CurveDataGrid, DataGrid소음, i)

@@ -225,5 +225,108 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
     Dim CATALOG_REC(,) As 카다로그_생성
     Dim NOW_DATE As String
 
+#Region "카다로그(구) 화면"
+    Dim FAN_모델명 As String = ""
+    Dim Graph_X(), Graph_Y(), Graph_Y_ORGINAL(), Graph_Y_MUN2(), Graph_Y_MUN3() As Double
+
+    ''' <summary>
+    ''' Pairs tbBOX_NAME with the TB-prefixed boxes, lists the AMCA test records as performance and
+    ''' sound sources and shows the catalogues of AMCA_CATALOG_T.
+    ''' </summary>
+    Private Sub frm_QA_암카카다로그생성_OLD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        For i As Integer = 0 To tbBOX_NAME.GetUpperBound(0)
+            tbBOX_(i) = Me.Controls.Find("TB" & tbBOX_NAME(i), True)(0)
+            tbBOX_DEFAULT(i) = tbBOX_(i).Text
+        Next
+        Dim cmd As New OleDbCommand("SELECT AMCA_NO FROM AMCA_MASTER_T ORDER BY AMCA_NO DESC", PROJECT_CNN)
+        Dim dr As OleDbDataReader = cmd.ExecuteReader
+        TB성능자료.Items.Clear() : TB소음자료.Items.Clear()
+        While dr.Read
+            TB성능자료.Items.Add(dr.GetValue(0) & "") : TB소음자료.Items.Add(dr.GetValue(0) & "")
+        End While
+        dr.Close()
+        Catalog_table = New DataTable
+        Call New OleDbDataAdapter("SELECT * FROM AMCA_CATALOG_T ORDER BY CAT_NO", PROJECT_CNN).Fill(Catalog_table)
+        CATGRID_T.DataSource = Catalog_table
+        loadINIT = True
+    End Sub
+
+    Private Sub CATGRID_T_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CATGRID_T.SelectionChanged
+        If loadINIT And Not ALL_CATALOG_MAKE And CATGRID_T.CurrentRow IsNot Nothing Then Draw_Data()
+    End Sub
+
+    ''' <summary>
+    ''' Shows a catalogue (the batch row while ALL_CATALOG_MAKE, else the current row) in the boxes
+    ''' and loads its AMCA performance and sound test data into the grids and records.
+    ''' </summary>
+    Sub Draw_Data()
+        Dim ROW As Integer = IIf(ALL_CATALOG_MAKE, ALL_CATALOG_MAKE_ROW_NO, IIf(CATGRID_T.CurrentRow Is Nothing, -1, CATGRID_T.CurrentRow.Index))
+        If ROW < 0 Or ROW >= CATGRID_T.RowCount Then Exit Sub
+        For i As Integer = 0 To tbBOX_NAME.GetUpperBound(0)
+            If CATGRID_T.Columns.Contains(tbBOX_NAME(i)) Then tbBOX_(i).Text = CATGRID_T.Item(tbBOX_NAME(i), ROW).Value & ""
+        Next
+        NOW_CAT_NO = TBCAT_NO.Text
+        Dim T() As DataGridView = {SearchDataGrid, CurveDataGrid, DataGrid소음}
+        Dim Q() As String = {"SELECT * FROM AMCA_SEARCH_T WHERE AMCA_NO = ? ORDER BY 풍량", "SELECT * FROM AMCA_SEARCH_GRAPH_T WHERE AMCA_NO = ? ORDER BY 풍량", "SELECT * FROM AMCA_소음_T WHERE AMCA_NO = ? ORDER BY NO"}
+        For i As Integer = 0 To 2
+            Dim cmd As New OleDbCommand(Q(i), PROJECT_CNN), TB As New DataTable
+            cmd.Parameters.AddWithValue("?", IIf(i = 2, TB소음자료.Text, TB성능자료.Text))
+            Call New OleDbDataAdapter(cmd).Fill(TB)
+            T(i).DataSource = TB
+        Next
+        AMCA_성능 = AMCA_MASTER_RECORD(TB성능자료.Text)
+        AMCA_소음 = AMCA_MASTER_RECORD(TB소음자료.Text)
+        모델번호_확인()
+    End Sub
+
+    ''' <summary>The AMCA_MASTER_T fields the performance calculation reads, for one test record.</summary>
+    Private Function AMCA_MASTER_RECORD(ByVal AMCA_NO As String) As AMCA_MASTER
+        Dim R As AMCA_MASTER, cmd As New OleDbCommand("SELECT * FROM AMCA_MASTER_T WHERE AMCA_NO = ?", PROJECT_CNN)
+        cmd.Parameters.AddWithValue("?", AMCA_NO)
+        Dim dr As OleDbDataReader = cmd.ExecuteReader
+        R.AMCA_NO = AMCA_NO
+        If dr.Read Then
+            DATA_READ_DB(dr, "MODEL", R.MODEL) : DATA_READ_DB(dr, "FAN모델", R.FAN모델) : DATA_READ_DB(dr, "RPM", R.RPM)
+            DATA_READ_DB(dr, "RPM_SOUND", R.RPM_SOUND) : DATA_READ_DB(dr, "InletArea_dia_mm", R.InletArea_dia_mm) : DATA_READ_DB(dr, "rho", R.rho)
+            DATA_READ_DB(dr, "암카단위기준", R.암카단위기준)
+        End If
+        dr.Close()
+        Return R
+    End Function
+
+    ''' <summary>Takes the fan name, model, wheel diameter and outlet size of the catalogue from the boxes.</summary>
+    Sub 모델번호_확인()
+        송풍기명칭 = TB송풍기종류.Text & " " & TB흡입방법.Text
+        송풍기모델 = IIf(Trim(TB모델번호.Text) = "", TB호수.Text, TB모델번호.Text)
+        FAN_모델명 = 송풍기모델
+        날개경 = Val(TB날개경.Text)
+        출구DIM = TB토출X.Text & " x " & TB토출Y.Text
+        출구면적 = Val(TB토출X.Text) * Val(TB토출Y.Text) / 1000000
+    End Sub
+
+    ''' <summary>Draws static pressure against airflow at every RPM of TBRPM, through the AMCA performance calculation.</summary>
+    Sub DrawGraph_GRAPH()
+        Call DATA_CACULATION()
+        Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)), C As AMCA_성능_CACULATION
+        For i As Integer = 0 To RPM_ARRAY.GetUpperBound(0)
+            Dim P As New List(Of PointF)
+            For j As Integer = 0 To SearchDataGrid.RowCount - 1
+                C = New AMCA_성능_CACULATION(AMCA_성능, AMCA_소음, RPM_ARRAY(i), Val(TB날개경.Text), SearchDataGrid, DataGrid소음, j)
+                P.Add(New PointF(C.Q, C.Pt))
+            Next
+            LINES.Add(Tuple.Create(Pens.Black, P.ToArray, MIN_MAX(1, 1)))
+        Next
+        pbGraph.BackgroundImage = frm_CurveManager.CURVE_BITMAP(pbGraph.Width, pbGraph.Height, MIN_MAX(0, 1), LINES)
+    End Sub
+
+    ''' <summary>Shows the rows of TABLE for the catalogue in DataGridCatalog_SHEET_T.</summary>
+    Sub Chart_Make(ByVal TABLE As String)
+        Dim cmd As New OleDbCommand("SELECT * FROM " & TABLE & " WHERE CAT_NO = ?", PROJECT_CNN), TB As New DataTable
+        cmd.Parameters.AddWithValue("?", NOW_CAT_NO & "")
+        Call New OleDbDataAdapter(cmd).Fill(TB)
+        DataGridCatalog_SHEET_T.DataSource = TB
+    End Sub
+#End Region
+
 End Class
 End Namespace

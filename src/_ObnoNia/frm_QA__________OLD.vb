@@ -6,7 +6,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub btTOExcell_Click(sender As Object, e As EventArgs)
+    Private Sub btTOExcell_Click(sender As Object, e As EventArgs) Handles btTOExcell.Click
         On Error GoTo ErrTrap
 
         Dim MsgResult As MsgBoxResult
@@ -112,7 +112,7 @@ ErrTrap:
     End Sub
 
 
-    Private Sub DataGridCatalog_SHEET_T_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridCatalog_SHEET_T_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridCatalog_SHEET_T.GotFocus
         If DataGridCatalog_SHEET_T.RowCount > 0 Then
 
             DataGridCatalog_SHEET_T.Columns(0).Width = 50
@@ -127,10 +127,10 @@ ErrTrap:
     End Sub
 
 
-    Private Sub pbGraph_Total_SOUND_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pbGraph_Total_SOUND_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbGraph_Total_SOUND.Click
     End Sub
 
-    Private Sub CB소음도표_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CB소음도표_CheckedChanged(sender As Object, e As EventArgs) Handles CB소음도표.CheckedChanged
         Call Chart_Make("AMCA_CATALOG_SHEET_T")
     End Sub
 
@@ -193,7 +193,7 @@ ErrTrap:
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' An empty catalogue grid returns before any flag is set.
         If CATGRID_T.RowCount <= 0 Then
             Exit Sub
