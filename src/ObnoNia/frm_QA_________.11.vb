@@ -102,7 +102,7 @@ LINE_EXIT:
         If Err.Number <> 0 Then INPUT_CHEK = False
     End Function
 
-    Private Sub pbGraph_VIEW_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbGraph_VIEW_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbGraph_VIEW.MouseMove
         Dim mmAQ As Double
         Dim CMM As Double
         Dim VELO As Double
@@ -128,7 +128,7 @@ LINE_EXIT:
     ''' Batch run: draws a chart for every catalog row. Catalogs that fail the axis check are
     ''' skipped without a message.
     ''' </summary>
-    Private Sub BT_성능전체작성_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_성능전체작성_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_성능전체작성.Click
         ' Kept before the loop and put back after each catalog is shown, so every chart uses the
         ' values entered before the run.
         Dim 최초_계산_카다로그 As String = TB_MMAQ_DIFF.Text '정합 카다로그에서 도표 작성후 다른 카다로그에 적용시 방지자료
@@ -154,7 +154,7 @@ LINE_EXIT:
         CATALOG_DISP(-1, False)
     End Sub
 
-    Private Sub CB_PRINT_OPTION_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CB_PRINT_OPTION_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_PRINT_OPTION.SelectedIndexChanged
         ' Options matching neither text leave the drawing checkbox as it is.
         If CB_PRINT_OPTION.Text.Contains("DXF") Then
             CB_PRINT_DWG.Checked = True
@@ -198,6 +198,12 @@ LINE_EXIT:
         AddHandler TB_AMCA_DBA.SelectedIndexChanged, AddressOf My_Control_Text_Change
         AddHandler TB_G_LIST_RPM.TextChanged, AddressOf My_Control_Text_Change
         COLOR_COMBO = New ComboBox() {TB_COLOR_MMAQ, TB_COLOR_KW, TB_COLOR_DBA, TB_COLOR_USE_RANGE, TB_COLOR_EFF}
+        Dim KEY_HOOK As Action(Of Control) = Sub(P As Control)
+                                                 For Each C As Control In P.Controls
+                                                     If TypeOf C Is TextBox Or TypeOf C Is ComboBox Then AddHandler C.KeyDown, AddressOf My_Ahu_Cntl_KeyDown Else KEY_HOOK(C)
+                                                 Next
+                                             End Sub
+        KEY_HOOK(Me)
         Call _WINDOWS_COLOR_COMBO_INIT()
         Call QA_FEG_CURVE_REC_INIT()
         NOW_DATE = Format(Now, "yyyyMMdd")

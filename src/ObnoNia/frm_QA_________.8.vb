@@ -486,7 +486,7 @@ ToError:
         End If
 
     End Sub
-    Private Sub TB_COLOR_CMM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TB_COLOR_CMM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TB_COLOR_MMAQ.SelectedIndexChanged, TB_COLOR_KW.SelectedIndexChanged, TB_COLOR_DBA.SelectedIndexChanged, TB_COLOR_USE_RANGE.SelectedIndexChanged, TB_COLOR_EFF.SelectedIndexChanged
 
         Dim WORK_REC As _WINDOWS_COLOR_RECORD
         Dim CMM_RGB_COLOR_ As String
