@@ -846,20 +846,5 @@ err_debug:
     End Sub
 End Class
 
-''' <summary>Swaps two items of a list in place (support points kept in X order while dragging).</summary>
-Friend Module CollectionX
-    Sub Swap(Of T)(ByVal LIST As IList(Of T), ByVal A As Integer, ByVal B As Integer)
-        Dim ITEM As T = LIST(A)
-        LIST(A) = LIST(B)
-        LIST(B) = ITEM
-    End Sub
-End Module
-
-''' <summary>Keeps a dragged point inside the picture.</summary>
-Friend Module DrawingX
-    Function ClipIn(ByVal PT As Point, ByVal R As Rectangle) As Point
-        Return New Point(Math.Min(Math.Max(PT.X, R.Left), R.Right - 1), Math.Min(Math.Max(PT.Y, R.Top), R.Bottom - 1))
-    End Function
-End Module
 End Namespace
 
