@@ -372,7 +372,7 @@ ToError:
                 DP1.Radius(1).HighLight(True).Location(pt).Visible = False
             End If
 
-            oldIndex = _SupportPoints.BinarySearch(DP1, IComparableX.ToComparer(AddressOf DrawPointXComparison))
+            oldIndex = _SupportPoints.BinarySearch(DP1, IComparableX.ToComparer(Of DrawPoint)(AddressOf DrawPointXComparison))
 
             If oldIndex < 0 Then
                 oldIndex = oldIndex Xor -1

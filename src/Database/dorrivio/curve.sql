@@ -1,0 +1,2 @@
+-- Part CURVE, catalog DORRIVIO (CNN): the fan efficiency grade curves that QA_FEG_CURVE_REC_INIT reads (grade, wheel diameter mm, efficiency %).
+CREATE TABLE IF NOT EXISTS [QA_FEG_CURVE_T] ([FEG] TEXT, [DIA] REAL, [EFF] REAL);
