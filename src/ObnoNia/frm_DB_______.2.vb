@@ -353,6 +353,7 @@ ERR_:
         Dim dr As OleDbDataReader = cmd.ExecuteReader
         Temp_Seq_No(0) = System.Net.Dns.GetHostName & Format(Now, "yyyyMMddHHmmss")
         Temp_Seq_No(1) = Temp_Seq_No(0) & "_1"
+        STD_DataGrid_Disp()
         cboFan.Items.Clear()
         While dr.Read
             cboFan.Items.Add(dr.GetValue(0))

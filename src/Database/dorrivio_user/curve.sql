@@ -1,5 +1,5 @@
 -- Part CURVE, catalog DORRIVIO_USER (PROJECT_CNN): curves, standard data and AMCA.
--- Fan types and standard models (frm_DB_표준커브관리, frm_DB_정보목록관리, frm_CurveManager, Frm_GoodSpec_Manager, frm_FanPartMaterial_Option)
+-- Fan types and standard models (frm_DB_표준커브관리, frm_DB_정보목록관리, frm_CurveManager, frm_FanPartMaterial_Option)
 CREATE TABLE IF NOT EXISTS [FANInfo] (
     [USE_OK] INTEGER, [DISP_SEQ] INTEGER, [FanID] INTEGER, [FanNo] INTEGER, [FanInitial] TEXT,
     [FanName] TEXT, [FanDNo] INTEGER, [FanDName] TEXT, [FanAsmName] TEXT, [ImageName] TEXT
@@ -24,10 +24,8 @@ CREATE TABLE IF NOT EXISTS [History_Update] ([이력명칭] TEXT, [날짜] TEXT,
 CREATE TABLE IF NOT EXISTS [CURVE_IMSI] ([CURVE_NAME] TEXT, [FANNAME] TEXT, [RPM] REAL, [풍량] REAL, [정압] REAL, [축동력] REAL);
 -- frm_TableEdit, frm_TableEdit_Old: the tables offered for editing ([NAME] the table, [TABLE_NAME] the name shown)
 CREATE TABLE IF NOT EXISTS [TABLE_T] ([NAME] TEXT, [TABLE_NAME] TEXT, [VIEW] INTEGER);
-INSERT INTO [TABLE_T] ([NAME], [TABLE_NAME], [VIEW]) VALUES ('정보목록', '정보목록', 1), ('FANInfo', 'FANInfo', 1), ('FAN', 'FAN', 1), ('ISOLATION', 'ISOLATION', 1), ('QA_FEG_T', 'QA_FEG_T', 1);
--- Frm_GoodSpec_Manager
-CREATE TABLE IF NOT EXISTS [FANInfo_Good_Deatil] ([FanNo] INTEGER, [model] REAL, [SEQ_NO] INTEGER, [SPEC_TITLE] TEXT, [SPEC_DESC] TEXT);
--- frm_FanPartMaterial_Option
+INSERT INTO [TABLE_T] ([NAME], [TABLE_NAME], [VIEW]) VALUES ('정보목록', '정보목록', 1), ('FANInfo', 'FANInfo', 1), ('FAN', 'FAN', 1), ('QA_FEG_T', 'QA_FEG_T', 1);
+-- frm_FanPartMaterial_Option lists its options here
 CREATE TABLE IF NOT EXISTS [FANOption] (
     [OPTION_NO] TEXT, [OPTION_NAME] TEXT, [Damper_In] TEXT, [Damper_Out] TEXT, [Joint] TEXT, [Joint_Position] TEXT,
     [Silencer] TEXT, [Filter] TEXT, [Packing] TEXT, [CasingSplit] TEXT, [Material_Casing] TEXT, [Material_Wheel] TEXT,
@@ -35,7 +33,6 @@ CREATE TABLE IF NOT EXISTS [FANOption] (
     [Material_IsolatorBase] TEXT, [Material_isolator] TEXT, [Material_IsolPart] TEXT, [Material_IsolMaker] TEXT,
     [Material_IsolDelta1] TEXT, [Material_IsolDelta2] TEXT, [Faninfo_No] TEXT
 );
-CREATE TABLE IF NOT EXISTS [ISOLATION] ([업체명] TEXT, [방진형식] TEXT, [변위량] REAL, [MODEL] TEXT);
 -- AMCA test data (frm_QA_암카_TEST_Data) and what the catalogue forms read from it
 CREATE TABLE IF NOT EXISTS [AMCA_MASTER_T] (
     [AMCA_NO] TEXT, [MODEL] TEXT, [검사업체] TEXT, [검사일] TEXT, [FAN모델] TEXT, [시험규격_성능] TEXT, [시험형식_성능] TEXT,

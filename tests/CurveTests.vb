@@ -1,0 +1,277 @@
+''' <summary>
+''' The curve, standard data and AMCA forms (part CURVE): each made as its menu entry makes it, filled,
+''' clicked, and read back from the catalog files through the program's own connections. Message boxes
+''' get the answer in Reply (Yes unless a test says otherwise).
+''' </summary>
+Public Class CurveTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "curve_" & Guid.NewGuid().ToString("N"))
+    Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
+    Private Reply As DialogResult = DialogResult.Yes
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(Folder)
+        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
+        MY_CON = Nothing
+        MY_CON_IDC = Nothing
+        PJ_CON = Nothing
+        QA_FEG_CURVE_REC = Nothing
+        Answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        For Each F As Form In Opened
+            F.Dispose()
+        Next
+    End Sub
+
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If F.Modal Then F.DialogResult = Reply
+        Next
+    End Sub
+
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type.
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
+        Return T
+    End Function
+
+    Private Shared Sub Exec(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
+        For Each V As Object In Values
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
+        Next
+        Return CMD
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True)(0), T)
+    End Function
+
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    ' A fan type "TEST FAN / 편흡입" (FanNo 7) with model No 1: 날개경 500, a test curve at 1000 RPM.
+    Private Shared Sub SeedStandardModel()
+        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        Exec(PROJECT_CNN(), "INSERT INTO 정보목록 (FanType, No, Model, SEARCHRPM, 날개경, DIA, X, Y) VALUES (7, 1, 500, 1000, 500, 0, 400, 300)")
+        For Each P As Double() In {New Double() {100, 80, 3}, New Double() {200, 60, 4}, New Double() {300, 30, 4.5}}
+            Exec(PROJECT_CNN(), "INSERT INTO CURVE (FANTYPE, MODEL, 풍량, 정압, 축동력) VALUES (7, 1, ?, ?, ?)", P(0), P(1), P(2))
+        Next
+    End Sub
+
+    ' AMCA test record 2026010101 at 1000 RPM: airflow (CMM), static pressure (mmAq), power (kW) and a sound curve.
+    Private Shared Sub SeedAmcaRecord()
+        Exec(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, FAN모델, RPM, RPM_SOUND, InletArea_dia_mm, 암카단위기준) VALUES ('2026010101', 'AF-500', 'AF500', '1000', '1000', '500', 'SI')")
+        For Each P As Double() In {New Double() {0, 100, 2}, New Double() {100, 80, 3}, New Double() {200, 40, 4}}
+            Exec(PROJECT_CNN(), "INSERT INTO AMCA_SEARCH_GRAPH_T (AMCA_NO, 풍량, 정압, 축동력, ETAT) VALUES ('2026010101', ?, ?, ?, 0.7)", P(0), P(1), P(2))
+            Exec(PROJECT_CNN(), "INSERT INTO AMCA_소음_T (AMCA_NO, NO, 풍량, 정압, LWA) VALUES ('2026010101', ?, ?, ?, 90)", P(0) / 100, P(0), P(1))
+        Next
+    End Sub
+
+    <Fact> Public Sub StandardCurveIsSavedWithItsSearchTableAndModel()
+        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        Dim F = Shown(New frm_DB_표준커브관리)
+        Dim Points = CType(F.CurveDataGrid.DataSource, DataTable)
+        Points.Rows.Add(300, 30, 4.5)
+        Points.Rows.Add(100, 80, 3)
+        Points.Rows.Add(200, 60, 4)
+        F.TB_MODEL_NO.Text = "500"
+        F.tbBOX09.Text = "400" : F.tbBOX10.Text = "300"
+        F.tbBOX14.Text = "100" : F.tbBOX15.Text = "300"
+        F.BT_MODEL_ADD.PerformClick()
+
+        Dim C = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM CURVE WHERE FANTYPE = 7 AND MODEL = 1 ORDER BY 풍량")
+        Assert.Equal({100.0, 200.0, 300.0}, C.Rows.Cast(Of DataRow).Select(Function(R) CDbl(R(0))).ToArray)
+        Dim S = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM SEARCH WHERE FANTYPE = 7 AND MODEL = 1 ORDER BY 풍량")
+        Assert.Equal(31, S.Rows.Count)
+        Assert.Equal(200.0, CDbl(S.Rows(15)(0)), 3)
+        Assert.Equal(60.0, CDbl(S.Rows(15)(1)), 3)
+        Assert.Equal("500", Rows(PROJECT_CNN(), "SELECT Model FROM 정보목록 WHERE FanType = 7 AND NO = 1").Rows(0)(0).ToString)
+        Assert.NotNull(F.pbGraph.BackgroundImage)
+    End Sub
+
+    <Fact> Public Sub ComparedCurveFollowsTheFanLaws()
+        SeedStandardModel()
+        Dim F = Shown(New frm_CurveManager)
+        F.DataGridViewStd.CurrentCell = F.DataGridViewStd.Rows(0).Cells("NO")
+        F.TB_STD_RPM_EDIT.Text = "2000"
+        F.TB_STD_IMPELLER_EDIT.Text = "500"
+        F.TB_STD_DENSITY.Text = "1.2"
+        F.BT_STD_ADD.PerformClick()
+        F.BT_CURVE_DISP.PerformClick()
+
+        ' Twice the speed: airflow x2, pressure x4, power x8 (columns Pt Pv Ps Q H Nt Ns).
+        Assert.Equal(3, F.DataCurve.Items.Count)
+        Assert.Equal("200.00", F.DataCurve.Items(0).SubItems(3).Text)
+        Assert.Equal("320.00", F.DataCurve.Items(0).SubItems(2).Text)
+        Assert.Equal("24.00", F.DataCurve.Items(0).SubItems(4).Text)
+        Assert.NotNull(F.pbGraph.BackgroundImage)
+    End Sub
+
+    <Fact> Public Sub CurveMadeFromPointsIsSavedAndReadBack()
+        Dim F = Shown(New frm_Curve생성2)
+        F.CB_CURVE_NAME.Text = "AF-500 TEST"
+        F.TB_RPM.Text = "1450"
+        F.BT_SAVE.PerformClick()
+
+        Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 TEST' ORDER BY 풍량")
+        Assert.Equal(4, T.Rows.Count)
+        Assert.Equal(1450.0, CDbl(T.Rows(0)(0)))
+        Assert.Equal(75.0, CDbl(T.Rows(0)(2)))
+
+        F.FILL_CB_CURVE_NAME()
+        F.CB_CURVE_NAME.SelectedIndex = 0
+        Assert.Equal(4, F.DataGrid.RowCount - IIf(F.DataGrid.AllowUserToAddRows, 1, 0))
+        Assert.Equal("1450", F.TB_RPM.Text)
+    End Sub
+
+    <Fact> Public Sub ReferenceTableRowIsAddedFromTheGrid()
+        Dim F = Shown(New frm_TableEdit)
+        Dim TableBox = Find(Of ComboBox)(F, "cboTableName")
+        TableBox.SelectedIndex = TableBox.Items.IndexOf("FAN")
+        Dim Grid = Find(Of DataGridView)(F, "TableGrid")
+        CType(Grid.DataSource, DataTable).Rows.Add(5, "AIR FOIL", "AF")
+        Grid.Rows(0).HeaderCell.Style.BackColor = System.Drawing.Color.Yellow
+        Find(Of TextBox)(F, "NonName").Text = "FAN 추가"
+        Find(Of Button)(F, "Button4").PerformClick()
+
+        Dim T = Rows(PROJECT_CNN(), "SELECT FanType, Name, TYPENAME FROM FAN")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("AIR FOIL", T.Rows(0)("Name"))
+    End Sub
+
+    <Fact> Public Sub InformationListModelIsAdded()
+        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        Dim F = Shown(New frm_DB_정보목록관리)
+        F.TB_NO.Text = "3"
+        F.TB_MODEL.Text = "630"
+        F.TB_날개경.Text = "630"
+        F.BT_ADD.PerformClick()
+
+        Dim T = Rows(PROJECT_CNN(), "SELECT Model, 날개경, FanName FROM 정보목록 WHERE FanType = 7 AND No = 3")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(630.0, CDbl(T.Rows(0)("Model")))
+        Assert.Equal("TEST FAN-편흡입", T.Rows(0)("FanName"))
+    End Sub
+
+    <Fact> Public Sub ProductSpecLinesAreSavedForTheModel()
+        Exec(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, FanDName) VALUES (1001, 7, 'TEST FAN', '편흡입')")
+        Exec(CNN(), "INSERT INTO 정보목록 (FanType, Model, MODEL_NAME) VALUES (7, 500, 'AF-500')")
+        Dim F = Shown(New Frm_GoodSpec_Manager)
+        Dim Spec = Find(Of DataGridView)(F, "DataGridViewGood")
+        Dim T0 = CType(Spec.DataSource, DataTable)
+        T0.Rows.Add("풍량", "100 CMM")
+        T0.Rows.Add("정압", "80 mmAq")
+        Find(Of Button)(F, "BT_SAVE").PerformClick()
+
+        Dim T = Rows(CNN(), "SELECT SEQ_NO, SPEC_TITLE, SPEC_DESC FROM FANInfo_Good_Deatil WHERE FanNo = 7 AND model = 500 ORDER BY SEQ_NO")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("정압", T.Rows(1)("SPEC_TITLE"))
+    End Sub
+
+    <Fact> Public Sub PartAndMaterialOptionIsAdded()
+        Dim F = Shown(New frm_FanPartMaterial_Option)
+        Find(Of Control)(F, "OPTION_NO").Text = "OPT-9"
+        Find(Of Control)(F, "OPTION_NAME").Text = "SUS 사양"
+        Find(Of Control)(F, "Material_Casing").Text = "SUS304"
+        Find(Of Button)(F, "BT_ADD").PerformClick()
+
+        Dim T = Rows(CNN(), "SELECT OPTION_NAME, Material_Casing FROM FANOption WHERE OPTION_NO = 'OPT-9'")
+        Assert.True(T.Rows.Count >= 1)
+        Assert.Equal("SUS304", T.Rows(0)("Material_Casing"))
+    End Sub
+
+    <Fact> Public Sub AmcaTestRecordIsSavedWithItsPoints()
+        Dim F = Shown(New frm_QA_암카_TEST_Data)
+        F.TBMODEL.Text = "AF-500"
+        F.TBRPM.Text = "1000"
+        F.btADD.PerformClick()
+        Dim AMCA_NO As String = F.TBAMCA_NO.Text
+        Assert.Equal("AF-500", Rows(PROJECT_CNN(), "SELECT MODEL FROM AMCA_MASTER_T WHERE AMCA_NO = ?", AMCA_NO).Rows(0)(0))
+
+        Dim Points = CType(F.AMCA_성능_T.DataSource, DataTable)
+        Points.Rows.Add(1, 85, 5, 80, 100, 3, 1, 0.72, 0.68)
+        Points.Rows.Add(2, 45, 20, 25, 200, 4, 1, 0.6, 0.55)
+        F.Button1.PerformClick()
+
+        Dim T = Rows(PROJECT_CNN(), "SELECT Q, Ps FROM AMCA_성능_T WHERE AMCA_NO = ? ORDER BY NO", AMCA_NO)
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal(200.0, CDbl(T.Rows(1)("Q")))
+    End Sub
+
+    <Fact> Public Sub CatalogueTableGivesTheSpeedThroughEachPoint()
+        SeedAmcaRecord()
+        Dim F = Shown(New frm_QA_암카카다로그생성)
+        F.TB_AMCA_CURVE.SelectedIndex = 0
+        F.TB_AMCA_DBA.SelectedIndex = 0
+        F.TB_FANMODEL.Text = "AF-500"
+        F.TB_LIST_CMM.Text = "100,200"
+        F.TB_LIST_MMAQ.Text = "80,320"
+        F.BT_SAVE_INSERT.PerformClick()
+        Assert.Equal("1", F.TB_CAT_NO.Text)
+
+        F.TB_G_CMM_S.Text = "0" : F.TB_G_CMM_E.Text = "400" : F.TB_G_CMM_Q.Text = "4"
+        F.TB_G_MMAQ_S.Text = "0" : F.TB_G_MMAQ_E.Text = "400"
+        F.TB_G_DBA_START.Text = "60" : F.TB_G_DBA_END.Text = "110"
+        F.BT_PERFORM.PerformClick()
+
+        ' (100 CMM, 80 mmAq) lies on the test curve at 1000 RPM; (200, 320) on the same system line at 2000 RPM.
+        Dim T = Rows(PROJECT_CNN(), "SELECT CMM, MMAQ, RPM, MMAQ_REAL, BHP FROM AMCA_성능표_T WHERE CAT_NO = 1 AND ((CMM = 100 AND MMAQ = 80) OR (CMM = 200 AND MMAQ = 320)) ORDER BY CMM")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal(1000.0, CDbl(T.Rows(0)("RPM")))
+        Assert.Equal(2000.0, CDbl(T.Rows(1)("RPM")))
+        Assert.Equal(320.0, CDbl(T.Rows(1)("MMAQ_REAL")), 1)
+        Assert.Equal(24.0, CDbl(T.Rows(1)("BHP")), 2)
+    End Sub
+
+    <Fact> Public Sub OldCatalogueShowsItsAmcaDataAndOutlet()
+        SeedAmcaRecord()
+        Exec(PROJECT_CNN(), "INSERT INTO AMCA_CATALOG_T (CAT_NO, 송풍기종류, 흡입방법, 호수, 성능자료, 소음자료, 날개경, 토출X, 토출Y, RPM) VALUES (1, 'AIR FOIL', '편흡입', '5', '2026010101', '2026010101', '500', '400', '300', '1000,1200')")
+        Dim F = Shown(New frm_QA_암카카다로그생성_OLD)
+        F.CATGRID_T.CurrentCell = Nothing
+        F.CATGRID_T.CurrentCell = F.CATGRID_T.Rows(0).Cells("CAT_NO")
+        Application.DoEvents()
+
+        Assert.Equal("2026010101", F.TB성능자료.Text)
+        Assert.Equal(3, F.CurveDataGrid.RowCount - IIf(F.CurveDataGrid.AllowUserToAddRows, 1, 0))
+        Assert.Equal("1000,1200", F.TBRPM.Text)
+    End Sub
+
+    <Fact> Public Sub FanEfficiencyGradeIsWorkedOutAndSaved()
+        For Each G As Object() In {New Object() {"FEG85", 300, 60}, New Object() {"FEG85", 1000, 70}, New Object() {"FEG80", 300, 55}, New Object() {"FEG80", 1000, 65}}
+            Exec(CNN(), "INSERT INTO QA_FEG_CURVE_T (FEG, DIA, EFF) VALUES (?, ?, ?)", G)
+        Next
+        Dim F = Shown(New frm_QA_FEG_관리)
+        Find(Of Control)(F, "CUSTOMER").Text = "가나상사"
+        Find(Of Control)(F, "WHEEL_DIA").Text = "650"
+        Find(Of Control)(F, "PT_EFF").Text = "63"
+        ' Answering No fills the grade from the two boxes only: at 650 mm FEG85 asks 65 %, FEG80 60 %.
+        Reply = DialogResult.No
+        Find(Of Button)(F, "BT_AUTOCAL").PerformClick()
+        Assert.Equal("FEG80", Find(Of Control)(F, "FEG").Text)
+
+        Reply = DialogResult.Yes
+        Find(Of Button)(F, "btADD").PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT CUSTOMER, FEG FROM QA_FEG_T")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("FEG80", T.Rows(0)("FEG"))
+    End Sub
+
+End Class
