@@ -69,7 +69,7 @@ Partial Public Class frm_SA_고객관리
 
     Public Sub 고객불만_DISP(ByVal 거래처 As String)
         If 거래처 = "" Then 거래처 = CB거래처_검색.Text
-        FILL_GRID(고객불만Grid, 고객불만_table, "SELECT * FROM [고객불만처리] WHERE [거래처] = ? ORDER BY [접수번호] DESC", 거래처)
+        FILL_GRID(고객불만Grid, 고객불만_table, "SELECT * FROM [고객불만_T] WHERE [거래처] = ? ORDER BY [접수번호] DESC", 거래처)
     End Sub
 
     Public Sub 상담일지_DISP()
@@ -142,15 +142,15 @@ Partial Public Class frm_SA_고객관리
         Return Mid(YYYYMMDD, 1, 4) & "-" & Mid(YYYYMMDD, 5, 2) & "-" & Mid(YYYYMMDD, 7, 2)
     End Function
 
-    '고객불만일지: 날짜 = "" 이면 보이는 기간 전체 (접수일자 yyyyMMdd 또는 yyyy-MM-dd)
+    '고객불만일지: 날짜 = "" 이면 보이는 기간 전체 (작성일 yyyyMMdd 또는 yyyy-MM-dd)
     Public Sub 고객불만DataGridView_DISP(ByVal 날짜 As String)
         If 고객불만_Calendar Is Nothing Then Exit Sub
-        Dim SQL As String = "SELECT * FROM [고객불만처리] WHERE REPLACE([접수일자], '-', '') >= ? AND REPLACE([접수일자], '-', '') <= ? ORDER BY [접수일자]"
+        Dim SQL As String = "SELECT * FROM [고객불만_T] WHERE REPLACE([작성일], '-', '') >= ? AND REPLACE([작성일], '-', '') <= ? ORDER BY [작성일]"
         If 날짜 = "" Then
             FILL_GRID(고객불만일지Grid, 고객불만일지_table, SQL, 고객불만_Calendar.Back_First_Date, 고객불만_Calendar.Back_Last_Date)
             고객불만_Calendar.DATA_Schedule_Clear()
             For Each ROW As DataRow In 고객불만일지_table.Rows
-                고객불만_Calendar.set_DATA_Schedule(Replace(ROW("접수일자").ToString, "-", ""), "거래처:" & ROW("거래처").ToString, _
+                고객불만_Calendar.set_DATA_Schedule(Replace(ROW("작성일").ToString, "-", ""), "거래처:" & ROW("거래처").ToString, _
                     FORE_COLOR(2).ToArgb, ROW("현장명").ToString, ROW("접수번호").ToString & "-" & ROW("거래처").ToString)
             Next
         Else

@@ -59,13 +59,13 @@ Partial Public Class frm_SA_주문서_종합검색
     End Sub
 
     ''' <summary>
-    ''' 현재 주문서의 ERP 출고, 매출, 수금 과 발주처의 수금 전체를 표시
+    ''' 현재 주문서의 ERP 출고, 매출, 수금내역 과 발주처의 ERP 수금 전체를 표시
     ''' </summary>
     Public Sub ERP_GRID_DISP()
         Dim SQL() As String = {"SELECT * FROM [_ERP_출고_T] WHERE [주문서번호] = ? ORDER BY [출고일]", _
                                "SELECT * FROM [_ERP_매출_T] WHERE [주문서번호] = ? ORDER BY [전표일자]", _
-                               "SELECT * FROM [_ERP_수금_T] WHERE [주문서번호] = ? ORDER BY [수금일]", _
-                               "SELECT * FROM [_ERP_수금_T] WHERE [CUST_NAME] = ? ORDER BY [수금일]"}
+                               "SELECT * FROM [_수금_H_T] WHERE [주문서번호] = ? ORDER BY [수금일]", _
+                               "SELECT * FROM [_ERP_수금_T] WHERE [CUST_CODE] IN (SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?) ORDER BY [수금일]"}
         Dim GRID() As DataGridView = {GRID_출고, GRID_매출, GRID_수금, GRID_수금_ALL}
         For K As Integer = 0 To 3
             Dim ADAPTER As New OleDbDataAdapter(SQL(K), PROJECT_CNN)
