@@ -147,7 +147,7 @@ Public Class frm_SA_수금달력_ERP
         ' characters of 일자, so only years 2000-2099 can match.
         PARAM_LIST.Add("20" & DAY_YY & DAY_MM)
         If CB작성자.SelectedIndex > 0 Then
-            sql = sql & vbCrLf & " AND 주문서번호 IN ( SELECT 주문서번호 FROM 주문서 = ?)"
+            sql = sql & vbCrLf & " AND 주문서번호 IN ( SELECT 주문서번호 FROM 주문서 WHERE 작성자 = ?)"
             PARAM_LIST.Add(CB작성자.Text)
         End If
 

@@ -198,5 +198,3 @@ CREATE TABLE IF NOT EXISTS [CODE_T] ([CODE_NAME] TEXT, [SUB_NAME] TEXT, [TITLE] 
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT);
 ALTER TABLE [__기술의뢰서_T] ADD [견적서번호] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD [주문서번호] TEXT;
-CREATE TABLE IF NOT EXISTS [_ERP_출고_T] ([주문서번호] TEXT, [출고일] TEXT, [출고금액] REAL);
-CREATE TABLE IF NOT EXISTS [_수금_H_T] ([주문서번호] TEXT, [수금번호] TEXT, [수금일] TEXT, [금액] REAL);
