@@ -205,8 +205,8 @@ Partial Public Class frm_QA_시험성적서_실테스트
         ' The name is date-project-time with one-second resolution; a second report in the same
         ' second keeps the existing file.
         PRINT_SAVE_FILE = App_Path & "\TEST\" & Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "-" & Project(0).Text & "-" & Format(Now.Hour, "00") & Format(Now.Minute, "00") & Format(Now.Second, "00") & ".xls"
-        If GetFileInfo(PRINT_SAVE_FILE).Exists = False Then
-            CopyFile(PRINT_OPEN_FILE, PRINT_SAVE_FILE, True)
+        If FileIO.FileSystem.GetFileInfo(PRINT_SAVE_FILE).Exists = False Then
+            FileIO.FileSystem.CopyFile(PRINT_OPEN_FILE, PRINT_SAVE_FILE, True)
         End If
         GoTo 끝
 L0:

@@ -160,5 +160,43 @@ Partial Public Class frm_QA_시험성적서_이력관리
         End If
 
     End Sub
+    ' 시험점(VGraphData, PT_MAX개)의 정압, 전압, 축동력, 정압효율 곡선. EFF_ONLY이면 효율 곡선만.
+    Sub CurveProcess(ByVal PrintMode As Boolean, ByVal COLOR_NO As Color, ByVal LineType As Integer, ByVal EFF_ONLY As Boolean)
+        Dim N As Integer = Math.Min(PT_MAX, VGraphData.Length) - 1
+        If N < 1 Then Exit Sub
+        Dim pts(3)() As PointF
+        For k As Integer = 0 To 3
+            ReDim pts(k)(N)
+        Next
+        For i As Integer = 0 To N
+            Dim X As Single = VGraphData(i).풍량 * ScaleX
+            pts(0)(i) = New PointF(X, VGraphData(i).정압 * ScaleY * GVar.정압배율)
+            pts(1)(i) = New PointF(X, VGraphData(i).전압 * ScaleY * GVar.정압배율)
+            pts(2)(i) = New PointF(X, VGraphData(i).축동력 * ScaleY * GVar.축동력배율)
+            pts(3)(i) = New PointF(X, VGraphData(i).정압효율 * ScaleY)
+        Next
+        Dim aPen As New Pen(COLOR_NO)
+        For k As Integer = IIf(EFF_ONLY, 3, 0) To 3
+            DrawCurve(pts(k), aPen, graphic, PrintMode, GX, GY, OrgX, k, LineType)
+        Next
+    End Sub
+
+    ' 시험점의 회전수(Test_RPM)를 풍량에 따라 그림 아래쪽 40%에 그린다.
+    Sub RPMCurv()
+        Dim N As Integer = PT_MAX - 1
+        If N < 1 Then Exit Sub
+        Dim MAX_RPM As Double = 0, MIN_RPM As Double = Double.MaxValue
+        For i As Integer = 0 To N
+            MAX_RPM = Math.Max(MAX_RPM, Test_RPM(i))
+            MIN_RPM = Math.Min(MIN_RPM, Test_RPM(i))
+        Next
+        If MAX_RPM <= MIN_RPM Then Exit Sub
+        Dim pts(N) As PointF
+        For i As Integer = 0 To N
+            pts(i) = New PointF(T_VGraphData(0, i).풍량 * ScaleX, (Test_RPM(i) - MIN_RPM) / (MAX_RPM - MIN_RPM) * pbGraph.Height * 0.4)
+        Next
+        DrawCurve(pts, New Pen(Color.Blue), graphic, Print_Mode, GX, GY, OrgX, 4, 1)
+    End Sub
+
 End Class
 End Namespace
