@@ -196,7 +196,7 @@ Partial Public Class frm_QA_시험성적서_실테스트
         RESULTINFO.cbUnitPrint = 0
     End Sub
 
-    Private Sub pbGraph_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub pbGraph_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbGraph.Resize
         DrawGraph_ALL(0)
     End Sub
 

@@ -82,7 +82,7 @@ ErrPart:
 
     End Sub
 
-    Private Sub TestNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TestNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestNo.TextChanged
         If TestNo.Text = "" Then
             Me.Text = "테스트 성적서"
         Else
@@ -90,7 +90,7 @@ ErrPart:
         End If
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         On Error GoTo ErrPart
         PROJECT_OPEN_PROCESS()
         SAVE_Test_CURVE()

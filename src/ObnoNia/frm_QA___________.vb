@@ -139,7 +139,7 @@ L1:
 
     End Function
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Project_Open()
     End Sub
     Function Get_Project_No() As String
@@ -318,7 +318,7 @@ L0:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Project_Save()
     End Sub
 
@@ -390,7 +390,7 @@ L0:
     End Sub
 
 
-    Private Sub CB_TEMP_SELECT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CB_TEMP_SELECT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_TEMP_SELECT.CheckedChanged
 
         If CB_TEMP_SELECT.Checked = True Then
             ' The label uses the same field as Set_Temp.
