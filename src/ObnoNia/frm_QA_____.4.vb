@@ -336,11 +336,11 @@ ERROR_PROCESS:
 
     End Sub
 
-    Private Sub BT_추가등록_감사결과Click(sender As System.Object, e As System.EventArgs) Handles BT_추가등록_체크리스트.Click, BT_추가등록_감사결과.Click
+    Private Sub BT_추가등록_감사결과Click(sender As System.Object, e As System.EventArgs) Handles BT_추가등록_감사결과.Click
         SAVE_감사결과(True)
     End Sub
 
-    Private Sub BT_등록_감사결과Click(sender As System.Object, e As System.EventArgs) Handles BT_등록_체크리스트.Click, BT_수정등록_감사결과.Click
+    Private Sub BT_등록_감사결과Click(sender As System.Object, e As System.EventArgs) Handles BT_수정등록_감사결과.Click
         SAVE_감사결과()
     End Sub
 

@@ -187,7 +187,7 @@ ERR_RTN:
     ''' <summary>
     ''' Both print buttons produce the same result report.
     ''' </summary>
-    Private Sub BT_감사결과출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_감사체크리스트출력.Click, BT_감사결과출력.Click
+    Private Sub BT_감사결과출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_감사결과출력.Click
         On Error GoTo ERR_RTN
 
         Dim N As Integer

@@ -140,9 +140,9 @@ Partial Class frm_QA_고객불만관리
         DataGridView.DataSource = MAIN_TABLE
     End Sub
 
-    Private Sub DataGridView_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView.CellClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim ROW As DataRow = CType(DataGridView.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+    Private Sub DataGridView_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView.SelectionChanged
+        If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.DataBoundItem Is Nothing Then Exit Sub
+        Dim ROW As DataRow = CType(DataGridView.CurrentRow.DataBoundItem, DataRowView).Row
         For Each 이름 As String In 필드목록
             Dim C As Control = 필드컨트롤(이름)
             Dim 값 As Object = ROW(이름)
