@@ -306,10 +306,10 @@ L0:
             cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
             record = cmd.ExecuteNonQuery
         Next
+        ' The number is shown only after every statement succeeded; SAVE_Test_CURVE reads it.
+        TestNo.Text = Jcom_No
         SAVE_Test_CURVE()
         MsgBox("정상적으로 저장되었습니다.")
-        ' The number is shown only after every statement succeeded.
-        TestNo.Text = Jcom_No
 L0:
         If Err.Number Then
             MsgBox("[에러]" & vbCrLf & SQL & "]" & vbCrLf & "혹시 네트웍이 끊어졌을지도 모르니 다시 시도하세요.", MsgBoxStyle.OkOnly, "저장오류")
