@@ -312,6 +312,10 @@ ERROR_PROCESS:
         TB유상처리주문번호.Text = Frm_gc검색.주문번호(True)
     End Sub
 
+    Private Sub BT엑셀로_Click(sender As Object, e As EventArgs) Handles BT엑셀로.Click
+        엑셀출력_GRID(Me.Text, DataGridView, Nothing)
+    End Sub
+
     Private Sub AddKeyUpEvent(Parent As Control)
         For Each Item As Control In Parent.Controls
             If Item.Controls.Count > 0 Then
