@@ -97,6 +97,7 @@ Partial Class frm_QA_고객불만관리
         "자재비", "운행거리", "유류비용", "유류대", "통행료", "숙박비", "식대", "인건비", "외주비", "총금액", "처리완료", "처리완료시작일", "처리완료일"}
 
     Function 필드컨트롤(ByVal 이름 As String) As Control
+        If 이름 = "" Then Return Nothing
         Dim C() As Control = Me.Controls.Find("TB" & 이름, True)
         If C.Length = 0 Then C = Me.Controls.Find(이름, True)
         If C.Length = 0 Then Return Nothing

@@ -9,3 +9,5 @@ CREATE TABLE IF NOT EXISTS [고객불만_T] (
   [기타처리내용] TEXT, [문제점발생요인] TEXT, [고객의소리] TEXT, [예방조치] TEXT, [유상처리주문번호] TEXT,
   [자재비] TEXT, [운행거리] TEXT, [유류비용] TEXT, [유류대] TEXT, [통행료] TEXT, [숙박비] TEXT, [식대] TEXT, [인건비] TEXT, [외주비] TEXT, [총금액] TEXT,
   [처리완료] INTEGER, [처리완료시작일] TEXT, [처리완료일] TEXT);
+-- read by frm_QA_고객불만관리 (bearing lists); other parts add their columns
+CREATE TABLE IF NOT EXISTS [Bearing] ([Number] TEXT);
