@@ -127,6 +127,15 @@ Partial Class frm_QA_시험성적서_실테스트
         Me.Button3 = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
+        'SplitContainer1: sized first, so the graph docked in Panel2 never gets an empty size
+        '
+        Me.SplitContainer1.Location = New System.Drawing.Point(0, 40)
+        Me.SplitContainer1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SplitContainer1.Name = "SplitContainer1"
+        Me.SplitContainer1.Size = New System.Drawing.Size(1400, 800)
+        Me.SplitContainer1.SplitterDistance = 710
+        Me.SplitContainer1.Panel1.AutoScroll = True
+        '
         'Buttons
         '
         Dim 단추() As Button = {Me.Button5, Me.Button2, Me.BTN_추가, Me.BTN_수정등록, Me.BTN_DELETE, Me.BTN_입력화면정리, Me.BTN_커브보기, Me.BTN_사양점출력, Me.BTN_검사서인쇄, Me.Button7, Me.Button3}
@@ -231,15 +240,6 @@ Partial Class frm_QA_시험성적서_실테스트
         Me.SplitContainer1.Panel2.Controls.Add(Me.pbGraph)
         Me.SplitContainer1.Panel2.Controls.Add(Me.pbGraph2)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lvModel)
-        '
-        'SplitContainer1
-        '
-        Me.SplitContainer1.Location = New System.Drawing.Point(0, 40)
-        Me.SplitContainer1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SplitContainer1.Name = "SplitContainer1"
-        Me.SplitContainer1.Size = New System.Drawing.Size(1400, 800)
-        Me.SplitContainer1.SplitterDistance = 710
-        Me.SplitContainer1.Panel1.AutoScroll = True
         '
         'frm_QA_시험성적서_실테스트
         '
