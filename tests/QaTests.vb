@@ -7,6 +7,7 @@ Public Class QaTests
 
     Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "qa_" & Guid.NewGuid().ToString("N"))
     Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
 
     Public Sub New()
         IO.Directory.CreateDirectory(Folder)
@@ -18,8 +19,8 @@ Public Class QaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            F.Close()
+        For Each F As Form In Opened
+            F.Dispose()
         Next
     End Sub
 
@@ -40,7 +41,8 @@ Public Class QaTests
         Return T
     End Function
 
-    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
         F.Show()
         Application.DoEvents()
         Return F
@@ -204,12 +206,12 @@ Public Class QaTests
         Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM [Test_Fan_Data] WHERE [Project_No] = ?", No).Rows.Count)
         Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM [Test_CURVE] WHERE [Project_No] = ?", No).Rows.Count)
 
-        Dim Opened = Shown(New frm_QA_시험성적서_실테스트)
-        Opened.TestNo.Text = No
-        Opened.PROJECT_OPEN_PROCESS()
-        Assert.Equal("가나상사", Opened.Project(0).Text)
-        Assert.Equal(3, Opened.EFF_TYPE.SelectedIndex)
-        Assert.Equal("383.41", Opened.lvModel.Items(0).SubItems(0).Text)
+        Dim Reopened = Shown(New frm_QA_시험성적서_실테스트)
+        Reopened.TestNo.Text = No
+        Reopened.PROJECT_OPEN_PROCESS()
+        Assert.Equal("가나상사", Reopened.Project(0).Text)
+        Assert.Equal(3, Reopened.EFF_TYPE.SelectedIndex)
+        Assert.Equal("383.41", Reopened.lvModel.Items(0).SubItems(0).Text)
     End Sub
 
 End Class
