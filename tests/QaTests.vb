@@ -31,14 +31,38 @@ Public Class QaTests
         Next
     End Sub
 
-    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
         For Each V As Object In Values
-            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
         Next
         Dim T As New DataTable
-        Adapter.Fill(T)
+        T.Load(CMD.ExecuteReader())
         Return T
+    End Function
+
+    ' Brings up the tab pages a control sits on, as a user does before typing into it or clicking it.
+    Private Shared Sub Reveal(ByVal C As Control)
+        Do While C IsNot Nothing
+            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
+            C = C.Parent
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Press(ByVal B As Button)
+        Reveal(B)
+        B.PerformClick()
+    End Sub
+
+    ' An input box of the live test form, by the name its designer gives it (FAN_08, 측정값_01, ...).
+    Private Shared Function Box(ByVal F As Form, ByVal Name As String) As TextBox
+        Return F.Controls.Find(Name, True)(0)
     End Function
 
     Private Function Shown(Of T As Form)(ByVal F As T) As T
@@ -62,7 +86,7 @@ Public Class QaTests
         Assert.Equal("20000", ChildWin.TB유류대.Text)
         Assert.Equal("38,000", ChildWin.총금액.Text)
 
-        ChildWin.TB_DB_SAVE.PerformClick()
+        Press(ChildWin.TB_DB_SAVE)
         Dim T = Rows(CNN(), "SELECT [유상], [유류대], [총금액], [거래처] FROM [고객불만_T] WHERE [접수번호] = ?", ChildWin.TB접수번호.Text)
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(1L, CLng(T.Rows(0)("유상")))
@@ -75,33 +99,34 @@ Public Class QaTests
         ChildWin.TB거래처.Text = "다라상사"
         ChildWin.TB현장명.Text = "현장B"
         ChildWin.TB고객불만내용.Text = "소음"
-        ChildWin.TB_DB_SAVE.PerformClick()
+        Press(ChildWin.TB_DB_SAVE)
         Dim 접수번호 = ChildWin.TB접수번호.Text
 
-        ChildWin.화면정리btn.PerformClick()
+        Press(ChildWin.화면정리btn)
         Assert.Equal("", ChildWin.TB현장명.Text)
         ChildWin.TB현장명검색.Text = "현장B"
-        ChildWin.bt검색.PerformClick()
+        Press(ChildWin.bt검색)
         Assert.Equal(1, ChildWin.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         Assert.Equal(접수번호, ChildWin.TB접수번호.Text)
         Assert.Equal("소음", ChildWin.TB고객불만내용.Text)
 
         ChildWin.TB고객불만내용.Text = "진동"
-        ChildWin.TB_DB_SAVE.PerformClick()
+        Press(ChildWin.TB_DB_SAVE)
         Assert.Equal("진동", Rows(CNN(), "SELECT [고객불만내용] FROM [고객불만_T] WHERE [접수번호] = ?", 접수번호).Rows(0)(0))
         Assert.Equal(1, Rows(CNN(), "SELECT * FROM [고객불만_T]").Rows.Count)
 
-        ChildWin.삭제_btn.PerformClick()
+        Press(ChildWin.삭제_btn)
         Assert.Equal(0, Rows(CNN(), "SELECT * FROM [고객불만_T]").Rows.Count)
     End Sub
 
     <Fact> Public Sub AuditChecklistIsAddedWithoutAnAuditResult()
         Dim ChildWin = Shown(New frm_QA_내부감사)
+        Reveal(ChildWin.BT_추가등록_체크리스트)
         ChildWin.감사체크리스트_년도.Text = "2026"
         ChildWin.체크리스트_대상부서.Text = "생산팀"
         ChildWin.체크리스트_감사원.Text = "홍길동"
-        ChildWin.BT_추가등록_체크리스트.PerformClick()
+        Press(ChildWin.BT_추가등록_체크리스트)
         Dim T = Rows(PROJECT_CNN(), "SELECT [페이지], [대상부서] FROM [_QA_내부감사_체크리스트_MASTER_T] WHERE [년도] = '2026'")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("생산팀", T.Rows(0)("대상부서"))
@@ -113,7 +138,7 @@ Public Class QaTests
         ChildWin.TB_오류현황.Text = "도면 치수 오류"
         ChildWin.TB_인건비.Text = "1,500"
         ChildWin.TB_자재비.Text = "2,000"
-        ChildWin.btADD.PerformClick()
+        Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [ERROR_TEXT], [ERROR_COST_MAN], [ERROR_COST_MATERIAL] FROM [_J_QA_ERROR_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(1500.0, CDbl(T.Rows(0)("ERROR_COST_MAN")))
@@ -121,15 +146,14 @@ Public Class QaTests
     End Sub
 
     <Fact> Public Sub InspectionScheduleIsWrittenToTheOrder()
-        Dim CMD As New OleDb.OleDbCommand("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명]) VALUES ('2612001', '가나상사', '현장C')", PROJECT_CNN())
-        CMD.ExecuteNonQuery()
+        Rows(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명]) VALUES ('2612001', '가나상사', '현장C')")
         Dim ChildWin = Shown(New frm_QA_검수일정등록)
         ChildWin.TB주문서번호검색.Text = "2612001"
-        ChildWin.bt검색.PerformClick()
+        Press(ChildWin.bt검색)
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         ChildWin.TB검사업체.Text = "검사소"
         ChildWin.TB검사일.Text = "2026-12-20"
-        ChildWin.DB등록.PerformClick()
+        Press(ChildWin.DB등록)
         Dim T = Rows(PROJECT_CNN(), "SELECT [검사업체], [검사일] FROM [주문서] WHERE [주문서번호] = '2612001'")
         Assert.Equal("검사소", T.Rows(0)("검사업체"))
         Assert.Equal("2026-12-20", T.Rows(0)("검사일"))
@@ -139,7 +163,7 @@ Public Class QaTests
         Dim ChildWin = Shown(New frm_QA_연구소과제관리)
         ChildWin.과제명.Text = "저소음 날개"
         ChildWin.진행율.Text = "40"
-        ChildWin.btADD.PerformClick()
+        Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [관리번호], [과제명] FROM [_QA_RND_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(ChildWin.관리번호.Text, T.Rows(0)("관리번호"))
@@ -148,7 +172,7 @@ Public Class QaTests
     <Fact> Public Sub TestReportShipmentGetsTheMonthsFirstNumber()
         Dim ChildWin = Shown(New frm_QA_성적서출하대장)
         ChildWin.TB_납품처.Text = "가나상사"
-        ChildWin.btADD.PerformClick()
+        Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [성적서번호], [납품처] FROM [_QA_성적서관리_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(Format(Now, "yyyyMM") & "001", T.Rows(0)("성적서번호"))
@@ -158,24 +182,26 @@ Public Class QaTests
         Dim ChildWin = Shown(New frm_QA_부적합보고서관리)
         ChildWin.품명.Text = "SIROCCO #3"
         ChildWin.부적합발생_수리.Checked = True
-        ChildWin.btADD.PerformClick()
+        Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [부적합번호], [품명], [부적합발생_구분] FROM [_QA_부적합보고서_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("수리", T.Rows(0)("부적합발생_구분"))
 
+        Reveal(ChildWin.btADD_시정조치)
         ChildWin.시정_부적합번호.Text = T.Rows(0)("부적합번호")
         ChildWin.제목.Text = "용접 불량"
-        ChildWin.btADD_시정조치.PerformClick()
+        Press(ChildWin.btADD_시정조치)
         Dim A = Rows(PROJECT_CNN(), "SELECT [부적합번호], [제목] FROM [_QA_시정조치_T]")
         Assert.Equal(1, A.Rows.Count)
         Assert.Equal(T.Rows(0)("부적합번호"), A.Rows(0)("부적합번호"))
     End Sub
 
     <Fact> Public Sub CertificateIsRegistered()
-        Dim ChildWin = Shown(New frm_QA_인증서관리대장)
+        _FAN_INFO_REC_INIT()
+        Dim ChildWin = Shown(New _ObnoNia.frm_QA_인증서관리대장)
         ChildWin.CB_LICENCE_TYPE.Text = "AMCA"
         ChildWin.TB_LICENCE_NO.Text = "L-100"
-        ChildWin.btADD.PerformClick()
+        Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [LICENCE_TYPE], [LICENCE_NO], [UPLOAD] FROM [QA_LICENCE_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("L-100", T.Rows(0)("LICENCE_NO"))
@@ -183,24 +209,24 @@ Public Class QaTests
 
     <Fact> Public Sub LiveTestPointsAreCalculatedSavedAndOpened()
         Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
-        ChildWin.Project(0).Text = "가나상사"
-        ChildWin.Fan(8).Text = "1.2"
-        ChildWin.Fan(11).Text = "0.5"
-        ChildWin.Fan(12).Text = "20"
-        ChildWin.Fan(20).Text = "20"
+        Box(ChildWin, "PROJECT_00").Text = "가나상사"
+        Box(ChildWin, "FAN_08").Text = "1.2"
+        Box(ChildWin, "FAN_11").Text = "0.5"
+        Box(ChildWin, "FAN_12").Text = "20"
+        Box(ChildWin, "FAN_20").Text = "20"
         ChildWin.EFF_TYPE.SelectedIndex = 3
         For Each P As String() In {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}}
-            ChildWin.Pressure(1).Text = P(0)
-            ChildWin.Pressure(4).Text = P(1)
-            ChildWin.Pressure(7).Text = P(2)
-            ChildWin.BTN_추가.PerformClick()
+            Box(ChildWin, "측정값_01").Text = P(0)
+            Box(ChildWin, "측정값_04").Text = P(1)
+            Box(ChildWin, "측정값_07").Text = P(2)
+            Press(ChildWin.BTN_추가)
         Next
         Assert.Equal(3, ChildWin.lvModel.Items.Count)
         ' 60 x 0.5 x sqrt(2 x 9.8 / 1.2) x sqrt(10) = 383.4 CMM; SHP x 0.95 = 4.75 kW
         Assert.Equal("383.41", ChildWin.lvModel.Items(0).SubItems(0).Text)
         Assert.Equal("4.75", ChildWin.lvModel.Items(0).SubItems(55).Text)
 
-        ChildWin.Button2.PerformClick()
+        Press(ChildWin.Button2)
         Dim No = ChildWin.TestNo.Text
         Assert.Equal(Format(Now, "yyyyMMdd") & "01", No)
         Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM [Test_Fan_Data] WHERE [Project_No] = ?", No).Rows.Count)
@@ -209,7 +235,7 @@ Public Class QaTests
         Dim Reopened = Shown(New frm_QA_시험성적서_실테스트)
         Reopened.TestNo.Text = No
         Reopened.PROJECT_OPEN_PROCESS()
-        Assert.Equal("가나상사", Reopened.Project(0).Text)
+        Assert.Equal("가나상사", Box(Reopened, "PROJECT_00").Text)
         Assert.Equal(3, Reopened.EFF_TYPE.SelectedIndex)
         Assert.Equal("383.41", Reopened.lvModel.Items(0).SubItems(0).Text)
     End Sub

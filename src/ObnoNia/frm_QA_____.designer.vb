@@ -272,7 +272,7 @@ Partial Class frm_QA_내부감사
         '
         Me.DataGridView감사년도.AllowUserToResizeColumns = False
         Me.DataGridView감사년도.AllowUserToResizeRows = False
-        Me.DataGridView감사년도.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
+        ' DataGridView감사년도 keeps AutoSizeColumnsMode None: Mono's grid cannot bind a table into an editable grid that sizes its columns.
         Me.DataGridView감사년도.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.DataGridView감사년도.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView감사년도.Dock = System.Windows.Forms.DockStyle.Fill
@@ -419,7 +419,7 @@ Partial Class frm_QA_내부감사
         '
         Me.DataGridView감사체크리스트_LIST.AllowUserToResizeColumns = False
         Me.DataGridView감사체크리스트_LIST.AllowUserToResizeRows = False
-        Me.DataGridView감사체크리스트_LIST.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
+        ' DataGridView감사체크리스트_LIST keeps AutoSizeColumnsMode None: Mono's grid cannot bind a table into an editable grid that sizes its columns.
         Me.DataGridView감사체크리스트_LIST.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.DataGridView감사체크리스트_LIST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView감사체크리스트_LIST.Dock = System.Windows.Forms.DockStyle.Fill
@@ -745,7 +745,7 @@ Partial Class frm_QA_내부감사
         '
         Me.DataGridView감사결과_LIST.AllowUserToResizeColumns = False
         Me.DataGridView감사결과_LIST.AllowUserToResizeRows = False
-        Me.DataGridView감사결과_LIST.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
+        ' DataGridView감사결과_LIST keeps AutoSizeColumnsMode None: Mono's grid cannot bind a table into an editable grid that sizes its columns.
         Me.DataGridView감사결과_LIST.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.DataGridView감사결과_LIST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView감사결과_LIST.Dock = System.Windows.Forms.DockStyle.Fill

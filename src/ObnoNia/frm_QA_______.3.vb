@@ -274,11 +274,14 @@ ERROR_PROCESS:
     End Sub
 
     ' 유류대 = 운행거리(km) x Km당 가격, 총금액 = 자재비 + 유류대 + 통행료 + 숙박비 + 식대 + 인건비 + 외주비
+    ' (computed once the form is up: the designer sets these boxes before all of them exist)
     Private Sub TB운행거리_TextChanged(sender As Object, e As EventArgs) Handles TB운행거리.TextChanged, TB유류비용.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         TB유류대.Text = Val(TB운행거리.Text.Replace(",", "")) * Val(TB유류비용.Text.Replace(",", ""))
     End Sub
 
     Private Sub TB비용_TextChanged(sender As Object, e As EventArgs) Handles TB자재비.TextChanged, TB유류대.TextChanged, TB통행료.TextChanged, TB숙박비.TextChanged, TB식대.TextChanged, TB인건비.TextChanged, TB외주비.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Dim 합계 As Double = 0
         For Each 이름 As String In New String() {"자재비", "유류대", "통행료", "숙박비", "식대", "인건비", "외주비"}
             합계 = 합계 + Val(필드컨트롤(이름).Text.Replace(",", ""))
@@ -287,7 +290,7 @@ ERROR_PROCESS:
         SUM_운행거리 = Val(TB운행거리.Text.Replace(",", ""))
         For RD As Integer = 0 To 유무상구분코드.GetUpperBound(0)
             Dim C As Control = 필드컨트롤(IIf(유무상구분코드(RD) = "운행거리", "유류대", 유무상구분코드(RD) & ""))
-            SUM_GROUP(RD) = IIf(C Is Nothing, 0, Val(C.Text.Replace(",", "")))
+            SUM_GROUP(RD) = If(C Is Nothing, 0, Val(C.Text.Replace(",", "")))
         Next
     End Sub
 

@@ -990,7 +990,7 @@ Partial Class frm_QA_부적합보고서관리
         'DataGridView시정조치_LIST
         '
         Me.DataGridView시정조치_LIST.AllowUserToOrderColumns = True
-        Me.DataGridView시정조치_LIST.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
+        ' DataGridView시정조치_LIST keeps AutoSizeColumnsMode None: Mono's grid cannot bind a table into an editable grid that sizes its columns.
         Me.DataGridView시정조치_LIST.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.DataGridView시정조치_LIST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView시정조치_LIST.Dock = System.Windows.Forms.DockStyle.Fill

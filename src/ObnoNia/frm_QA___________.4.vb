@@ -41,7 +41,7 @@ L0:
             T_KW(i + 15) = T_KW(i) * 환산
             For Each k As Integer In New Integer() {i, i + 15}
                 T_AIR_KW_S(k) = T_CMM(k) * T_mmAq_S(k) / 6120
-                T_EFF_S(k) = IIf(T_KW(k) = 0, 0, T_AIR_KW_S(k) / IIf(T_KW(k) = 0, 1, T_KW(k)) * 100)
+                T_EFF_S(k) = If(T_KW(k) = 0, 0, T_AIR_KW_S(k) / T_KW(k) * 100)
             Next
             T_RPM(i) = GET_LIST(i, "RPM")
             T_AMP(i) = GET_LIST(i, "전류평균")
