@@ -97,6 +97,7 @@ Partial Class frm_QA_고객불만관리
         "자재비", "운행거리", "유류비용", "유류대", "통행료", "숙박비", "식대", "인건비", "외주비", "총금액", "처리완료", "처리완료시작일", "처리완료일"}
 
     Function 필드컨트롤(ByVal 이름 As String) As Control
+        If 이름 = "" Then Return Nothing
         Dim C() As Control = Me.Controls.Find("TB" & 이름, True)
         If C.Length = 0 Then C = Me.Controls.Find(이름, True)
         If C.Length = 0 Then Return Nothing
@@ -140,9 +141,9 @@ Partial Class frm_QA_고객불만관리
         DataGridView.DataSource = MAIN_TABLE
     End Sub
 
-    Private Sub DataGridView_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView.CellClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim ROW As DataRow = CType(DataGridView.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+    Private Sub DataGridView_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView.SelectionChanged
+        If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.DataBoundItem Is Nothing Then Exit Sub
+        Dim ROW As DataRow = CType(DataGridView.CurrentRow.DataBoundItem, DataRowView).Row
         For Each 이름 As String In 필드목록
             Dim C As Control = 필드컨트롤(이름)
             Dim 값 As Object = ROW(이름)
@@ -273,11 +274,14 @@ ERROR_PROCESS:
     End Sub
 
     ' 유류대 = 운행거리(km) x Km당 가격, 총금액 = 자재비 + 유류대 + 통행료 + 숙박비 + 식대 + 인건비 + 외주비
+    ' (computed once the form is up: the designer sets these boxes before all of them exist)
     Private Sub TB운행거리_TextChanged(sender As Object, e As EventArgs) Handles TB운행거리.TextChanged, TB유류비용.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         TB유류대.Text = Val(TB운행거리.Text.Replace(",", "")) * Val(TB유류비용.Text.Replace(",", ""))
     End Sub
 
     Private Sub TB비용_TextChanged(sender As Object, e As EventArgs) Handles TB자재비.TextChanged, TB유류대.TextChanged, TB통행료.TextChanged, TB숙박비.TextChanged, TB식대.TextChanged, TB인건비.TextChanged, TB외주비.TextChanged
+        If Not IsHandleCreated Then Exit Sub
         Dim 합계 As Double = 0
         For Each 이름 As String In New String() {"자재비", "유류대", "통행료", "숙박비", "식대", "인건비", "외주비"}
             합계 = 합계 + Val(필드컨트롤(이름).Text.Replace(",", ""))
@@ -286,7 +290,7 @@ ERROR_PROCESS:
         SUM_운행거리 = Val(TB운행거리.Text.Replace(",", ""))
         For RD As Integer = 0 To 유무상구분코드.GetUpperBound(0)
             Dim C As Control = 필드컨트롤(IIf(유무상구분코드(RD) = "운행거리", "유류대", 유무상구분코드(RD) & ""))
-            SUM_GROUP(RD) = IIf(C Is Nothing, 0, Val(C.Text.Replace(",", "")))
+            SUM_GROUP(RD) = If(C Is Nothing, 0, Val(C.Text.Replace(",", "")))
         Next
     End Sub
 
@@ -310,6 +314,10 @@ ERROR_PROCESS:
         Frm_gc검색.Cb발주처_검색.Text = TB거래처.Text
         Frm_gc검색.ShowDialog()
         TB유상처리주문번호.Text = Frm_gc검색.주문번호(True)
+    End Sub
+
+    Private Sub BT엑셀로_Click(sender As Object, e As EventArgs) Handles BT엑셀로.Click
+        엑셀출력_GRID(Me.Text, DataGridView, Nothing)
     End Sub
 
     Private Sub AddKeyUpEvent(Parent As Control)
