@@ -224,5 +224,61 @@ Partial Public Class frm_DE_NS_DESIGN
     End Sub
 
 
+
+    Private Sub frm_DE_NS_DESIGN_Load(sender As Object, e As EventArgs) Handles Me.Load
+        LOAD_거래처(Cb거래처_검색, True, False)
+        LOAD_거래처(거래처, True, False)
+        작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
+        ING_CALCULATION = False
+        DATA_DISP()
+    End Sub
+
+    Private Sub bt검색_Click(sender As Object, e As EventArgs) Handles bt검색.Click
+        DATA_DISP()
+    End Sub
+
+    Private Sub Cb거래처_검색_KeyUp(sender As Object, e As KeyEventArgs) Handles Cb거래처_검색.KeyUp, TB견적서번호검색.KeyUp, TB현장명검색.KeyUp
+        If e.KeyCode = Keys.Enter Then DATA_DISP()
+    End Sub
+
+    Private Sub BT신규등록_Click(sender As Object, e As EventArgs) Handles BT신규등록.Click
+        If 거래처.Text = "" Or 현장명.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            거래처.Focus()
+            Exit Sub
+        End If
+        _추가등록()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the design sheets of _NS_DESIGN_T that match the customer, sheet number, site and
+    ''' author boxes, joined by AND or OR, newest first, and shows the first one.
+    ''' </summary>
+    Public Sub DATA_DISP()
+        SEARCHING = True
+        Dim AND_OR As String = IIf(cbAND검색.Checked, " and ", " or ")
+        Dim WHERE_CDN As String = ""
+        Dim 값 As New List(Of String)
+        Dim 조건() As Object = {Cb거래처_검색.Text, "[거래처]", TB견적서번호검색.Text, "[설계서번호]", TB현장명검색.Text, "[현장명]", TB작성자_검색.Text, "[작성자]"}
+        For i As Integer = 0 To 조건.GetUpperBound(0) Step 2
+            If 조건(i) = "" Then Continue For
+            If WHERE_CDN <> "" Then WHERE_CDN = WHERE_CDN & AND_OR
+            WHERE_CDN = WHERE_CDN & 조건(i + 1) & " like ? "
+            값.Add("%" & 조건(i) & "%")
+        Next
+        If WHERE_CDN <> "" Then WHERE_CDN = " WHERE " & WHERE_CDN
+        Dim CMD As New OleDbCommand(SELECT_STR & WHERE_CDN & " ORDER BY [설계서번호] DESC", PROJECT_CNN)
+        For Each V As String In 값
+            CMD.Parameters.AddWithValue("?", V)
+        Next
+        정보목록_table = New DataTable
+        정보목록_table.Locale = CultureInfo.InvariantCulture
+        Dim ADP As New OleDbDataAdapter(CMD)
+        ADP.Fill(정보목록_table)
+        DataGridView.DataSource = 정보목록_table
+        SEARCHING = False
+        If DataGridView.RowCount > 0 Then DataGridView_SelectionChanged(Nothing, Nothing)
+    End Sub
+
 End Class
 End Namespace

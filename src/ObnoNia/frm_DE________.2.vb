@@ -286,7 +286,7 @@ ERROR_PROCESS:
         첨부화일_FILE_NAME = 첨부화일_PATH & Me.LB_첨부화일.Text
         ' Items marked "New File =>" take their full path from 첨부화일_FILE_NAME_ADD, indexed by the
         ' number the item text starts with (Val reads only the leading digits).
-        If Me.LB_첨부화일.Text.Contains("New File =>") Then 첨부화일_FILE_NAME = 첨부화일_FILE_NAME_ADD(CInt(Val(Me.LB_첨부화일.Text)))
+        If Me.LB_첨부화일.Text.Contains("New File =>") Then 첨부화일_FILE_NAME = 첨부화일_FILE_NAME_ADD(CInt(Val(Me.LB_첨부화일.Text)) - 1)
         Process.Start(첨부화일_FILE_NAME)
     End Sub
 
@@ -299,5 +299,184 @@ ERROR_PROCESS:
             Process.Start(첨부화일_FILE_NAME)
         Next
     End Sub
+
+    ''' <summary>
+    ''' Fills the lists and the register; opened from a quotation (CONNECT 2) it starts a new
+    ''' request with that quotation's number, customer, contact, author and site.
+    ''' </summary>
+    Private Sub frm_DE_기술의뢰서관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        LOAD_사내담당자(CB작성자, True, _담당자구분.영업담당)
+        LOAD_사내담당자(TB담당자, True, _담당자구분.기술담당)
+        LOAD_거래처(Cb발주처, True, False)
+        LOAD_거래처(Cb원청사, True, False)
+        TB작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
+        TB요청일자.Text = TB작성일자.Text
+        My_UPLOAD_FILE = New MyUPLOAD_FILE_OCX(UploadPannel, "기술의뢰서", TB접수번호, Nothing, "")
+        If CONNECT = 2 Then
+            TB견적서번호.Text = CONNECT_번호검색
+            Cb발주처.Text = CONNECT_거래처
+            Cb원청사.Text = CONNECT_거래처
+            CB고객명.Text = CONNECT_고객담당자
+            CB작성자.Text = CONNECT_작성자
+            TB현장명.Text = CONNECT_현장명
+            TB첨부서류.Text = CONNECT_견적자동생성
+        End If
+        정보목록_table = New DataTable
+        정보목록_table.Locale = System.Globalization.CultureInfo.InvariantCulture
+        Dim ADP As New OleDbDataAdapter(SELECT_STR & " ORDER BY 접수번호 DESC, REVISION DESC", PROJECT_CNN())
+        ADP.Fill(정보목록_table)
+        DataGridView.DataSource = 정보목록_table
+    End Sub
+
+    Private Sub BT_OPEN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_OPEN.Click
+        If Not 기술의뢰서_OPEN() Then MsgBox("검색 또는 등록후 다시실행하세요")
+    End Sub
+
+    ''' <summary>Opens the quotation management on the request's quotation number.</summary>
+    Private Sub BT_견적서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_견적서열기.Click
+        If TB견적서번호.Text = "" Then Exit Sub
+        Dim F As New frm_SA_견적서관리
+        F.CONNECT = 1
+        F.CONNECT_번호검색 = TB견적서번호.Text
+        F.Show()
+    End Sub
+
+    ''' <summary>Opens the order management on the request's order number.</summary>
+    Private Sub BT_주문서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_주문서열기.Click
+        If TB_주문서번호.Text = "" Then Exit Sub
+        Dim FORM As New frm_SA_주문서관리
+        FORM.PRE_SQL_EXCUTE(TB_주문서번호.Text)
+        FORM.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Asks for automatic drawing generation of the quotation's lines ([자동생성] = 1 in
+    ''' [견적서관리_자동검색_T]); a number "no-rev" names the revision.
+    ''' </summary>
+    Private Sub BT_자동생성요청_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_자동생성요청.Click
+        If TB견적서번호.Text = "" Then MsgBox("견적서번호를 등록하세요.") : Exit Sub
+        Dim 번호() As String = TB견적서번호.Text.Split("-")
+        Dim CMD As New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1 WHERE [견적서번호] = ? AND [Revision] = ?", CNN())
+        CMD.Parameters.AddWithValue("@견적서번호", 번호(0))
+        CMD.Parameters.AddWithValue("@Revision", IIf(번호.Length > 1, 번호(번호.Length - 1), ""))
+        If CMD.ExecuteNonQuery() = 0 Then
+            MsgBox("자동검색이 저장된 견적서가 아닙니다.")
+        Else
+            자동생성여부.Text = "자동생성요청"
+            MsgBox("도면 자동생성을 요청하였습니다.")
+        End If
+    End Sub
+
+    Function 첨부폴더() As String
+        Return App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & Me.TB_REVISION.Text
+    End Function
+
+    Private Sub BT_첨부폴더_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_첨부폴더.Click
+        If TB접수번호.Text = "" Then Exit Sub
+        FileIO.FileSystem.CreateDirectory(첨부폴더())
+        Process.Start(첨부폴더())
+    End Sub
+
+    ''' <summary>
+    ''' Adds the chosen files to the list as "n New File =&gt; name" (n counting from 1); they are
+    ''' copied when the attachments are saved.
+    ''' </summary>
+    Private Sub BT_첨부화일추가_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_첨부화일추가.Click
+        OpenFileDialog1.Multiselect = True
+        If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim N As Integer = 0
+        If 첨부화일_FILE_NAME_ADD IsNot Nothing Then N = 첨부화일_FILE_NAME_ADD.Length
+        ReDim Preserve 첨부화일_FILE_NAME_ADD(N + OpenFileDialog1.FileNames.Length - 1)
+        ReDim Preserve 첨부화일_FILE_NAME_ADD_NAME(N + OpenFileDialog1.FileNames.Length - 1)
+        For Each 화일 As String In OpenFileDialog1.FileNames
+            첨부화일_FILE_NAME_ADD(N) = 화일
+            첨부화일_FILE_NAME_ADD_NAME(N) = FileIO.FileSystem.GetName(화일)
+            N = N + 1
+            LB_첨부화일.Items.Add(N & " New File => " & FileIO.FileSystem.GetName(화일))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Copies the added files into the request's folder and records each in
+    ''' [__기술의뢰서_FILE_T] under the next SEQ_NO.
+    ''' </summary>
+    Private Sub BT_첨부화일저장_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_첨부화일저장.Click
+        If TB접수번호.Text = "" Or 첨부화일_FILE_NAME_ADD Is Nothing Then Exit Sub
+        FileIO.FileSystem.CreateDirectory(첨부폴더())
+        Dim CMD As OleDbCommand
+        Dim SEQ As Integer = LB_첨부화일.Items.Count
+        For i As Integer = 0 To 첨부화일_FILE_NAME_ADD.GetUpperBound(0)
+            FileIO.FileSystem.CopyFile(첨부화일_FILE_NAME_ADD(i), 첨부폴더() & "\" & 첨부화일_FILE_NAME_ADD_NAME(i), True)
+            CMD = New OleDbCommand("INSERT INTO [__기술의뢰서_FILE_T] ([접수번호],[REVISION],[SEQ_NO],[FILE_NAME]) VALUES (?, ?, ?, ?)", PROJECT_CNN())
+            CMD.Parameters.AddWithValue("@접수번호", TB접수번호.Text)
+            CMD.Parameters.AddWithValue("@REVISION", TB_REVISION.Text)
+            CMD.Parameters.AddWithValue("@SEQ_NO", SEQ + i)
+            CMD.Parameters.AddWithValue("@FILE_NAME", 첨부화일_FILE_NAME_ADD_NAME(i))
+            CMD.ExecuteNonQuery()
+        Next
+        첨부화일_FILE_NAME_ADD = Nothing
+        첨부화일_FILE_NAME_ADD_NAME = Nothing
+        첨부화일_LOAD()
+        MsgBox("첨부화일을 저장하였습니다.")
+    End Sub
+
+    ''' <summary>
+    ''' Removes the selected attachment: a saved one loses its record and its file, an added one
+    ''' only leaves the list.
+    ''' </summary>
+    Private Sub BT_첨부화일삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_첨부화일삭제.Click
+        If LB_첨부화일.SelectedIndex < 0 Then Exit Sub
+        If MsgBox(LB_첨부화일.Text & " 화일을 삭제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        If LB_첨부화일.Text.Contains("New File =>") Then
+            LB_첨부화일.Items.RemoveAt(LB_첨부화일.SelectedIndex)
+            Exit Sub
+        End If
+        Dim CMD As New OleDbCommand("DELETE FROM [__기술의뢰서_FILE_T] WHERE [접수번호] = ? AND [REVISION] = ? AND [FILE_NAME] = ?", PROJECT_CNN())
+        CMD.Parameters.AddWithValue("@접수번호", TB접수번호.Text)
+        CMD.Parameters.AddWithValue("@REVISION", TB_REVISION.Text)
+        CMD.Parameters.AddWithValue("@FILE_NAME", LB_첨부화일.Text)
+        CMD.ExecuteNonQuery()
+        If FileIO.FileSystem.FileExists(첨부폴더() & "\" & LB_첨부화일.Text) Then FileIO.FileSystem.DeleteFile(첨부폴더() & "\" & LB_첨부화일.Text)
+        첨부화일_LOAD()
+    End Sub
+
+    ''' <summary>Lists the saved attachments of the request in SEQ_NO order.</summary>
+    Sub 첨부화일_LOAD()
+        LB_첨부화일.Items.Clear()
+        Dim CMD As New OleDbCommand("SELECT [FILE_NAME] FROM [__기술의뢰서_FILE_T] WHERE [접수번호] = ? AND [REVISION] = ? ORDER BY [SEQ_NO]", PROJECT_CNN())
+        CMD.Parameters.AddWithValue("@접수번호", TB접수번호.Text)
+        CMD.Parameters.AddWithValue("@REVISION", TB_REVISION.Text)
+        Dim DR As OleDbDataReader = CMD.ExecuteReader
+        Do While DR.Read
+            LB_첨부화일.Items.Add(DR("FILE_NAME").ToString)
+        Loop
+        DR.Close()
+    End Sub
+
+    ''' <summary>The customer's contacts fill the contact list.</summary>
+    Private Sub Cb발주처_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cb발주처.SelectedIndexChanged
+        If 발주처처리중 Then Exit Sub
+        발주처처리중 = True
+        LOAD_거래처담당자(Cb발주처.Text, CB고객명)
+        발주처처리중 = False
+    End Sub
+
+    ''' <summary>Shows the department, title, phones and mail of the prime contractor's contact.</summary>
+    Private Sub Cb고객명_원청_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cb고객명_원청.SelectedIndexChanged
+        Dim CMD As New OleDbCommand("SELECT [전화번호1], [HP], [FAX], [메일주소], [부서명], [직급] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", CNN())
+        CMD.Parameters.AddWithValue("@거래처명", Cb원청사.Text)
+        CMD.Parameters.AddWithValue("@담당자명", Cb고객명_원청.Text)
+        Dim DR As OleDbDataReader = CMD.ExecuteReader
+        If DR.Read Then
+            TB고객연락처_원청.Text = DR("전화번호1").ToString
+            TBHP_원청.Text = DR("HP").ToString
+            TBFAX_원청.Text = DR("FAX").ToString
+            TB고객이메일_원청.Text = DR("메일주소").ToString
+            TB고객부서_원청.Text = DR("부서명").ToString
+            TB직급_원청.Text = DR("직급").ToString
+        End If
+        DR.Close()
+    End Sub
+
 End Class
 End Namespace
