@@ -117,5 +117,113 @@ Partial Class frm_MA_방진계산서
         InitializeComponent()
     End Sub
 
+
+    ''' <summary>
+    ''' Lists the isolator makers and types of [ISOLATION], takes the maker, type and deflection
+    ''' handed in (EnterpriseName, Model, 변위량) and works the sheet out.
+    ''' </summary>
+    Private Sub frm_MA_방진계산서_Load(sender As Object, e As EventArgs) Handles Me.Load
+        LIST_ISOLATION(cbo_Maker, "SELECT DISTINCT 업체명 FROM [ISOLATION] ORDER BY 업체명")
+        LIST_ISOLATION(cbo_Model, "SELECT DISTINCT 방진형식 FROM [ISOLATION] ORDER BY 방진형식")
+        If txtQty.Text = "" Then txtQty.Text = "4"
+        If EnterpriseName <> "" Then cbo_Maker.Text = EnterpriseName
+        If Model <> "" Then cbo_Model.Text = Model
+        If 변위량 <> "" Then cbo_Delta1.Text = 변위량
+        Result_Init = True
+        CALCULATION()
+    End Sub
+
+    Private Sub LIST_ISOLATION(ByVal COMBO As ComboBox, ByVal SQL As String, ByVal ParamArray 값() As String)
+        Dim CMD As New OleDb.OleDbCommand(SQL, CNN())
+        For Each V As String In 값
+            CMD.Parameters.AddWithValue("?", V)
+        Next
+        Dim DR As OleDb.OleDbDataReader = CMD.ExecuteReader
+        COMBO.Items.Clear()
+        Do While DR.Read
+            COMBO.Items.Add(DR.GetValue(0).ToString)
+        Loop
+        DR.Close()
+    End Sub
+
+    ''' <summary>Maker or type chosen: the deflections of that maker's type are listed.</summary>
+    Private Sub cbo_Maker_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_Maker.SelectedIndexChanged, cbo_Model.SelectedIndexChanged
+        LIST_ISOLATION(cbo_Delta1, "SELECT DISTINCT 변위량 FROM [ISOLATION] WHERE 업체명 = ? AND 방진형식 = ? ORDER BY 변위량", cbo_Maker.Text, cbo_Model.Text)
+        If cbo_Delta1.Items.Count > 0 Then cbo_Delta1.SelectedIndex = 0 Else cbo_delta2.Items.Clear() : CALCULATION()
+    End Sub
+
+    ''' <summary>Deflection chosen: the models of that deflection are listed, the first chosen.</summary>
+    Private Sub cbo_Delta1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_Delta1.SelectedIndexChanged
+        LIST_ISOLATION(cbo_delta2, "SELECT MODEL FROM [ISOLATION] WHERE 업체명 = ? AND 방진형식 = ? AND 변위량 = ? ORDER BY 허용하중", cbo_Maker.Text, cbo_Model.Text, cbo_Delta1.Text)
+        If cbo_delta2.Items.Count > 0 Then cbo_delta2.SelectedIndex = 0 Else CALCULATION()
+    End Sub
+
+    Private Sub cbo_delta2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_delta2.SelectedIndexChanged
+        CALCULATION()
+    End Sub
+
+    Private Sub txtWeight_TextChanged(sender As Object, e As EventArgs) Handles txtBaseWeight.TextChanged, txtBktWeight.TextChanged, txtConcWeight.TextChanged, txtQty.TextChanged, txtSize1.TextChanged, txtSize2.TextChanged
+        CALCULATION()
+    End Sub
+
+    ''' <summary>
+    ''' Works the sheet out: body weight (fan and drive), base weight (base, brackets, concrete),
+    ''' total and load on each of the isolators; the chosen model's spring constant K (kg/mm)
+    ''' gives the static deflection d = load / K and the natural frequency fn = 15.76 / √d Hz;
+    ''' with the fan's forcing frequency f = rpm / 60, the transmissibility
+    ''' TR = 1 / |(f / fn)² - 1| and the isolation efficiency E = (1 - TR) × 100 %. AntiVibLoadOK
+    ''' tells whether the load stays within the model's allowed load.
+    ''' </summary>
+    Sub CALCULATION()
+        If Not Result_Init Then Exit Sub
+        Dim 허용하중 As Double = 0, K As Double = 0
+        If cbo_delta2.Text <> "" Then
+            Dim CMD As New OleDb.OleDbCommand("SELECT 허용하중, 스프링상수 FROM [ISOLATION] WHERE 업체명 = ? AND 방진형식 = ? AND MODEL = ?", CNN())
+            CMD.Parameters.AddWithValue("?", cbo_Maker.Text)
+            CMD.Parameters.AddWithValue("?", cbo_Model.Text)
+            CMD.Parameters.AddWithValue("?", cbo_delta2.Text)
+            Dim DR As OleDb.OleDbDataReader = CMD.ExecuteReader
+            If DR.Read Then
+                DATA_READ_DB(DR, "허용하중", 허용하중)
+                DATA_READ_DB(DR, "스프링상수", K)
+            End If
+            DR.Close()
+        End If
+        Weight1 = Val(Edit_Fan_Weight.Text) + Val(Edit_Drive_Weight.Text)
+        Weight2 = Val(txtBaseWeight.Text) + Val(txtBktWeight.Text) + Val(txtConcWeight.Text)
+        Weight = Weight1 + Weight2
+        Dim N As Integer = Math.Max(CInt(Val(txtQty.Text)), 1)
+        Dim 하중 As Double = Weight / N
+        lbl_BOWT.Text = Format(Weight1, "#,##0.0")
+        lbl_EIWT.Text = Format(Weight2, "#,##0.0")
+        lbl_TOWT.Text = Format(Weight, "#,##0.0")
+        lbl_n.Text = N
+        lbl_EAWT.Text = Format(하중, "#,##0.0")
+        lbl_deltaV.Text = cbo_Delta1.Text
+        lbl_MDL_F.Text = cbo_delta2.Text
+        lbl_MDL_M.Text = cbo_delta2.Text
+        lbl_K.Text = Format(K, "0.00")
+        lbl_f.Text = Format(RESULTINFO.회전수 / 60, "0.00")
+        ResultModel = cbo_delta2.Text
+        AntiVibLoadOK = 허용하중 > 0 And 하중 <= 허용하중
+        If K <= 0 Or 하중 <= 0 Then
+            lbl_d.Text = "" : lbl_fn.Text = "" : lbl_fd.Text = "" : lbl_TR.Text = "" : lbl_E.Text = ""
+            Exit Sub
+        End If
+        Dim D As Double = 하중 / K
+        Dim FN As Double = 15.76 / Math.Sqrt(D)
+        Dim RATIO As Double = (RESULTINFO.회전수 / 60) / FN
+        lbl_d.Text = Format(D, "0.00")
+        lbl_fn.Text = Format(FN, "0.00")
+        lbl_fd.Text = Format(RATIO, "0.00")
+        If Math.Abs(RATIO * RATIO - 1) < 0.000001 Then
+            lbl_TR.Text = "∞" : lbl_E.Text = ""
+        Else
+            Dim TR As Double = 1 / Math.Abs(RATIO * RATIO - 1)
+            lbl_TR.Text = Format(TR, "0.000")
+            lbl_E.Text = Format((1 - TR) * 100, "0.0")
+        End If
+    End Sub
+
 End Class
 End Namespace
