@@ -45,7 +45,7 @@ Partial Public Class frm_출고대장관리
     ''' Runs the same search the load handler uses, so the manual and automatic searches always
     ''' agree.
     ''' </summary>
-    Private Sub bt검색_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub bt검색_Click(sender As System.Object, e As System.EventArgs) Handles bt검색.Click
         출고대장검색()
     End Sub
 

@@ -34,13 +34,13 @@ Partial Public Class frm_출고대장관리
 
     End Sub
 
-    Private Sub OUTPUT_EXCELL_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OUTPUT_EXCELL_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OUTPUT_EXCELL.KeyUp
         If OUTPUT_EXCELL.Items.Count <= 0 Then Exit Sub
 
         Call OUTPUT_EXCELL_SELECT()
     End Sub
 
-    Private Sub OUTPUT_EXCELL_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OUTPUT_EXCELL_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles OUTPUT_EXCELL.MouseUp
         If OUTPUT_EXCELL.Items.Count <= 0 Then Exit Sub
 
         Call OUTPUT_EXCELL_SELECT()
