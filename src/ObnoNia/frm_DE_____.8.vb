@@ -182,10 +182,82 @@ ERR_Renamed:
         Call GRID_DISP()
     End Sub
 
-    ''' <summary>Shows the drawing of the current row in the form.</summary>
     Private Sub DataGridView_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView.SelectionChanged
         If DataGridView.CurrentRow Is Nothing Then Exit Sub
-        Call REDISP_GRID()
+        ' DB_LOAD stays False while the fields below are filled from the selected row, and is set
+        ' back to True only after the last field.
+        DB_LOAD = False
+        TB도면번호.Text = IIf(TypeOf DataGridView.Item(0, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(0, DataGridView.CurrentRow.Index).Value)
+        TB주문서번호.Text = IIf(TypeOf DataGridView.Item(1, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(1, DataGridView.CurrentRow.Index).Value)
+        TB주문일련번호.Text = IIf(TypeOf DataGridView.Item(2, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(2, DataGridView.CurrentRow.Index).Value)
+        TB거래처.Text = IIf(TypeOf DataGridView.Item(3, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(3, DataGridView.CurrentRow.Index).Value)
+        TB모델.Text = IIf(TypeOf DataGridView.Item(4, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(4, DataGridView.CurrentRow.Index).Value)
+        TB규격.Text = IIf(TypeOf DataGridView.Item(5, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(5, DataGridView.CurrentRow.Index).Value)
+        TB풍량.Text = IIf(TypeOf DataGridView.Item(6, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(6, DataGridView.CurrentRow.Index).Value)
+        TB정압.Text = IIf(TypeOf DataGridView.Item(7, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(7, DataGridView.CurrentRow.Index).Value)
+        TB온도.Text = IIf(TypeOf DataGridView.Item(8, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(8, DataGridView.CurrentRow.Index).Value)
+        TBHP.Text = IIf(TypeOf DataGridView.Item(9, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(9, DataGridView.CurrentRow.Index).Value)
+        TBP.Text = IIf(TypeOf DataGridView.Item(10, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(10, DataGridView.CurrentRow.Index).Value)
+        TBHZ.Text = IIf(TypeOf DataGridView.Item(11, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(11, DataGridView.CurrentRow.Index).Value)
+        TBVOLT.Text = IIf(TypeOf DataGridView.Item(12, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(12, DataGridView.CurrentRow.Index).Value)
+        TBRPM.Text = IIf(TypeOf DataGridView.Item(13, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(13, DataGridView.CurrentRow.Index).Value)
+        TBF_BEARING.Text = IIf(TypeOf DataGridView.Item(14, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(14, DataGridView.CurrentRow.Index).Value)
+        TBM_BEARING.Text = IIf(TypeOf DataGridView.Item(15, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(15, DataGridView.CurrentRow.Index).Value)
+        TBEQUIP.Text = IIf(TypeOf DataGridView.Item(16, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(16, DataGridView.CurrentRow.Index).Value)
+        TBPROJECT.Text = IIf(TypeOf DataGridView.Item(17, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(17, DataGridView.CurrentRow.Index).Value)
+        TBDRIVER.Text = IIf(TypeOf DataGridView.Item(18, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(18, DataGridView.CurrentRow.Index).Value)
+        TB댐퍼.Text = IIf(TypeOf DataGridView.Item(19, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(19, DataGridView.CurrentRow.Index).Value)
+        TB조인트.Text = IIf(TypeOf DataGridView.Item(20, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(20, DataGridView.CurrentRow.Index).Value)
+        TB소음기.Text = IIf(TypeOf DataGridView.Item(21, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(21, DataGridView.CurrentRow.Index).Value)
+        TBIVD.Checked = DataGridView.Item(22, DataGridView.CurrentRow.Index).Value
+        TB방진.Checked = DataGridView.Item(23, DataGridView.CurrentRow.Index).Value
+
+        TB방향.Text = IIf(TypeOf DataGridView.Item(24, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(24, DataGridView.CurrentRow.Index).Value)
+        TB비고1.Text = IIf(TypeOf DataGridView.Item(25, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(25, DataGridView.CurrentRow.Index).Value)
+        TB비고2.Text = IIf(TypeOf DataGridView.Item(26, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(26, DataGridView.CurrentRow.Index).Value)
+        TB비고3.Text = IIf(TypeOf DataGridView.Item(27, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(27, DataGridView.CurrentRow.Index).Value)
+        TB케이싱도면.Checked = DataGridView.Item(28, DataGridView.CurrentRow.Index).Value
+        TB날개도면.Checked = DataGridView.Item(29, DataGridView.CurrentRow.Index).Value
+        TB축도면.Checked = DataGridView.Item(30, DataGridView.CurrentRow.Index).Value
+        TBBOSS도면.Checked = DataGridView.Item(31, DataGridView.CurrentRow.Index).Value
+
+        TBMOTOR도면.Checked = DataGridView.Item(32, DataGridView.CurrentRow.Index).Value
+        TBM_BASE도면.Checked = DataGridView.Item(33, DataGridView.CurrentRow.Index).Value
+        TB기타도면명1.Text = IIf(TypeOf DataGridView.Item(34, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(34, DataGridView.CurrentRow.Index).Value)
+        TB기타도면명2.Text = IIf(TypeOf DataGridView.Item(35, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(35, DataGridView.CurrentRow.Index).Value)
+        TB기타도면명3.Text = IIf(TypeOf DataGridView.Item(36, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(36, DataGridView.CurrentRow.Index).Value)
+        TB기타도면명4.Text = IIf(TypeOf DataGridView.Item(37, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(37, DataGridView.CurrentRow.Index).Value)
+
+        TBREVISION.Text = DataGridView.Item(42, DataGridView.CurrentRow.Index).Value
+
+        ' The 기타도면 checkboxes are not stored separately. Each one is ticked only when its name
+        ' field is not empty.
+        If TB기타도면명1.Text <> "" Then
+            TB기타도면1.Checked = True
+        Else
+            TB기타도면1.Checked = False
+        End If
+
+        If TB기타도면명2.Text <> "" Then
+            TB기타도면2.Checked = True
+        Else
+            TB기타도면2.Checked = False
+        End If
+
+        If TB기타도면명3.Text <> "" Then
+            TB기타도면3.Checked = True
+        Else
+            TB기타도면3.Checked = False
+        End If
+
+        If TB기타도면명4.Text <> "" Then
+            TB기타도면4.Checked = True
+        Else
+            TB기타도면4.Checked = False
+        End If
+
+        DB_LOAD = True
+
     End Sub
 
     Public Sub GRID_DISP()
