@@ -133,6 +133,7 @@ Module Module_STOCK
                 CMD.Parameters.AddWithValue("ITEM_PRICE", COST)
                 CMD.Parameters.AddWithValue("ITEM_CODE", ITEM_CODE)
                 CMD.ExecuteNonQuery()
+                ITEM_CODE_INIT(True)
             End If
             WORK_STOCK_T_REC_INIT(True)
             Return True

@@ -176,7 +176,7 @@ Partial Public Class frm_DE_NS_DESIGN
 
     End Sub
 
-    Private Sub NS_CURVE_TYPE_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub NS_CURVE_TYPE_SelectedIndexChanged(sender As Object, e As EventArgs) Handles NS_CURVE_TYPE.SelectedIndexChanged
         If ING_CALCULATION = True Then Exit Sub
         ' Passing False keeps the current curve list and recalculates with the newly selected
         ' curve.

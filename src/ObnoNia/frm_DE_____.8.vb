@@ -568,5 +568,12 @@ ERR_Renamed:
         If Not Err.Number = 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
+
+    ''' <summary>Opens the copying of drawing contents.</summary>
+    Private Sub BT_DWG_COPY_Click(sender As Object, e As EventArgs) Handles BT_DWG_COPY.Click
+        Dim ChildWin As New frm_DE_도면내용복사
+        ChildWin.Show()
+    End Sub
+
 End Class
 End Namespace

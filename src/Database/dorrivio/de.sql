@@ -1,6 +1,6 @@
 -- Part DE (design and drawings): tables of the drawing forms. Shared tables get their columns through ALTER TABLE ADD as well.
 -- Drawing register as the work order forms read it (frm_작업지시서관리, frm_출고대장관리)
-CREATE TABLE IF NOT EXISTS [제작도면] ([도면번호] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [마력] TEXT, [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT, [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [방진] INTEGER DEFAULT 0, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [IVD] INTEGER DEFAULT 0, [방향] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [케이싱도면] INTEGER DEFAULT 0, [날개도면] INTEGER DEFAULT 0, [축도면] INTEGER DEFAULT 0, [BOSS도면] INTEGER DEFAULT 0, [MOTOR도면] INTEGER DEFAULT 0, [M_BASE도면] INTEGER DEFAULT 0, [기타도면1] TEXT, [기타도면2] TEXT, [기타도면3] TEXT, [기타도면4] TEXT, [자동도면] INTEGER DEFAULT 0, [PRJNO] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT, [REVISION] INTEGER DEFAULT 0, [외장_A] TEXT, [외장_D1] TEXT, [외장_D2] TEXT, [MOTOR_DIR] TEXT, [방진종류] TEXT, [IP등급] TEXT, [케이싱보온유무] TEXT, [냉각날개유무] TEXT, [샤프트두께] TEXT, [샤프트길이] TEXT, [FAN풀리형식] TEXT, [FAN풀리외경] TEXT, [MOTOR풀리형식] TEXT, [MOTOR풀리외경] TEXT, [제작도진행] TEXT, [견적자동생성] TEXT);
+CREATE TABLE IF NOT EXISTS [제작도면] ([도면번호] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [마력] TEXT, [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT, [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [방진] INTEGER DEFAULT 0, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [IVD] INTEGER DEFAULT 0, [방향] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [케이싱도면] INTEGER DEFAULT 0, [날개도면] INTEGER DEFAULT 0, [축도면] INTEGER DEFAULT 0, [BOSS도면] INTEGER DEFAULT 0, [MOTOR도면] INTEGER DEFAULT 0, [M_BASE도면] INTEGER DEFAULT 0, [기타도면1] TEXT, [기타도면2] TEXT, [기타도면3] TEXT, [기타도면4] TEXT, [자동도면] INTEGER DEFAULT 0, [PRJNO] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT, [REVISION] TEXT, [외장_A] TEXT, [외장_D1] TEXT, [외장_D2] TEXT, [MOTOR_DIR] TEXT, [방진종류] TEXT, [IP등급] TEXT, [케이싱보온유무] TEXT, [냉각날개유무] TEXT, [샤프트두께] TEXT, [샤프트길이] TEXT, [FAN풀리형식] TEXT, [FAN풀리외경] TEXT, [MOTOR풀리형식] TEXT, [MOTOR풀리외경] TEXT, [제작도진행] TEXT, [견적자동생성] TEXT);
 ALTER TABLE [제작도면] ADD COLUMN [도면번호] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [주문서번호] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [주문일련번호] TEXT;
@@ -47,7 +47,7 @@ ALTER TABLE [제작도면] ADD COLUMN [자동도면] INTEGER DEFAULT 0;
 ALTER TABLE [제작도면] ADD COLUMN [PRJNO] INTEGER DEFAULT 0;
 ALTER TABLE [제작도면] ADD COLUMN [작성자] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [작성일] TEXT;
-ALTER TABLE [제작도면] ADD COLUMN [REVISION] INTEGER DEFAULT 0;
+ALTER TABLE [제작도면] ADD COLUMN [REVISION] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_A] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_D1] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_D2] TEXT;

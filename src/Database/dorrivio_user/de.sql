@@ -1,6 +1,6 @@
 -- Part DE (design and drawings): tables of the drawing forms. Shared tables get their columns through ALTER TABLE ADD as well.
 -- Drawing register (frm_DE_도면관리, 도면검색, 도면내용복사, 도면자동생성, Module_COMMON)
-CREATE TABLE IF NOT EXISTS [제작도면] ([도면번호] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [마력] TEXT, [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT, [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [방진] INTEGER DEFAULT 0, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [IVD] INTEGER DEFAULT 0, [방향] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [케이싱도면] INTEGER DEFAULT 0, [날개도면] INTEGER DEFAULT 0, [축도면] INTEGER DEFAULT 0, [BOSS도면] INTEGER DEFAULT 0, [MOTOR도면] INTEGER DEFAULT 0, [M_BASE도면] INTEGER DEFAULT 0, [기타도면1] TEXT, [기타도면2] TEXT, [기타도면3] TEXT, [기타도면4] TEXT, [자동도면] INTEGER DEFAULT 0, [PRJNO] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT, [REVISION] INTEGER DEFAULT 0, [외장_A] TEXT, [외장_D1] TEXT, [외장_D2] TEXT, [MOTOR_DIR] TEXT, [방진종류] TEXT, [IP등급] TEXT, [케이싱보온유무] TEXT, [냉각날개유무] TEXT, [샤프트두께] TEXT, [샤프트길이] TEXT, [FAN풀리형식] TEXT, [FAN풀리외경] TEXT, [MOTOR풀리형식] TEXT, [MOTOR풀리외경] TEXT, [제작도진행] TEXT, [견적자동생성] TEXT);
+CREATE TABLE IF NOT EXISTS [제작도면] ([도면번호] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [마력] TEXT, [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT, [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [방진] INTEGER DEFAULT 0, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [IVD] INTEGER DEFAULT 0, [방향] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [케이싱도면] INTEGER DEFAULT 0, [날개도면] INTEGER DEFAULT 0, [축도면] INTEGER DEFAULT 0, [BOSS도면] INTEGER DEFAULT 0, [MOTOR도면] INTEGER DEFAULT 0, [M_BASE도면] INTEGER DEFAULT 0, [기타도면1] TEXT, [기타도면2] TEXT, [기타도면3] TEXT, [기타도면4] TEXT, [자동도면] INTEGER DEFAULT 0, [PRJNO] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT, [REVISION] TEXT, [외장_A] TEXT, [외장_D1] TEXT, [외장_D2] TEXT, [MOTOR_DIR] TEXT, [방진종류] TEXT, [IP등급] TEXT, [케이싱보온유무] TEXT, [냉각날개유무] TEXT, [샤프트두께] TEXT, [샤프트길이] TEXT, [FAN풀리형식] TEXT, [FAN풀리외경] TEXT, [MOTOR풀리형식] TEXT, [MOTOR풀리외경] TEXT, [제작도진행] TEXT, [견적자동생성] TEXT);
 ALTER TABLE [제작도면] ADD COLUMN [도면번호] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [주문서번호] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [주문일련번호] TEXT;
@@ -47,7 +47,7 @@ ALTER TABLE [제작도면] ADD COLUMN [자동도면] INTEGER DEFAULT 0;
 ALTER TABLE [제작도면] ADD COLUMN [PRJNO] INTEGER DEFAULT 0;
 ALTER TABLE [제작도면] ADD COLUMN [작성자] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [작성일] TEXT;
-ALTER TABLE [제작도면] ADD COLUMN [REVISION] INTEGER DEFAULT 0;
+ALTER TABLE [제작도면] ADD COLUMN [REVISION] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_A] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_D1] TEXT;
 ALTER TABLE [제작도면] ADD COLUMN [외장_D2] TEXT;
@@ -139,9 +139,9 @@ ALTER TABLE [__LOAD_LIST_MASTER_T] ADD COLUMN [ORG_FILE_NAME] TEXT;
 ALTER TABLE [__LOAD_LIST_MASTER_T] ADD COLUMN [FILE_NAME] TEXT;
 ALTER TABLE [__LOAD_LIST_MASTER_T] ADD COLUMN [EXCELL_PROPERTY] TEXT;
 -- Technical requests (frm_DE_기술의뢰서관리)
-CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [REVISION] INTEGER DEFAULT 0, [작성자] TEXT, [작성일자] TEXT, [요청일자] TEXT, [발주처] TEXT, [접수자] TEXT, [견적용] INTEGER DEFAULT 0, [승인용] INTEGER DEFAULT 0, [참고용] INTEGER DEFAULT 0, [승인접수] INTEGER DEFAULT 0, [업체명] TEXT, [현장명] TEXT, [고객명] TEXT, [고객연락처] TEXT, [고객이메일] TEXT, [고객명_원청] TEXT, [고객이메일_원청] TEXT, [고객연락처_원청] TEXT, [첨부서류] TEXT, [담당자] TEXT, [접수일자] TEXT, [처리완료일자] TEXT, [업무구분] TEXT, [구분] TEXT, [특기사항] TEXT, [도면번호] TEXT, [기타사항] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
+CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [작성일자] TEXT, [요청일자] TEXT, [발주처] TEXT, [접수자] TEXT, [견적용] INTEGER DEFAULT 0, [승인용] INTEGER DEFAULT 0, [참고용] INTEGER DEFAULT 0, [승인접수] INTEGER DEFAULT 0, [업체명] TEXT, [현장명] TEXT, [고객명] TEXT, [고객연락처] TEXT, [고객이메일] TEXT, [고객명_원청] TEXT, [고객이메일_원청] TEXT, [고객연락처_원청] TEXT, [첨부서류] TEXT, [담당자] TEXT, [접수일자] TEXT, [처리완료일자] TEXT, [업무구분] TEXT, [구분] TEXT, [특기사항] TEXT, [도면번호] TEXT, [기타사항] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [접수번호] TEXT;
-ALTER TABLE [__기술의뢰서_T] ADD COLUMN [REVISION] INTEGER DEFAULT 0;
+ALTER TABLE [__기술의뢰서_T] ADD COLUMN [REVISION] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [작성자] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [작성일자] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [요청일자] TEXT;
@@ -171,7 +171,7 @@ ALTER TABLE [__기술의뢰서_T] ADD COLUMN [기타사항] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [견적서번호] TEXT;
 ALTER TABLE [__기술의뢰서_T] ADD COLUMN [주문서번호] TEXT;
 -- Attachments of the technical requests
-CREATE TABLE IF NOT EXISTS [__기술의뢰서_FILE_T] ([접수번호] TEXT, [REVISION] INTEGER DEFAULT 0, [SEQ_NO] INTEGER DEFAULT 0, [FILE_NAME] TEXT);
+CREATE TABLE IF NOT EXISTS [__기술의뢰서_FILE_T] ([접수번호] TEXT, [REVISION] TEXT, [SEQ_NO] INTEGER DEFAULT 0, [FILE_NAME] TEXT);
 -- Automatic drawing requests of quotations (frm_DE_도면자동생성)
 CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([IDX] INTEGER DEFAULT 0, [견적서번호] TEXT, [Revision] TEXT, [자동생성] INTEGER DEFAULT 0, [SHEET] INTEGER DEFAULT 0, [DWG] INTEGER DEFAULT 0, [도면수량] INTEGER DEFAULT 0, [도면자동등록] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT);
 ALTER TABLE [_AUTO_APPROVAL_DWG_T] ADD COLUMN [IDX] INTEGER DEFAULT 0;

@@ -1,0 +1,139 @@
+''' <summary>
+''' The design forms (part DE): each made as its menu entry makes it, filled, clicked, and read back
+''' from the catalog files through the program's own connections. Message boxes are answered Yes/OK.
+''' </summary>
+Public Class DesignTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "de_" & Guid.NewGuid().ToString("N"))
+    Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(Folder)
+        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
+        MY_CON = Nothing
+        PJ_CON = Nothing
+        Answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            F.Close()
+        Next
+    End Sub
+
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If F.Modal Then F.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+        For Each V As Object In Values
+            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+        Next
+        Dim T As New DataTable
+        Adapter.Fill(T)
+        Return T
+    End Function
+
+    Private Shared Sub Execute(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Dim CMD As New OleDb.OleDbCommand(SQL, Connection)
+        For Each V As Object In Values
+            CMD.Parameters.AddWithValue("?", V)
+        Next
+        CMD.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    <Fact> Public Sub DrawingRegisterFindsADrawingAndDeletesTheLastOne()
+        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '가나상사', 'SIROCCO')", 년월 & "0001")
+        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '다라상사', 'TURBO')", 년월 & "0002")
+        Dim ChildWin = Shown(New frm_DE_도면관리)
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+
+        ChildWin.TB거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal(년월 & "0001", ChildWin.TB도면번호.Text)
+        Assert.Equal("SIROCCO", ChildWin.TB모델.Text)
+
+        ChildWin.BT도면삭제.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(년월 & "0001", T.Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
+        Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
+        Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")
+        Dim ChildWin = Shown(New frm_DE_NS_DESIGN)
+        ChildWin.거래처.Text = "가나상사"
+        ChildWin.현장명.Text = "현장A"
+        ChildWin.FAN_TYPE.SelectedIndex = 0
+        ChildWin.풍량.Text = "300"
+        ChildWin.정압.Text = "100"
+        ChildWin.온도.Text = "20"
+        ChildWin.토출구_가로.Text = "500"
+        ChildWin.토출구_세로.Text = "500"
+        ChildWin.회전수.Text = "1750"
+        ChildWin.BT출력.PerformClick()
+        ' Ns = 1750 x sqrt(300 / 60) / Ht^0.75, far above 50: only the high curve fits.
+        Assert.Equal("NS-HIGH", ChildWin.NS_CURVE_TYPE.Text)
+        Assert.Equal(0.7, _DESIGN_FAN_REC.I36)
+        Assert.Equal(1.15, _DESIGN_FAN_REC.안전율)
+
+        ChildWin.BT신규등록.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [NS_CURVE_TYPE], [NS_CURVE_TYPE_LIST] FROM [_NS_DESIGN_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("가나상사", T.Rows(0)("거래처"))
+        Assert.Equal("NS-HIGH", T.Rows(0)("NS_CURVE_TYPE"))
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestIsFinishedAndAsksForItsDrawings()
+        Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명], [견적서번호]) VALUES ('26120101', '00', '가나상사', '현장A', '2612')")
+        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [자동생성]) VALUES ('2612', '', 1, 0)")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.TB접수번호.Text = "26120101"
+        ChildWin.TB_REVISION.Text = "00"
+        ChildWin.Cb발주처.Text = "가나상사"
+        ChildWin.TB현장명.Text = "현장A"
+        ChildWin.TB견적서번호.Text = "2612"
+
+        ChildWin.BT_처리완료.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [처리완료일자], [발주처] FROM [__기술의뢰서_T] WHERE [접수번호] = '26120101'")
+        Assert.Equal(Format(Today, "yyyyMMdd"), T.Rows(0)("처리완료일자"))
+
+        ' "2612-01" is revision 01 of quotation 2612, which has no searched lines: nothing is asked.
+        ChildWin.TB견적서번호.Text = "2612-01"
+        ChildWin.BT_자동생성요청.PerformClick()
+        Assert.Equal(0L, CLng(Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0)))
+        ChildWin.TB견적서번호.Text = "2612"
+        ChildWin.BT_자동생성요청.PerformClick()
+        Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0)))
+    End Sub
+
+    <Fact> Public Sub LoadListIsRegisteredWithItsSheetColumns()
+        Dim ChildWin = Shown(New frm_DE_LOAD_LIST)
+        ChildWin.Cb발주처.Text = "가나상사"
+        ChildWin.CB현장명.Text = "현장A"
+        ChildWin.BT신규등록.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [접수번호], [발주처], [EXCELL_PROPERTY] FROM [__LOAD_LIST_MASTER_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("가나상사", T.Rows(0)("발주처"))
+        Assert.Equal("EQUIPNO,A,Model,B,ModelName,C,풍량,D,정압,E", T.Rows(0)("EXCELL_PROPERTY"))
+    End Sub
+
+End Class

@@ -1,0 +1,173 @@
+''' <summary>
+''' The purchasing, production and document forms (part MA): each made as its menu entry (or the form
+''' that opens it) makes it, filled, clicked, and read back from the catalog files through the
+''' program's own connections. Message boxes are answered Yes/OK.
+''' </summary>
+Public Class ProductionTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ma_" & Guid.NewGuid().ToString("N"))
+    Private WithEvents Answerer As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(Folder)
+        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
+        MY_CON = Nothing
+        PJ_CON = Nothing
+        WORK_ITEM_T_REC = Nothing
+        WORK_STOCK_T_REC = Nothing
+        Answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            F.Close()
+        Next
+    End Sub
+
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If F.Modal Then F.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+        For Each V As Object In Values
+            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+        Next
+        Dim T As New DataTable
+        Adapter.Fill(T)
+        Return T
+    End Function
+
+    Private Shared Sub Execute(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Dim CMD As New OleDb.OleDbCommand(SQL, Connection)
+        For Each V As Object In Values
+            CMD.Parameters.AddWithValue("?", V)
+        Next
+        CMD.ExecuteNonQuery()
+    End Sub
+
+    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    Private Shared Function Stock(ByVal ITEM_CODE As String) As Long
+        Return CLng(Rows(CNN(), "SELECT [ITEM_STOCK] FROM [WORK_STOCK_T] WHERE [ITEM_CODE] = ?", ITEM_CODE).Rows(0)(0))
+    End Function
+
+    <Fact> Public Sub MaterialGetsItsFirstStockAndIsBookedInAndOut()
+        Execute(CNN(), "INSERT INTO [WORK_STORE_T] ([STORE_CODE]) VALUES ('원자재창고')")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_T] ([ITEM_CODE], [ITEM_NAME], [ITEM_PRICE]) VALUES ('M-001', '볼트', 100)")
+        Dim ChildWin = Shown(New frm_자재입출고관리)
+        ChildWin.TB_ITEM_CODE.Text = "M-001"
+        ChildWin.TB_ITEM_STOCK.Text = "10"
+        ChildWin.TB_ITEM_SAFE_QTY.Text = "3"
+        ChildWin.BT_ADD_STOCK.PerformClick()
+        Assert.Equal(10L, Stock("M-001"))
+        Assert.Equal(1, ChildWin.DataGridViewOUT.RowCount)
+
+        ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("QTY").Index, 0).Value = 5
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(15L, Stock("M-001"))
+        ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("QTY").Index, 0).Value = -12
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(3L, Stock("M-001"))
+        Assert.Equal("3", ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("재고수량").Index, 0).Value.ToString)
+    End Sub
+
+    <Fact> Public Sub StockBoardBooksTheEnteredQuantityAndPrice()
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_T] ([ITEM_CODE], [ITEM_NAME], [ITEM_PRICE]) VALUES ('M-001', '볼트', 1500)")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO], [VALUE_00], [VALUE_01]) VALUES ('철물', 1, 'CODE', 'M-001')")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('모터', 1)")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('도장', 1)")
+        Dim ChildWin = Shown(New frm_재고현황판)
+        ChildWin.TB_CODE_NAME.SelectedIndex = ChildWin.TB_CODE_NAME.Items.IndexOf("철물")
+        Dim GRID = ChildWin.DataGridView
+        ' A new item starts with a stock record of 0 in the group's store.
+        Assert.Equal(0L, Stock("M-001"))
+        Assert.Equal("0", GRID.Item(GRID.Columns("VALUE_00").Index, 0).Value.ToString)
+        Assert.Equal("1500", GRID.Item(GRID.Columns("VALUE_02").Index, 0).Value.ToString)
+
+        GRID.Item(GRID.Columns("VALUE_01").Index, 0).Value = "7"
+        GRID.Item(GRID.Columns("VALUE_02").Index, 0).Value = "1600"
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(7L, Stock("M-001"))
+        Assert.Equal(1600.0, CDbl(Rows(CNN(), "SELECT [ITEM_PRICE] FROM [WORK_ITEM_T]").Rows(0)(0)))
+        Assert.Equal("7", GRID.Item(GRID.Columns("VALUE_00").Index, 0).Value.ToString)
+        Assert.Equal(11200.0, Val(GRID.Item(GRID.Columns("VALUE_03").Index, 0).Value.ToString))
+    End Sub
+
+    <Fact> Public Sub ShippingRegisterFindsItsRowsAndDeletesOne()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 0)")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-2', 'W-2', '1', '현장B', 0)")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-3', 'W-3', '1', '현장C', 3)")
+        Dim ChildWin = Shown(New frm_출고대장관리)
+        ChildWin.TB현장명검색.Text = "현장"
+        ChildWin.bt검색.PerformClick()
+        ' The progress filter starts on 출고대장입력, so the shipped row stays out.
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("S-1", ChildWin.출고대장번호.Text)
+        Assert.Equal("현장A", ChildWin.현장명.Text)
+
+        ChildWin.BT_DELETE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [출고대장번호] FROM [WORKING_ORDER_T] ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("S-2", T.Rows(0)(0))
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+    End Sub
+
+    <Fact> Public Sub IsolationSheetWorksOutLoadDeflectionAndEfficiency()
+        Execute(CNN(), "INSERT INTO [ISOLATION] (업체명, 방진형식, 변위량, MODEL, 허용하중, 스프링상수) VALUES ('명신산업', '스프링마운트', 25, 'SM-200', 200, 10)")
+        RESULTINFO.회전수 = 1200
+        Dim ChildWin = Shown(New frm_MA_방진계산서)
+        ChildWin.cbo_Model.SelectedIndex = 0
+        ChildWin.cbo_Maker.SelectedIndex = 0
+        Assert.Equal("SM-200", ChildWin.cbo_delta2.Text)
+        ChildWin.Edit_Fan_Weight.Text = "400"
+        ChildWin.Edit_Drive_Weight.Text = "200"
+        ChildWin.txtBaseWeight.Text = "100"
+        ' 700 kg on 4 mounts: 175 kg each, 17.5 mm at 10 kg/mm, fn = 15.76 / sqrt(17.5) = 3.77 Hz;
+        ' 1200 rpm = 20 Hz, TR = 1 / ((20 / 3.767)^2 - 1) = 0.0368.
+        Assert.Equal("700.0", ChildWin.lbl_TOWT.Text)
+        Assert.Equal("175.0", ChildWin.lbl_EAWT.Text)
+        Assert.Equal("17.50", ChildWin.lbl_d.Text)
+        Assert.Equal("3.77", ChildWin.lbl_fn.Text)
+        Assert.Equal("96.3", ChildWin.lbl_E.Text)
+        Assert.True(ChildWin.AntiVibLoadOK)
+        ChildWin.txtQty.Text = "3"
+        Assert.False(ChildWin.AntiVibLoadOK)
+    End Sub
+
+    <Fact> Public Sub ClassTreeShowsTheCodesUnderTheirParents()
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME) VALUES ('', 'A', '도면', 1, 'A', '도면')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도')")
+        Dim ChildWin = Shown(New frm_분류등록)
+        Dim Root = ChildWin.TreeView.Nodes(0)
+        Assert.Equal("@@", Root.Tag)
+        Assert.Equal("A 도면", Root.Nodes(0).Text)
+        Assert.Equal("A01", Root.Nodes(0).Nodes(0).Tag)
+
+        ChildWin.TreeView.SelectedNode = Root.Nodes(0)
+        Assert.Equal("A", ChildWin.lbP_CODE.Text)
+        Assert.Equal(1, ChildWin.TableGrid.RowCount - If(ChildWin.TableGrid.AllowUserToAddRows, 1, 0))
+        Assert.Equal("01", ChildWin.TableGrid.Item(0, 0).Value)
+    End Sub
+
+    <Fact> Public Sub SupplierIsSavedWithItsContacts()
+        Dim ChildWin = Shown(New frm_MA_발주거래처관리)
+        ChildWin.TB_거래처.Text = "가나금속"
+        ChildWin.TB_발주품목.Text = "모타"
+        ChildWin.BT_SAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("모타", T.Rows(0)("발주품목"))
+    End Sub
+
+End Class
