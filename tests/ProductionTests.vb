@@ -146,12 +146,12 @@ Public Class ProductionTests
     End Sub
 
     <Fact> Public Sub ClassTreeShowsTheCodesUnderTheirParents()
-        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME) VALUES ('', 'A', '도면', 1, 'A', '도면')")
-        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
         Dim ChildWin = Shown(New frm_분류등록)
         Dim Root = ChildWin.TreeView.Nodes(0)
         Assert.Equal("@@", Root.Tag)
-        Assert.Equal("A 도면", Root.Nodes(0).Text)
+        Assert.Equal("도면 ( A )", Root.Nodes(0).Text)
         Assert.Equal("A01", Root.Nodes(0).Nodes(0).Tag)
 
         ChildWin.TreeView.SelectedNode = Root.Nodes(0)

@@ -2,46 +2,10 @@ Imports System.Data.OleDb
 
 Namespace ObnoNia
 ''' <summary>
-''' Code trees (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME rows) shown in a
-''' TreeView, and the numbering of documents and code folders, for the class and document forms.
+''' Finding a node of a code tree that MAKE_TREE filled, and the numbering of documents and code
+''' folders, for the class and document forms.
 ''' </summary>
 Module Module_DOC
-
-    ''' <summary>
-    ''' Fills the tree from the code table: a top node tagged "@@", under it each code tagged with
-    ''' its COMBI_CODE under the node of its P_CODE, the tool tip holding "CODELEVEL@COMBI_NAME".
-    ''' EXPAND True opens every node.
-    ''' </summary>
-    Public Sub Tree_FULL(ByVal TREE As TreeView, ByVal EXPAND As Boolean, ByVal TABLE As String)
-        Dim NODES As New Dictionary(Of String, TreeNode)
-        Dim ROOT As TreeNode
-        Dim NODE As TreeNode
-        Dim P_CODE, C_CODE, CODE_NAME, COMBI_CODE, COMBI_NAME As String
-        Dim CODELEVEL As Integer
-        TREE.Nodes.Clear()
-        ROOT = TREE.Nodes.Add(TABLE)
-        ROOT.Tag = "@@"
-        ROOT.ToolTipText = "0@"
-        Dim DR As OleDbDataReader = New OleDbCommand("SELECT * FROM [" & TABLE & "] ORDER BY CODELEVEL, COMBI_CODE", CNN()).ExecuteReader
-        Do While DR.Read
-            P_CODE = "" : C_CODE = "" : CODE_NAME = "" : COMBI_CODE = "" : COMBI_NAME = "" : CODELEVEL = 0
-            DATA_READ_DB(DR, "P_CODE", P_CODE)
-            DATA_READ_DB(DR, "C_CODE", C_CODE)
-            DATA_READ_DB(DR, "CODE_NAME", CODE_NAME)
-            DATA_READ_DB(DR, "COMBI_CODE", COMBI_CODE)
-            DATA_READ_DB(DR, "COMBI_NAME", COMBI_NAME)
-            DATA_READ_DB(DR, "CODELEVEL", CODELEVEL)
-            If COMBI_CODE = "" Then COMBI_CODE = P_CODE & C_CODE
-            If NODES.ContainsKey(P_CODE) Then NODE = NODES(P_CODE) Else NODE = ROOT
-            NODE = NODE.Nodes.Add(C_CODE & " " & CODE_NAME)
-            NODE.Tag = COMBI_CODE
-            NODE.ToolTipText = CODELEVEL & "@" & COMBI_NAME
-            NODES(COMBI_CODE) = NODE
-        Loop
-        DR.Close()
-        If EXPAND Then TREE.ExpandAll() Else ROOT.Expand()
-        TREE.SelectedNode = ROOT
-    End Sub
 
     ''' <summary>Selects the first node whose text is TEXT; returns False when there is none.</summary>
     Public Function FIND_TREVIEW(ByVal TREE As TreeView, ByVal TEXT As String) As Boolean

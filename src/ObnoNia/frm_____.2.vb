@@ -12,7 +12,7 @@ Public Class frm_분류등록
     Dim OLD_tbbox As String = "두번째이상 클릭시 Select안되게"
 
     Private Sub 분류등록_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Call Tree_FULL(Me.TreeView, True, "분류코드")
+        Call MAKE_TREE(Me.TreeView, True, "분류코드")
     End Sub
 
     Private Sub TreeView_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView.AfterSelect
@@ -237,7 +237,7 @@ L1:
 
         ' The node text is kept so the same node can be looked up after the tree is reloaded.
         P_CODE = Me.TreeView.SelectedNode.Text
-        Call Tree_FULL(Me.TreeView, True, "분류코드")
+        Call MAKE_TREE(Me.TreeView, True, "분류코드")
         Call FIND_TREVIEW(Me.TreeView, P_CODE)
 
 ' The normal path also reaches this line with Err.Number at zero. After a failure, statements that

@@ -26,7 +26,7 @@ Public Class frm_문서관리
         '-----속성 초기화
         ReDim Doc_Rec.PROP(20)
         '--------------
-        Tree_FULL(TreeView, False, "분류코드")
+        MAKE_TREE(TreeView, False, "분류코드")
     End Sub
     '--------------------------------------------------------
     Sub DISP_GRID(Optional ByVal INSERT_OK As Boolean = False)
