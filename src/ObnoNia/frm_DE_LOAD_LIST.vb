@@ -627,13 +627,9 @@ ERROR_RTN:
     End Sub
 
 
-    ''' <summary>True when the text is a sheet column name: one to three letters A to Z.</summary>
+    ''' <summary>True when the text is a sheet column name of ALPHABET (A, B, ... AA, ...).</summary>
     Function ALPHABET_CHECK(ByVal COLUMN As String) As Boolean
-        If COLUMN = "" Or Len(COLUMN) > 3 Then Return False
-        For Each C As Char In UCase(COLUMN)
-            If C < "A"c Or C > "Z"c Then Return False
-        Next
-        Return True
+        Return COLUMN <> "" AndAlso Array.IndexOf(ALPHABET, UCase(COLUMN)) > 0
     End Function
 End Class
 
