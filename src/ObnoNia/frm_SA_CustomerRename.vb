@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 Namespace ObnoNia
 ''' <summary>
-''' 거래처명 변경: 거래처의 이름을 거래처정보, 담당자, 견적서, 주문서, 상담일지, 고객불만, 일정에서 함께 바꾼다.
+''' 거래처명 변경: 거래처의 이름을 거래처정보, 담당자, 견적서, 주문서, 상담일지, 고객불만, 일정, 저장된 프로젝트에서 함께 바꾼다.
 ''' </summary>
 Public Class frm_SA_거래처명변경
     Inherits System.Windows.Forms.Form
@@ -16,7 +16,7 @@ Public Class frm_SA_거래처명변경
     ''' 거래처 테이블과 그 거래처명 열
     ''' </summary>
     Private ReadOnly 변경열(,) As String = {{"CUST_T", "거래처명"}, {"담당자", "거래처명"}, {"견적서관리", "거래처"}, {"주문서", "발주처"}, _
-                                          {"상담일지", "거래처"}, {"고객불만처리", "거래처"}, {"담당자별_일정", "거래처"}}
+                                          {"상담일지", "거래처"}, {"고객불만처리", "거래처"}, {"담당자별_일정", "거래처"}, {"_PrjInfo", "Customer"}}
 
     Public Sub New()
         Me.Text = "거래처명변경"
