@@ -825,6 +825,50 @@ L1:
 
     End Class
 
+    ''' <summary>
+    ''' Sends a mail from FROM_ADDR through the SMTP server HOST:PORT. TO_ADDR and ATTACH are each
+    ''' one string or an array of them (ATTACH may be Nothing); PASSWORD, when given, logs in as
+    ''' FROM_ADDR. Returns "" when sent, else the error text.
+    ''' </summary>
+    Public Function Mail_Send(ByVal FROM_ADDR As String, ByVal TO_ADDR As Object, ByVal SUBJECT As String, ByVal BODY As String, ByVal ATTACH As Object, ByVal HOST As String, ByVal PORT As String, ByVal PASSWORD As String) As String
+        Try
+            Dim MAIL As New System.Net.Mail.MailMessage()
+            MAIL.From = New System.Net.Mail.MailAddress(FROM_ADDR)
+            For Each ADDR As String In If(TypeOf TO_ADDR Is String, New String() {TO_ADDR}, TO_ADDR)
+                If ADDR <> "" Then MAIL.To.Add(ADDR)
+            Next
+            If ATTACH IsNot Nothing Then
+                For Each FILE_NAME As String In If(TypeOf ATTACH Is String, New String() {ATTACH}, ATTACH)
+                    MAIL.Attachments.Add(New System.Net.Mail.Attachment(FILE_NAME))
+                Next
+            End If
+            MAIL.Subject = SUBJECT
+            MAIL.Body = BODY
+            Dim SMTP As New System.Net.Mail.SmtpClient(HOST, Val(PORT))
+            If PASSWORD <> "" Then SMTP.Credentials = New System.Net.NetworkCredential(FROM_ADDR, PASSWORD)
+            SMTP.Send(MAIL)
+            Return ""
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Fills ERP_CODE with the rows of [ERPCODE], as _ERPCODE_REC_INIT reads them.
+    ''' </summary>
+    Public Sub ERP_CODE_READ(ByRef ERP_CODE() As _ERPCODE)
+        _J_DATA_DEFINE._ERPCODE_REC_INIT()
+        ERP_CODE = _ERPCODE_REC
+    End Sub
+
+    ''' <summary>
+    ''' The staff member's name without the title that may follow it (GET_직급).
+    ''' </summary>
+    Public Function 담당자_성명(ByVal 담당자 As String) As String
+        GET_직급(담당자)
+        Return Trim(담당자)
+    End Function
+
 End Module
 
 
