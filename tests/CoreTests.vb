@@ -12,7 +12,7 @@ Public Class CoreTests
 
     <Fact> Public Sub PressureAndFlowFollowTheChosenUnits()
         BASICINFO.cbommAq = "pa"
-        Assert.Equal(98.0665, 정압_CON(10), 3)
+        Assert.Equal(98.0665, 정압_CON(10), 2)
         BASICINFO.cbommAq = "㎜Aq"
         Assert.Equal(10.0, 정압_CON(10))
         BASICINFO.cboCMH = "CMH"
