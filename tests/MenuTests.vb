@@ -7,6 +7,7 @@ Public Class MenuTests
 
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly ErrorBoxes As New List(Of String)
+    Private Current As String = ""
 
     Public Sub New()
         UseFreshDatabase("menu")
@@ -26,7 +27,7 @@ Public Class MenuTests
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not F.Modal Then Continue For
             Dim Text = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Text IsNot Nothing AndAlso CStr(Text.GetValue(F)).Contains("에러") Then ErrorBoxes.Add(CStr(Text.GetValue(F)))
+            If Text IsNot Nothing AndAlso CStr(Text.GetValue(F)).Contains("에러") Then ErrorBoxes.Add(Current & ": " & CStr(Text.GetValue(F)))
             F.DialogResult = DialogResult.Cancel
         Next
     End Sub
@@ -54,6 +55,7 @@ Public Class MenuTests
         For Each Item In Leaves(Main.MenuStrip1.Items)
             If Outside.Contains(Item.Text) Then Continue For
             Dim Before = Application.OpenForms.Count
+            Current = Item.Text
             Item.PerformClick()
             Application.DoEvents()
             If Application.OpenForms.Count = Before Then NoWindow.Add(Item.Text)
@@ -61,8 +63,8 @@ Public Class MenuTests
                 If F IsNot Main Then F.Dispose()
             Next
         Next
-        Assert.Empty(ErrorBoxes)
-        Assert.Empty(NoWindow)
+        Assert.True(ErrorBoxes.Count = 0, String.Join(vbLf, ErrorBoxes))
+        Assert.True(NoWindow.Count = 0, "No window: " & String.Join(", ", NoWindow))
     End Sub
 
     <Fact> Public Sub LoginFillsTheUserAndAWrongPasswordDoesNot()
