@@ -30,7 +30,15 @@ Public Class CurveTests
 
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = Reply
+            If F.Modal Then
+                ' The box's own text fields, written to the test log so that a failed step tells its message.
+                Dim T As String = F.Text
+                For Each FI In F.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    If FI.FieldType Is GetType(String) Then T &= " | " & CStr(FI.GetValue(F))
+                Next
+                Console.Error.WriteLine("MSGBOX: " & T.Replace(vbCr, " ").Replace(vbLf, " "))
+                F.DialogResult = Reply
+            End If
         Next
     End Sub
 
@@ -60,6 +68,22 @@ Public Class CurveTests
         Return CType(F.Controls.Find(Name, True)(0), T)
     End Function
 
+    ' Brings the tab pages that hold a control to the front, as a user does before using it.
+    Private Shared Sub Front(ByVal C As Control)
+        Dim P As Control = C.Parent
+        Do While P IsNot Nothing
+            If TypeOf P Is TabPage Then CType(P.Parent, TabControl).SelectedTab = CType(P, TabPage)
+            P = P.Parent
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Click(ByVal B As Button)
+        Front(B)
+        B.PerformClick()
+        Application.DoEvents()
+    End Sub
+
     Private Function Shown(Of T As Form)(ByVal F As T) As T
         Opened.Add(F)
         F.Show()
@@ -86,36 +110,37 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub StandardCurveIsSavedWithItsSearchTableAndModel()
-        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        SeedStandardModel()
         Dim F = Shown(New frm_DB_표준커브관리)
-        Dim Points = CType(F.CurveDataGrid.DataSource, DataTable)
-        Points.Rows.Add(300, 30, 4.5)
-        Points.Rows.Add(100, 80, 3)
-        Points.Rows.Add(200, 60, 4)
-        F.TB_MODEL_NO.Text = "500"
-        F.tbBOX09.Text = "400" : F.tbBOX10.Text = "300"
+        F.DataGridView.CurrentCell = Nothing
+        F.DataGridView.CurrentCell = F.DataGridView.Rows(0).Cells("Model")
+        ' Model 1's points are shown for editing; the 200 CMM point is raised to 70 mmAq and saved as a new model.
+        Assert.Equal(300.0, CDbl(F.CurveDataGrid.Item(0, 2).Value))
+        F.CurveDataGrid.Item(1, 1).Value = 70.0
+        F.TB_MODEL_NO.Text = "630"
         F.tbBOX14.Text = "100" : F.tbBOX15.Text = "300"
-        F.BT_MODEL_ADD.PerformClick()
+        Click(F.BT_MODEL_ADD)
 
-        Dim C = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM CURVE WHERE FANTYPE = 7 AND MODEL = 1 ORDER BY 풍량")
-        Assert.Equal({100.0, 200.0, 300.0}, C.Rows.Cast(Of DataRow).Select(Function(R) CDbl(R(0))).ToArray)
-        Dim S = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM SEARCH WHERE FANTYPE = 7 AND MODEL = 1 ORDER BY 풍량")
+        Dim C = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM CURVE WHERE FANTYPE = 7 AND MODEL = 2 ORDER BY 풍량")
+        Assert.Equal({80.0, 70.0, 30.0}, C.Rows.Cast(Of DataRow).Select(Function(R) CDbl(R(1))).ToArray)
+        Dim S = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM SEARCH WHERE FANTYPE = 7 AND MODEL = 2 ORDER BY 풍량")
         Assert.Equal(31, S.Rows.Count)
         Assert.Equal(200.0, CDbl(S.Rows(15)(0)), 3)
-        Assert.Equal(60.0, CDbl(S.Rows(15)(1)), 3)
-        Assert.Equal("500", Rows(PROJECT_CNN(), "SELECT Model FROM 정보목록 WHERE FanType = 7 AND NO = 1").Rows(0)(0).ToString)
+        Assert.Equal(70.0, CDbl(S.Rows(15)(1)), 3)
+        Assert.Equal(630.0, CDbl(Rows(PROJECT_CNN(), "SELECT Model FROM 정보목록 WHERE FanType = 7 AND NO = 2").Rows(0)(0)))
         Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
     <Fact> Public Sub ComparedCurveFollowsTheFanLaws()
         SeedStandardModel()
         Dim F = Shown(New frm_CurveManager)
+        Front(F.DataGridViewStd)
         F.DataGridViewStd.CurrentCell = F.DataGridViewStd.Rows(0).Cells("NO")
         F.TB_STD_RPM_EDIT.Text = "2000"
         F.TB_STD_IMPELLER_EDIT.Text = "500"
         F.TB_STD_DENSITY.Text = "1.2"
-        F.BT_STD_ADD.PerformClick()
-        F.BT_CURVE_DISP.PerformClick()
+        Click(F.BT_STD_ADD)
+        Click(F.BT_CURVE_DISP)
 
         ' Twice the speed: airflow x2, pressure x4, power x8 (columns Pt Pv Ps Q H Nt Ns).
         Assert.Equal(3, F.DataCurve.Items.Count)
@@ -129,7 +154,7 @@ Public Class CurveTests
         Dim F = Shown(New frm_Curve생성2)
         F.CB_CURVE_NAME.Text = "AF-500 TEST"
         F.TB_RPM.Text = "1450"
-        F.BT_SAVE.PerformClick()
+        Click(F.BT_SAVE)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 TEST' ORDER BY 풍량")
         Assert.Equal(4, T.Rows.Count)
@@ -150,7 +175,7 @@ Public Class CurveTests
         CType(Grid.DataSource, DataTable).Rows.Add(5, "AIR FOIL", "AF")
         Grid.Rows(0).HeaderCell.Style.BackColor = System.Drawing.Color.Yellow
         Find(Of TextBox)(F, "NonName").Text = "FAN 추가"
-        Find(Of Button)(F, "Button4").PerformClick()
+        Click(Find(Of Button)(F, "Button4"))
 
         Dim T = Rows(PROJECT_CNN(), "SELECT FanType, Name, TYPENAME FROM FAN")
         Assert.Equal(1, T.Rows.Count)
@@ -163,7 +188,7 @@ Public Class CurveTests
         F.TB_NO.Text = "3"
         F.TB_MODEL.Text = "630"
         F.TB_날개경.Text = "630"
-        F.BT_ADD.PerformClick()
+        Click(F.BT_ADD)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT Model, 날개경, FanName FROM 정보목록 WHERE FanType = 7 AND No = 3")
         Assert.Equal(1, T.Rows.Count)
@@ -179,7 +204,7 @@ Public Class CurveTests
         Dim T0 = CType(Spec.DataSource, DataTable)
         T0.Rows.Add("풍량", "100 CMM")
         T0.Rows.Add("정압", "80 mmAq")
-        Find(Of Button)(F, "BT_SAVE").PerformClick()
+        Click(Find(Of Button)(F, "BT_SAVE"))
 
         Dim T = Rows(CNN(), "SELECT SEQ_NO, SPEC_TITLE, SPEC_DESC FROM FANInfo_Good_Deatil WHERE FanNo = 7 AND model = 500 ORDER BY SEQ_NO")
         Assert.Equal(2, T.Rows.Count)
@@ -187,11 +212,11 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub PartAndMaterialOptionIsAdded()
-        Dim F = Shown(New frm_FanPartMaterial_Option)
+        Dim F = Shown(New _ObnoNia.frm_FanPartMaterial_Option)
         Find(Of Control)(F, "OPTION_NO").Text = "OPT-9"
         Find(Of Control)(F, "OPTION_NAME").Text = "SUS 사양"
         Find(Of Control)(F, "Material_Casing").Text = "SUS304"
-        Find(Of Button)(F, "BT_ADD").PerformClick()
+        Click(Find(Of Button)(F, "BT_ADD"))
 
         Dim T = Rows(CNN(), "SELECT OPTION_NAME, Material_Casing FROM FANOption WHERE OPTION_NO = 'OPT-9'")
         Assert.True(T.Rows.Count >= 1)
@@ -202,14 +227,14 @@ Public Class CurveTests
         Dim F = Shown(New frm_QA_암카_TEST_Data)
         F.TBMODEL.Text = "AF-500"
         F.TBRPM.Text = "1000"
-        F.btADD.PerformClick()
+        Click(F.btADD)
         Dim AMCA_NO As String = F.TBAMCA_NO.Text
         Assert.Equal("AF-500", Rows(PROJECT_CNN(), "SELECT MODEL FROM AMCA_MASTER_T WHERE AMCA_NO = ?", AMCA_NO).Rows(0)(0))
 
         Dim Points = CType(F.AMCA_성능_T.DataSource, DataTable)
         Points.Rows.Add(1, 85, 5, 80, 100, 3, 1, 0.72, 0.68)
         Points.Rows.Add(2, 45, 20, 25, 200, 4, 1, 0.6, 0.55)
-        F.Button1.PerformClick()
+        Click(F.Button1)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT Q, Ps FROM AMCA_성능_T WHERE AMCA_NO = ? ORDER BY NO", AMCA_NO)
         Assert.Equal(2, T.Rows.Count)
@@ -224,13 +249,13 @@ Public Class CurveTests
         F.TB_FANMODEL.Text = "AF-500"
         F.TB_LIST_CMM.Text = "100,200"
         F.TB_LIST_MMAQ.Text = "80,320"
-        F.BT_SAVE_INSERT.PerformClick()
+        Click(F.BT_SAVE_INSERT)
         Assert.Equal("1", F.TB_CAT_NO.Text)
 
         F.TB_G_CMM_S.Text = "0" : F.TB_G_CMM_E.Text = "400" : F.TB_G_CMM_Q.Text = "4"
         F.TB_G_MMAQ_S.Text = "0" : F.TB_G_MMAQ_E.Text = "400"
         F.TB_G_DBA_START.Text = "60" : F.TB_G_DBA_END.Text = "110"
-        F.BT_PERFORM.PerformClick()
+        Click(F.BT_PERFORM)
 
         ' (100 CMM, 80 mmAq) lies on the test curve at 1000 RPM; (200, 320) on the same system line at 2000 RPM.
         Dim T = Rows(PROJECT_CNN(), "SELECT CMM, MMAQ, RPM, MMAQ_REAL, BHP FROM AMCA_성능표_T WHERE CAT_NO = 1 AND ((CMM = 100 AND MMAQ = 80) OR (CMM = 200 AND MMAQ = 320)) ORDER BY CMM")
@@ -258,17 +283,17 @@ Public Class CurveTests
         For Each G As Object() In {New Object() {"FEG85", 300, 60}, New Object() {"FEG85", 1000, 70}, New Object() {"FEG80", 300, 55}, New Object() {"FEG80", 1000, 65}}
             Exec(CNN(), "INSERT INTO QA_FEG_CURVE_T (FEG, DIA, EFF) VALUES (?, ?, ?)", G)
         Next
-        Dim F = Shown(New frm_QA_FEG_관리)
+        Dim F = Shown(New _ObnoNia.frm_QA_FEG_관리)
         Find(Of Control)(F, "CUSTOMER").Text = "가나상사"
         Find(Of Control)(F, "WHEEL_DIA").Text = "650"
         Find(Of Control)(F, "PT_EFF").Text = "63"
         ' Answering No fills the grade from the two boxes only: at 650 mm FEG85 asks 65 %, FEG80 60 %.
         Reply = DialogResult.No
-        Find(Of Button)(F, "BT_AUTOCAL").PerformClick()
+        Click(Find(Of Button)(F, "BT_AUTOCAL"))
         Assert.Equal("FEG80", Find(Of Control)(F, "FEG").Text)
 
         Reply = DialogResult.Yes
-        Find(Of Button)(F, "btADD").PerformClick()
+        Click(Find(Of Button)(F, "btADD"))
         Dim T = Rows(PROJECT_CNN(), "SELECT CUSTOMER, FEG FROM QA_FEG_T")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("FEG80", T.Rows(0)("FEG"))

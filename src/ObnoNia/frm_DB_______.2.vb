@@ -443,7 +443,11 @@ ERR_:
         cmd.Parameters.AddWithValue("?", Temp_Seq_No(0))
         T_table = New DataTable
         Call New OleDbDataAdapter(cmd).Fill(T_table)
+        ' Mono's grid sizes AllCells columns against the new-row line while it binds them, so sizing waits for the binding.
+        Dim MODE As DataGridViewAutoSizeColumnsMode = CurveDataGrid.AutoSizeColumnsMode
+        CurveDataGrid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         CurveDataGrid.DataSource = T_table
+        CurveDataGrid.AutoSizeColumnsMode = MODE
     End Sub
 
     ''' <summary>Writes the numeric rows of GRID (풍량, 정압, 축동력) to TABLE under Temp_Seq_No(ROW), replacing what was there.</summary>

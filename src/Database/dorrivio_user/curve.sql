@@ -6,7 +6,7 @@ CREATE TABLE IF NOT EXISTS [FANInfo] (
 );
 CREATE TABLE IF NOT EXISTS [FAN] ([FanType] INTEGER, [Name] TEXT, [TYPENAME] TEXT);
 CREATE TABLE IF NOT EXISTS [정보목록] (
-    [FanType] INTEGER, [No] INTEGER, [Model] REAL, [FanName] TEXT, [날개깃수] REAL, [날개중량] REAL, [팬중량] REAL,
+    [FanType] INTEGER, [NO] INTEGER, [Model] REAL, [FanName] TEXT, [날개깃수] REAL, [날개중량] REAL, [팬중량] REAL,
     [방진갯수] REAL, [SEARCHRPM] REAL, [TEST_TUBE] REAL, [날개경] REAL, [DIA] REAL, [X] REAL, [Y] REAL, [안전율] REAL,
     [출구유속] REAL, [GD2] REAL, [사용유무] INTEGER, [검색시작풍량] REAL, [검색종료풍량] REAL, [날개각도] REAL,
     [AMCA_NO_성능] TEXT, [AMCA_NO_소음] TEXT, [MODEL_NAME] TEXT, [POLE_HZ_KW_RPM] TEXT
