@@ -33,6 +33,7 @@ Public Class frm_DB_정보목록관리
     Dim OLD_tbbox As String = "두번째이상 클릭시 Select안되게"
     Dim FORM_LOAD As Boolean = False
     Private Sub frm_DB_정보목록관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         ' DISTINCT covers both columns, so a name stored under two FanIDs is listed twice.
         Dim SqlCommand As New OleDbCommand("SELECT DISTINCT FanName, FanID FROM FANInfo WHERE FANNO <= 1000 ORDER BY FanID ", PROJECT_CNN)
         Dim DataReader As OleDbDataReader

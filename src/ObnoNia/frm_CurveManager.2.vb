@@ -20,6 +20,7 @@ Partial Public Class frm_CurveManager
     ''' has no rows, SelectedIndex 0 throws.
     ''' </summary>
     Private Sub frm_CurveManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Dim cmd As OleDbCommand
         Dim dr As OleDbDataReader
 

@@ -189,6 +189,18 @@ Partial Public Class frm_CurveManager
         Return New RectangleF(40, 10, Math.Max(S.Width, 100) - 60, Math.Max(S.Height, 100) - 40)
     End Function
 
+    ''' <summary>
+    ''' Mono's grid throws when it binds columns that size to their cells while it shows a new-row line,
+    ''' so on Mono such grids of a form leave column widths to the user.
+    ''' </summary>
+    Friend Shared Sub GRID_AUTOSIZE_MONO(ByVal P As Control)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        For Each C As Control In P.Controls
+            If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).AllowUserToAddRows Then CType(C, DataGridView).AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+            GRID_AUTOSIZE_MONO(C)
+        Next
+    End Sub
+
     ''' <summary>Lists the converted points of curve NO in DataCurve.</summary>
     Sub DISP_GRID_CURVE(ByVal NO As Integer)
         DataCurve.Items.Clear()

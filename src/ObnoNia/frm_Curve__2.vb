@@ -45,6 +45,7 @@ Public Class frm_Curve생성2
     Dim _table As DataTable
 
     Private Sub Frm_Curve생성_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         ' Setting the index raises SelectedIndexChanged and a redraw before the grid columns exist
         ' and before loadINIT is set.
         Me.CB커브선택.SelectedIndex = 0

@@ -349,6 +349,7 @@ ERR_:
     ''' window (computer name and time), which Disposed removes again.
     ''' </summary>
     Private Sub frm_DB_표준커브관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Dim cmd As New OleDbCommand("SELECT DISTINCT FanName, FanID FROM FANInfo ORDER BY FanID ", PROJECT_CNN)
         Dim dr As OleDbDataReader = cmd.ExecuteReader
         Temp_Seq_No(0) = System.Net.Dns.GetHostName & Format(Now, "yyyyMMddHHmmss")
@@ -443,11 +444,7 @@ ERR_:
         cmd.Parameters.AddWithValue("?", Temp_Seq_No(0))
         T_table = New DataTable
         Call New OleDbDataAdapter(cmd).Fill(T_table)
-        ' Mono's grid sizes AllCells columns against the new-row line while it binds them, so sizing waits for the binding.
-        Dim MODE As DataGridViewAutoSizeColumnsMode = CurveDataGrid.AutoSizeColumnsMode
-        CurveDataGrid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         CurveDataGrid.DataSource = T_table
-        CurveDataGrid.AutoSizeColumnsMode = MODE
     End Sub
 
     ''' <summary>Writes the numeric rows of GRID (풍량, 정압, 축동력) to TABLE under Temp_Seq_No(ROW), replacing what was there.</summary>

@@ -13,6 +13,7 @@ Public Class Frm_GoodSpec_Manager
 
     Dim OLD_FILE As String = ""
     Private Sub Frm_GoodSpec_Manager_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Call DISP_FAN_INFO()
         ' These shared settings are read by every FTPclient created in this form.
         _GS_DATA_Define.FTPSITE = "ftp://files.example"

@@ -93,6 +93,7 @@ ErrorHandle:
 
 
     Private Sub frm_AncaOrgData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         ' The yyyyMMdd prefix is used to generate new keys.
         NOW_DATE = Date.Now.ToString("yyyyMMdd")
         ' The screen is prepared before loading, and the master grid is loaded before its details,

@@ -183,6 +183,7 @@ LINE_EXIT:
     ''' catalogues.
     ''' </summary>
     Private Sub frm_QA_암카카다로그생성_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Dim cmd As New OleDbCommand("SELECT AMCA_NO, FAN모델 FROM AMCA_MASTER_T ORDER BY AMCA_NO DESC", PROJECT_CNN)
         Dim dr As OleDbDataReader = cmd.ExecuteReader, NO As New List(Of String), NAME As New List(Of String)
         While dr.Read

@@ -234,6 +234,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
     ''' sound sources and shows the catalogues of AMCA_CATALOG_T.
     ''' </summary>
     Private Sub frm_QA_암카카다로그생성_OLD_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         For i As Integer = 0 To tbBOX_NAME.GetUpperBound(0)
             tbBOX_(i) = Me.Controls.Find("TB" & tbBOX_NAME(i), True)(0)
             tbBOX_DEFAULT(i) = tbBOX_(i).Text

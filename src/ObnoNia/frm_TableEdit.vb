@@ -314,6 +314,7 @@ L1:
     End Sub
 
     Private Sub frm_TableEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Me.cboTableName_Set()
         FROMEXCELL.Enabled = False
         TOEXCELL.Enabled = False

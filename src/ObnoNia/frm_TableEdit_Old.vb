@@ -183,6 +183,7 @@ ErrHandle:
     End Sub
 
     Private Sub frm_TableEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         cboTableName_Set()
         FROMEXCELL.Enabled = False
         TOEXCELL.Enabled = False

@@ -9,6 +9,7 @@ Public Class frm_QA_FEG_관리
     Dim IDX As Integer
 
     Private Sub frm_AncaOrgData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         QA_FEG_CURVE_REC_INIT()
 
         Call QA_FEG_T_DISP()

@@ -8,6 +8,7 @@ Namespace _ObnoNia
 Public Class frm_FanPartMaterial_Option
 
     Private Sub frm_FanPartMaterial_Option_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         DEFALUT_SET()
         DISP_FAN_INFO()
         DISP_OPTION()
