@@ -349,6 +349,7 @@ ERR_:
     ''' window (computer name and time), which Disposed removes again.
     ''' </summary>
     Private Sub frm_DB_표준커브관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Dim cmd As New OleDbCommand("SELECT DISTINCT FanName, FanID FROM FANInfo ORDER BY FanID ", PROJECT_CNN)
         Dim dr As OleDbDataReader = cmd.ExecuteReader
         Temp_Seq_No(0) = System.Net.Dns.GetHostName & Format(Now, "yyyyMMddHHmmss")
