@@ -123,6 +123,8 @@ L0:
 
     ' 시험점(VGraphData)의 정압, 전압, 축동력, 정압효율 곡선. EFF_ONLY이면 효율 곡선만.
     Sub CurveProcess(ByVal PrintMode As Boolean, ByVal COLOR_NO As Color, ByVal LineType As Integer, ByVal EFF_ONLY As Boolean)
+        ' Points of one flow only give no flow scale: nothing to draw.
+        If Double.IsInfinity(ScaleX) OrElse Double.IsNaN(OrgX) Then Exit Sub
         Dim N As Integer = VGraphData.GetUpperBound(0)
         Dim pts(3)() As PointF
         For k As Integer = 0 To 3
@@ -144,7 +146,7 @@ L0:
 
     ' 시험점의 회전수(목록 RPM 열, VGraphData.소음)를 MIN_RPM~MAX_RPM 눈금으로 그림 아래쪽 40%에 그린다.
     Sub RPMCurv(Optional ByVal PRINT As Integer = 0)
-        If VGraphData Is Nothing OrElse MAX_RPM <= MIN_RPM Then Exit Sub
+        If VGraphData Is Nothing OrElse MAX_RPM <= MIN_RPM OrElse Double.IsInfinity(ScaleX) OrElse Double.IsNaN(OrgX) Then Exit Sub
         Dim 높이 As Single = IIf(PRINT = 0, pbGraph.Height, pbGraph2.Height) * 0.4
         Dim pts(VGraphData.GetUpperBound(0)) As PointF
         For i As Integer = 0 To pts.GetUpperBound(0)

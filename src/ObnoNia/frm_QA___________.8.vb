@@ -162,6 +162,8 @@ Partial Public Class frm_QA_시험성적서_이력관리
     End Sub
     ' 시험점(VGraphData, PT_MAX개)의 정압, 전압, 축동력, 정압효율 곡선. EFF_ONLY이면 효율 곡선만.
     Sub CurveProcess(ByVal PrintMode As Boolean, ByVal COLOR_NO As Color, ByVal LineType As Integer, ByVal EFF_ONLY As Boolean)
+        ' Points of one flow only give no flow scale: nothing to draw.
+        If Double.IsInfinity(ScaleX) OrElse Double.IsNaN(OrgX) Then Exit Sub
         Dim N As Integer = Math.Min(PT_MAX, VGraphData.Length) - 1
         If N < 1 Then Exit Sub
         Dim pts(3)() As PointF

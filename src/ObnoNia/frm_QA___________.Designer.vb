@@ -155,23 +155,23 @@ Partial Class frm_QA_시험성적서_실테스트
         '
         Dim 배열(4)() As TextBox
         Dim 제목() As String = {"PROJECT", "FAN", "PULLEY", "MOTOR", "측정값"}
-        Dim Y As Integer = 40
+        Dim Y As Integer = 3
         For g As Integer = 0 To 4
             Dim 묶음 As New System.Windows.Forms.GroupBox()
             Dim 줄 As Integer = (입력란_이름(g).Length + 3) \ 4
             묶음.Text = 제목(g)
             묶음.Location = New System.Drawing.Point(3, Y)
-            묶음.Size = New System.Drawing.Size(700, 20 + 줄 * 24)
+            묶음.Size = New System.Drawing.Size(688, 20 + 줄 * 24)
             ReDim 배열(g)(입력란_이름(g).GetUpperBound(0))
             For i As Integer = 0 To 배열(g).GetUpperBound(0)
                 Dim 이름표 As New System.Windows.Forms.Label()
-                이름표.Location = New System.Drawing.Point(5 + (i Mod 4) * 174, 20 + (i \ 4) * 24)
-                이름표.Size = New System.Drawing.Size(94, 20)
+                이름표.Location = New System.Drawing.Point(5 + (i Mod 4) * 168, 20 + (i \ 4) * 24)
+                이름표.Size = New System.Drawing.Size(96, 20)
                 이름표.Text = 입력란_이름(g)(i)
                 배열(g)(i) = New System.Windows.Forms.TextBox()
-                배열(g)(i).Location = New System.Drawing.Point(100 + (i Mod 4) * 174, 18 + (i \ 4) * 24)
+                배열(g)(i).Location = New System.Drawing.Point(101 + (i Mod 4) * 168, 18 + (i \ 4) * 24)
                 배열(g)(i).Name = 제목(g) & "_" & Format(i, "00")
-                배열(g)(i).Size = New System.Drawing.Size(74, 21)
+                배열(g)(i).Size = New System.Drawing.Size(66, 21)
                 묶음.Controls.Add(이름표)
                 묶음.Controls.Add(배열(g)(i))
             Next
