@@ -151,6 +151,8 @@ Public Class SKYENList
         End Using
         Dim Text As String = e.Header.Text
         If TypeOf e.Header Is GLColumn Then Text = CType(e.Header, GLColumn).HeaderText
+        ' 머리글 높이가 여러 줄에 모자라면 한 줄로 잇습니다.
+        If e.Bounds.Height < 2 * Font.Height Then Text = Text.Replace(vbCrLf, " ")
         TextRenderer.DrawText(e.Graphics, Text, Font, e.Bounds, ForeColor, AlignFlags(HeaderAlignment, HeaderWordWrap))
         e.Graphics.DrawRectangle(SystemPens.ControlDark, e.Bounds.X, e.Bounds.Y, e.Bounds.Width - 1, e.Bounds.Height - 1)
     End Sub
