@@ -5,12 +5,11 @@ Imports System.IO
 ''' stubs/AutoCAD) leave files that hold what the program computed.
 ''' </summary>
 Public Class HostsTests
-    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "hosts_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Folder As String = UseFreshDatabase("hosts")
 
     Public Sub New()
-        Directory.CreateDirectory(Path.Combine(Folder, "app"))
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        Directory.CreateDirectory(_GS_DATA_Define.App_Path)
     End Sub
 
     <Fact> Public Sub GridExportWritesTheVisibleColumnsWithRowNumbers()
