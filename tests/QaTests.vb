@@ -92,6 +92,10 @@ Public Class QaTests
         Assert.Equal(1L, CLng(T.Rows(0)("유상")))
         Assert.Equal("20000", T.Rows(0)("유류대"))
         Assert.Equal("38,000", T.Rows(0)("총금액"))
+
+        Press(ChildWin.BT문서열기)
+        Dim 문서 As String = App_Path & "\DOC\AS\" & Mid(ChildWin.TB접수번호.Text, 1, 4) & "\" & ChildWin.TB접수번호.Text & ".XLS"
+        Assert.Contains("38,000", IO.File.ReadAllText(문서))
     End Sub
 
     <Fact> Public Sub ComplaintIsFoundChangedAndDeleted()

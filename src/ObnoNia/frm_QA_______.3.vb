@@ -191,13 +191,13 @@ ERROR_PROCESS:
         MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
-    ' 표준시트를 접수번호의 문서로 복사(처음 한 번)하고 화면의 내용을 기록한다.
+    ' 표준시트(DOC 폴더)를 접수번호의 문서로 복사(처음 한 번, 표준시트가 있을 때)하고 화면의 내용을 기록한다.
     Sub 문서작성()
         TB_AS폴더 = App_Path & "\DOC\AS\" & Mid(TB접수번호.Text, 1, 4)
         TB_AS화일 = TB접수번호.Text & ".XLS"
         OPEN_AS화일 = TB_AS폴더 & "\" & TB_AS화일
         FileIO.FileSystem.CreateDirectory(TB_AS폴더)
-        If FileIO.FileSystem.FileExists(OPEN_AS화일) = False Then FileIO.FileSystem.CopyFile(App_Path & "\DOC\" & 표준시트, OPEN_AS화일)
+        If FileIO.FileSystem.FileExists(OPEN_AS화일) = False And FileIO.FileSystem.FileExists(App_Path & "\DOC\" & 표준시트) Then FileIO.FileSystem.CopyFile(App_Path & "\DOC\" & 표준시트, OPEN_AS화일)
         If EXCELL_OPEN() = False Then MsgBox("문서를 작성하지 못했습니다." & vbCrLf & OPEN_AS화일)
     End Sub
 
