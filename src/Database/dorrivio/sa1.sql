@@ -2,7 +2,6 @@
 -- frm_SA_고객관리, frm_담당자복사, frm_SA_거래처명변경, frm_SA_주문서검색). Shared tables are made with their key
 -- and each part adds its own columns.
 CREATE TABLE IF NOT EXISTS [CUST_T] ([IDX] INTEGER PRIMARY KEY AUTOINCREMENT, [거래처명] TEXT);
-ALTER TABLE [CUST_T] ADD [제품그룹] TEXT;
 ALTER TABLE [CUST_T] ADD [영업담당] TEXT;
 ALTER TABLE [CUST_T] ADD [관리등급] TEXT;
 ALTER TABLE [CUST_T] ADD [사업자등록번호] TEXT;
@@ -24,7 +23,6 @@ ALTER TABLE [CUST_T] ADD [정기결재일] TEXT;
 ALTER TABLE [CUST_T] ADD [비고] TEXT;
 ALTER TABLE [CUST_T] ADD [은행] TEXT;
 ALTER TABLE [CUST_T] ADD [결재계좌] TEXT;
-ALTER TABLE [CUST_T] ADD [ERP_NO] TEXT;
 ALTER TABLE [CUST_T] ADD [계약조건] TEXT;
 ALTER TABLE [CUST_T] ADD [계산서] TEXT;
 ALTER TABLE [CUST_T] ADD [증권] TEXT;
@@ -32,16 +30,9 @@ ALTER TABLE [CUST_T] ADD [증권] TEXT;
 CREATE VIEW IF NOT EXISTS [CUST_ALL_T] AS SELECT [거래처명] AS [거래처] FROM [CUST_T];
 
 CREATE TABLE IF NOT EXISTS [담당자] ([거래처명] TEXT, [담당자명] TEXT);
-ALTER TABLE [담당자] ADD [직급] TEXT;
-ALTER TABLE [담당자] ADD [지사명] TEXT;
-ALTER TABLE [담당자] ADD [부서명] TEXT;
 ALTER TABLE [담당자] ADD [담당업무] TEXT;
-ALTER TABLE [담당자] ADD [전화번호1] TEXT;
 ALTER TABLE [담당자] ADD [전화번호2] TEXT;
 ALTER TABLE [담당자] ADD [전화번호3] TEXT;
-ALTER TABLE [담당자] ADD [HP] TEXT;
-ALTER TABLE [담당자] ADD [FAX] TEXT;
-ALTER TABLE [담당자] ADD [메일주소] TEXT;
 ALTER TABLE [담당자] ADD [담당자주소] TEXT;
 ALTER TABLE [담당자] ADD [비고] TEXT;
 ALTER TABLE [담당자] ADD [퇴사] INTEGER DEFAULT 0;
@@ -51,20 +42,16 @@ ALTER TABLE [견적서관리] ADD [수주예상] TEXT;
 ALTER TABLE [견적서관리] ADD [수주여부] INTEGER DEFAULT 0;
 ALTER TABLE [견적서관리] ADD [중요견적] INTEGER DEFAULT 0;
 ALTER TABLE [견적서관리] ADD [시운전유보금] TEXT;
-ALTER TABLE [견적서관리] ADD [거래처] TEXT;
 ALTER TABLE [견적서관리] ADD [견적일] TEXT;
 ALTER TABLE [견적서관리] ADD [발주예정일] TEXT;
 ALTER TABLE [견적서관리] ADD [현장명] TEXT;
 ALTER TABLE [견적서관리] ADD [대표제품] TEXT;
 ALTER TABLE [견적서관리] ADD [COST_GROUP] TEXT;
-ALTER TABLE [견적서관리] ADD [담당자] TEXT;
-ALTER TABLE [견적서관리] ADD [고객담당자] TEXT;
 ALTER TABLE [견적서관리] ADD [견적금액] TEXT;
 ALTER TABLE [견적서관리] ADD [네고금액] TEXT;
 ALTER TABLE [견적서관리] ADD [부가세] INTEGER DEFAULT 0;
 ALTER TABLE [견적서관리] ADD [비고] TEXT;
 ALTER TABLE [견적서관리] ADD [비고1] TEXT;
-ALTER TABLE [견적서관리] ADD [작성자] TEXT;
 ALTER TABLE [견적서관리] ADD [작성일] TEXT;
 ALTER TABLE [견적서관리] ADD [품명] TEXT;
 ALTER TABLE [견적서관리] ADD [수량] TEXT;
@@ -94,9 +81,7 @@ ALTER TABLE [견적서관리] ADD [볼트1] TEXT;
 ALTER TABLE [견적서관리] ADD [볼트3] TEXT;
 
 CREATE TABLE IF NOT EXISTS [주문서] ([주문서번호] TEXT PRIMARY KEY);
-ALTER TABLE [주문서] ADD [발주처] TEXT;
 ALTER TABLE [주문서] ADD [현장명] TEXT;
-ALTER TABLE [주문서] ADD [작성자] TEXT;
 ALTER TABLE [주문서] ADD [접수일] TEXT;
 ALTER TABLE [주문서] ADD [요청납기] TEXT;
 ALTER TABLE [주문서] ADD [출하일자] TEXT;
@@ -106,15 +91,10 @@ ALTER TABLE [주문서] ADD [고객관리번호] TEXT;
 ALTER TABLE [주문서] ADD [납품장소] TEXT;
 ALTER TABLE [주문서] ADD [용도] TEXT;
 ALTER TABLE [주문서] ADD [특이사항] TEXT;
-ALTER TABLE [주문서] ADD [고객담당자] TEXT;
-ALTER TABLE [주문서] ADD [인수자] TEXT;
 ALTER TABLE [주문서] ADD [인수전화번호] TEXT;
-ALTER TABLE [주문서] ADD [주문취소] INTEGER DEFAULT 0;
 ALTER TABLE [주문서] ADD [모터구매] TEXT;
 ALTER TABLE [주문서] ADD [사급모터] TEXT;
-ALTER TABLE [주문서] ADD [부가세] INTEGER DEFAULT 0;
 ALTER TABLE [주문서] ADD [주문변경사항] TEXT;
-ALTER TABLE [주문서] ADD [예상금액] TEXT;
 ALTER TABLE [주문서] ADD [운송] TEXT;
 ALTER TABLE [주문서] ADD [증권] TEXT;
 ALTER TABLE [주문서] ADD [계산서담당자] TEXT;
@@ -151,7 +131,6 @@ ALTER TABLE [주문서리스트] ADD [NO] TEXT;
 ALTER TABLE [주문서리스트] ADD [품명] TEXT;
 ALTER TABLE [주문서리스트] ADD [비표준] TEXT;
 ALTER TABLE [주문서리스트] ADD [옥내외] TEXT;
-ALTER TABLE [주문서리스트] ADD [수량] REAL;
 ALTER TABLE [주문서리스트] ADD [방향] TEXT;
 ALTER TABLE [주문서리스트] ADD [풍량] TEXT;
 ALTER TABLE [주문서리스트] ADD [정압] TEXT;
@@ -164,15 +143,11 @@ ALTER TABLE [주문서리스트] ADD [사양] TEXT;
 ALTER TABLE [주문서리스트] ADD [케이싱] TEXT;
 ALTER TABLE [주문서리스트] ADD [임펠라] TEXT;
 ALTER TABLE [주문서리스트] ADD [축] TEXT;
-ALTER TABLE [주문서리스트] ADD [단가] REAL;
 ALTER TABLE [주문서리스트] ADD [납품예정] TEXT;
 ALTER TABLE [주문서리스트] ADD [입고일자] TEXT;
 ALTER TABLE [주문서리스트] ADD [출하일자] TEXT;
-ALTER TABLE [주문서리스트] ADD [납기완료] INTEGER DEFAULT 0;
-ALTER TABLE [주문서리스트] ADD [계산서일자] TEXT;
 ALTER TABLE [주문서리스트] ADD [장비번호] TEXT;
 ALTER TABLE [주문서리스트] ADD [비고] TEXT;
-ALTER TABLE [주문서리스트] ADD [주문취소] INTEGER DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS [주문서리스트_SUM] ([주문서번호] TEXT, [담당자] TEXT, [수량] REAL, [단가] REAL, [NO] TEXT, [품명] TEXT,
   [HP] TEXT, [P] TEXT, [V] TEXT, [HZ] TEXT, [계약일] TEXT, [납품예정] TEXT, [출하일자] TEXT, [입고일자] TEXT, [납기완료] TEXT,
@@ -189,9 +164,6 @@ CREATE TABLE IF NOT EXISTS [고객불만처리] ([접수번호] TEXT, [거래처
   [현장명] TEXT, [제품명] TEXT, [출하일자] TEXT, [불량유형] TEXT, [유상수리] INTEGER DEFAULT 0, [무상수리] INTEGER DEFAULT 0,
   [부품교환] INTEGER DEFAULT 0, [전체교환] INTEGER DEFAULT 0);
 CREATE TABLE IF NOT EXISTS [고객불만_T] ([접수번호] TEXT);
-ALTER TABLE [고객불만_T] ADD [거래처] TEXT;
-ALTER TABLE [고객불만_T] ADD [작성일] TEXT;
-ALTER TABLE [고객불만_T] ADD [현장명] TEXT;
 
 -- Code lists (CODE_NAME / SUB_NAME / comma-separated TITLE).
 CREATE TABLE IF NOT EXISTS [CODE_T] ([CODE_NAME] TEXT, [SUB_NAME] TEXT, [TITLE] TEXT);

@@ -197,5 +197,3 @@ ALTER TABLE [고객불만_T] ADD [현장명] TEXT;
 -- Code lists (CODE_NAME / SUB_NAME / comma-separated TITLE).
 CREATE TABLE IF NOT EXISTS [CODE_T] ([CODE_NAME] TEXT, [SUB_NAME] TEXT, [TITLE] TEXT);
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT);
-ALTER TABLE [__기술의뢰서_T] ADD [견적서번호] TEXT;
-ALTER TABLE [__기술의뢰서_T] ADD [주문서번호] TEXT;
