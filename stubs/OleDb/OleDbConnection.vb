@@ -2,8 +2,9 @@
 ' SQL Server runs here. A SQLOLEDB Initial Catalog X is the file <x in lower case>.db in the folder
 ' that the environment variable DB_FOLDER names (default: "data" beside App.exe); a Jet Data Source
 ' is its own file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name
-' order; a CREATE TABLE of a table that an earlier file made adds the columns that it lacks, so
-' the parts that share a table each name their own columns. Data Source hosts are never dialled.
+' order; a CREATE TABLE of a table that an earlier file made adds the columns that it lacks, and an
+' ALTER TABLE ADD of a column that is there is passed over, so the parts that share a table each
+' name their own columns. Data Source hosts are never dialled.
 ' All connections to one file share one SQLite connection.
 Imports System.Collections.Generic
 Imports System.Data.Common
@@ -81,7 +82,7 @@ Namespace System.Data.OleDb
 
         Private Shared ReadOnly Property AppFolder As String
             Get
-                Return Path.GetDirectoryName(GetType(OleDbConnection).Assembly.Location)
+                Return AppDomain.CurrentDomain.BaseDirectory
             End Get
         End Property
 
@@ -129,7 +130,11 @@ Namespace System.Data.OleDb
                                             AddColumns(con, table.Groups(1).Value, statement.Substring(table.Length - 1))
                                         Else
                                             cmd.CommandText = statement
-                                            cmd.ExecuteNonQuery()
+                                            Try
+                                                cmd.ExecuteNonQuery()
+                                            Catch ex As SqliteException When ex.Message.Contains("duplicate column name")
+                                                ' an ALTER TABLE ADD of a column that another file already made
+                                            End Try
                                         End If
                                     Next
                                 Next
