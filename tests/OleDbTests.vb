@@ -22,13 +22,34 @@ Public Class OleDbTests
         PJ_CON = Nothing
     End Sub
 
-    Private Shared Sub Execute(sql As String, connection As OleDb.OleDbConnection, ParamArray values() As Object)
-        Dim cmd As New OleDb.OleDbCommand(sql, connection)
+    ' The tests name no System.Data.OleDb type: System.Data has one of each name as well as App.
+    Private Shared Function Command(connection As Common.DbConnection, sql As String, values() As Object) As Common.DbCommand
+        Dim cmd = connection.CreateCommand()
+        cmd.CommandText = sql
         For Each v In values
-            cmd.Parameters.AddWithValue("?", v)
+            Dim p = cmd.CreateParameter()
+            p.Value = v
+            cmd.Parameters.Add(p)
         Next
-        cmd.ExecuteNonQuery()
+        Return cmd
+    End Function
+
+    Private Shared Sub Execute(sql As String, connection As Common.DbConnection, ParamArray values() As Object)
+        Command(connection, sql, values).ExecuteNonQuery()
     End Sub
+
+    ''' <summary>Each row's values, joined by "|".</summary>
+    Private Shared Function Rows(sql As String, connection As Common.DbConnection) As String()
+        Dim list As New List(Of String)
+        Using reader = Command(connection, sql, {}).ExecuteReader()
+            While reader.Read()
+                Dim values(reader.FieldCount - 1) As Object
+                reader.GetValues(values)
+                list.Add(String.Join("|", values))
+            End While
+        End Using
+        Return list.ToArray()
+    End Function
 
     <Fact> Public Sub ProjectSavedByUpdateProjectLoadsBack()
         AlvaVanUser = True
@@ -69,9 +90,7 @@ Public Class OleDbTests
 
     <Fact> Public Sub ThreePartNameReachesTheErpCatalog()
         Assert.False(ERP_품목코드_체크("FAN-100"))
-        Dim erp As New OleDb.OleDbConnection("Provider=SQLOLEDB;Data Source=db.example;Initial Catalog=DZICUBE")
-        erp.Open()
-        Execute("INSERT INTO SITEM (ITEM_CD) VALUES (?)", erp, "FAN-100")
+        Execute("INSERT INTO [DZICUBE].[dbo].[SITEM] (ITEM_CD) VALUES (?)", CNN(), "FAN-100")
         Assert.True(ERP_품목코드_체크("FAN-100"))
         Assert.False(ERP_품목코드_체크("FAN-200"))
     End Sub
@@ -86,25 +105,17 @@ Public Class OleDbTests
         sql = sql & vbNewLine & "		from [_ERP_매출_T] "
         sql = sql & vbNewLine & "		where	전표일자 between '20240101' and '20241231'"
         sql = sql & vbNewLine & "		GROUP BY SUBSTRING(품목코드,1,3)"
-        Dim sums As New DataTable
-        Call New OleDb.OleDbDataAdapter(sql, PROJECT_CNN()).Fill(sums)
-        Assert.Equal(1, sums.Rows.Count)
-        Assert.Equal("SAF", sums.Rows(0)("제품"))
-        Assert.Equal(5L, sums.Rows(0)("수량"))
-        Assert.Equal(3000001500L, sums.Rows(0)("매출액"))
+        Assert.Equal({"SAF|5|3000001500"}, Rows(sql, PROJECT_CNN()))
 
         Execute("CREATE TABLE IF NOT EXISTS [계매수] ([YM] TEXT, [계약] REAL, [매출] REAL)", PROJECT_CNN())
-        For Each month In {({"2403", 100, 40}), ({"2403", 50, 10}), ({"2411", 7, 0})}
-            Execute("INSERT INTO [계매수] ([YM], [계약], [매출]) VALUES (?, ?, ?)", PROJECT_CNN(), month)
+        For Each yearMonth In {({"2403", 100, 40}), ({"2403", 50, 10}), ({"2411", 7, 0})}
+            Execute("INSERT INTO [계매수] ([YM], [계약], [매출]) VALUES (?, ?, ?)", PROJECT_CNN(), yearMonth)
         Next
         sql = "SELECT Left([YM],2) + '-' + SUBSTRING([YM],3,2) AS 연월, Sum(계약) AS 계약합계, Sum(매출) AS [매출합계]"
         sql = sql & " FROM 계매수"
         sql = sql & " GROUP BY [YM]"
         sql = sql & " ORDER BY YM"
-        Dim months As New DataTable
-        Call New OleDb.OleDbDataAdapter(sql, PROJECT_CNN()).Fill(months)
-        Assert.Equal({"24-03", "24-11"}, months.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("연월"))).ToArray())
-        Assert.Equal(150.0, months.Rows(0)("계약합계"))
+        Assert.Equal({"24-03|150|50", "24-11|7|0"}, Rows(sql, PROJECT_CNN()))
     End Sub
 
 End Class
