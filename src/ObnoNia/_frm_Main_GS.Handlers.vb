@@ -14,6 +14,7 @@ Partial Public Class _frm_Main_GS
     Private Sub _frm_Main_GS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         M_Frm = Me
         DATA_LOAD = True
+        ReDim RESULTINFO.정압입력(2)
         RADIO = New RadioButton() {Radio0, Radio1, Radio2, Radio3}
         For Each R As RadioButton In RADIO
             AddHandler R.CheckedChanged, AddressOf Radio_CheckedChanged
