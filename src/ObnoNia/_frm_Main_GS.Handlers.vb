@@ -46,6 +46,10 @@ Partial Public Class _frm_Main_GS
         If cbommAq.SelectedIndex < 0 Then cbommAq.SelectedIndex = 0
         BASICINFO.cboCMH = cboCMH.Text : BASICINFO.cbommAq = cbommAq.Text
         If tbTemp.Text = "" Then tbTemp.Text = "20"
+        ' The motor the search and the result start from: 60 Hz, three phase, four poles.
+        If cboMotorCycle.Text = "" Then cboMotorCycle.Text = "60"
+        If cboMotorPhase.Text = "" Then cboMotorPhase.Text = "3"
+        If cboMotorP.Text = "" Then cboMotorP.Text = "4"
         PROJECT_TREE()
         DATA_LOAD = False
         MainLoadOK = True
@@ -106,6 +110,14 @@ Partial Public Class _frm_Main_GS
         CAPACITY_CHANGE_CMH()
     End Sub
 
+    ''' <summary>The pressures in the unit chosen, as mmAq for the search (BASICINFO.PressureDish/Suct), then a new search.</summary>
+    Private Sub tbPress_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles tbPressDish.TextChanged, tbPressSuct.TextChanged, cbommAq.SelectedIndexChanged
+        If DATA_LOAD Then Exit Sub
+        BASICINFO.cbommAq = cbommAq.Text
+        tbCapacitymmAq_DSP()
+        ReSearch(True)
+    End Sub
+
     ''' <summary>Leaving the capacity box shows it in the unit chosen and the pressure in mmAq.</summary>
     Private Sub tbCapacityH_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles tbCapacityH.Leave
         tbCapacitymmAq_DSP()
@@ -151,6 +163,11 @@ Partial Public Class _frm_Main_GS
     Private Sub lvModel_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lvModel.SelectedIndexChanged
         If lvModel.SelectedIndices.Count = 0 Or Loading_STS Then Exit Sub
         SelectedModelIndex = lvModel.SelectedIndices(0)
+        ' The result starts from the smallest standard motor (모터P) that covers the picked model's motor power.
+        LoadHPCombo()
+        For Each KW As Object In cboMotorkw.Items
+            If Val(KW) >= SearchData(SelectedModelIndex).모터KW Then cboMotorkw.SelectedItem = KW : Exit For
+        Next
         SelectModel(SelectedModelIndex)
         BT_SAVE.Enabled = True
     End Sub

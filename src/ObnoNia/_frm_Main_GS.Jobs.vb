@@ -10,9 +10,11 @@ Partial Public Class _frm_Main_GS
     Private SAVED_RESULTINFO As _ResultInfo
 
 #Region "모델검색"
-    ''' <summary>Searches again after an input changed; nothing happens while the window loads or a project is read.</summary>
+    ''' <summary>Searches again after an input changed (재검색 True). Nothing happens while the window loads, a project is read
+    ''' or a search runs, nor with 재검색 False while a picked model's result is being built (RetriveSTS).</summary>
     Public Sub ReSearch(ByVal 재검색 As Boolean)
-        If Not MainLoadOK Or Loading_STS Or DATA_LOAD Then Exit Sub
+        If Not MainLoadOK Or Loading_STS Or DATA_LOAD Or MODEL_SEARCH_PROCESS Then Exit Sub
+        If Not 재검색 And RetriveSTS Then Exit Sub
         If CurFanInfo.FanTypeName = "" Then Exit Sub
         MODEL_SEARCH(재검색)
     End Sub
