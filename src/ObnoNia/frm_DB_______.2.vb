@@ -349,10 +349,12 @@ ERR_:
     ''' window (computer name and time), which Disposed removes again.
     ''' </summary>
     Private Sub frm_DB_표준커브관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Dim cmd As New OleDbCommand("SELECT DISTINCT FanName, FanID FROM FANInfo ORDER BY FanID ", PROJECT_CNN)
         Dim dr As OleDbDataReader = cmd.ExecuteReader
         Temp_Seq_No(0) = System.Net.Dns.GetHostName & Format(Now, "yyyyMMddHHmmss")
         Temp_Seq_No(1) = Temp_Seq_No(0) & "_1"
+        STD_DataGrid_Disp()
         cboFan.Items.Clear()
         While dr.Read
             cboFan.Items.Add(dr.GetValue(0))

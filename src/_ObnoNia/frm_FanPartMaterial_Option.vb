@@ -8,6 +8,7 @@ Namespace _ObnoNia
 Public Class frm_FanPartMaterial_Option
 
     Private Sub frm_FanPartMaterial_Option_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         DEFALUT_SET()
         DISP_FAN_INFO()
         DISP_OPTION()
@@ -511,6 +512,10 @@ err_Renamed:
         Me.Cursor = Cursors.Default
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
 
+    End Sub
+    ''' <summary>Keeps the chosen anti-vibration maker for the order (방진업체명_선택).</summary>
+    Sub GET_방진업체(ByVal MAKER As String)
+        방진업체명_선택 = MAKER
     End Sub
 End Class
 End Namespace
