@@ -27,9 +27,7 @@ CREATE TABLE IF NOT EXISTS [_ERP_매출_T] ([주문서번호] TEXT, [CUST_CODE] 
   [품명] TEXT, [수량] REAL, [단가] REAL, [공급가액] REAL, [부가세] REAL, [합계금액] REAL);
 CREATE TABLE IF NOT EXISTS [_ERP_수금_T] ([수금번호] TEXT, [수금일] TEXT, [CUST_CODE] TEXT, [CUST_NAME] TEXT, [수금종류] TEXT,
   [RCPMG_DC] TEXT, [수금액] REAL);
-CREATE TABLE IF NOT EXISTS [_ERP_출고_T] ([주문서번호] TEXT, [출고일] TEXT, [출고금액] REAL);
-ALTER TABLE [_ERP_출고_T] ADD [TR_CD] TEXT;
-ALTER TABLE [_ERP_출고_T] ADD [출고수량] REAL;
+CREATE TABLE IF NOT EXISTS [_ERP_출고_T] ([주문서번호] TEXT, [출고일] TEXT, [출고금액] REAL, [TR_CD] TEXT, [출고수량] REAL);
 CREATE TABLE IF NOT EXISTS [_ERP_주문서_T] ([주문서번호] TEXT, [CUST_CODE] TEXT);
 CREATE TABLE IF NOT EXISTS [_ERP_수금_CALANDER_T] ([수금번호] TEXT, [수금일] TEXT, [CUST_CODE] TEXT, [거래처명] TEXT, [수금종류] TEXT,
   [구분] TEXT, [정상수금] REAL, [어음발행일] TEXT, [어음만기일] TEXT);

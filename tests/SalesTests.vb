@@ -1,0 +1,105 @@
+''' <summary>
+''' Sales (parts SA1 and SA2): each job through its form as the menu or its opener makes it, with the
+''' rows read back through the program's own connections.
+''' </summary>
+Public Class SalesTests
+
+    Public Sub New()
+        UseFreshDatabase("sales")
+    End Sub
+
+#Region "helpers"
+
+    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal NAME As String) As T
+        Return DirectCast(F.Controls.Find(NAME, True)(0), T)
+    End Function
+
+    Private Shared Sub Click(ByVal F As Control, ByVal NAME As String)
+        Ctl(Of Button)(F, NAME).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Answers every message box or dialog that opens while ACTION runs with REPLY, as a user does to go
+    ''' on, and returns their texts.
+    ''' </summary>
+    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes) As List(Of String)
+        Dim TEXTS As New List(Of String)
+        Dim T As New Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               For Each BOX As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                   If Not BOX.Modal Then Continue For
+                                   Dim MESSAGE = BOX.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                   TEXTS.Add(If(MESSAGE Is Nothing, BOX.Text, CStr(MESSAGE.GetValue(BOX))))
+                                   BOX.DialogResult = REPLY
+                               Next
+                           End Sub
+        T.Start()
+        Try
+            ACTION()
+        Finally
+            T.Stop()
+        End Try
+        Return TEXTS
+    End Function
+
+    Private Shared Function Command(ByVal SQL As String, ByVal VALUES() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = PROJECT_CNN().CreateCommand()
+        CMD.CommandText = SQL
+        For Each V As Object In VALUES
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
+        Next
+        Return CMD
+    End Function
+
+    Private Shared Function Rows(ByVal SQL As String, ByVal ParamArray VALUES() As Object) As DataTable
+        Dim TABLE As New DataTable
+        Using READER As Common.DbDataReader = Command(SQL, VALUES).ExecuteReader()
+            TABLE.Load(READER)
+        End Using
+        Return TABLE
+    End Function
+
+    Private Shared Sub Exec(ByVal SQL As String, ByVal ParamArray VALUES() As Object)
+        Command(SQL, VALUES).ExecuteNonQuery()
+    End Sub
+
+#End Region
+
+#Region "SA1"
+
+    <Fact> Public Sub QuotationIsSavedSearchedChangedCopiedAndDeleted()
+        Dim F As New frm_SA_견적서관리
+        Answering(AddressOf F.Show)
+        Ctl(Of ComboBox)(F, "Cb거래처").Text = "견적상사"
+        Ctl(Of TextBox)(F, "TB현장명").Text = "A현장"
+        Ctl(Of TextBox)(F, "TB견적금액").Text = "1,500,000"
+        Answering(Sub() Click(F, "BT신규등록"))
+        Dim SAVED As DataTable = Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사")
+        Assert.Equal(1, SAVED.Rows.Count)
+        Assert.Equal("A현장", SAVED.Rows(0)("현장명"))
+        Assert.Equal("1500000", SAVED.Rows(0)("견적금액"))
+
+        Ctl(Of TextBox)(F, "TB견적서번호검색").Text = ""
+        Ctl(Of ComboBox)(F, "Cb거래처_검색").Text = "견적상사"
+        Click(F, "bt검색")
+        Assert.Equal(1, Ctl(Of DataGridView)(F, "DataGridView").RowCount)
+        Assert.Equal("A현장", Ctl(Of TextBox)(F, "TB현장명").Text)
+
+        Ctl(Of TextBox)(F, "TB현장명").Text = "B현장"
+        Answering(Sub() Click(F, "DB등록"))
+        Assert.Equal("B현장", Rows("SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
+
+        Answering(Sub() Click(F, "복사생성"))
+        Dim REVISIONS As DataTable = Rows("SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
+        Assert.Equal(New String() {"0", "1"}, REVISIONS.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(1, Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows.Count)
+        F.Close()
+    End Sub
+
+#End Region
+
+End Class
