@@ -3,7 +3,7 @@ Namespace ObnoNia
 Partial Public Class frm_SA_주문서관리
     Inherits System.Windows.Forms.Form
 
-    Private Sub TB계산서담당자_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TB계산서담당자_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TB계산서담당자.SelectedIndexChanged
         Call LOAD_고객담당전화번호(TB발주처.Text, TB계산서담당자.Text, TB직급_1.Text, TBTEL_1.Text, TBHP_1.Text, TBFAX_1.Text, TB메일_1.Text, TB고객부서_1.Text, False)
     End Sub
     ''' <summary>
@@ -205,7 +205,7 @@ ERROR_PROC:
         End If
         Return NALJA_Error
     End Function
-    Private Sub BT신규등록_Click(sender As Object, e As EventArgs)
+    Private Sub BT신규등록_Click(sender As Object, e As EventArgs) Handles BT신규등록.Click
         If MsgBox("신규로 등록하시겠습니까?", vbYesNo) = vbNo Then Exit Sub
         ' A True result stops registration before any data is written.
         If 날짜체크() Then Exit Sub

@@ -2,7 +2,7 @@ Namespace ObnoNia
 Partial Public Class frm_SA_주문서관리
     Inherits System.Windows.Forms.Form
 
-    Private Sub BT견적서열기_Click(sender As Object, e As EventArgs)
+    Private Sub BT견적서열기_Click(sender As Object, e As EventArgs) Handles BT견적서열기.Click
         ' Check for DBNull before reading the value, because assigning DBNull to the String 이름
         ' would throw.
         If TypeOf DataGridView.Item(DataGridView.Columns("주문서번호").Index, DataGridView.CurrentRow.Index).Value Is System.DBNull Then
@@ -26,7 +26,7 @@ Partial Public Class frm_SA_주문서관리
 
     End Sub
 
-    Private Sub BT수정등록_Click(sender As Object, e As EventArgs)
+    Private Sub BT수정등록_Click(sender As Object, e As EventArgs) Handles BT수정등록.Click
         Dim Modify As Integer = 0
 
         If MsgBox("수정등록하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -71,7 +71,7 @@ Partial Public Class frm_SA_주문서관리
         Text = "수주사양서관리 => " & 계약매출_SUM(0, "00", False)
     End Sub
 
-    Private Sub BT엑셀로_Click(sender As Object, e As EventArgs)
+    Private Sub BT엑셀로_Click(sender As Object, e As EventArgs) Handles BT엑셀로.Click
         ' An empty grid returns before Excel is started.
         If DataGridView.RowCount <= 0 Then Exit Sub
 
@@ -185,7 +185,7 @@ Partial Public Class frm_SA_주문서관리
 
     End Sub
 
-    Private Sub Cb발주처_검색_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Cb발주처_검색_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cb발주처_검색.SelectedIndexChanged, TB발주처.SelectedIndexChanged
 
         Call LOAD_거래처담당자(TB발주처.Text, TB고객담당자, 0)
         Call LOAD_거래처담당자(TB발주처.Text, TB인수자, 0)

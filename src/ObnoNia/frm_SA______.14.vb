@@ -6,7 +6,7 @@ Partial Public Class frm_SA_주문서관리
 
 
 
-    Private Sub TB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB주문서번호검색.GotFocus, TB현장명검색.GotFocus, TB작성시작일.GotFocus, TB작성종료일.GotFocus, TB요청시작일.GotFocus, TB요청종료일.GotFocus, CB고객관리번호.GotFocus
         Dim TB As TextBox = sender
 
         If TB.Text <> "" Then
@@ -91,7 +91,7 @@ EROOR_PRO:
 
         Me.Text = "수주사양서관리" & " => " & 계약매출_SUM(0, "00", False)
     End Sub
-    Private Sub 주문서합계금액(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub 주문서합계금액(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewList.CellEndEdit
         주문서합계()
 
     End Sub
@@ -410,7 +410,7 @@ EROOR_PRO:
         End If
 
     End Sub
-    Private Sub TB주문취소_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TB주문취소_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB주문취소.CheckedChanged
         주문취소_COLOR()
         If TB주문취소.Checked = True Then
             TB주문취소.BackColor = Color.LightGreen
@@ -429,12 +429,12 @@ EROOR_PRO:
             DataGridViewList_ColorChange()
         End If
     End Sub
-    Private Sub DataGridViewList_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridViewList_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewList.CellValueChanged
 
         주문취소_COLOR()
         주문서합계()
     End Sub
-    Private Sub DataGridViewList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridViewList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewList.CellDoubleClick
         Dim i As Integer
         Dim KEY As KeyEventArgs
         Dim Form_제품 As frm__제품코드선택
@@ -512,7 +512,7 @@ EROOR_PRO:
         Next
         주문취소_COLOR()
     End Sub
-    Private Sub DataGridViewList_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGridViewList_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridViewList.CellMouseClick
         주문취소_COLOR()
         주문서합계()
     End Sub

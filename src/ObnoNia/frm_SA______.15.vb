@@ -11,7 +11,7 @@ Partial Public Class frm_SA_주문서관리
                                 직급, TBTEL1.Text, HP, FAX, 메일주소, 부서명, True)
     End Sub
 
-    Private Sub DataGrieView1_ColumnAdded(sender As Object, e As DataGridViewColumnEventArgs)
+    Private Sub DataGrieView1_ColumnAdded(sender As Object, e As DataGridViewColumnEventArgs) Handles DataGridView.ColumnAdded, DataGridViewList.ColumnAdded
         e.Column.SortMode = DataGridViewColumnSortMode.Programmatic
     End Sub
 

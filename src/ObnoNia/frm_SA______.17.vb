@@ -6,7 +6,7 @@ Partial Public Class frm_SA_주문서관리
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub BT_WORK_ORDER_Click(sender As Object, e As EventArgs)
+    Private Sub BT_WORK_ORDER_Click(sender As Object, e As EventArgs) Handles BT_WORK_ORDER.Click
 
         On Error GoTo ERROR_Renamed
 

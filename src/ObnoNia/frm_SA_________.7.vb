@@ -2,7 +2,7 @@ Namespace ObnoNia
 Partial Public Class frm_SA_주문서_종합검색
     Inherits System.Windows.Forms.Form
 
-    Private Sub BT견적서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT견적서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT견적서열기.Click
         Dim _견적서번호 As String
         ' An empty order number stops here before it is read as a string or used in the path.
         If TypeOf DataGridView(DataGridView.Columns("주문서번호").Index, DataGridView.CurrentRow.Index).Value Is DBNull Then
@@ -161,7 +161,7 @@ Partial Public Class frm_SA_주문서_종합검색
     ''' <summary>
     ''' Both contact lists load from TB발주처's text, not from the search box that raised this event.
     ''' </summary>
-    Private Sub Cb발주처_검색_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cb발주처_검색_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cb발주처_검색.SelectedIndexChanged, TB발주처.SelectedIndexChanged
         LOAD_거래처담당자(TB발주처.Text, TB고객담당자, 0)
         LOAD_거래처담당자(TB발주처.Text, TB인수자, 0)
     End Sub

@@ -354,7 +354,7 @@ ERROR_:
         화면정리_()
     End Sub
 
-    Private Sub TB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB주문서번호검색.GotFocus, TB현장명검색.GotFocus, TB작성시작일.GotFocus, TB작성종료일.GotFocus, TB요청시작일.GotFocus, TB요청종료일.GotFocus, CB고객관리번호.GotFocus
         Dim TEMP_CONROL As TextBox
         TEMP_CONROL = CType(sender, TextBox)
 
@@ -449,7 +449,7 @@ Error_:
     '-------------------------------------------------------------------------
     '-주문서 합계금액 계산
     '-------------------------------------------------------------------------
-    Private Sub 주문서합계금액(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub 주문서합계금액(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewList.CellEndEdit
         Call 주문서합계()
     End Sub
 

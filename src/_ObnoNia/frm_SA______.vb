@@ -437,7 +437,7 @@ ERROR_RTN:
 
         CB작성자.Text = GET_성명()
     End Sub
-    Private Sub 화면정리_Click(sender As Object, e As EventArgs)
+    Private Sub 화면정리_Click(sender As Object, e As EventArgs) Handles 화면정리_1.Click
         Call 화면정리_()
     End Sub
 End Class
