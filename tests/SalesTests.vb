@@ -100,6 +100,36 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub OrderWithItsLinesIsSavedSummedChangedAndDeleted()
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        Ctl(Of ComboBox)(F, "TB발주처").Text = "주문상사"
+        Ctl(Of TextBox)(F, "TB현장명").Text = "현장1"
+        Dim LINES As DataTable = Ctl(Of DataGridView)(F, "DataGridViewList").DataSource
+        LINES.Rows.Add("1", "SIROCCO-1", False, Nothing, 2.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1000000.0)
+        LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
+        Answering(Sub() Click(F, "BT신규등록"))
+        Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
+        Assert.Equal(1, ORDER.Rows.Count)
+        Dim NO As String = ORDER.Rows(0)(0)
+        Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
+
+        Ctl(Of TextBox)(F, "TB주문서번호검색").Text = NO
+        Click(F, "bt검색")
+        Assert.Equal(1, Ctl(Of DataGridView)(F, "DataGridView").RowCount)
+        Assert.Equal("2,500,000", Ctl(Of Label)(F, "주문서_합계").Text)
+
+        Ctl(Of TextBox)(F, "TB현장명").Text = "현장2"
+        Answering(Sub() Click(F, "BT수정등록"))
+        Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
+        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+
+        Answering(Sub() Click(F, "BT주문서삭제"))
+        Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal(0, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        F.Close()
+    End Sub
+
 #End Region
 
 End Class
