@@ -5,22 +5,19 @@
 Public Class DesignTests
     Implements IDisposable
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "de_" & Guid.NewGuid().ToString("N"))
     Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
     Public Sub New()
-        IO.Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        MY_CON = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("de")
         Answerer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            F.Close()
+        For Each F As Form In Opened
+            F.Dispose()
         Next
     End Sub
 
@@ -31,25 +28,31 @@ Public Class DesignTests
         Next
     End Sub
 
-    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
         For Each V As Object In Values
-            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
         Next
+        Return CMD
+    End Function
+
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
         Dim T As New DataTable
-        Adapter.Fill(T)
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
         Return T
     End Function
 
-    Private Shared Sub Execute(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Dim CMD As New OleDb.OleDbCommand(SQL, Connection)
-        For Each V As Object In Values
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
+    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
     End Sub
 
-    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
         F.Show()
         Application.DoEvents()
         Return F
