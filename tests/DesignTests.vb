@@ -59,8 +59,10 @@ Public Class DesignTests
     End Function
 
     <Fact> Public Sub DrawingRegisterFindsADrawingAndDeletesTheLastOne()
-        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '가나상사', 'SIROCCO')", 년월 & "0001")
-        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '다라상사', 'TURBO')", 년월 & "0002")
+        ' As 신규등록 (ADD_DWG) writes them: every part drawing flag is set.
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "다라상사", "TURBO")
         Dim ChildWin = Shown(New frm_DE_도면관리)
         Assert.Equal(2, ChildWin.DataGridView.RowCount)
 
@@ -90,6 +92,12 @@ Public Class DesignTests
         ChildWin.토출구_가로.Text = "500"
         ChildWin.토출구_세로.Text = "500"
         ChildWin.회전수.Text = "1750"
+        ChildWin.수량.Text = "1"
+        ChildWin.흡입구.Text = "450"
+        ChildWin.안전율.Text = "1.1"
+        ChildWin.모터_POLE.Text = "4"
+        ChildWin.모터_HZ.Text = "60"
+        ChildWin.모터_VOLT.Text = "380"
         ChildWin.BT출력.PerformClick()
         ' Ns = 1750 x sqrt(300 / 60) / Ht^0.75, far above 50: only the high curve fits.
         Assert.Equal("NS-HIGH", ChildWin.NS_CURVE_TYPE.Text)

@@ -159,8 +159,9 @@ Public Class ProductionTests
 
         ChildWin.TreeView.SelectedNode = Root.Nodes(0)
         Assert.Equal("A", ChildWin.lbP_CODE.Text)
-        Assert.Equal(1, ChildWin.TableGrid.RowCount - If(ChildWin.TableGrid.AllowUserToAddRows, 1, 0))
-        Assert.Equal("01", ChildWin.TableGrid.Item(0, 0).Value)
+        Dim Codes = CType(ChildWin.TableGrid.DataSource, DataTable)
+        Assert.Equal(1, Codes.Rows.Count)
+        Assert.Equal("01", Codes.Rows(0)("분류코드"))
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()

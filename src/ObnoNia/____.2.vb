@@ -889,6 +889,8 @@ Partial Public Class frm_출고대장관리
         Me.작업지시일번호.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.작업지시일번호)
         Me.DataGridView.Name = "DataGridView"
+        Me.DataGridView.AllowUserToAddRows = False
+        Me.DataGridView.ReadOnly = True
         Me.DataGridView.Location = New System.Drawing.Point(8, 408)
         Me.DataGridView.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.DataGridView)
@@ -905,6 +907,8 @@ Partial Public Class frm_출고대장관리
         Me.TabControl1.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.TabControl1)
         Me.DataGridView발주.Name = "DataGridView발주"
+        Me.DataGridView발주.AllowUserToAddRows = False
+        Me.DataGridView발주.ReadOnly = True
         Me.DataGridView발주.Location = New System.Drawing.Point(598, 678)
         Me.DataGridView발주.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.DataGridView발주)
@@ -913,6 +917,8 @@ Partial Public Class frm_출고대장관리
         Me.ListDwg.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.ListDwg)
         Me.DataGridViewAS.Name = "DataGridViewAS"
+        Me.DataGridViewAS.AllowUserToAddRows = False
+        Me.DataGridViewAS.ReadOnly = True
         Me.DataGridViewAS.Location = New System.Drawing.Point(598, 948)
         Me.DataGridViewAS.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.DataGridViewAS)

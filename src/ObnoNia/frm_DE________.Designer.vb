@@ -740,6 +740,8 @@ Partial Class frm_DE_기술의뢰서관리
         Me.UploadPannel.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.UploadPannel)
         Me.DataGridView.Name = "DataGridView"
+        Me.DataGridView.AllowUserToAddRows = False
+        Me.DataGridView.ReadOnly = True
         Me.DataGridView.Location = New System.Drawing.Point(598, 622)
         Me.DataGridView.Size = New System.Drawing.Size(580, 260)
         Me.Controls.Add(Me.DataGridView)
