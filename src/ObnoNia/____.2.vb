@@ -351,541 +351,511 @@ Partial Public Class frm_출고대장관리
         Me.bt검색.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.bt검색)
         Me.TB작성종료일.Name = "TB작성종료일"
-        Me.TB작성종료일.Location = New System.Drawing.Point(118, 8)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Text = "작성종료일"
+        Me.Label19.Location = New System.Drawing.Point(118, 8)
+        Me.Label19.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label19)
+        Me.TB작성종료일.Location = New System.Drawing.Point(208, 8)
         Me.TB작성종료일.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.TB작성종료일)
-        Me.Label19.Name = "Label19"
-        Me.Label19.Text = "Label19"
-        Me.Label19.Location = New System.Drawing.Point(268, 8)
-        Me.Label19.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label19)
         Me.TB작성시작일.Name = "TB작성시작일"
-        Me.TB작성시작일.Location = New System.Drawing.Point(378, 8)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Text = "작성시작일"
+        Me.Label18.Location = New System.Drawing.Point(358, 8)
+        Me.Label18.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label18)
+        Me.TB작성시작일.Location = New System.Drawing.Point(448, 8)
         Me.TB작성시작일.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.TB작성시작일)
-        Me.Label18.Name = "Label18"
-        Me.Label18.Text = "Label18"
-        Me.Label18.Location = New System.Drawing.Point(528, 8)
-        Me.Label18.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label18)
         Me.TB현장명검색.Name = "TB현장명검색"
-        Me.TB현장명검색.Location = New System.Drawing.Point(638, 8)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Text = "현장명검색"
+        Me.Label2.Location = New System.Drawing.Point(598, 8)
+        Me.Label2.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label2)
+        Me.TB현장명검색.Location = New System.Drawing.Point(688, 8)
         Me.TB현장명검색.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.TB현장명검색)
         Me.TB작업지시서번호검색.Name = "TB작업지시서번호검색"
-        Me.TB작업지시서번호검색.Location = New System.Drawing.Point(788, 8)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Text = "작업지시서번호검색"
+        Me.Label1.Location = New System.Drawing.Point(838, 8)
+        Me.Label1.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label1)
+        Me.TB작업지시서번호검색.Location = New System.Drawing.Point(928, 8)
         Me.TB작업지시서번호검색.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.TB작업지시서번호검색)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Text = "Label2"
-        Me.Label2.Location = New System.Drawing.Point(938, 8)
-        Me.Label2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label2)
         Me.Cb납품처_검색.Name = "Cb납품처_검색"
-        Me.Cb납품처_검색.Location = New System.Drawing.Point(8, 36)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Text = "납품처 검색"
+        Me.Label4.Location = New System.Drawing.Point(8, 36)
+        Me.Label4.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label4)
+        Me.Cb납품처_검색.Location = New System.Drawing.Point(98, 36)
         Me.Cb납품처_검색.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.Cb납품처_검색)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Text = "Label1"
-        Me.Label1.Location = New System.Drawing.Point(158, 36)
-        Me.Label1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label1)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Text = "Label4"
-        Me.Label4.Location = New System.Drawing.Point(268, 36)
-        Me.Label4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label4)
         Me.cbAND검색.Name = "cbAND검색"
-        Me.cbAND검색.Text = "AND검색"
-        Me.cbAND검색.Location = New System.Drawing.Point(378, 36)
+        Me.cbAND검색.Text = "cbAND검색"
+        Me.cbAND검색.Location = New System.Drawing.Point(248, 36)
         Me.cbAND검색.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.cbAND검색)
         Me.BT_EXCELL.Name = "BT_EXCELL"
         Me.BT_EXCELL.Text = "EXCELL"
-        Me.BT_EXCELL.Location = New System.Drawing.Point(488, 36)
+        Me.BT_EXCELL.Location = New System.Drawing.Point(358, 36)
         Me.BT_EXCELL.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_EXCELL)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Text = "Label23"
-        Me.Label23.Location = New System.Drawing.Point(598, 36)
-        Me.Label23.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label23)
         Me.BT_SAVE.Name = "BT_SAVE"
         Me.BT_SAVE.Text = "SAVE"
-        Me.BT_SAVE.Location = New System.Drawing.Point(708, 36)
+        Me.BT_SAVE.Location = New System.Drawing.Point(468, 36)
         Me.BT_SAVE.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_SAVE)
         Me.BT_DWG_CHECK.Name = "BT_DWG_CHECK"
-        Me.BT_DWG_CHECK.Text = "DWG_CHECK"
-        Me.BT_DWG_CHECK.Location = New System.Drawing.Point(818, 36)
+        Me.BT_DWG_CHECK.Text = "DWG CHECK"
+        Me.BT_DWG_CHECK.Location = New System.Drawing.Point(578, 36)
         Me.BT_DWG_CHECK.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_DWG_CHECK)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Text = "Label3"
-        Me.Label3.Location = New System.Drawing.Point(928, 36)
-        Me.Label3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label3)
         Me.CB_WORK.Name = "CB_WORK"
-        Me.CB_WORK.Location = New System.Drawing.Point(8, 64)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Text = "WORK"
+        Me.Label23.Location = New System.Drawing.Point(688, 36)
+        Me.Label23.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label23)
+        Me.CB_WORK.Location = New System.Drawing.Point(778, 36)
         Me.CB_WORK.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.CB_WORK)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Text = "Label5"
-        Me.Label5.Location = New System.Drawing.Point(158, 64)
-        Me.Label5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label5)
         Me.BT_UPDATE_SELECT.Name = "BT_UPDATE_SELECT"
-        Me.BT_UPDATE_SELECT.Text = "UPDATE_SELECT"
-        Me.BT_UPDATE_SELECT.Location = New System.Drawing.Point(268, 64)
+        Me.BT_UPDATE_SELECT.Text = "UPDATE SELECT"
+        Me.BT_UPDATE_SELECT.Location = New System.Drawing.Point(928, 36)
         Me.BT_UPDATE_SELECT.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_UPDATE_SELECT)
         Me.BT_UPDATE_ALL.Name = "BT_UPDATE_ALL"
-        Me.BT_UPDATE_ALL.Text = "UPDATE_ALL"
-        Me.BT_UPDATE_ALL.Location = New System.Drawing.Point(378, 64)
+        Me.BT_UPDATE_ALL.Text = "UPDATE ALL"
+        Me.BT_UPDATE_ALL.Location = New System.Drawing.Point(1038, 36)
         Me.BT_UPDATE_ALL.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_UPDATE_ALL)
         Me.VALUE_EDIT.Name = "VALUE_EDIT"
-        Me.VALUE_EDIT.Location = New System.Drawing.Point(488, 64)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Text = "VALUE EDIT"
+        Me.Label3.Location = New System.Drawing.Point(8, 64)
+        Me.Label3.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label3)
+        Me.VALUE_EDIT.Location = New System.Drawing.Point(98, 64)
         Me.VALUE_EDIT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.VALUE_EDIT)
         Me.CB_VARIANT.Name = "CB_VARIANT"
-        Me.CB_VARIANT.Location = New System.Drawing.Point(638, 64)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Text = "VARIANT"
+        Me.Label5.Location = New System.Drawing.Point(248, 64)
+        Me.Label5.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label5)
+        Me.CB_VARIANT.Location = New System.Drawing.Point(338, 64)
         Me.CB_VARIANT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.CB_VARIANT)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Text = "Label6"
-        Me.Label6.Location = New System.Drawing.Point(788, 64)
-        Me.Label6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label6)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Text = "Label7"
-        Me.Label7.Location = New System.Drawing.Point(898, 64)
-        Me.Label7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label7)
         Me.작업지시서번호.Name = "작업지시서번호"
         Me.작업지시서번호.Text = "작업지시서번호"
-        Me.작업지시서번호.Location = New System.Drawing.Point(1008, 64)
+        Me.작업지시서번호.Location = New System.Drawing.Point(488, 64)
         Me.작업지시서번호.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.작업지시서번호)
         Me.비표준.Name = "비표준"
-        Me.비표준.Location = New System.Drawing.Point(8, 92)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Text = "비표준"
+        Me.Label6.Location = New System.Drawing.Point(598, 64)
+        Me.Label6.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label6)
+        Me.비표준.Location = New System.Drawing.Point(688, 64)
         Me.비표준.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.비표준)
         Me.BT_UPDATE.Name = "BT_UPDATE"
         Me.BT_UPDATE.Text = "UPDATE"
-        Me.BT_UPDATE.Location = New System.Drawing.Point(158, 92)
+        Me.BT_UPDATE.Location = New System.Drawing.Point(838, 64)
         Me.BT_UPDATE.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_UPDATE)
-        Me.Label50.Name = "Label50"
-        Me.Label50.Text = "Label50"
-        Me.Label50.Location = New System.Drawing.Point(268, 92)
-        Me.Label50.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label50)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Text = "Label8"
-        Me.Label8.Location = New System.Drawing.Point(378, 92)
-        Me.Label8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label8)
         Me.도면.Name = "도면"
-        Me.도면.Location = New System.Drawing.Point(488, 92)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Text = "도면"
+        Me.Label7.Location = New System.Drawing.Point(8, 92)
+        Me.Label7.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label7)
+        Me.도면.Location = New System.Drawing.Point(98, 92)
         Me.도면.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.도면)
         Me.출고대장번호.Name = "출고대장번호"
-        Me.출고대장번호.Location = New System.Drawing.Point(638, 92)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Text = "출고대장번호"
+        Me.Label50.Location = New System.Drawing.Point(248, 92)
+        Me.Label50.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label50)
+        Me.출고대장번호.Location = New System.Drawing.Point(338, 92)
         Me.출고대장번호.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.출고대장번호)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Text = "Label49"
-        Me.Label49.Location = New System.Drawing.Point(788, 92)
-        Me.Label49.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label49)
-        Me.Label9.Name = "Label9"
-        Me.Label9.Text = "Label9"
-        Me.Label9.Location = New System.Drawing.Point(898, 92)
-        Me.Label9.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label9)
         Me.주문서번호.Name = "주문서번호"
-        Me.주문서번호.Location = New System.Drawing.Point(1008, 92)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Text = "주문서번호"
+        Me.Label8.Location = New System.Drawing.Point(488, 92)
+        Me.Label8.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label8)
+        Me.주문서번호.Location = New System.Drawing.Point(578, 92)
         Me.주문서번호.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.주문서번호)
         Me.도면검토.Name = "도면검토"
         Me.도면검토.Text = "도면검토"
-        Me.도면검토.Location = New System.Drawing.Point(8, 120)
+        Me.도면검토.Location = New System.Drawing.Point(728, 92)
         Me.도면검토.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.도면검토)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Text = "Label10"
-        Me.Label10.Location = New System.Drawing.Point(118, 120)
-        Me.Label10.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label10)
         Me.벨트.Name = "벨트"
-        Me.벨트.Location = New System.Drawing.Point(228, 120)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Text = "벨트"
+        Me.Label49.Location = New System.Drawing.Point(838, 92)
+        Me.Label49.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label49)
+        Me.벨트.Location = New System.Drawing.Point(928, 92)
         Me.벨트.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.벨트)
         Me.NO.Name = "NO"
-        Me.NO.Location = New System.Drawing.Point(378, 120)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Text = "NO"
+        Me.Label9.Location = New System.Drawing.Point(8, 120)
+        Me.Label9.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label9)
+        Me.NO.Location = New System.Drawing.Point(98, 120)
         Me.NO.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.NO)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Text = "Label48"
-        Me.Label48.Location = New System.Drawing.Point(528, 120)
-        Me.Label48.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label48)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Text = "Label11"
-        Me.Label11.Location = New System.Drawing.Point(638, 120)
-        Me.Label11.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label11)
         Me.형강.Name = "형강"
-        Me.형강.Location = New System.Drawing.Point(748, 120)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Text = "형강"
+        Me.Label10.Location = New System.Drawing.Point(248, 120)
+        Me.Label10.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label10)
+        Me.형강.Location = New System.Drawing.Point(338, 120)
         Me.형강.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.형강)
         Me.현장명.Name = "현장명"
-        Me.현장명.Location = New System.Drawing.Point(898, 120)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Text = "현장명"
+        Me.Label48.Location = New System.Drawing.Point(488, 120)
+        Me.Label48.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label48)
+        Me.현장명.Location = New System.Drawing.Point(578, 120)
         Me.현장명.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.현장명)
         Me.철판.Name = "철판"
-        Me.철판.Location = New System.Drawing.Point(8, 148)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Text = "철판"
+        Me.Label11.Location = New System.Drawing.Point(728, 120)
+        Me.Label11.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label11)
+        Me.철판.Location = New System.Drawing.Point(818, 120)
         Me.철판.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.철판)
-        Me.Label12.Name = "Label12"
-        Me.Label12.Text = "Label12"
-        Me.Label12.Location = New System.Drawing.Point(158, 148)
-        Me.Label12.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label12)
-        Me.Label47.Name = "Label47"
-        Me.Label47.Text = "Label47"
-        Me.Label47.Location = New System.Drawing.Point(268, 148)
-        Me.Label47.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label47)
         Me.납품처.Name = "납품처"
-        Me.납품처.Location = New System.Drawing.Point(378, 148)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Text = "납품처"
+        Me.Label12.Location = New System.Drawing.Point(8, 148)
+        Me.Label12.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label12)
+        Me.납품처.Location = New System.Drawing.Point(98, 148)
         Me.납품처.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.납품처)
-        Me.Label46.Name = "Label46"
-        Me.Label46.Text = "Label46"
-        Me.Label46.Location = New System.Drawing.Point(528, 148)
-        Me.Label46.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label46)
-        Me.Label13.Name = "Label13"
-        Me.Label13.Text = "Label13"
-        Me.Label13.Location = New System.Drawing.Point(638, 148)
-        Me.Label13.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label13)
         Me.장비번호.Name = "장비번호"
-        Me.장비번호.Location = New System.Drawing.Point(748, 148)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Text = "장비번호"
+        Me.Label47.Location = New System.Drawing.Point(248, 148)
+        Me.Label47.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label47)
+        Me.장비번호.Location = New System.Drawing.Point(338, 148)
         Me.장비번호.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.장비번호)
         Me.장단축.Name = "장단축"
-        Me.장단축.Location = New System.Drawing.Point(898, 148)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Text = "장단축"
+        Me.Label46.Location = New System.Drawing.Point(488, 148)
+        Me.Label46.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label46)
+        Me.장단축.Location = New System.Drawing.Point(578, 148)
         Me.장단축.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.장단축)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Text = "Label45"
-        Me.Label45.Location = New System.Drawing.Point(1048, 148)
-        Me.Label45.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label45)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Text = "Label14"
-        Me.Label14.Location = New System.Drawing.Point(8, 176)
-        Me.Label14.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label14)
         Me.장비번호_LIST.Name = "장비번호_LIST"
-        Me.장비번호_LIST.Location = New System.Drawing.Point(118, 176)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Text = "장비번호 LIST"
+        Me.Label13.Location = New System.Drawing.Point(728, 148)
+        Me.Label13.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label13)
+        Me.장비번호_LIST.Location = New System.Drawing.Point(818, 148)
         Me.장비번호_LIST.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.장비번호_LIST)
         Me.제품코드.Name = "제품코드"
-        Me.제품코드.Location = New System.Drawing.Point(268, 176)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Text = "제품코드"
+        Me.Label45.Location = New System.Drawing.Point(8, 176)
+        Me.Label45.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label45)
+        Me.제품코드.Location = New System.Drawing.Point(98, 176)
         Me.제품코드.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.제품코드)
-        Me.Label44.Name = "Label44"
-        Me.Label44.Text = "Label44"
-        Me.Label44.Location = New System.Drawing.Point(418, 176)
-        Me.Label44.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label44)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Text = "Label15"
-        Me.Label15.Location = New System.Drawing.Point(528, 176)
-        Me.Label15.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label15)
         Me.명판각인.Name = "명판각인"
         Me.명판각인.Text = "명판각인"
-        Me.명판각인.Location = New System.Drawing.Point(638, 176)
+        Me.명판각인.Location = New System.Drawing.Point(248, 176)
         Me.명판각인.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.명판각인)
         Me.품명.Name = "품명"
-        Me.품명.Location = New System.Drawing.Point(748, 176)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Text = "품명"
+        Me.Label14.Location = New System.Drawing.Point(358, 176)
+        Me.Label14.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label14)
+        Me.품명.Location = New System.Drawing.Point(448, 176)
         Me.품명.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.품명)
         Me.완료일자.Name = "완료일자"
-        Me.완료일자.Location = New System.Drawing.Point(898, 176)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Text = "완료일자"
+        Me.Label44.Location = New System.Drawing.Point(598, 176)
+        Me.Label44.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label44)
+        Me.완료일자.Location = New System.Drawing.Point(688, 176)
         Me.완료일자.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.완료일자)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Text = "Label16"
-        Me.Label16.Location = New System.Drawing.Point(1048, 176)
-        Me.Label16.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label16)
-        Me.Label41.Name = "Label41"
-        Me.Label41.Text = "Label41"
-        Me.Label41.Location = New System.Drawing.Point(8, 204)
-        Me.Label41.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label41)
         Me.수량.Name = "수량"
-        Me.수량.Location = New System.Drawing.Point(118, 204)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Text = "수량"
+        Me.Label15.Location = New System.Drawing.Point(838, 176)
+        Me.Label15.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label15)
+        Me.수량.Location = New System.Drawing.Point(928, 176)
         Me.수량.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.수량)
         Me.방향_LIST.Name = "방향_LIST"
-        Me.방향_LIST.Location = New System.Drawing.Point(268, 204)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Text = "방향 LIST"
+        Me.Label16.Location = New System.Drawing.Point(8, 204)
+        Me.Label16.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label16)
+        Me.방향_LIST.Location = New System.Drawing.Point(98, 204)
         Me.방향_LIST.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.방향_LIST)
-        Me.Label26.Name = "Label26"
-        Me.Label26.Text = "Label26"
-        Me.Label26.Location = New System.Drawing.Point(418, 204)
-        Me.Label26.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label26)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Text = "Label39"
-        Me.Label39.Location = New System.Drawing.Point(528, 204)
-        Me.Label39.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label39)
         Me.방향.Name = "방향"
-        Me.방향.Location = New System.Drawing.Point(638, 204)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Text = "방향"
+        Me.Label41.Location = New System.Drawing.Point(248, 204)
+        Me.Label41.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label41)
+        Me.방향.Location = New System.Drawing.Point(338, 204)
         Me.방향.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.방향)
         Me.출고대장번호_LIST.Name = "출고대장번호_LIST"
-        Me.출고대장번호_LIST.Location = New System.Drawing.Point(788, 204)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Text = "출고대장번호 LIST"
+        Me.Label26.Location = New System.Drawing.Point(488, 204)
+        Me.Label26.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label26)
+        Me.출고대장번호_LIST.Location = New System.Drawing.Point(578, 204)
         Me.출고대장번호_LIST.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.출고대장번호_LIST)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Text = "Label25"
-        Me.Label25.Location = New System.Drawing.Point(938, 204)
-        Me.Label25.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label25)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Text = "Label40"
-        Me.Label40.Location = New System.Drawing.Point(1048, 204)
-        Me.Label40.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label40)
         Me.풍량.Name = "풍량"
-        Me.풍량.Location = New System.Drawing.Point(8, 232)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Text = "풍량"
+        Me.Label39.Location = New System.Drawing.Point(728, 204)
+        Me.Label39.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label39)
+        Me.풍량.Location = New System.Drawing.Point(818, 204)
         Me.풍량.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.풍량)
-        Me.Label37.Name = "Label37"
-        Me.Label37.Text = "Label37"
-        Me.Label37.Location = New System.Drawing.Point(158, 232)
-        Me.Label37.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label37)
-        Me.Label24.Name = "Label24"
-        Me.Label24.Text = "Label24"
-        Me.Label24.Location = New System.Drawing.Point(268, 232)
-        Me.Label24.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label24)
         Me.작업진행.Name = "작업진행"
-        Me.작업진행.Location = New System.Drawing.Point(378, 232)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Text = "작업진행"
+        Me.Label25.Location = New System.Drawing.Point(8, 232)
+        Me.Label25.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label25)
+        Me.작업진행.Location = New System.Drawing.Point(98, 232)
         Me.작업진행.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.작업진행)
         Me.정압.Name = "정압"
-        Me.정압.Location = New System.Drawing.Point(528, 232)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Text = "정압"
+        Me.Label40.Location = New System.Drawing.Point(248, 232)
+        Me.Label40.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label40)
+        Me.정압.Location = New System.Drawing.Point(338, 232)
         Me.정압.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.정압)
         Me.도면번호.Name = "도면번호"
-        Me.도면번호.Location = New System.Drawing.Point(678, 232)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Text = "도면번호"
+        Me.Label37.Location = New System.Drawing.Point(488, 232)
+        Me.Label37.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label37)
+        Me.도면번호.Location = New System.Drawing.Point(578, 232)
         Me.도면번호.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.도면번호)
-        Me.Label22.Name = "Label22"
-        Me.Label22.Text = "Label22"
-        Me.Label22.Location = New System.Drawing.Point(828, 232)
-        Me.Label22.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label22)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Text = "Label36"
-        Me.Label36.Location = New System.Drawing.Point(938, 232)
-        Me.Label36.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label36)
         Me.온도.Name = "온도"
-        Me.온도.Location = New System.Drawing.Point(8, 260)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Text = "온도"
+        Me.Label24.Location = New System.Drawing.Point(728, 232)
+        Me.Label24.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label24)
+        Me.온도.Location = New System.Drawing.Point(818, 232)
         Me.온도.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.온도)
         Me.작성일.Name = "작성일"
-        Me.작성일.Location = New System.Drawing.Point(158, 260)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Text = "작성일"
+        Me.Label22.Location = New System.Drawing.Point(8, 260)
+        Me.Label22.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label22)
+        Me.작성일.Location = New System.Drawing.Point(98, 260)
         Me.작성일.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.작성일)
-        Me.Label21.Name = "Label21"
-        Me.Label21.Text = "Label21"
-        Me.Label21.Location = New System.Drawing.Point(308, 260)
-        Me.Label21.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label21)
-        Me.Label27.Name = "Label27"
-        Me.Label27.Text = "Label27"
-        Me.Label27.Location = New System.Drawing.Point(418, 260)
-        Me.Label27.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label27)
         Me.MOTOR.Name = "MOTOR"
-        Me.MOTOR.Location = New System.Drawing.Point(528, 260)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Text = "MOTOR"
+        Me.Label36.Location = New System.Drawing.Point(248, 260)
+        Me.Label36.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label36)
+        Me.MOTOR.Location = New System.Drawing.Point(338, 260)
         Me.MOTOR.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.MOTOR)
         Me.비고.Name = "비고"
-        Me.비고.Location = New System.Drawing.Point(678, 260)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Text = "비고"
+        Me.Label21.Location = New System.Drawing.Point(488, 260)
+        Me.Label21.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label21)
+        Me.비고.Location = New System.Drawing.Point(578, 260)
         Me.비고.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.비고)
-        Me.Label20.Name = "Label20"
-        Me.Label20.Text = "Label20"
-        Me.Label20.Location = New System.Drawing.Point(828, 260)
-        Me.Label20.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label20)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Text = "Label28"
-        Me.Label28.Location = New System.Drawing.Point(938, 260)
-        Me.Label28.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label28)
         Me.SER번호.Name = "SER번호"
-        Me.SER번호.Location = New System.Drawing.Point(8, 288)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Text = "SER번호"
+        Me.Label27.Location = New System.Drawing.Point(728, 260)
+        Me.Label27.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label27)
+        Me.SER번호.Location = New System.Drawing.Point(818, 260)
         Me.SER번호.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.SER번호)
         Me.출하일자.Name = "출하일자"
-        Me.출하일자.Location = New System.Drawing.Point(158, 288)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Text = "출하일자"
+        Me.Label20.Location = New System.Drawing.Point(8, 288)
+        Me.Label20.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label20)
+        Me.출하일자.Location = New System.Drawing.Point(98, 288)
         Me.출하일자.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.출하일자)
-        Me.Label17.Name = "Label17"
-        Me.Label17.Text = "Label17"
-        Me.Label17.Location = New System.Drawing.Point(308, 288)
-        Me.Label17.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label17)
-        Me.Label29.Name = "Label29"
-        Me.Label29.Text = "Label29"
-        Me.Label29.Location = New System.Drawing.Point(418, 288)
-        Me.Label29.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label29)
         Me.케이싱.Name = "케이싱"
-        Me.케이싱.Location = New System.Drawing.Point(528, 288)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Text = "케이싱"
+        Me.Label28.Location = New System.Drawing.Point(248, 288)
+        Me.Label28.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label28)
+        Me.케이싱.Location = New System.Drawing.Point(338, 288)
         Me.케이싱.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.케이싱)
         Me.납품예정.Name = "납품예정"
-        Me.납품예정.Location = New System.Drawing.Point(678, 288)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Text = "납품예정"
+        Me.Label17.Location = New System.Drawing.Point(488, 288)
+        Me.Label17.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label17)
+        Me.납품예정.Location = New System.Drawing.Point(578, 288)
         Me.납품예정.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.납품예정)
-        Me.Label30.Name = "Label30"
-        Me.Label30.Text = "Label30"
-        Me.Label30.Location = New System.Drawing.Point(828, 288)
-        Me.Label30.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label30)
-        Me.Label31.Name = "Label31"
-        Me.Label31.Text = "Label31"
-        Me.Label31.Location = New System.Drawing.Point(938, 288)
-        Me.Label31.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label31)
         Me.임펠라.Name = "임펠라"
-        Me.임펠라.Location = New System.Drawing.Point(8, 316)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Text = "임펠라"
+        Me.Label29.Location = New System.Drawing.Point(728, 288)
+        Me.Label29.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label29)
+        Me.임펠라.Location = New System.Drawing.Point(818, 288)
         Me.임펠라.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.임펠라)
         Me.발주일.Name = "발주일"
-        Me.발주일.Location = New System.Drawing.Point(158, 316)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Text = "발주일"
+        Me.Label30.Location = New System.Drawing.Point(8, 316)
+        Me.Label30.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label30)
+        Me.발주일.Location = New System.Drawing.Point(98, 316)
         Me.발주일.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.발주일)
-        Me.Label32.Name = "Label32"
-        Me.Label32.Text = "Label32"
-        Me.Label32.Location = New System.Drawing.Point(308, 316)
-        Me.Label32.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label32)
-        Me.Label33.Name = "Label33"
-        Me.Label33.Text = "Label33"
-        Me.Label33.Location = New System.Drawing.Point(418, 316)
-        Me.Label33.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label33)
         Me.축.Name = "축"
-        Me.축.Location = New System.Drawing.Point(528, 316)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Text = "축"
+        Me.Label31.Location = New System.Drawing.Point(248, 316)
+        Me.Label31.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label31)
+        Me.축.Location = New System.Drawing.Point(338, 316)
         Me.축.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.축)
         Me.RPM.Name = "RPM"
-        Me.RPM.Location = New System.Drawing.Point(678, 316)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Text = "RPM"
+        Me.Label32.Location = New System.Drawing.Point(488, 316)
+        Me.Label32.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label32)
+        Me.RPM.Location = New System.Drawing.Point(578, 316)
         Me.RPM.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.RPM)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Text = "Label35"
-        Me.Label35.Location = New System.Drawing.Point(828, 316)
-        Me.Label35.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label35)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Text = "Label34"
-        Me.Label34.Location = New System.Drawing.Point(938, 316)
-        Me.Label34.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label34)
         Me.베어링.Name = "베어링"
-        Me.베어링.Location = New System.Drawing.Point(8, 344)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Text = "베어링"
+        Me.Label33.Location = New System.Drawing.Point(728, 316)
+        Me.Label33.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label33)
+        Me.베어링.Location = New System.Drawing.Point(818, 316)
         Me.베어링.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.베어링)
         Me.모터풀리.Name = "모터풀리"
-        Me.모터풀리.Location = New System.Drawing.Point(158, 344)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Text = "모터풀리"
+        Me.Label35.Location = New System.Drawing.Point(8, 344)
+        Me.Label35.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label35)
+        Me.모터풀리.Location = New System.Drawing.Point(98, 344)
         Me.모터풀리.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.모터풀리)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Text = "Label38"
-        Me.Label38.Location = New System.Drawing.Point(308, 344)
-        Me.Label38.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label38)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Text = "Label42"
-        Me.Label42.Location = New System.Drawing.Point(418, 344)
-        Me.Label42.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label42)
         Me.펜풀리.Name = "펜풀리"
-        Me.펜풀리.Location = New System.Drawing.Point(528, 344)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Text = "펜풀리"
+        Me.Label34.Location = New System.Drawing.Point(248, 344)
+        Me.Label34.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label34)
+        Me.펜풀리.Location = New System.Drawing.Point(338, 344)
         Me.펜풀리.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.펜풀리)
         Me.BT_DWG_OPEN_ALL.Name = "BT_DWG_OPEN_ALL"
-        Me.BT_DWG_OPEN_ALL.Text = "DWG_OPEN_ALL"
-        Me.BT_DWG_OPEN_ALL.Location = New System.Drawing.Point(678, 344)
+        Me.BT_DWG_OPEN_ALL.Text = "DWG OPEN ALL"
+        Me.BT_DWG_OPEN_ALL.Location = New System.Drawing.Point(488, 344)
         Me.BT_DWG_OPEN_ALL.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_DWG_OPEN_ALL)
         Me.BT_DWG_OPEN.Name = "BT_DWG_OPEN"
-        Me.BT_DWG_OPEN.Text = "DWG_OPEN"
-        Me.BT_DWG_OPEN.Location = New System.Drawing.Point(788, 344)
+        Me.BT_DWG_OPEN.Text = "DWG OPEN"
+        Me.BT_DWG_OPEN.Location = New System.Drawing.Point(598, 344)
         Me.BT_DWG_OPEN.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_DWG_OPEN)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Text = "Label51"
-        Me.Label51.Location = New System.Drawing.Point(898, 344)
-        Me.Label51.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label51)
         Me.도면출력.Name = "도면출력"
         Me.도면출력.Text = "도면출력"
-        Me.도면출력.Location = New System.Drawing.Point(1008, 344)
+        Me.도면출력.Location = New System.Drawing.Point(708, 344)
         Me.도면출력.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.도면출력)
-        Me.Label52.Name = "Label52"
-        Me.Label52.Text = "Label52"
-        Me.Label52.Location = New System.Drawing.Point(8, 372)
-        Me.Label52.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label52)
         Me.SORTING.Name = "SORTING"
+        Me.Label38.Name = "Label38"
+        Me.Label38.Text = "SORTING"
+        Me.Label38.Location = New System.Drawing.Point(818, 344)
+        Me.Label38.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Label38)
         Me.SORTING.Items.AddRange(New Object() {"출고대장번호", "작업지시서번호", "납품예정"})
-        Me.SORTING.Location = New System.Drawing.Point(118, 372)
+        Me.SORTING.Location = New System.Drawing.Point(908, 344)
         Me.SORTING.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.SORTING)
         Me.BT_DELETE.Name = "BT_DELETE"
         Me.BT_DELETE.Text = "DELETE"
-        Me.BT_DELETE.Location = New System.Drawing.Point(268, 372)
+        Me.BT_DELETE.Location = New System.Drawing.Point(1058, 344)
         Me.BT_DELETE.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.BT_DELETE)
-        Me.Label43.Name = "Label43"
-        Me.Label43.Text = "Label43"
-        Me.Label43.Location = New System.Drawing.Point(378, 372)
-        Me.Label43.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label43)
-        Me.Label53.Name = "Label53"
-        Me.Label53.Text = "Label53"
-        Me.Label53.Location = New System.Drawing.Point(488, 372)
-        Me.Label53.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label53)
-        Me.Label54.Name = "Label54"
-        Me.Label54.Text = "Label54"
-        Me.Label54.Location = New System.Drawing.Point(598, 372)
-        Me.Label54.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Label54)
         Me.작업지시일번호.Name = "작업지시일번호"
         Me.작업지시일번호.Text = "작업지시일번호"
-        Me.작업지시일번호.Location = New System.Drawing.Point(708, 372)
+        Me.작업지시일번호.Location = New System.Drawing.Point(8, 372)
         Me.작업지시일번호.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.작업지시일번호)
         Me.DataGridView.Name = "DataGridView"

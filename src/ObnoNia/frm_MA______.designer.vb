@@ -200,562 +200,306 @@ Partial Class frm_MA_방진계산서
         Me.tbFanKgQty = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         Me.txtBktWeight.Name = "txtBktWeight"
-        Me.txtBktWeight.Location = New System.Drawing.Point(8, 8)
+        Me._Label5_8.Name = "_Label5_8"
+        Me._Label5_8.Text = "BktWeight"
+        Me._Label5_8.Location = New System.Drawing.Point(8, 8)
+        Me._Label5_8.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_8)
+        Me.txtBktWeight.Location = New System.Drawing.Point(98, 8)
         Me.txtBktWeight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtBktWeight)
         Me.txtConcWeight.Name = "txtConcWeight"
-        Me.txtConcWeight.Location = New System.Drawing.Point(158, 8)
+        Me._Label5_7.Name = "_Label5_7"
+        Me._Label5_7.Text = "ConcWeight"
+        Me._Label5_7.Location = New System.Drawing.Point(248, 8)
+        Me._Label5_7.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_7)
+        Me.txtConcWeight.Location = New System.Drawing.Point(338, 8)
         Me.txtConcWeight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtConcWeight)
         Me.txtSize2.Name = "txtSize2"
-        Me.txtSize2.Location = New System.Drawing.Point(308, 8)
+        Me._Label5_6.Name = "_Label5_6"
+        Me._Label5_6.Text = "Size2"
+        Me._Label5_6.Location = New System.Drawing.Point(488, 8)
+        Me._Label5_6.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_6)
+        Me.txtSize2.Location = New System.Drawing.Point(578, 8)
         Me.txtSize2.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtSize2)
         Me.txtSize1.Name = "txtSize1"
-        Me.txtSize1.Location = New System.Drawing.Point(458, 8)
+        Me._Label5_5.Name = "_Label5_5"
+        Me._Label5_5.Text = "Size1"
+        Me._Label5_5.Location = New System.Drawing.Point(728, 8)
+        Me._Label5_5.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_5)
+        Me.txtSize1.Location = New System.Drawing.Point(818, 8)
         Me.txtSize1.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtSize1)
         Me.txtBaseWeight.Name = "txtBaseWeight"
-        Me.txtBaseWeight.Location = New System.Drawing.Point(608, 8)
+        Me._Label5_4.Name = "_Label5_4"
+        Me._Label5_4.Text = "BaseWeight"
+        Me._Label5_4.Location = New System.Drawing.Point(8, 36)
+        Me._Label5_4.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_4)
+        Me.txtBaseWeight.Location = New System.Drawing.Point(98, 36)
         Me.txtBaseWeight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtBaseWeight)
-        Me._Label5_8.Name = "_Label5_8"
-        Me._Label5_8.Text = "_Label5_8"
-        Me._Label5_8.Location = New System.Drawing.Point(758, 8)
-        Me._Label5_8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_8)
-        Me._Label5_7.Name = "_Label5_7"
-        Me._Label5_7.Text = "_Label5_7"
-        Me._Label5_7.Location = New System.Drawing.Point(868, 8)
-        Me._Label5_7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_7)
-        Me._Label5_6.Name = "_Label5_6"
-        Me._Label5_6.Text = "_Label5_6"
-        Me._Label5_6.Location = New System.Drawing.Point(978, 8)
-        Me._Label5_6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_6)
-        Me._Label5_5.Name = "_Label5_5"
-        Me._Label5_5.Text = "_Label5_5"
-        Me._Label5_5.Location = New System.Drawing.Point(8, 36)
-        Me._Label5_5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_5)
-        Me._Label5_4.Name = "_Label5_4"
-        Me._Label5_4.Text = "_Label5_4"
-        Me._Label5_4.Location = New System.Drawing.Point(118, 36)
-        Me._Label5_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_4)
-        Me._Label5_3.Name = "_Label5_3"
-        Me._Label5_3.Text = "_Label5_3"
-        Me._Label5_3.Location = New System.Drawing.Point(228, 36)
-        Me._Label5_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_3)
-        Me._Label5_2.Name = "_Label5_2"
-        Me._Label5_2.Text = "_Label5_2"
-        Me._Label5_2.Location = New System.Drawing.Point(338, 36)
-        Me._Label5_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_2)
-        Me._Label5_1.Name = "_Label5_1"
-        Me._Label5_1.Text = "_Label5_1"
-        Me._Label5_1.Location = New System.Drawing.Point(448, 36)
-        Me._Label5_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_1)
-        Me._Label5_0.Name = "_Label5_0"
-        Me._Label5_0.Text = "_Label5_0"
-        Me._Label5_0.Location = New System.Drawing.Point(558, 36)
-        Me._Label5_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label5_0)
         Me.cbo_delta2.Name = "cbo_delta2"
-        Me.cbo_delta2.Location = New System.Drawing.Point(668, 36)
+        Me._Label5_3.Name = "_Label5_3"
+        Me._Label5_3.Text = "delta2"
+        Me._Label5_3.Location = New System.Drawing.Point(248, 36)
+        Me._Label5_3.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_3)
+        Me.cbo_delta2.Location = New System.Drawing.Point(338, 36)
         Me.cbo_delta2.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.cbo_delta2)
         Me.txtQty.Name = "txtQty"
-        Me.txtQty.Location = New System.Drawing.Point(818, 36)
+        Me._Label5_2.Name = "_Label5_2"
+        Me._Label5_2.Text = "Qty"
+        Me._Label5_2.Location = New System.Drawing.Point(488, 36)
+        Me._Label5_2.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_2)
+        Me.txtQty.Location = New System.Drawing.Point(578, 36)
         Me.txtQty.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.txtQty)
         Me.cbo_Delta1.Name = "cbo_Delta1"
-        Me.cbo_Delta1.Location = New System.Drawing.Point(968, 36)
+        Me._Label5_1.Name = "_Label5_1"
+        Me._Label5_1.Text = "Delta1"
+        Me._Label5_1.Location = New System.Drawing.Point(728, 36)
+        Me._Label5_1.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_1)
+        Me.cbo_Delta1.Location = New System.Drawing.Point(818, 36)
         Me.cbo_Delta1.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.cbo_Delta1)
         Me.cbo_Model.Name = "cbo_Model"
-        Me.cbo_Model.Location = New System.Drawing.Point(8, 64)
+        Me._Label5_0.Name = "_Label5_0"
+        Me._Label5_0.Text = "Model"
+        Me._Label5_0.Location = New System.Drawing.Point(8, 64)
+        Me._Label5_0.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label5_0)
+        Me.cbo_Model.Location = New System.Drawing.Point(98, 64)
         Me.cbo_Model.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.cbo_Model)
         Me.cbo_Maker.Name = "cbo_Maker"
-        Me.cbo_Maker.Location = New System.Drawing.Point(158, 64)
+        Me._Label6_4.Name = "_Label6_4"
+        Me._Label6_4.Text = "Maker"
+        Me._Label6_4.Location = New System.Drawing.Point(248, 64)
+        Me._Label6_4.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label6_4)
+        Me.cbo_Maker.Location = New System.Drawing.Point(338, 64)
         Me.cbo_Maker.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.cbo_Maker)
-        Me._Label6_4.Name = "_Label6_4"
-        Me._Label6_4.Text = "_Label6_4"
-        Me._Label6_4.Location = New System.Drawing.Point(308, 64)
-        Me._Label6_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label6_4)
-        Me._Label6_3.Name = "_Label6_3"
-        Me._Label6_3.Text = "_Label6_3"
-        Me._Label6_3.Location = New System.Drawing.Point(418, 64)
-        Me._Label6_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label6_3)
-        Me._Label6_2.Name = "_Label6_2"
-        Me._Label6_2.Text = "_Label6_2"
-        Me._Label6_2.Location = New System.Drawing.Point(528, 64)
-        Me._Label6_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label6_2)
-        Me._Label6_1.Name = "_Label6_1"
-        Me._Label6_1.Text = "_Label6_1"
-        Me._Label6_1.Location = New System.Drawing.Point(638, 64)
-        Me._Label6_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label6_1)
-        Me._Label6_0.Name = "_Label6_0"
-        Me._Label6_0.Text = "_Label6_0"
-        Me._Label6_0.Location = New System.Drawing.Point(748, 64)
-        Me._Label6_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label6_0)
         Me.lbl_MDL_F.Name = "lbl_MDL_F"
-        Me.lbl_MDL_F.Text = "lbl_MDL_F"
-        Me.lbl_MDL_F.Location = New System.Drawing.Point(858, 64)
-        Me.lbl_MDL_F.Size = New System.Drawing.Size(104, 23)
+        Me._Label6_3.Name = "_Label6_3"
+        Me._Label6_3.Text = "MDL F"
+        Me._Label6_3.Location = New System.Drawing.Point(488, 64)
+        Me._Label6_3.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label6_3)
+        Me.lbl_MDL_F.Location = New System.Drawing.Point(578, 64)
+        Me.lbl_MDL_F.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_MDL_F)
-        Me._Label3_16.Name = "_Label3_16"
-        Me._Label3_16.Text = "_Label3_16"
-        Me._Label3_16.Location = New System.Drawing.Point(968, 64)
-        Me._Label3_16.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label3_16)
         Me.lbl_MDL_M.Name = "lbl_MDL_M"
-        Me.lbl_MDL_M.Text = "lbl_MDL_M"
-        Me.lbl_MDL_M.Location = New System.Drawing.Point(8, 92)
-        Me.lbl_MDL_M.Size = New System.Drawing.Size(104, 23)
+        Me._Label6_2.Name = "_Label6_2"
+        Me._Label6_2.Text = "MDL M"
+        Me._Label6_2.Location = New System.Drawing.Point(728, 64)
+        Me._Label6_2.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label6_2)
+        Me.lbl_MDL_M.Location = New System.Drawing.Point(818, 64)
+        Me.lbl_MDL_M.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_MDL_M)
-        Me.Line5.Name = "Line5"
-        Me.Line5.Text = "Line5"
-        Me.Line5.Location = New System.Drawing.Point(118, 92)
-        Me.Line5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Line5)
-        Me._Line1_14.Name = "_Line1_14"
-        Me._Line1_14.Text = "_Line1_14"
-        Me._Line1_14.Location = New System.Drawing.Point(228, 92)
-        Me._Line1_14.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_14)
-        Me._Label4_14.Name = "_Label4_14"
-        Me._Label4_14.Text = "_Label4_14"
-        Me._Label4_14.Location = New System.Drawing.Point(338, 92)
-        Me._Label4_14.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_14)
-        Me._Label4_13.Name = "_Label4_13"
-        Me._Label4_13.Text = "_Label4_13"
-        Me._Label4_13.Location = New System.Drawing.Point(448, 92)
-        Me._Label4_13.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_13)
-        Me._Label4_12.Name = "_Label4_12"
-        Me._Label4_12.Text = "_Label4_12"
-        Me._Label4_12.Location = New System.Drawing.Point(558, 92)
-        Me._Label4_12.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_12)
-        Me._Label4_11.Name = "_Label4_11"
-        Me._Label4_11.Text = "_Label4_11"
-        Me._Label4_11.Location = New System.Drawing.Point(668, 92)
-        Me._Label4_11.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_11)
-        Me._Label4_10.Name = "_Label4_10"
-        Me._Label4_10.Text = "_Label4_10"
-        Me._Label4_10.Location = New System.Drawing.Point(778, 92)
-        Me._Label4_10.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_10)
-        Me._Label4_9.Name = "_Label4_9"
-        Me._Label4_9.Text = "_Label4_9"
-        Me._Label4_9.Location = New System.Drawing.Point(888, 92)
-        Me._Label4_9.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_9)
-        Me._Label4_8.Name = "_Label4_8"
-        Me._Label4_8.Text = "_Label4_8"
-        Me._Label4_8.Location = New System.Drawing.Point(998, 92)
-        Me._Label4_8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_8)
-        Me._Label4_6.Name = "_Label4_6"
-        Me._Label4_6.Text = "_Label4_6"
-        Me._Label4_6.Location = New System.Drawing.Point(8, 120)
-        Me._Label4_6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_6)
-        Me._Label4_5.Name = "_Label4_5"
-        Me._Label4_5.Text = "_Label4_5"
-        Me._Label4_5.Location = New System.Drawing.Point(118, 120)
-        Me._Label4_5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_5)
-        Me._Label4_4.Name = "_Label4_4"
-        Me._Label4_4.Text = "_Label4_4"
-        Me._Label4_4.Location = New System.Drawing.Point(228, 120)
-        Me._Label4_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_4)
-        Me._Label4_3.Name = "_Label4_3"
-        Me._Label4_3.Text = "_Label4_3"
-        Me._Label4_3.Location = New System.Drawing.Point(338, 120)
-        Me._Label4_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_3)
-        Me._Label4_2.Name = "_Label4_2"
-        Me._Label4_2.Text = "_Label4_2"
-        Me._Label4_2.Location = New System.Drawing.Point(448, 120)
-        Me._Label4_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_2)
-        Me._Label4_1.Name = "_Label4_1"
-        Me._Label4_1.Text = "_Label4_1"
-        Me._Label4_1.Location = New System.Drawing.Point(558, 120)
-        Me._Label4_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_1)
-        Me._Label4_0.Name = "_Label4_0"
-        Me._Label4_0.Text = "_Label4_0"
-        Me._Label4_0.Location = New System.Drawing.Point(668, 120)
-        Me._Label4_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label4_0)
         Me.lbl_deltaV.Name = "lbl_deltaV"
-        Me.lbl_deltaV.Text = "lbl_deltaV"
-        Me.lbl_deltaV.Location = New System.Drawing.Point(778, 120)
-        Me.lbl_deltaV.Size = New System.Drawing.Size(104, 23)
+        Me._Label6_1.Name = "_Label6_1"
+        Me._Label6_1.Text = "deltaV"
+        Me._Label6_1.Location = New System.Drawing.Point(8, 92)
+        Me._Label6_1.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label6_1)
+        Me.lbl_deltaV.Location = New System.Drawing.Point(98, 92)
+        Me.lbl_deltaV.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_deltaV)
         Me.lbl_TR.Name = "lbl_TR"
-        Me.lbl_TR.Text = "lbl_TR"
-        Me.lbl_TR.Location = New System.Drawing.Point(888, 120)
-        Me.lbl_TR.Size = New System.Drawing.Size(104, 23)
+        Me._Label6_0.Name = "_Label6_0"
+        Me._Label6_0.Text = "TR"
+        Me._Label6_0.Location = New System.Drawing.Point(248, 92)
+        Me._Label6_0.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label6_0)
+        Me.lbl_TR.Location = New System.Drawing.Point(338, 92)
+        Me.lbl_TR.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_TR)
         Me.lbl_E.Name = "lbl_E"
-        Me.lbl_E.Text = "lbl_E"
-        Me.lbl_E.Location = New System.Drawing.Point(998, 120)
-        Me.lbl_E.Size = New System.Drawing.Size(104, 23)
+        Me._Label3_16.Name = "_Label3_16"
+        Me._Label3_16.Text = "E"
+        Me._Label3_16.Location = New System.Drawing.Point(488, 92)
+        Me._Label3_16.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label3_16)
+        Me.lbl_E.Location = New System.Drawing.Point(578, 92)
+        Me.lbl_E.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_E)
         Me.lbl_fn.Name = "lbl_fn"
-        Me.lbl_fn.Text = "lbl_fn"
-        Me.lbl_fn.Location = New System.Drawing.Point(8, 148)
-        Me.lbl_fn.Size = New System.Drawing.Size(104, 23)
+        Me.Line5.Name = "Line5"
+        Me.Line5.Text = "fn"
+        Me.Line5.Location = New System.Drawing.Point(728, 92)
+        Me.Line5.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me.Line5)
+        Me.lbl_fn.Location = New System.Drawing.Point(818, 92)
+        Me.lbl_fn.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_fn)
         Me.lbl_fd.Name = "lbl_fd"
-        Me.lbl_fd.Text = "lbl_fd"
-        Me.lbl_fd.Location = New System.Drawing.Point(118, 148)
-        Me.lbl_fd.Size = New System.Drawing.Size(104, 23)
+        Me._Line1_14.Name = "_Line1_14"
+        Me._Line1_14.Text = "fd"
+        Me._Line1_14.Location = New System.Drawing.Point(8, 120)
+        Me._Line1_14.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Line1_14)
+        Me.lbl_fd.Location = New System.Drawing.Point(98, 120)
+        Me.lbl_fd.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_fd)
         Me.lbl_d.Name = "lbl_d"
-        Me.lbl_d.Text = "lbl_d"
-        Me.lbl_d.Location = New System.Drawing.Point(228, 148)
-        Me.lbl_d.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_14.Name = "_Label4_14"
+        Me._Label4_14.Text = "d"
+        Me._Label4_14.Location = New System.Drawing.Point(248, 120)
+        Me._Label4_14.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_14)
+        Me.lbl_d.Location = New System.Drawing.Point(338, 120)
+        Me.lbl_d.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_d)
         Me.lbl_K.Name = "lbl_K"
-        Me.lbl_K.Text = "lbl_K"
-        Me.lbl_K.Location = New System.Drawing.Point(338, 148)
-        Me.lbl_K.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_13.Name = "_Label4_13"
+        Me._Label4_13.Text = "K"
+        Me._Label4_13.Location = New System.Drawing.Point(488, 120)
+        Me._Label4_13.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_13)
+        Me.lbl_K.Location = New System.Drawing.Point(578, 120)
+        Me.lbl_K.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_K)
-        Me._Label3_7.Name = "_Label3_7"
-        Me._Label3_7.Text = "_Label3_7"
-        Me._Label3_7.Location = New System.Drawing.Point(448, 148)
-        Me._Label3_7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label3_7)
         Me.lbl_EAWT.Name = "lbl_EAWT"
-        Me.lbl_EAWT.Text = "lbl_EAWT"
-        Me.lbl_EAWT.Location = New System.Drawing.Point(558, 148)
-        Me.lbl_EAWT.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_12.Name = "_Label4_12"
+        Me._Label4_12.Text = "EAWT"
+        Me._Label4_12.Location = New System.Drawing.Point(728, 120)
+        Me._Label4_12.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_12)
+        Me.lbl_EAWT.Location = New System.Drawing.Point(818, 120)
+        Me.lbl_EAWT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_EAWT)
         Me.lbl_n.Name = "lbl_n"
-        Me.lbl_n.Text = "lbl_n"
-        Me.lbl_n.Location = New System.Drawing.Point(668, 148)
-        Me.lbl_n.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_11.Name = "_Label4_11"
+        Me._Label4_11.Text = "n"
+        Me._Label4_11.Location = New System.Drawing.Point(8, 148)
+        Me._Label4_11.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_11)
+        Me.lbl_n.Location = New System.Drawing.Point(98, 148)
+        Me.lbl_n.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_n)
         Me.lbl_TOWT.Name = "lbl_TOWT"
-        Me.lbl_TOWT.Text = "lbl_TOWT"
-        Me.lbl_TOWT.Location = New System.Drawing.Point(778, 148)
-        Me.lbl_TOWT.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_10.Name = "_Label4_10"
+        Me._Label4_10.Text = "TOWT"
+        Me._Label4_10.Location = New System.Drawing.Point(248, 148)
+        Me._Label4_10.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_10)
+        Me.lbl_TOWT.Location = New System.Drawing.Point(338, 148)
+        Me.lbl_TOWT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_TOWT)
         Me.lbl_f.Name = "lbl_f"
-        Me.lbl_f.Text = "lbl_f"
-        Me.lbl_f.Location = New System.Drawing.Point(888, 148)
-        Me.lbl_f.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_9.Name = "_Label4_9"
+        Me._Label4_9.Text = "f"
+        Me._Label4_9.Location = New System.Drawing.Point(488, 148)
+        Me._Label4_9.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_9)
+        Me.lbl_f.Location = New System.Drawing.Point(578, 148)
+        Me.lbl_f.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_f)
         Me.lbl_EIWT.Name = "lbl_EIWT"
-        Me.lbl_EIWT.Text = "lbl_EIWT"
-        Me.lbl_EIWT.Location = New System.Drawing.Point(998, 148)
-        Me.lbl_EIWT.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_8.Name = "_Label4_8"
+        Me._Label4_8.Text = "EIWT"
+        Me._Label4_8.Location = New System.Drawing.Point(728, 148)
+        Me._Label4_8.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_8)
+        Me.lbl_EIWT.Location = New System.Drawing.Point(818, 148)
+        Me.lbl_EIWT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_EIWT)
         Me.lbl_BOWT.Name = "lbl_BOWT"
-        Me.lbl_BOWT.Text = "lbl_BOWT"
-        Me.lbl_BOWT.Location = New System.Drawing.Point(8, 176)
-        Me.lbl_BOWT.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_6.Name = "_Label4_6"
+        Me._Label4_6.Text = "BOWT"
+        Me._Label4_6.Location = New System.Drawing.Point(8, 176)
+        Me._Label4_6.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_6)
+        Me.lbl_BOWT.Location = New System.Drawing.Point(98, 176)
+        Me.lbl_BOWT.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_BOWT)
-        Me._Label3_0.Name = "_Label3_0"
-        Me._Label3_0.Text = "_Label3_0"
-        Me._Label3_0.Location = New System.Drawing.Point(118, 176)
-        Me._Label3_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label3_0)
-        Me.Line4.Name = "Line4"
-        Me.Line4.Text = "Line4"
-        Me.Line4.Location = New System.Drawing.Point(228, 176)
-        Me.Line4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Line4)
-        Me.Line3.Name = "Line3"
-        Me.Line3.Text = "Line3"
-        Me.Line3.Location = New System.Drawing.Point(338, 176)
-        Me.Line3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Line3)
-        Me._Label2_14.Name = "_Label2_14"
-        Me._Label2_14.Text = "_Label2_14"
-        Me._Label2_14.Location = New System.Drawing.Point(448, 176)
-        Me._Label2_14.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_14)
-        Me._Label2_13.Name = "_Label2_13"
-        Me._Label2_13.Text = "_Label2_13"
-        Me._Label2_13.Location = New System.Drawing.Point(558, 176)
-        Me._Label2_13.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_13)
-        Me._Label2_12.Name = "_Label2_12"
-        Me._Label2_12.Text = "_Label2_12"
-        Me._Label2_12.Location = New System.Drawing.Point(668, 176)
-        Me._Label2_12.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_12)
-        Me._Label2_11.Name = "_Label2_11"
-        Me._Label2_11.Text = "_Label2_11"
-        Me._Label2_11.Location = New System.Drawing.Point(778, 176)
-        Me._Label2_11.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_11)
-        Me._Label2_10.Name = "_Label2_10"
-        Me._Label2_10.Text = "_Label2_10"
-        Me._Label2_10.Location = New System.Drawing.Point(888, 176)
-        Me._Label2_10.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_10)
-        Me._Label2_9.Name = "_Label2_9"
-        Me._Label2_9.Text = "_Label2_9"
-        Me._Label2_9.Location = New System.Drawing.Point(998, 176)
-        Me._Label2_9.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_9)
-        Me._Label2_8.Name = "_Label2_8"
-        Me._Label2_8.Text = "_Label2_8"
-        Me._Label2_8.Location = New System.Drawing.Point(8, 204)
-        Me._Label2_8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_8)
-        Me._Label2_7.Name = "_Label2_7"
-        Me._Label2_7.Text = "_Label2_7"
-        Me._Label2_7.Location = New System.Drawing.Point(118, 204)
-        Me._Label2_7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_7)
-        Me._Label2_6.Name = "_Label2_6"
-        Me._Label2_6.Text = "_Label2_6"
-        Me._Label2_6.Location = New System.Drawing.Point(228, 204)
-        Me._Label2_6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_6)
-        Me._Label2_5.Name = "_Label2_5"
-        Me._Label2_5.Text = "_Label2_5"
-        Me._Label2_5.Location = New System.Drawing.Point(338, 204)
-        Me._Label2_5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_5)
-        Me._Label2_4.Name = "_Label2_4"
-        Me._Label2_4.Text = "_Label2_4"
-        Me._Label2_4.Location = New System.Drawing.Point(448, 204)
-        Me._Label2_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_4)
-        Me._Label2_3.Name = "_Label2_3"
-        Me._Label2_3.Text = "_Label2_3"
-        Me._Label2_3.Location = New System.Drawing.Point(558, 204)
-        Me._Label2_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_3)
-        Me._Label2_2.Name = "_Label2_2"
-        Me._Label2_2.Text = "_Label2_2"
-        Me._Label2_2.Location = New System.Drawing.Point(668, 204)
-        Me._Label2_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_2)
-        Me._Label2_1.Name = "_Label2_1"
-        Me._Label2_1.Text = "_Label2_1"
-        Me._Label2_1.Location = New System.Drawing.Point(778, 204)
-        Me._Label2_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_1)
-        Me._Label2_0.Name = "_Label2_0"
-        Me._Label2_0.Text = "_Label2_0"
-        Me._Label2_0.Location = New System.Drawing.Point(888, 204)
-        Me._Label2_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label2_0)
-        Me._Line1_13.Name = "_Line1_13"
-        Me._Line1_13.Text = "_Line1_13"
-        Me._Line1_13.Location = New System.Drawing.Point(998, 204)
-        Me._Line1_13.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_13)
-        Me._Label1_14.Name = "_Label1_14"
-        Me._Label1_14.Text = "_Label1_14"
-        Me._Label1_14.Location = New System.Drawing.Point(8, 232)
-        Me._Label1_14.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_14)
-        Me.Line2.Name = "Line2"
-        Me.Line2.Text = "Line2"
-        Me.Line2.Location = New System.Drawing.Point(118, 232)
-        Me.Line2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me.Line2)
-        Me._Line1_12.Name = "_Line1_12"
-        Me._Line1_12.Text = "_Line1_12"
-        Me._Line1_12.Location = New System.Drawing.Point(228, 232)
-        Me._Line1_12.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_12)
-        Me._Line1_11.Name = "_Line1_11"
-        Me._Line1_11.Text = "_Line1_11"
-        Me._Line1_11.Location = New System.Drawing.Point(338, 232)
-        Me._Line1_11.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_11)
-        Me._Line1_10.Name = "_Line1_10"
-        Me._Line1_10.Text = "_Line1_10"
-        Me._Line1_10.Location = New System.Drawing.Point(448, 232)
-        Me._Line1_10.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_10)
-        Me._Line1_9.Name = "_Line1_9"
-        Me._Line1_9.Text = "_Line1_9"
-        Me._Line1_9.Location = New System.Drawing.Point(558, 232)
-        Me._Line1_9.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_9)
-        Me._Line1_8.Name = "_Line1_8"
-        Me._Line1_8.Text = "_Line1_8"
-        Me._Line1_8.Location = New System.Drawing.Point(668, 232)
-        Me._Line1_8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_8)
-        Me._Line1_7.Name = "_Line1_7"
-        Me._Line1_7.Text = "_Line1_7"
-        Me._Line1_7.Location = New System.Drawing.Point(778, 232)
-        Me._Line1_7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_7)
-        Me._Line1_6.Name = "_Line1_6"
-        Me._Line1_6.Text = "_Line1_6"
-        Me._Line1_6.Location = New System.Drawing.Point(888, 232)
-        Me._Line1_6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_6)
-        Me._Line1_5.Name = "_Line1_5"
-        Me._Line1_5.Text = "_Line1_5"
-        Me._Line1_5.Location = New System.Drawing.Point(998, 232)
-        Me._Line1_5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_5)
-        Me._Line1_4.Name = "_Line1_4"
-        Me._Line1_4.Text = "_Line1_4"
-        Me._Line1_4.Location = New System.Drawing.Point(8, 260)
-        Me._Line1_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_4)
-        Me._Line1_3.Name = "_Line1_3"
-        Me._Line1_3.Text = "_Line1_3"
-        Me._Line1_3.Location = New System.Drawing.Point(118, 260)
-        Me._Line1_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_3)
-        Me._Line1_2.Name = "_Line1_2"
-        Me._Line1_2.Text = "_Line1_2"
-        Me._Line1_2.Location = New System.Drawing.Point(228, 260)
-        Me._Line1_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_2)
-        Me._Line1_1.Name = "_Line1_1"
-        Me._Line1_1.Text = "_Line1_1"
-        Me._Line1_1.Location = New System.Drawing.Point(338, 260)
-        Me._Line1_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_1)
-        Me._Line1_0.Name = "_Line1_0"
-        Me._Line1_0.Text = "_Line1_0"
-        Me._Line1_0.Location = New System.Drawing.Point(448, 260)
-        Me._Line1_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Line1_0)
-        Me._Label1_13.Name = "_Label1_13"
-        Me._Label1_13.Text = "_Label1_13"
-        Me._Label1_13.Location = New System.Drawing.Point(558, 260)
-        Me._Label1_13.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_13)
-        Me._Label1_12.Name = "_Label1_12"
-        Me._Label1_12.Text = "_Label1_12"
-        Me._Label1_12.Location = New System.Drawing.Point(668, 260)
-        Me._Label1_12.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_12)
-        Me._Label1_11.Name = "_Label1_11"
-        Me._Label1_11.Text = "_Label1_11"
-        Me._Label1_11.Location = New System.Drawing.Point(778, 260)
-        Me._Label1_11.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_11)
-        Me._Label1_10.Name = "_Label1_10"
-        Me._Label1_10.Text = "_Label1_10"
-        Me._Label1_10.Location = New System.Drawing.Point(888, 260)
-        Me._Label1_10.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_10)
-        Me._Label1_9.Name = "_Label1_9"
-        Me._Label1_9.Text = "_Label1_9"
-        Me._Label1_9.Location = New System.Drawing.Point(998, 260)
-        Me._Label1_9.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_9)
-        Me._Label1_8.Name = "_Label1_8"
-        Me._Label1_8.Text = "_Label1_8"
-        Me._Label1_8.Location = New System.Drawing.Point(8, 288)
-        Me._Label1_8.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_8)
-        Me._Label1_7.Name = "_Label1_7"
-        Me._Label1_7.Text = "_Label1_7"
-        Me._Label1_7.Location = New System.Drawing.Point(118, 288)
-        Me._Label1_7.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_7)
-        Me._Label1_6.Name = "_Label1_6"
-        Me._Label1_6.Text = "_Label1_6"
-        Me._Label1_6.Location = New System.Drawing.Point(228, 288)
-        Me._Label1_6.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_6)
-        Me._Label1_5.Name = "_Label1_5"
-        Me._Label1_5.Text = "_Label1_5"
-        Me._Label1_5.Location = New System.Drawing.Point(338, 288)
-        Me._Label1_5.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_5)
-        Me._Label1_4.Name = "_Label1_4"
-        Me._Label1_4.Text = "_Label1_4"
-        Me._Label1_4.Location = New System.Drawing.Point(448, 288)
-        Me._Label1_4.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_4)
-        Me._Label1_3.Name = "_Label1_3"
-        Me._Label1_3.Text = "_Label1_3"
-        Me._Label1_3.Location = New System.Drawing.Point(558, 288)
-        Me._Label1_3.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_3)
-        Me._Label1_2.Name = "_Label1_2"
-        Me._Label1_2.Text = "_Label1_2"
-        Me._Label1_2.Location = New System.Drawing.Point(668, 288)
-        Me._Label1_2.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_2)
-        Me._Label1_1.Name = "_Label1_1"
-        Me._Label1_1.Text = "_Label1_1"
-        Me._Label1_1.Location = New System.Drawing.Point(778, 288)
-        Me._Label1_1.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_1)
-        Me._Label1_0.Name = "_Label1_0"
-        Me._Label1_0.Text = "_Label1_0"
-        Me._Label1_0.Location = New System.Drawing.Point(888, 288)
-        Me._Label1_0.Size = New System.Drawing.Size(104, 23)
-        Me.Controls.Add(Me._Label1_0)
         Me.Button2.Name = "Button2"
         Me.Button2.Text = "Button2"
-        Me.Button2.Location = New System.Drawing.Point(998, 288)
+        Me.Button2.Location = New System.Drawing.Point(248, 176)
         Me.Button2.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.Button2)
         Me.Button1.Name = "Button1"
         Me.Button1.Text = "Button1"
-        Me.Button1.Location = New System.Drawing.Point(8, 316)
+        Me.Button1.Location = New System.Drawing.Point(358, 176)
         Me.Button1.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.Button1)
         Me.Button3.Name = "Button3"
         Me.Button3.Text = "Button3"
-        Me.Button3.Location = New System.Drawing.Point(118, 316)
+        Me.Button3.Location = New System.Drawing.Point(468, 176)
         Me.Button3.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.Button3)
         Me.Edit_Fan_Weight.Name = "Edit_Fan_Weight"
-        Me.Edit_Fan_Weight.Location = New System.Drawing.Point(228, 316)
+        Me._Label4_5.Name = "_Label4_5"
+        Me._Label4_5.Text = "Fan Weight"
+        Me._Label4_5.Location = New System.Drawing.Point(578, 176)
+        Me._Label4_5.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_5)
+        Me.Edit_Fan_Weight.Location = New System.Drawing.Point(668, 176)
         Me.Edit_Fan_Weight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.Edit_Fan_Weight)
         Me.Edit_Drive_Weight.Name = "Edit_Drive_Weight"
-        Me.Edit_Drive_Weight.Location = New System.Drawing.Point(378, 316)
+        Me._Label4_4.Name = "_Label4_4"
+        Me._Label4_4.Text = "Drive Weight"
+        Me._Label4_4.Location = New System.Drawing.Point(818, 176)
+        Me._Label4_4.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_4)
+        Me.Edit_Drive_Weight.Location = New System.Drawing.Point(908, 176)
         Me.Edit_Drive_Weight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.Edit_Drive_Weight)
         Me.lbl_Fan_Weight.Name = "lbl_Fan_Weight"
-        Me.lbl_Fan_Weight.Text = "lbl_Fan_Weight"
-        Me.lbl_Fan_Weight.Location = New System.Drawing.Point(528, 316)
-        Me.lbl_Fan_Weight.Size = New System.Drawing.Size(104, 23)
+        Me._Label4_3.Name = "_Label4_3"
+        Me._Label4_3.Text = "Fan Weight"
+        Me._Label4_3.Location = New System.Drawing.Point(8, 204)
+        Me._Label4_3.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_3)
+        Me.lbl_Fan_Weight.Location = New System.Drawing.Point(98, 204)
+        Me.lbl_Fan_Weight.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.lbl_Fan_Weight)
         Me.tbMotorKg.Name = "tbMotorKg"
-        Me.tbMotorKg.Location = New System.Drawing.Point(638, 316)
+        Me._Label4_2.Name = "_Label4_2"
+        Me._Label4_2.Text = "tbMotorKg"
+        Me._Label4_2.Location = New System.Drawing.Point(248, 204)
+        Me._Label4_2.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_2)
+        Me.tbMotorKg.Location = New System.Drawing.Point(338, 204)
         Me.tbMotorKg.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.tbMotorKg)
         Me.tbFanKg.Name = "tbFanKg"
-        Me.tbFanKg.Location = New System.Drawing.Point(788, 316)
+        Me._Label4_1.Name = "_Label4_1"
+        Me._Label4_1.Text = "tbFanKg"
+        Me._Label4_1.Location = New System.Drawing.Point(488, 204)
+        Me._Label4_1.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_1)
+        Me.tbFanKg.Location = New System.Drawing.Point(578, 204)
         Me.tbFanKg.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.tbFanKg)
         Me.tbMotorKgqty.Name = "tbMotorKgqty"
-        Me.tbMotorKgqty.Location = New System.Drawing.Point(938, 316)
+        Me._Label4_0.Name = "_Label4_0"
+        Me._Label4_0.Text = "tbMotorKgqty"
+        Me._Label4_0.Location = New System.Drawing.Point(728, 204)
+        Me._Label4_0.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label4_0)
+        Me.tbMotorKgqty.Location = New System.Drawing.Point(818, 204)
         Me.tbMotorKgqty.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.tbMotorKgqty)
         Me.tbFanKgQty.Name = "tbFanKgQty"
-        Me.tbFanKgQty.Location = New System.Drawing.Point(8, 344)
+        Me._Label3_7.Name = "_Label3_7"
+        Me._Label3_7.Text = "tbFanKgQty"
+        Me._Label3_7.Location = New System.Drawing.Point(8, 232)
+        Me._Label3_7.Size = New System.Drawing.Size(84, 23)
+        Me.Controls.Add(Me._Label3_7)
+        Me.tbFanKgQty.Location = New System.Drawing.Point(98, 232)
         Me.tbFanKgQty.Size = New System.Drawing.Size(144, 23)
         Me.Controls.Add(Me.tbFanKgQty)
         Me.AutoScroll = True
