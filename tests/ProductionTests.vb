@@ -8,6 +8,7 @@ Public Class ProductionTests
 
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly Opened As New List(Of Form)
+    Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
     Public Sub New()
         UseFreshDatabase("ma")
@@ -172,6 +173,56 @@ Public Class ProductionTests
         Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("모타", T.Rows(0)("발주품목"))
+    End Sub
+
+
+    Private Shared Sub PurchaseOrders()
+        Const 발주 As String = "INSERT INTO [__구매_발주_MASTER_T] (발주번호, REVISION, 거래처, 발주품목, 납기일자, 발주취소) VALUES (?, '', ?, ?, '20261220', 0)"
+        Execute(PROJECT_CNN(), 발주, 년월 & "0001", "가나금속", "모타")
+        Execute(PROJECT_CNN(), 발주, 년월 & "0002", "다라철강", "철판")
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_발주_LIST_T] (발주번호, REVISION, 일련번호, 주문서번호, 품명, 수량, 입고수량) VALUES (?, '', 1, '2612001', '모터 7.5kW', 10, 3)", 년월 & "0001")
+    End Sub
+
+    Private Shared Function DataRows(ByVal GRID As DataGridView) As Integer
+        Return GRID.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow)
+    End Function
+
+    <Fact> Public Sub PurchaseOrderIsFoundWithItsLinesAndCancelled()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주마스터))
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Assert.Equal(년월 & "0001", ChildWin.TB_발주서번호.Text)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주리스트))
+
+        ChildWin.BT_발주서취소.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [발주번호], [발주취소] FROM [__구매_발주_MASTER_T] ORDER BY 1")
+        Assert.Equal(1L, CLng(T.Rows(0)("발주취소")))
+        Assert.Equal(0L, CLng(T.Rows(1)("발주취소")))
+    End Sub
+
+    <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서_입고관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Dim LIST = ChildWin.DataGridView발주리스트
+        Assert.Equal("3", LIST.Item(LIST.Columns("기입고수량").Index, 0).Value.ToString)
+        LIST.Item(LIST.Columns("입고수량").Index, 0).Value = 5
+        ChildWin.BT_등록.PerformClick()
+        ' The line keeps the running total, the history the receipt itself.
+        Assert.Equal(8.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_LIST_T]").Rows(0)(0).ToString))
+        Assert.Equal(5.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_입고_H_T]").Rows(0)(0).ToString))
+
+        Dim History = Shown(New frm_MA_발주서_입고_이력조회)
+        History.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(History.DataGridView발주마스터))
+        Assert.Equal("5", History.DataGridView발주마스터.Item(History.DataGridView발주마스터.Columns("입고수량").Index, 0).Value.ToString)
     End Sub
 
 End Class

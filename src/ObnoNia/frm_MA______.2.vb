@@ -21,6 +21,7 @@ Public Class frm_MA_발주서관리
     Dim 복사줄 As Integer = -1
 
     Private Sub frm_MA_발주서등록_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         발주리스트_CLEAR()
         COMBO_INIT()
         ExcelApp = Nothing

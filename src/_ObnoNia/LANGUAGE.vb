@@ -5,6 +5,7 @@ Partial Public Class frm_MA_발주거래처관리
     Dim 발주처_table As DataTable = New DataTable
     Dim 담당자_table As DataTable = New DataTable
     Private Sub frm_MA_발주거래처관리_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         Call 발주거래처_DISP()
 
     End Sub
