@@ -225,4 +225,22 @@ Public Class ProductionTests
         Assert.Equal("5", History.DataGridView발주마스터.Item(History.DataGridView발주마스터.Columns("입고수량").Index, 0).Value.ToString)
     End Sub
 
+
+    <Fact> Public Sub WorkOrderIsFinishedInTheListAndTheShippingRegister()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.DataGridView.Rows(0).Selected = True
+
+        ChildWin.BT_작업완료.PerformClick()
+        ' 작업진행 2 is 작업완료 in Combo_Set.
+        Assert.Equal(2L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_LIST_T]").Rows(0)(0)))
+        Dim T = Rows(CNN(), "SELECT [작업진행], [완료일자] FROM [WORKING_ORDER_T]")
+        Assert.Equal(2L, CLng(T.Rows(0)("작업진행")))
+        Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
+    End Sub
+
 End Class
