@@ -243,4 +243,32 @@ Public Class ProductionTests
         Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
     End Sub
 
+
+    <Fact> Public Sub HomePageLibraryFileIsDownloaded()
+        Execute(CNN(), "INSERT INTO [CODE_T] ([CODE_NAME], [TITLE]) VALUES ('자료그룹', '카다로그,도면')")
+        Execute(CNN(), "INSERT INTO [HOME_PDS] (NO, 자료그룹, 자료명, 화일명, 등록일) VALUES (1, '카다로그', 'SIROCCO 카다로그', 'ma_test_sirocco.pdf', '20261201')")
+        ' pds.example is this machine (README, .ci/run): it serves the file the library names.
+        Dim Server As New Net.HttpListener
+        Server.Prefixes.Add("http://+:80/UpLoad/")
+        Server.Start()
+        Dim Serving = Threading.Tasks.Task.Run(Sub()
+                                                   Dim C = Server.GetContext()
+                                                   Dim Body = Text.Encoding.UTF8.GetBytes("catalogue " & C.Request.Url.AbsolutePath)
+                                                   C.Response.OutputStream.Write(Body, 0, Body.Length)
+                                                   C.Response.Close()
+                                               End Sub)
+        Dim Saved As String = IO.Path.Combine(IO.Path.GetFullPath(App_Path & "\DOC\Download"), "ma_test_sirocco.pdf")
+        Try
+            Dim ChildWin = Shown(New frm_US_홈페이지자료다운받기)
+            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Item(ChildWin.DataGridView.Columns("화일명").Index, 0)
+            Assert.Equal("ma_test_sirocco.pdf", ChildWin.화일명.Text)
+            ChildWin.BTN_DOWNLOAD.PerformClick()
+            Assert.Equal("catalogue /UpLoad/ma_test_sirocco.pdf", IO.File.ReadAllText(Saved))
+        Finally
+            Server.Stop()
+            IO.File.Delete(Saved)
+        End Try
+    End Sub
+
 End Class
