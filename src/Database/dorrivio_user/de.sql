@@ -22,3 +22,20 @@ CREATE TABLE IF NOT EXISTS [__LIMIT_PROCESS] ([도면명] TEXT, [ERR_TEXT] TEXT)
 CREATE TABLE IF NOT EXISTS [_송풍기_장축_T] ([FAN_TYPE] TEXT, [호수] TEXT);
 -- Running numbers (frm_DE_도면내용복사)
 CREATE TABLE IF NOT EXISTS [번호관리] ([구분] TEXT, [접두] TEXT, [번호] REAL);
+-- Codes the standard drawing names are made of (frm_DE_표준도면등록 lists them): fan 3 letters, drive,
+-- make, size 3 digits, material, frame 4, outlet 2 (fixed in the form), motor side, isolator, one a row.
+CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT, [참고4] TEXT, [참고5] TEXT, [참고6] TEXT);
+INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2])
+SELECT * FROM (SELECT '송풍기', 'SRC', '시로코', '', 'SIROCCO' UNION ALL SELECT '송풍기', 'TBO', '터보', '', 'TURBO'
+ UNION ALL SELECT '구동방식', 'D', '직결', '직결', '' UNION ALL SELECT '구동방식', 'B', '벨트', '벨트', ''
+ UNION ALL SELECT '제작방식', 'S', '편흡입', '편흡입', '' UNION ALL SELECT '제작방식', 'D', '양흡입', '양흡입', ''
+ UNION ALL SELECT '크기', '020', '#2', '', '' UNION ALL SELECT '크기', '025', '#2.5', '', '' UNION ALL SELECT '크기', '030', '#3', '', ''
+ UNION ALL SELECT '크기', '035', '#3.5', '', '' UNION ALL SELECT '크기', '040', '#4', '', ''
+ UNION ALL SELECT '재질', 'S', 'SS400', '일반강', '' UNION ALL SELECT '재질', 'T', 'STS304', '스테인리스', ''
+ UNION ALL SELECT '재질', 'A', 'AL', '알루미늄', '' UNION ALL SELECT '재질', 'G', 'GI', '아연도', ''
+ UNION ALL SELECT '프레임', 'F100', '프레임 100', '', ''
+ UNION ALL SELECT '전동기위치', 'L', '좌측', '좌측', '' UNION ALL SELECT '전동기위치', 'R', '우측', '우측', ''
+ UNION ALL SELECT '방진재종류', '0', '없음', '', '' UNION ALL SELECT '방진재종류', '1', '방진고무', '', ''
+ UNION ALL SELECT '방진재종류', '2', '스프링', '', '' UNION ALL SELECT '방진재종류', '3', '행거', '', ''
+ UNION ALL SELECT '방진재종류', '4', '방진패드', '', '' UNION ALL SELECT '방진재종류', '5', '스프링마운트', '', '')
+WHERE NOT EXISTS (SELECT 1 FROM [ERPCODE] WHERE [코드그룹] = '방진재종류');
