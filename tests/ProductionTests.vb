@@ -271,4 +271,28 @@ Public Class ProductionTests
         End Try
     End Sub
 
+
+    <Fact> Public Sub SystemMessageIsWrittenListedAndShown()
+        Shown(New _frm_Main_GS)
+        Dim ChildWin As New frm_SYSTEM_MSG
+        ChildWin.고객용 = 0
+        Shown(ChildWin)
+        ChildWin.MSG_TITLE.Text = "서버 점검"
+        ChildWin.DATE_START.Text = Format(Today, "yyyyMMdd")
+        ChildWin.DATE_END.Text = Format(Today, "yyyyMMdd")
+        ChildWin.MSG_CONTENTS.Text = "오후 6시부터 점검합니다."
+        ChildWin.BT_ADD.PerformClick()
+        Dim T = Rows(CNN(), "SELECT DISTINCT [MSG_NO], [MSG_TITLE], [BT_GSIN] FROM [___SYSTEM_MSG_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(Format(Today, "yyyyMM") & "0001", T.Rows(0)("MSG_NO").ToString)
+        Assert.Equal(1L, CLng(T.Rows(0)("BT_GSIN")))
+        Assert.True(DataRows(ChildWin.DataGridView) >= 1)
+
+        ChildWin.BT_TEST.PerformClick()
+        Dim Shows = Application.OpenForms.OfType(Of frm_SYSTEM_MSG_SHOW)().ToList()
+        Opened.AddRange(Shows)
+        Assert.Equal("서버 점검", Shows.Single().MSG_TITLE.Text)
+        Assert.Equal("오후 6시부터 점검합니다.", Shows.Single().MSG_CONTENTS.Text)
+    End Sub
+
 End Class
