@@ -58,7 +58,7 @@ Public Class DesignTests
         Return F
     End Function
 
-    <Fact> Public Sub DrawingRegisterFindsADrawingAndDeletesTheLastOne()
+    <Fact> Public Sub DrawingRegisterFindsChangesAndDeletesDrawings()
         ' As 신규등록 (ADD_DWG) writes them: every part drawing flag is set.
         Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
         Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO")
@@ -72,6 +72,11 @@ Public Class DesignTests
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         Assert.Equal(년월 & "0001", ChildWin.TB도면번호.Text)
         Assert.Equal("SIROCCO", ChildWin.TB모델.Text)
+        Assert.True(ChildWin.TB케이싱도면.Checked)
+
+        ChildWin.TB규격.Text = "#3"
+        ChildWin.BT수정등록.PerformClick()
+        Assert.Equal("#3", Rows(PROJECT_CNN(), "SELECT [규격] FROM [제작도면] WHERE [도면번호] = ?", 년월 & "0001").Rows(0)(0))
 
         ChildWin.BT도면삭제.PerformClick()
         Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")

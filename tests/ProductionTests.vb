@@ -295,4 +295,23 @@ Public Class ProductionTests
         Assert.Equal("오후 6시부터 점검합니다.", Shows.Single().MSG_CONTENTS.Text)
     End Sub
 
+
+    <Fact> Public Sub WorkOrdersOfTheMonthAreCountedByFanType()
+        Const 작업 As String = "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [제품코드], [수량]) VALUES (?, ?, ?, ?)"
+        Dim 오늘 As String = Format(Today, "yyyyMMdd")
+        Execute(CNN(), 작업, 오늘 & "01", "S-1", "SRCDS030SF100", 2)
+        Execute(CNN(), 작업, 오늘 & "02", "S-2", "SRCDS035SF100", 1)
+        Execute(CNN(), 작업, 오늘 & "03", "S-3", "TBODS030SF100", 4)
+        Execute(CNN(), 작업, "20000101" & "01", "S-4", "TBODS030SF100", 9)
+        Dim ChildWin = Shown(New frm_작업지시서통계)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_송풍기종류.Checked = True
+        ChildWin.bt검색.PerformClick()
+        ' The month's orders only: SRC 2 + 1, TBO 4.
+        Assert.Equal(3, DataRows(ChildWin.DataGridViewLIST))
+        Dim 합계 = CType(ChildWin.DataGridViewSUM.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) R("송풍기종류").ToString, Function(R) CLng(R("수량")))
+        Assert.Equal(3L, 합계("SRC"))
+        Assert.Equal(4L, 합계("TBO"))
+    End Sub
+
 End Class

@@ -182,102 +182,72 @@ ERR_Renamed:
         Call GRID_DISP()
     End Sub
 
+    ''' <summary>Shows the drawing of the current row in the form, each box from its column as REDISP_GRID writes it back.</summary>
     Private Sub DataGridView_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView.SelectionChanged
         If DataGridView.CurrentRow Is Nothing Then Exit Sub
-        ' DB_LOAD stays False while the fields below are filled from the selected row, and is set
-        ' back to True only after the last field.
         DB_LOAD = False
-        TB도면번호.Text = IIf(TypeOf DataGridView.Item(0, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(0, DataGridView.CurrentRow.Index).Value)
-        TB주문서번호.Text = IIf(TypeOf DataGridView.Item(1, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(1, DataGridView.CurrentRow.Index).Value)
-        TB주문일련번호.Text = IIf(TypeOf DataGridView.Item(2, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(2, DataGridView.CurrentRow.Index).Value)
-        TB거래처.Text = IIf(TypeOf DataGridView.Item(3, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(3, DataGridView.CurrentRow.Index).Value)
-        TB모델.Text = IIf(TypeOf DataGridView.Item(4, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(4, DataGridView.CurrentRow.Index).Value)
-        TB규격.Text = IIf(TypeOf DataGridView.Item(5, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(5, DataGridView.CurrentRow.Index).Value)
-        TB풍량.Text = IIf(TypeOf DataGridView.Item(6, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(6, DataGridView.CurrentRow.Index).Value)
-        TB정압.Text = IIf(TypeOf DataGridView.Item(7, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(7, DataGridView.CurrentRow.Index).Value)
-        TB온도.Text = IIf(TypeOf DataGridView.Item(8, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(8, DataGridView.CurrentRow.Index).Value)
-        TBHP.Text = IIf(TypeOf DataGridView.Item(9, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(9, DataGridView.CurrentRow.Index).Value)
-        TBP.Text = IIf(TypeOf DataGridView.Item(10, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(10, DataGridView.CurrentRow.Index).Value)
-        TBHZ.Text = IIf(TypeOf DataGridView.Item(11, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(11, DataGridView.CurrentRow.Index).Value)
-        TBVOLT.Text = IIf(TypeOf DataGridView.Item(12, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(12, DataGridView.CurrentRow.Index).Value)
-        TBRPM.Text = IIf(TypeOf DataGridView.Item(13, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(13, DataGridView.CurrentRow.Index).Value)
-        TBF_BEARING.Text = IIf(TypeOf DataGridView.Item(14, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(14, DataGridView.CurrentRow.Index).Value)
-        TBM_BEARING.Text = IIf(TypeOf DataGridView.Item(15, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(15, DataGridView.CurrentRow.Index).Value)
-        TBEQUIP.Text = IIf(TypeOf DataGridView.Item(16, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(16, DataGridView.CurrentRow.Index).Value)
-        TBPROJECT.Text = IIf(TypeOf DataGridView.Item(17, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(17, DataGridView.CurrentRow.Index).Value)
-        TBDRIVER.Text = IIf(TypeOf DataGridView.Item(18, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(18, DataGridView.CurrentRow.Index).Value)
-        TB댐퍼.Text = IIf(TypeOf DataGridView.Item(19, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(19, DataGridView.CurrentRow.Index).Value)
-        TB조인트.Text = IIf(TypeOf DataGridView.Item(20, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(20, DataGridView.CurrentRow.Index).Value)
-        TB소음기.Text = IIf(TypeOf DataGridView.Item(21, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(21, DataGridView.CurrentRow.Index).Value)
-        TBIVD.Checked = DataGridView.Item(22, DataGridView.CurrentRow.Index).Value
-        TB방진.Checked = DataGridView.Item(23, DataGridView.CurrentRow.Index).Value
-
-        TB방향.Text = IIf(TypeOf DataGridView.Item(24, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(24, DataGridView.CurrentRow.Index).Value)
-        TB비고1.Text = IIf(TypeOf DataGridView.Item(25, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(25, DataGridView.CurrentRow.Index).Value)
-        TB비고2.Text = IIf(TypeOf DataGridView.Item(26, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(26, DataGridView.CurrentRow.Index).Value)
-        TB비고3.Text = IIf(TypeOf DataGridView.Item(27, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(27, DataGridView.CurrentRow.Index).Value)
-        TB케이싱도면.Checked = DataGridView.Item(28, DataGridView.CurrentRow.Index).Value
-        TB날개도면.Checked = DataGridView.Item(29, DataGridView.CurrentRow.Index).Value
-        TB축도면.Checked = DataGridView.Item(30, DataGridView.CurrentRow.Index).Value
-        TBBOSS도면.Checked = DataGridView.Item(31, DataGridView.CurrentRow.Index).Value
-
-        TBMOTOR도면.Checked = DataGridView.Item(32, DataGridView.CurrentRow.Index).Value
-        TBM_BASE도면.Checked = DataGridView.Item(33, DataGridView.CurrentRow.Index).Value
-        TB기타도면명1.Text = IIf(TypeOf DataGridView.Item(34, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(34, DataGridView.CurrentRow.Index).Value)
-        TB기타도면명2.Text = IIf(TypeOf DataGridView.Item(35, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(35, DataGridView.CurrentRow.Index).Value)
-        TB기타도면명3.Text = IIf(TypeOf DataGridView.Item(36, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(36, DataGridView.CurrentRow.Index).Value)
-        TB기타도면명4.Text = IIf(TypeOf DataGridView.Item(37, DataGridView.CurrentRow.Index).Value Is DBNull, "", DataGridView.Item(37, DataGridView.CurrentRow.Index).Value)
-
-        TBREVISION.Text = DataGridView.Item(42, DataGridView.CurrentRow.Index).Value
-
-        ' The 기타도면 checkboxes are not stored separately. Each one is ticked only when its name
-        ' field is not empty.
-        If TB기타도면명1.Text <> "" Then
-            TB기타도면1.Checked = True
-        Else
-            TB기타도면1.Checked = False
-        End If
-
-        If TB기타도면명2.Text <> "" Then
-            TB기타도면2.Checked = True
-        Else
-            TB기타도면2.Checked = False
-        End If
-
-        If TB기타도면명3.Text <> "" Then
-            TB기타도면3.Checked = True
-        Else
-            TB기타도면3.Checked = False
-        End If
-
-        If TB기타도면명4.Text <> "" Then
-            TB기타도면4.Checked = True
-        Else
-            TB기타도면4.Checked = False
-        End If
-
+        Module_영업관리.Grid_Data(TB도면번호, DataGridView, "도면번호", -1)
+        Module_영업관리.Grid_Data(TBREVISION, DataGridView, "REV", -1)
+        Module_영업관리.Grid_Data(TB주문서번호, DataGridView, "주문서번호", -1)
+        Module_영업관리.Grid_Data(TB주문일련번호, DataGridView, "주문일련번호", -1)
+        Module_영업관리.Grid_Data(TB거래처, DataGridView, "거래처", -1)
+        Module_영업관리.Grid_Data(TB모델, DataGridView, "모델", -1)
+        Module_영업관리.Grid_Data(TB규격, DataGridView, "규격", -1)
+        Module_영업관리.Grid_Data(TB풍량, DataGridView, "풍량", -1)
+        Module_영업관리.Grid_Data(TB정압, DataGridView, "정압", -1)
+        Module_영업관리.Grid_Data(TB온도, DataGridView, "온도", -1)
+        Module_영업관리.Grid_Data(TBHP, DataGridView, "HP", -1)
+        Module_영업관리.Grid_Data(TBP, DataGridView, "p", -1)
+        Module_영업관리.Grid_Data(TBHZ, DataGridView, "Hz", -1)
+        Module_영업관리.Grid_Data(TBVOLT, DataGridView, "Volt", -1)
+        Module_영업관리.Grid_Data(TBRPM, DataGridView, "RPM", -1)
+        Module_영업관리.Grid_Data(TBF_BEARING, DataGridView, "F_BEARING", -1)
+        Module_영업관리.Grid_Data(TBM_BEARING, DataGridView, "M_BEARING", -1)
+        Module_영업관리.Grid_Data(TBEQUIP, DataGridView, "EQUIP_NO", -1)
+        Module_영업관리.Grid_Data(TBPROJECT, DataGridView, "PROJECT", -1)
+        Module_영업관리.Grid_Data(TBDRIVER, DataGridView, "DRIVER", -1)
+        Module_영업관리.Grid_Data(TB댐퍼, DataGridView, "댐퍼", -1)
+        Module_영업관리.Grid_Data(TB조인트, DataGridView, "조인트", -1)
+        Module_영업관리.Grid_Data(TB소음기, DataGridView, "소음기", -1)
+        Module_영업관리.Grid_Data(TBIVD, DataGridView, "IVD", -1)
+        Module_영업관리.Grid_Data(TB방진, DataGridView, "방진", -1)
+        Module_영업관리.Grid_Data(TB방향, DataGridView, "방향", -1)
+        Module_영업관리.Grid_Data(TB비고1, DataGridView, "비고1", -1)
+        Module_영업관리.Grid_Data(TB비고2, DataGridView, "비고2", -1)
+        Module_영업관리.Grid_Data(TB비고3, DataGridView, "비고3", -1)
+        Module_영업관리.Grid_Data(TB케이싱도면, DataGridView, "케이싱도면", -1)
+        Module_영업관리.Grid_Data(TB날개도면, DataGridView, "날개도면", -1)
+        Module_영업관리.Grid_Data(TB축도면, DataGridView, "축도면", -1)
+        Module_영업관리.Grid_Data(TBBOSS도면, DataGridView, "BOSS도면", -1)
+        Module_영업관리.Grid_Data(TBMOTOR도면, DataGridView, "MOTOR도면", -1)
+        Module_영업관리.Grid_Data(TBM_BASE도면, DataGridView, "M_BASE도면", -1)
+        Module_영업관리.Grid_Data(TB기타도면명1, DataGridView, "기타도면1", -1)
+        Module_영업관리.Grid_Data(TB기타도면명2, DataGridView, "기타도면2", -1)
+        Module_영업관리.Grid_Data(TB기타도면명3, DataGridView, "기타도면3", -1)
+        Module_영업관리.Grid_Data(TB기타도면명4, DataGridView, "기타도면4", -1)
+        Module_영업관리.Grid_Data(TB외장_A, DataGridView, "외장_A", -1)
+        Module_영업관리.Grid_Data(TB외장_D1, DataGridView, "외장_D1", -1)
+        Module_영업관리.Grid_Data(TB외장_D2, DataGridView, "외장_D2", -1)
+        Module_영업관리.Grid_Data(CB_방진종류, DataGridView, "방진종류", -1)
+        Module_영업관리.Grid_Data(CB_IP등급, DataGridView, "IP등급", -1)
+        Module_영업관리.Grid_Data(CB_케이싱보온유무, DataGridView, "케이싱보온유무", -1)
+        Module_영업관리.Grid_Data(CB_냉각날개유무, DataGridView, "냉각날개유무", -1)
+        Module_영업관리.Grid_Data(TB_샤프트두께, DataGridView, "샤프트두께", -1)
+        Module_영업관리.Grid_Data(TB_샤프트길이, DataGridView, "샤프트길이", -1)
+        Module_영업관리.Grid_Data(TB_FAN풀리형식, DataGridView, "FAN풀리형식", -1)
+        Module_영업관리.Grid_Data(TB_FAN풀리외경, DataGridView, "FAN풀리외경", -1)
+        Module_영업관리.Grid_Data(TB_MOTOR풀리형식, DataGridView, "MOTOR풀리형식", -1)
+        Module_영업관리.Grid_Data(TB_MOTOR풀리외경, DataGridView, "MOTOR풀리외경", -1)
+        Module_영업관리.Grid_Data(TB_MOTOR_DIR, DataGridView, "MOTOR_DIR", -1)
+        Module_영업관리.Grid_Data(제작도진행, DataGridView, "제작도진행", -1)
         DB_LOAD = True
-
     End Sub
 
     Public Sub GRID_DISP()
         Dim cmdText As String, SRC As String, DB_Adapter As DbDataAdapter, DB_Table As DataTable, temp_숫자 As Integer = 0, AND_OR As String
         Dim 조건값 As New List(Of String)
 
-        cmdText = "SELECT [도면번호], [주문서번호], [주문일련번호], [거래처], [모델], [규격], [풍량], [정압], [온도], [HP], [p], [Hz], [Volt], "
-        cmdText = cmdText & " [RPM], [F_BEARING], [M_BEARING], [EQUIP_NO], [PROJECT], [DRIVER], [방진], [댐퍼], [조인트], [소음기], [IVD], [방향], [케이싱], "
-        cmdText = cmdText & " [임펠라], [축], [비고1], [비고2], [비고3], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면], [기타도면1], "
-        cmdText = cmdText & " [기타도면2], [기타도면3], [기타도면4], [자동도면], [PRJNO], [작성자], [작성일], [REVISION] "
-        cmdText = cmdText & " FROM [제작도면] "
-
-        ' The column order here is what DataGridView_CellContentClick reads by position. For
-        ' example, 댐퍼 is index 19, IVD 22, 방진 23, the six drawing flags 28 to 33 and REVISION 42.
-        ' Moving or adding a column shifts every index after it.
-        cmdText = "  SELECT [도면번호], [주문서번호], [주문일련번호], [거래처], [모델], [규격], [풍량], [정압], [온도], [HP], [p], [Hz], [Volt], "
-        cmdText = cmdText & " [RPM], [F_BEARING], [M_BEARING], [EQUIP_NO], [PROJECT], [DRIVER], [댐퍼], [조인트], [소음기], [IVD], [방진], [방향], "
-        cmdText = cmdText & " [비고1], [비고2], [비고3], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면], [기타도면1], "
-        cmdText = cmdText & " [기타도면2], [기타도면3], [기타도면4], [자동도면], [PRJNO], [작성자], [작성일], [REVISION] "
-        cmdText = cmdText & " FROM [제작도면] "
+        cmdText = SELECT_STR
 
         If cbAND검색.Checked = True Then
             AND_OR = " and "
