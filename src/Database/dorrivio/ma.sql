@@ -1,8 +1,8 @@
--- Part MA (purchasing, production, documents, system): tables of its forms. Shared tables get their columns through ALTER TABLE ADD as well.
+-- Part MA (purchasing, production, documents, system): tables of its forms (a table another part made first gets the columns it lacks).
 -- Work orders and the shipping register (frm_작업지시서작성, 작업지시서관리, 출고대장관리)
 CREATE TABLE IF NOT EXISTS [WORKING_ORDER_T] ([작업지시서번호] TEXT, [출고대장번호] TEXT, [출고대장번호_LIST] TEXT, [작업진행] INTEGER DEFAULT 0, [현장명] TEXT, [납품예정] TEXT, [작성일] TEXT, [비표준] TEXT, [도면] TEXT, [완료일자] TEXT, [작업완료] TEXT, [출하일자] TEXT, [주문서번호] TEXT, [NO] TEXT, [납품처] TEXT, [장단축] TEXT, [제품코드] TEXT, [품명] TEXT, [수량] INTEGER DEFAULT 0, [방향] TEXT, [방향_LIST] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [철판] TEXT, [형강] TEXT, [MOTOR] TEXT, [SER번호] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [베어링] TEXT, [펜풀리] TEXT, [모터풀리] TEXT, [벨트] TEXT, [RPM] TEXT, [발주일] TEXT, [도면번호] TEXT, [명판각인] INTEGER DEFAULT 0, [도면검토] INTEGER DEFAULT 0, [비고] TEXT, [장비번호] TEXT, [장비번호_LIST] TEXT);
 -- Work order list (frm_작업지시서관리, 작업지시서통계)
-CREATE TABLE IF NOT EXISTS [WORKING_ORDER_LIST_T] ([작업지시서번호] TEXT, [출고대장번호] TEXT, [출고대장번호_LIST] TEXT, [작업진행] INTEGER DEFAULT 0, [현장명] TEXT, [납품예정] TEXT, [작성일] TEXT, [비표준] TEXT, [도면] TEXT, [완료일자] TEXT, [작업완료] TEXT, [출하일자] TEXT, [주문서번호] TEXT, [NO] TEXT, [납품처] TEXT, [장단축] TEXT, [제품코드] TEXT, [품명] TEXT, [수량] INTEGER DEFAULT 0, [방향] TEXT, [방향_LIST] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [철판] TEXT, [형강] TEXT, [MOTOR] TEXT, [SER번호] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [베어링] TEXT, [펜풀리] TEXT, [모터풀리] TEXT, [벨트] TEXT, [RPM] TEXT, [발주일] TEXT, [도면번호] TEXT, [명판각인] INTEGER DEFAULT 0, [도면검토] INTEGER DEFAULT 0, [비고] TEXT, [장비번호] TEXT, [장비번호_LIST] TEXT);
+CREATE TABLE IF NOT EXISTS [WORKING_ORDER_LIST_T] ([작업지시서번호] TEXT, [출고대장번호] TEXT, [출고대장번호_LIST] TEXT, [작업진행] INTEGER DEFAULT 0, [현장명] TEXT, [납품예정] TEXT, [작성일] TEXT, [비표준] TEXT, [도면] TEXT, [완료일자] TEXT, [작업완료] TEXT, [출하일자] TEXT, [주문서번호] TEXT, [NO] TEXT, [납품처] TEXT, [장단축] TEXT, [제품코드] TEXT, [품명] TEXT, [수량] INTEGER DEFAULT 0, [방향] TEXT, [방향_LIST] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [철판] TEXT, [형강] TEXT, [MOTOR] TEXT, [SER번호] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [베어링] TEXT, [펜풀리] TEXT, [모터풀리] TEXT, [벨트] TEXT, [RPM] TEXT, [발주일] TEXT, [도면번호] TEXT, [명판각인] INTEGER DEFAULT 0, [도면검토] INTEGER DEFAULT 0, [비고] TEXT, [장비번호] TEXT, [장비번호_LIST] TEXT, [작성일자] TEXT);
 -- Stock board layout: per group, rows of cells, the cell CODE before an item code and END closing a row (frm_재고현황판)
 CREATE TABLE IF NOT EXISTS [WORK_ITEM_CODE_T] ([CODE_NAME] TEXT, [SEQ_NO] INTEGER DEFAULT 0, [SEQ_TYPE] TEXT, [VALUE_00] TEXT, [VALUE_01] TEXT, [VALUE_02] TEXT, [VALUE_03] TEXT, [VALUE_04] TEXT, [VALUE_05] TEXT, [VALUE_06] TEXT, [VALUE_07] TEXT, [VALUE_08] TEXT, [VALUE_09] TEXT, [VALUE_10] TEXT, [VALUE_11] TEXT, [VALUE_12] TEXT, [VALUE_13] TEXT, [VALUE_14] TEXT, [VALUE_15] TEXT, [VALUE_16] TEXT, [VALUE_17] TEXT, [VALUE_18] TEXT, [VALUE_19] TEXT, [VALUE_20] TEXT, [VALUE_21] TEXT, [VALUE_22] TEXT, [VALUE_23] TEXT, [VALUE_24] TEXT, [VALUE_25] TEXT, [VALUE_26] TEXT, [VALUE_27] TEXT, [VALUE_28] TEXT, [VALUE_29] TEXT, [VALUE_30] TEXT, [VALUE_31] TEXT, [VALUE_32] TEXT, [VALUE_33] TEXT, [VALUE_34] TEXT, [VALUE_35] TEXT, [VALUE_36] TEXT, [VALUE_37] TEXT, [VALUE_38] TEXT, [VALUE_39] TEXT, [VALUE_40] TEXT, [VALUE_41] TEXT, [VALUE_42] TEXT, [VALUE_43] TEXT, [VALUE_44] TEXT, [VALUE_45] TEXT, [VALUE_46] TEXT, [VALUE_47] TEXT, [VALUE_48] TEXT, [VALUE_49] TEXT, [VALUE_50] TEXT);
 -- Materials (Module_STOCK)
@@ -34,12 +34,14 @@ CREATE TABLE IF NOT EXISTS [___SYSTEM_MSG_T] ([MSG_NO] TEXT, [DATE_START] TEXT, 
 -- Messages a user has seen
 CREATE TABLE IF NOT EXISTS [___SYSTEM_MSG_USER_T] ([MSG_NO] TEXT, [USER_ID] TEXT);
 -- Program files and their update dates (frm_SE_SYSTEM_업데이트_New)
-CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([IDX] INTEGER DEFAULT 0, [FILE_NAME] TEXT, [DATE] TEXT, [UPDATE_] TEXT);
--- Update log
-CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_LOG_T] ([IDX] INTEGER DEFAULT 0, [FILE_NAME] TEXT, [업데이트] TEXT, [DATE] TEXT);
+CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([IDX] INTEGER DEFAULT 0, [FILE_DIR] TEXT, [LOCAL_FILE] TEXT, [FILE_NAME] TEXT, [DATE] TEXT, [UPDATE_] TEXT);
+-- Update log, newest by IDX
+CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_LOG_T] ([IDX] INTEGER PRIMARY KEY, [FILE_NAME] TEXT, [업데이트] TEXT, [DATE] TEXT);
 -- Suppliers as frm_MA_발주거래처관리 writes them (it reads them through PROJECT_CNN)
 CREATE TABLE IF NOT EXISTS [__구매_거래처_T] ([거래처] TEXT, [발주품목] TEXT, [업체상태] TEXT, [ERPCODE] TEXT, [암호] TEXT, [비고] TEXT, [전화번호] TEXT, [팩스번호] TEXT);
 -- Supplier contacts as written
 CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([거래처] TEXT, [담당자] TEXT, [담당업무] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT, [문자여부] INTEGER DEFAULT 0, [비고] TEXT);
+-- Purchase order lines as 발주서관리 inserts them and the work orders read them (CNN)
+CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품목코드] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [단가] REAL, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT);
 -- Home-page library (frm_US_홈페이지자료다운받기)
 CREATE TABLE IF NOT EXISTS [HOME_PDS] ([NO] TEXT, [자료그룹] TEXT, [자료명] TEXT, [자료설명] TEXT, [화일명] TEXT, [등록담당자] TEXT, [등록일] TEXT, [다운로드] INTEGER DEFAULT 0);
