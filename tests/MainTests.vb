@@ -5,12 +5,10 @@
 Public Class MainTests
     Implements IDisposable
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Main As _frm_Main_GS
 
     Public Sub New()
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        CNN().Close() : PROJECT_CNN().Close()
+        UseFreshDatabase("main")
         ' One sirocco fan type, one model, its search curve at 3600 rpm (Q in CMM, Ps in mmAq, kW), standard motors and an isolator maker.
         Run(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
         Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000)")
@@ -23,12 +21,16 @@ Public Class MainTests
         Next
         Run(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60), (7.5, 4, 60)")
         Run(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25'), ('명신산업', '스프링마운트', 40, 'SMB-40')")
+        AnswerMessageBoxes()
         Main = New _frm_Main_GS
         Main.Show()
         Application.DoEvents()
     End Sub
 
+    Private Answering As Timer
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        If Answering IsNot Nothing Then Answering.Dispose()
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
             F.Dispose()
         Next
@@ -53,6 +55,27 @@ Public Class MainTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Answers every message box the program shows with Yes, as the user who goes on does.</summary>
+    Private Sub AnswerMessageBoxes()
+        Answering = New Timer With {.Interval = 100}
+        AddHandler Answering.Tick, Sub()
+                                       For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If F.Modal AndAlso F.GetType.Name = "MessageBoxForm" Then F.DialogResult = DialogResult.Yes
+                                       Next
+                                   End Sub
+        Answering.Start()
+    End Sub
+
+    Private Sub PickModel()
+        SelectFan()
+        Main.lvModel.Items(0).Selected = True
+        Application.DoEvents()
+    End Sub
+
+    Private Function ProjectCount() As Integer
+        Return CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo"))
+    End Function
+
     <Fact> Public Sub FanSelectionListsTheFittingModelAndPickingItFillsTheResult()
         SelectFan()
         Assert.Equal(1, Main.lvModel.Items.Count)
@@ -62,6 +85,95 @@ Public Class MainTests
         Assert.Equal(0, SelectedModelIndex)
         Assert.Equal(150.0, RESULTINFO.풍량, 0)
         Assert.True(RESULTINFO.회전수 > 0)
+    End Sub
+
+    <Fact> Public Sub CurveOfThePickedModelIsDrawn()
+        PickModel()
+        ' A double click on the model, as the hidden test-sheet button does.
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.lvModel, {EventArgs.Empty})
+        Application.DoEvents()
+        Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
+        Assert.NotNull(Curve.pbGraph2.BackgroundImage)
+    End Sub
+
+    <Fact> Public Sub DataSheetOfThePickedModelIsPreviewed()
+        PickModel()
+        Main.cmdDataSheet.PerformClick()
+        Application.DoEvents()
+        Assert.Same(Main.PrintDocument1, Main.PrintPreviewDialog1.Document)
+        Assert.True(Main.PrintPreviewDialog1.Visible)
+    End Sub
+
+    <Fact> Public Sub NoiseGivesTheOctaveBandsAndTheirTotal()
+        PickModel()
+        Main.cmdNoise.PerformClick()
+        Assert.Contains("Total", Main.ToolStripStatusLabel2.Text)
+        Assert.True(SOUNDINFO.SOUND1(8) > SOUNDINFO.SOUND1(0))
+    End Sub
+
+    <Fact> Public Sub ShaftSheetGivesTheShaftTheMotorTorqueNeeds()
+        PickModel()
+        Main.cmdShaft.PerformClick()
+        Dim Sheet As frm_MA_축강도계산서 = Application.OpenForms.OfType(Of frm_MA_축강도계산서).Single
+        Assert.Equal(97400 * Val(RESULTINFO.MotorKW) / RESULTINFO.회전수, Sheet.토크, 3)
+        Assert.True(Sheet.필요축경 > 0)
+    End Sub
+
+    <Fact> Public Sub DustSheetOpensForThePickedModel()
+        PickModel()
+        Main.cmdDust.PerformClick()
+        Assert.Single(Application.OpenForms.OfType(Of frm_MA_방진계산서))
+    End Sub
+
+    <Fact> Public Sub MotorPositionAndPowerGoIntoTheResult()
+        PickModel()
+        Main.btnMotorX.PerformClick()
+        Assert.Equal("X", BASICINFO.MotorPosition)
+        Main.cboMotorkw.SelectedItem = Main.cboMotorkw.Items.Cast(Of Object).Last
+        Assert.Equal(7.5, Val(RESULTINFO.MotorKW))
+        Assert.Equal(7.5 / 0.746, RESULTINFO.MotorHP, 3)
+    End Sub
+
+    <Fact> Public Sub IsolatorChoiceNarrowsToTheMakersModels()
+        PickModel()
+        Main.cbo_Model.SelectedItem = "스프링마운트"
+        Main.cbo_Maker.SelectedItem = "명신산업"
+        Assert.Equal(New String() {"25", "40"}, Main.cbo_Delta1.Items.Cast(Of Object).Select(Function(I) I.ToString).ToArray)
+        Main.cbo_Delta1.SelectedItem = "40"
+        Assert.Equal("SMB-40", Main.cbo_delta2.Text)
+        Assert.Equal("SMB-40", ISOINFO.ResultModel)
+    End Sub
+
+    <Fact> Public Sub ProjectIsSavedOpenedAndDeleted()
+        PickModel()
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.BT_SAVE.PerformClick()
+        Assert.Equal(1, ProjectCount())
+        ' Opened again through the project window: search, pick the row, open.
+        Dim Opener As New Timer With {.Interval = 200}
+        AddHandler Opener.Tick, Sub()
+                                    Dim F As frm_Project_Manager = Application.OpenForms.OfType(Of frm_Project_Manager).FirstOrDefault
+                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                                    Opener.Stop()
+                                    F.BT_SEARCH.PerformClick()
+                                    F.BT_PROJECT_OPEN.PerformClick()
+                                End Sub
+        Opener.Start()
+        ModuleProject_Sql.prjNo = -1
+        Main.btnOpenPrj.PerformClick()
+        Assert.True(ModuleProject_Sql.prjNo > 0)
+        Assert.Equal("SR-500", RESULTINFO.ModelName)
+        ' Deleted from the project tree.
+        Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
+        Main.BT_장비삭제.PerformClick()
+        Assert.Equal(0, ProjectCount())
+    End Sub
+
+    <Fact> Public Sub SystemAnalysisOpensTheCurveWithTheSystemLegend()
+        PickModel()
+        Main.BT_시스템분석.PerformClick()
+        Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
+        Assert.True(SystemPrintSTS)
     End Sub
 
 End Class

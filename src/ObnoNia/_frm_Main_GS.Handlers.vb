@@ -68,6 +68,7 @@ Partial Public Class _frm_Main_GS
             N2.Nodes.Add(New TreeNode(R("EquipNo").ToString) With {.Tag = "3@" & R("PrjNo").ToString})
         Loop
         R.Close()
+        BT_일괄출력.Enabled = TreeView.Nodes.Count > 0
     End Sub
 
     Private Function CHILD_NODE(ByVal NODES As TreeNodeCollection, ByVal TEXT As String, ByVal TAG As String) As TreeNode
@@ -169,12 +170,15 @@ Partial Public Class _frm_Main_GS
             If Val(KW) >= SearchData(SelectedModelIndex).모터KW Then cboMotorkw.SelectedItem = KW : Exit For
         Next
         SelectModel(SelectedModelIndex)
-        BT_SAVE.Enabled = True
+        ' The command buttons (Tag "CMD": curve, data sheet, calculations, drawing, save) work on the picked model.
+        For Each C As Control In pnlCommands.Controls
+            If CStr(C.Tag) = "CMD" Then C.Enabled = True
+        Next
     End Sub
 
     ''' <summary>A double click on a model opens its curve.</summary>
     Private Sub lvModel_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lvModel.DoubleClick
-        cmdCurveGS.PerformClick()
+        cmdCurveGS_Click(sender, e)
     End Sub
 #End Region
 
@@ -262,17 +266,17 @@ Partial Public Class _frm_Main_GS
         F.Show()
     End Sub
 
-    ''' <summary>AHU outside noise: the octave bands of the selected model (SoundSet).</summary>
+    ''' <summary>AHU outside noise: the octave bands of the selected model (SoundSet), shown in the status bar.</summary>
     Private Sub cmdNoise_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNoise.Click
         If SelectedModelIndex < 0 Then MsgBox("모델을 선택하여 주십시요") : Exit Sub
         ReDim SOUNDINFO.SOUND1(8)
         SoundSet()
         Dim BAND() As String = {"63Hz", "125Hz", "250Hz", "500Hz", "1KHz", "2KHz", "4KHz", "8KHz", "Total"}
-        Dim T As String = ""
+        Dim T As String = "AHU외부소음 [dB]"
         For I As Integer = 0 To 8
-            T &= BAND(I) & " : " & SOUNDINFO.SOUND1(I) & " dB" & vbCrLf
+            T &= "  " & BAND(I) & ":" & Format(SOUNDINFO.SOUND1(I), "0")
         Next
-        MsgBox(T, MsgBoxStyle.Information, "AHU외부소음")
+        ToolStripStatusLabel2.Text = T
     End Sub
 
     Private Sub cmdShaft_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdShaft.Click
@@ -311,7 +315,11 @@ Partial Public Class _frm_Main_GS
     ''' <summary>The project window: pick a saved project there and it opens here.</summary>
     Private Sub btnOpenPrj_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOpenPrj.Click
         Dim F As New frm_Project_Manager
-        If F.ShowDialog() = DialogResult.OK And ModuleProject_Sql.prjNo > 0 Then LoadProject()
+        F.ShowDialog()
+        If Val(F.SELECT_PRJ_NO) <= 0 Then Exit Sub
+        ModuleProject_Sql.prjNo = Val(F.SELECT_PRJ_NO)
+        LoadProject()
+        DisplayTitle()
     End Sub
 
     ''' <summary>Deletes the equipment selected in the project tree, with all its parts.</summary>

@@ -71,7 +71,7 @@ Partial Public Class _frm_Main_GS
             item.SubItems.Add(Format(D.정압, "0.0#"))
             item.SubItems.Add(Format(D.전압효율, "0.0"))
             item.SubItems.Add(Format(D.축동력, "0.00"))
-            item.SubItems.Add(CStr(D.모터KW))
+            item.SubItems.Add(Format(D.모터KW, "0.##"))
             item.SubItems.Add(Format(D.회전수, "0"))
             item.SubItems.Add(Format(D.출구유속, "0.0"))
             item.SubItems.Add(Format(D.소음, "0"))
@@ -352,16 +352,47 @@ Partial Public Class _frm_Main_GS
         If 설계담당자 <> "" Then PROJECTINFO.Prepared = 설계담당자
     End Sub
 
-    ''' <summary>Reads project prjNo: the model, result, shaft, isolator and sound parts, then searches with it.</summary>
+    ''' <summary>Reads project prjNo back into the window: its customer, site and equipment (_PrjInfo), the duty point and fan type
+    ''' (_BasicInfo), then the saved model list, result, shaft, isolator and sound parts, with no new search.</summary>
     Public Sub LoadProject()
-        Loading_STS = True
+        Loading_STS = True : DATA_LOAD = True
+        Dim R As OleDbDataReader = New OleDbCommand("SELECT * FROM _PrjInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
+        If R.Read Then
+            PROJECTINFO.PrjNo = prjNo
+            DATA_READ_DB(R, "Customer", PROJECTINFO.Customer) : DATA_READ_DB(R, "PrjName", PROJECTINFO.PrjName)
+            DATA_READ_DB(R, "EquipNo", PROJECTINFO.EquipNo) : DATA_READ_DB(R, "Location", PROJECTINFO.Location)
+            DATA_READ_DB(R, "FAN_TYPE", PROJECTINFO.FAN_TYPE)
+        End If
+        R.Close()
+        tbCustomer.Text = PROJECTINFO.Customer : tbPrjName.Text = PROJECTINFO.PrjName
+        tbEquipNo.Text = PROJECTINFO.EquipNo : tbLocal.Text = PROJECTINFO.Location
+        R = New OleDbCommand("SELECT * FROM _BasicInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
+        If R.Read Then
+            DATA_READ_DB(R, "FanType", BASICINFO.FanType) : DATA_READ_DB(R, "FanTypeDetail", BASICINFO.FanTypeDetail)
+            DATA_READ_DB(R, "FanTypeImage", BASICINFO.FanTypeImage) : DATA_READ_DB(R, "Capacity", BASICINFO.Capacity)
+            DATA_READ_DB(R, "tbCapacityH", BASICINFO.tbCapacityH) : DATA_READ_DB(R, "tbCapacityM", BASICINFO.tbCapacityM)
+            DATA_READ_DB(R, "cboCMH", BASICINFO.cboCMH) : DATA_READ_DB(R, "cbommAq", BASICINFO.cbommAq)
+            DATA_READ_DB(R, "tbPressDish", BASICINFO.tbPressDish) : DATA_READ_DB(R, "PressureDish", BASICINFO.PressureDish)
+            DATA_READ_DB(R, "PressureSuct", BASICINFO.PressureSuct)
+        End If
+        R.Close()
+        cboCMH.Text = BASICINFO.cboCMH : cbommAq.Text = BASICINFO.cbommAq
+        tbCapacityH.Text = BASICINFO.tbCapacityH : tbCapacityM.Text = BASICINFO.tbCapacityM
+        tbPressDish.Text = BASICINFO.tbPressDish
+        TempData.풍량지정 = BASICINFO.Capacity
+        cboFan.SelectedItem = BASICINFO.FanType
+        cboFanDetail.SelectedItem = BASICINFO.FanTypeDetail
+        CurFanInfo.ImageName = BASICINFO.FanTypeImage
+        For Each RB As RadioButton In RADIO
+            If RB.Text = BASICINFO.FanTypeImage Then RB.Checked = True
+        Next
+        DATA_LOAD = False
         LoadModelInfo()
         LoadResultInfo()
         LoadShaftInfo()
         LoadISOInfo()
         LoadSoundInfo()
         Loading_STS = False
-        ReSearch(True)
     End Sub
 
     ''' <summary>Prints the open project's data sheet.</summary>

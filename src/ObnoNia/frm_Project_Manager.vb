@@ -12,11 +12,11 @@ Public Class frm_Project_Manager
 
     Sub ListupCust(Optional CUSTOMER As String = "")
 
-        Dim cmd As New OleDb.OleDbCommand("SELECT distinct Customer AS Customer FROM _PrjInfo ", CNN)
+        Dim cmd As New OleDb.OleDbCommand("SELECT distinct Customer AS Customer FROM _PrjInfo ", PROJECT_CNN)
         If CUSTOMER = "" Then
 
         Else
-            cmd = New OleDb.OleDbCommand("SELECT distinct Customer  AS Customer FROM _PrjInfo where CUSTOMER like ?", CNN)
+            cmd = New OleDb.OleDbCommand("SELECT distinct Customer  AS Customer FROM _PrjInfo where CUSTOMER like ?", PROJECT_CNN)
             cmd.Parameters.AddWithValue("?", "%" & CUSTOMER & "%")
         End If
         Dim rd As OleDb.OleDbDataReader = cmd.ExecuteReader
@@ -65,7 +65,7 @@ Public Class frm_Project_Manager
         End If
 
         Dim dt As New DataTable
-        Dim cmdSearch As New OleDb.OleDbCommand(temp1, CNN)
+        Dim cmdSearch As New OleDb.OleDbCommand(temp1, PROJECT_CNN)
         ' OLE DB parameters are matched by position, so they must be added in the same order as
         ' the ? marks: customer first, then site name.
         For Each temp_Param As String In temp_Params
@@ -91,7 +91,7 @@ Public Class frm_Project_Manager
 
             For i = 0 To DataGridView.SelectedRows.Count - 1
                 Grid_Data(DataGridView, temp_prjNo, "PrjNo", DataGridView.SelectedRows.Item(i).Index)
-                Dim cmdDelete As Object = New OleDb.OleDbCommand("delete  from _PrjInfo where  PrjNo = ?", CNN)
+                Dim cmdDelete As Object = New OleDb.OleDbCommand("delete  from _PrjInfo where  PrjNo = ?", PROJECT_CNN)
                 ' This one parameter stays on the command while CommandText changes, so every
                 ' delete below uses the same PrjNo.
                 cmdDelete.Parameters.AddWithValue("?", temp_prjNo)
