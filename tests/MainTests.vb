@@ -149,21 +149,16 @@ Public Class MainTests
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
         Main.BT_SAVE.PerformClick()
         Assert.Equal(1, ProjectCount())
-        ' Opened again through the project window: search, pick the row, open.
-        Dim Opener As New Timer With {.Interval = 200}
-        AddHandler Opener.Tick, Sub()
-                                    Dim F As frm_Project_Manager = Application.OpenForms.OfType(Of frm_Project_Manager).FirstOrDefault
-                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
-                                    Opener.Stop()
-                                    F.BT_SEARCH.PerformClick()
-                                    F.BT_PROJECT_OPEN.PerformClick()
-                                End Sub
-        Opener.Start()
+        ' Opened again from the project tree: a double click on the equipment.
+        Main.lvModel.Items.Clear()
+        Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
         ModuleProject_Sql.prjNo = -1
-        Main.btnOpenPrj.PerformClick()
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.TreeView, {EventArgs.Empty})
         Assert.True(ModuleProject_Sql.prjNo > 0)
-        Assert.Equal("SR-500", RESULTINFO.ModelName)
-        ' Deleted from the project tree.
+        Assert.Equal("ACME", PROJECTINFO.Customer)
+        Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+        ' Deleted from the project tree, on the project panel that this version keeps hidden.
+        Main.HiddenPanel.Visible = True
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
         Main.BT_장비삭제.PerformClick()
         Assert.Equal(0, ProjectCount())
