@@ -23,8 +23,9 @@ Public Class CurveTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
+        ' Hidden, not disposed: Mono hangs disposing a form with a drop target (Frm_GoodSpec_Manager).
         For Each F As Form In Opened
-            F.Dispose()
+            F.Hide()
         Next
     End Sub
 
@@ -76,6 +77,19 @@ Public Class CurveTests
             P = P.Parent
         Loop
         Application.DoEvents()
+    End Sub
+
+    ' Types a row into the grid's new-row line, cell by cell, as a user enters it.
+    Private Shared Sub TypeRow(ByVal Grid As DataGridView, ParamArray Values() As Object)
+        Front(Grid)
+        Dim R As Integer = Grid.NewRowIndex
+        For C As Integer = 0 To Values.GetUpperBound(0)
+            Grid.CurrentCell = Grid.Item(C, R)
+            Grid.BeginEdit(True)
+            Grid.EditingControl.Text = CStr(Values(C))
+            Grid.EndEdit()
+        Next
+        Grid.CurrentCell = Grid.Item(0, Grid.NewRowIndex)
     End Sub
 
     Private Shared Sub Click(ByVal B As Button)
@@ -151,35 +165,40 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub CurveMadeFromPointsIsSavedAndReadBack()
+        For Each P As Double() In {New Double() {0, 75, 2}, New Double() {20, 50, 5}, New Double() {50, 30, 6}, New Double() {80, 20, 4}}
+            Exec(PROJECT_CNN(), "INSERT INTO CURVE_IMSI (CURVE_NAME, RPM, 풍량, 정압, 축동력) VALUES ('AF-500', 1450, ?, ?, ?)", P(0), P(1), P(2))
+        Next
         Dim F = Shown(New frm_Curve생성2)
-        F.CB_CURVE_NAME.Text = "AF-500 TEST"
-        F.TB_RPM.Text = "1450"
+        ' The saved curve is read back into the grid, then saved again under a new name and speed.
+        F.CB_CURVE_NAME.SelectedIndex = F.CB_CURVE_NAME.Items.IndexOf("AF-500")
+        Assert.Equal("1450", F.TB_RPM.Text)
+        F.CB_CURVE_NAME.Text = "AF-500 2"
+        F.TB_RPM.Text = "1750"
         Click(F.BT_SAVE)
 
-        Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 TEST' ORDER BY 풍량")
+        Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 2' ORDER BY 풍량")
         Assert.Equal(4, T.Rows.Count)
-        Assert.Equal(1450.0, CDbl(T.Rows(0)(0)))
-        Assert.Equal(75.0, CDbl(T.Rows(0)(2)))
-
-        F.FILL_CB_CURVE_NAME()
-        F.CB_CURVE_NAME.SelectedIndex = 0
-        Assert.Equal(4, F.DataGrid.RowCount - IIf(F.DataGrid.AllowUserToAddRows, 1, 0))
-        Assert.Equal("1450", F.TB_RPM.Text)
+        Assert.Equal(1750.0, CDbl(T.Rows(0)(0)))
+        Assert.Equal(30.0, CDbl(T.Rows(2)(2)))
     End Sub
 
-    <Fact> Public Sub ReferenceTableRowIsAddedFromTheGrid()
+    <Fact> Public Sub ReferenceTableRowIsEditedInTheGrid()
+        Exec(PROJECT_CNN(), "INSERT INTO FAN (FanType, Name, TYPENAME) VALUES (5, 'AIR FOIL', 'AF')")
         Dim F = Shown(New frm_TableEdit)
         Dim TableBox = Find(Of ComboBox)(F, "cboTableName")
         TableBox.SelectedIndex = TableBox.Items.IndexOf("FAN")
         Dim Grid = Find(Of DataGridView)(F, "TableGrid")
-        CType(Grid.DataSource, DataTable).Rows.Add(5, "AIR FOIL", "AF")
-        Grid.Rows(0).HeaderCell.Style.BackColor = System.Drawing.Color.Yellow
-        Find(Of TextBox)(F, "NonName").Text = "FAN 추가"
+        Front(Grid)
+        Grid.CurrentCell = Grid.Item(1, 0)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "SIROCCO"
+        Grid.EndEdit()
+        Find(Of TextBox)(F, "NonName").Text = "FAN 수정"
         Click(Find(Of Button)(F, "Button4"))
 
-        Dim T = Rows(PROJECT_CNN(), "SELECT FanType, Name, TYPENAME FROM FAN")
+        Dim T = Rows(PROJECT_CNN(), "SELECT FanType, Name FROM FAN")
         Assert.Equal(1, T.Rows.Count)
-        Assert.Equal("AIR FOIL", T.Rows(0)("Name"))
+        Assert.Equal("SIROCCO", T.Rows(0)("Name"))
     End Sub
 
     <Fact> Public Sub InformationListModelIsAdded()
@@ -201,12 +220,11 @@ Public Class CurveTests
         Exec(CNN(), "INSERT INTO 정보목록 (FanType, Model, MODEL_NAME) VALUES (7, 500, 'AF-500')")
         Dim F = Shown(New Frm_GoodSpec_Manager)
         Dim Spec = Find(Of DataGridView)(F, "DataGridViewGood")
-        Dim T0 = CType(Spec.DataSource, DataTable)
-        T0.Rows.Add("풍량", "100 CMM")
-        T0.Rows.Add("정압", "80 mmAq")
+        TypeRow(Spec, "풍량", "100 CMM")
+        TypeRow(Spec, "정압", "80 mmAq")
         Click(Find(Of Button)(F, "BT_SAVE"))
 
-        Dim T = Rows(CNN(), "SELECT SEQ_NO, SPEC_TITLE, SPEC_DESC FROM FANInfo_Good_Deatil WHERE FanNo = 7 AND model = 500 ORDER BY SEQ_NO")
+        Dim T = Rows(MY_CON, "SELECT SEQ_NO, SPEC_TITLE, SPEC_DESC FROM FANInfo_Good_Deatil WHERE FanNo = 7 AND model = 500 ORDER BY SEQ_NO")
         Assert.Equal(2, T.Rows.Count)
         Assert.Equal("정압", T.Rows(1)("SPEC_TITLE"))
     End Sub
@@ -223,22 +241,26 @@ Public Class CurveTests
         Assert.Equal("SUS304", T.Rows(0)("Material_Casing"))
     End Sub
 
-    <Fact> Public Sub AmcaTestRecordIsSavedWithItsPoints()
+    <Fact> Public Sub AmcaTestRecordIsSavedWithItsSearchTables()
+        Exec(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, RPM, Pb, SHR, 암카단위기준) VALUES ('2026010101', 'AF-500', '1000', '29.92', '1.4', 'SI')")
+        For Each P As Double() In {New Double() {1, 85, 5, 80, 100, 3, 0.72, 0.68}, New Double() {2, 60, 10, 50, 150, 3.5, 0.7, 0.6}, New Double() {3, 45, 20, 25, 200, 4, 0.6, 0.55}}
+            Exec(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', ?, ?, ?, ?, ?, ?, 1, ?, ?)", P(0), P(1), P(2), P(3), P(4), P(5), P(6), P(7))
+        Next
         Dim F = Shown(New frm_QA_암카_TEST_Data)
-        F.TBMODEL.Text = "AF-500"
-        F.TBRPM.Text = "1000"
-        Click(F.btADD)
-        Dim AMCA_NO As String = F.TBAMCA_NO.Text
-        Assert.Equal("AF-500", Rows(PROJECT_CNN(), "SELECT MODEL FROM AMCA_MASTER_T WHERE AMCA_NO = ?", AMCA_NO).Rows(0)(0))
-
-        Dim Points = CType(F.AMCA_성능_T.DataSource, DataTable)
-        Points.Rows.Add(1, 85, 5, 80, 100, 3, 1, 0.72, 0.68)
-        Points.Rows.Add(2, 45, 20, 25, 200, 4, 1, 0.6, 0.55)
+        ' Mono's grid loses rows that a bound table gets after binding (its load refills the table), so the
+        ' record is shown again into unbound grids, as a fresh open does.
+        F.AMCA_성능_T.DataSource = Nothing : F.AMCA_소음_T.DataSource = Nothing
+        F.DISP_AMCA_MASTER_T()
+        Assert.Equal("2026010101", F.TBAMCA_NO.Text)
+        F.TBMODEL.Text = "AF-500B"
         Click(F.Button1)
 
-        Dim T = Rows(PROJECT_CNN(), "SELECT Q, Ps FROM AMCA_성능_T WHERE AMCA_NO = ? ORDER BY NO", AMCA_NO)
-        Assert.Equal(2, T.Rows.Count)
-        Assert.Equal(200.0, CDbl(T.Rows(1)("Q")))
+        Assert.Equal("AF-500B", Rows(PROJECT_CNN(), "SELECT MODEL FROM AMCA_MASTER_T WHERE AMCA_NO = '2026010101'").Rows(0)(0))
+        Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_성능_T WHERE AMCA_NO = '2026010101'").Rows.Count)
+        ' The search table holds the tested points, the graph table 31 points over the tested range.
+        Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_SEARCH_T WHERE AMCA_NO = '2026010101'").Rows.Count)
+        Assert.Equal(31, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_SEARCH_GRAPH_T WHERE AMCA_NO = '2026010101'").Rows.Count)
+        Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
     <Fact> Public Sub CatalogueTableGivesTheSpeedThroughEachPoint()

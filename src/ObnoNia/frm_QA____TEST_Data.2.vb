@@ -644,6 +644,16 @@ ErrorHandle:
 
         Dim ZIP = Function(A As List(Of Single), B As List(Of Single)) Enumerable.Range(0, A.Count).Select(Function(k) New PointF(A(k), B(k))).ToArray
         pt정압 = ZIP(Q, PS) : pt전압 = ZIP(Q, PT) : pt축동력 = ZIP(Q, H) : pt정압효율 = ZIP(Q, ES) : pt전압효율 = ZIP(Q, ET) : pt소음 = ZIP(SQ, SL)
+        ' The search table takes the tested points; the graph table S_CNT + 1 points of static pressure
+        ' evenly over 풍량시작_CMS to 풍량종료_CMS (the tested range when these are blank).
+        ptSEARCH = pt정압
+        Dim Q0 As Double = IIf(Val(TB풍량시작_CMS.Text) > 0, Val(TB풍량시작_CMS.Text), Q.Min), Q1 As Double = IIf(Val(TB풍량종료_CMS.Text) > 0, Val(TB풍량종료_CMS.Text), Q.Max)
+        ReDim pt_GUGAN_CMM(S_CNT)
+        For i = 0 To S_CNT
+            Dim X As Double = Q0 + (Q1 - Q0) * i / S_CNT, k As Integer = 1
+            Do While k < Q.Count - 1 AndAlso Q(k) < X : k += 1 : Loop
+            pt_GUGAN_CMM(i) = New PointF(X, IIf(Q.Count < 2, PS(0), PS(k - 1) + (PS(k) - PS(k - 1)) * (X - Q(k - 1)) / Math.Max(Q(k) - Q(k - 1), 0.000001)))
+        Next
         Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)) From {
             Tuple.Create(New Pen(Color.Black, 2), pt정압, MAX정압), Tuple.Create(New Pen(Color.Blue, 2), pt전압, MAX정압),
             Tuple.Create(New Pen(Color.Red, 2), pt축동력, MAX축동력), Tuple.Create(New Pen(Color.Green, 2), pt정압효율, 효율MAX),
