@@ -129,11 +129,13 @@ Partial Public Class frm_CurveManager
     Sub DrawGraph_ALL(Optional ByVal PRINT As Boolean = False)
         If _CURVE_MANAGER_REC Is Nothing Then pbGraph.BackgroundImage = Nothing : Exit Sub
         Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)), i, k As Integer, CK() As CheckBox = {CB_PS, CB_PT, CB_H, CB_ET, CB_ES}
+        Dim MAX효율 As Double = 100
         MAX풍량 = 0 : MAX정압 = 0 : MAX축동력 = 0
         For i = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
             If _CURVE_MANAGER_REC(i).CURVE Is Nothing Then Continue For
             For Each P As _GS_DATA_Define.베지어스플라인정보 In _CURVE_MANAGER_REC(i).CURVE
                 MAX풍량 = Math.Max(MAX풍량, P.풍량) : MAX정압 = Math.Max(MAX정압, Math.Max(P.전압, P.정압) * (1 + CURVE_TOLERANCE)) : MAX축동력 = Math.Max(MAX축동력, P.축동력_톨러런스)
+                MAX효율 = Math.Max(MAX효율, Math.Max(P.전압효율, P.정압효율))
             Next
         Next
         For i = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
@@ -149,7 +151,7 @@ Partial Public Class frm_CurveManager
                         Dim B() As Double = {.CURVE_CMM(k).정압_TOLL_DOWN(1), .CURVE_CMM(k).전압_TOLL_DOWN(1), .CURVE(k).축동력, .CURVE(k).전압효율_톨러런스, .CURVE(k).정압효율_톨러런스}
                         PTS(k) = New PointF(.CURVE(k).풍량, V(C)) : UP(k) = New PointF(.CURVE(k).풍량, T(C)) : DN(k) = New PointF(.CURVE(k).풍량, B(C))
                     Next
-                    Dim MY As Double = IIf(C <= CURVE_TYPE___.Q_PT, MAX정압, IIf(C = CURVE_TYPE___.Q_H, MAX축동력, 100))
+                    Dim MY As Double = IIf(C <= CURVE_TYPE___.Q_PT, MAX정압, IIf(C = CURVE_TYPE___.Q_H, MAX축동력, MAX효율))
                     LINES.Add(Tuple.Create(.aPen, PTS, MY))
                     If CB_Tolerance.Checked Then LINES.Add(Tuple.Create(.tPen, UP, MY)) : LINES.Add(Tuple.Create(.tPen, DN, MY))
                 Next
