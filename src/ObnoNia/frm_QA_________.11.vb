@@ -390,6 +390,7 @@ LINE_EXIT:
                 G.DrawString(Format(.G_LIST_MMAQ(0) + (.G_LIST_MMAQ(1) - .G_LIST_MMAQ(0)) * i / NP, "0.#"), SystemFonts.DefaultFont, Brushes.Black, 0, Y - 6)
             Next
             Dim PEN_P As New Pen(Color.FromName(TB_COLOR_MMAQ.Text), 2), PEN_K As New Pen(Color.FromName(TB_COLOR_KW.Text), 1)
+            G.SetClip(New RectangleF(.MARGINE_LR, 20, BMP.Width - 2 * .MARGINE_LR, .GY - 20))
             If N0 > 0 And CV.Length > 1 Then
                 For Each N As Double In Module_AMCA_CALCULATION.STRING_SPLIT(TB_G_LIST_RPM.Text, True)
                     Dim R As Double = N / N0
