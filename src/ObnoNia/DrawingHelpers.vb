@@ -4,6 +4,10 @@ Public Module IComparableX
     Public Function ToComparer(Of T)(ByVal Compare As Comparison(Of T)) As IComparer(Of T)
         Return Comparer(Of T).Create(Compare)
     End Function
+    ''' <summary>AddressOf 로 넘길 때(형식을 추론할 수 없으므로) 서포트 포인트 비교.</summary>
+    Public Function ToComparer(ByVal Compare As Comparison(Of DrawPoint)) As IComparer(Of DrawPoint)
+        Return Comparer(Of DrawPoint).Create(Compare)
+    End Function
 End Module
 
 Public Module CollectionX

@@ -139,7 +139,7 @@ L1:
 
     End Function
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Project_Open()
     End Sub
     Function Get_Project_No() As String
@@ -306,10 +306,10 @@ L0:
             cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
             record = cmd.ExecuteNonQuery
         Next
+        ' The number is shown only after every statement succeeded; SAVE_Test_CURVE reads it.
+        TestNo.Text = Jcom_No
         SAVE_Test_CURVE()
         MsgBox("정상적으로 저장되었습니다.")
-        ' The number is shown only after every statement succeeded.
-        TestNo.Text = Jcom_No
 L0:
         If Err.Number Then
             MsgBox("[에러]" & vbCrLf & SQL & "]" & vbCrLf & "혹시 네트웍이 끊어졌을지도 모르니 다시 시도하세요.", MsgBoxStyle.OkOnly, "저장오류")
@@ -318,7 +318,7 @@ L0:
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Project_Save()
     End Sub
 
@@ -390,7 +390,7 @@ L0:
     End Sub
 
 
-    Private Sub CB_TEMP_SELECT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CB_TEMP_SELECT_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB_TEMP_SELECT.CheckedChanged
 
         If CB_TEMP_SELECT.Checked = True Then
             ' The label uses the same field as Set_Temp.

@@ -95,7 +95,6 @@ Namespace Microsoft.Office.Interop.Excel
 
         Default Public ReadOnly Property Item(ByVal Index As Object) As Workbook
             Get
-                If TypeOf Index Is String Then Return Books.Find(Function(b) String.Equals(b.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
                 Return Books(CInt(Index) - 1)
             End Get
         End Property
@@ -134,7 +133,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Workbook
         Friend ReadOnly App As Application
         Public Name As String
-        Public FullName As String
+        Friend FullName As String
         Public ReadOnly Sheets As Sheets
         Friend Active As Worksheet
         ' A template that could not be read gets the sheets it is asked for by name.
@@ -320,11 +319,11 @@ Namespace Microsoft.Office.Interop.Excel
             Return value
         End Function
 
-        ' As in Excel, text that reads as a number is kept as a number.
+        ' As in Excel, text that reads as a number is kept as a number, and a null leaves the cell empty.
         Friend Sub SetValue(ByVal row As Integer, ByVal column As Integer, ByVal value As Object)
             Dim number As Double
             If TypeOf value Is String AndAlso Double.TryParse(CStr(value), NumberStyles.Float, CultureInfo.InvariantCulture, number) Then value = number
-            If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
+            If value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then
                 Values.Remove(New Drawing.Point(column, row))
             Else
                 Values(New Drawing.Point(column, row)) = value

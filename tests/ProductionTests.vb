@@ -1,0 +1,317 @@
+''' <summary>
+''' The purchasing, production and document forms (part MA): each made as its menu entry (or the form
+''' that opens it) makes it, filled, clicked, and read back from the catalog files through the
+''' program's own connections. Message boxes are answered Yes/OK.
+''' </summary>
+Public Class ProductionTests
+    Implements IDisposable
+
+    Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
+    Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
+
+    Public Sub New()
+        UseFreshDatabase("ma")
+        WORK_ITEM_T_REC = Nothing
+        WORK_STOCK_T_REC = Nothing
+        Answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        For Each F As Form In Opened
+            F.Dispose()
+        Next
+    End Sub
+
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If F.Modal Then F.DialogResult = DialogResult.Yes
+        Next
+    End Sub
+
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
+        For Each V As Object In Values
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
+        Next
+        Return CMD
+    End Function
+
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
+        Return T
+    End Function
+
+    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
+    End Sub
+
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    Private Shared Function Stock(ByVal ITEM_CODE As String) As Long
+        Return CLng(Rows(CNN(), "SELECT [ITEM_STOCK] FROM [WORK_STOCK_T] WHERE [ITEM_CODE] = ?", ITEM_CODE).Rows(0)(0))
+    End Function
+
+    <Fact> Public Sub MaterialGetsItsFirstStockAndIsBookedInAndOut()
+        Execute(CNN(), "INSERT INTO [WORK_STORE_T] ([STORE_CODE]) VALUES ('원자재창고')")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_T] ([ITEM_CODE], [ITEM_NAME], [ITEM_PRICE]) VALUES ('M-001', '볼트', 100)")
+        Dim ChildWin = Shown(New frm_자재입출고관리)
+        ChildWin.TB_ITEM_CODE.Text = "M-001"
+        ChildWin.TB_ITEM_STOCK.Text = "10"
+        ChildWin.TB_ITEM_SAFE_QTY.Text = "3"
+        ChildWin.BT_ADD_STOCK.PerformClick()
+        Assert.Equal(10L, Stock("M-001"))
+        Assert.Equal(1, ChildWin.DataGridViewOUT.RowCount)
+
+        ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("QTY").Index, 0).Value = 5
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(15L, Stock("M-001"))
+        ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("QTY").Index, 0).Value = -12
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(3L, Stock("M-001"))
+        Assert.Equal("3", ChildWin.DataGridViewOUT.Item(ChildWin.DataGridViewOUT.Columns("재고수량").Index, 0).Value.ToString)
+    End Sub
+
+    <Fact> Public Sub StockBoardBooksTheEnteredQuantityAndPrice()
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_T] ([ITEM_CODE], [ITEM_NAME], [ITEM_PRICE]) VALUES ('M-001', '볼트', 1500)")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO], [VALUE_00], [VALUE_01]) VALUES ('철물', 1, 'CODE', 'M-001')")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('모터', 1)")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('도장', 1)")
+        Dim ChildWin = Shown(New frm_재고현황판)
+        ChildWin.TB_CODE_NAME.SelectedIndex = ChildWin.TB_CODE_NAME.Items.IndexOf("철물")
+        Dim GRID = ChildWin.DataGridView
+        ' A new item starts with a stock record of 0 in the group's store.
+        Assert.Equal(0L, Stock("M-001"))
+        Assert.Equal("0", GRID.Item(GRID.Columns("VALUE_00").Index, 0).Value.ToString)
+        Assert.Equal("1500", GRID.Item(GRID.Columns("VALUE_02").Index, 0).Value.ToString)
+
+        GRID.Item(GRID.Columns("VALUE_01").Index, 0).Value = "7"
+        GRID.Item(GRID.Columns("VALUE_02").Index, 0).Value = "1600"
+        ChildWin.BT_SAVE.PerformClick()
+        Assert.Equal(7L, Stock("M-001"))
+        Assert.Equal(1600.0, CDbl(Rows(CNN(), "SELECT [ITEM_PRICE] FROM [WORK_ITEM_T]").Rows(0)(0)))
+        Assert.Equal("7", GRID.Item(GRID.Columns("VALUE_00").Index, 0).Value.ToString)
+        Assert.Equal(11200.0, Val(GRID.Item(GRID.Columns("VALUE_03").Index, 0).Value.ToString))
+    End Sub
+
+    <Fact> Public Sub ShippingRegisterFindsItsRowsAndDeletesOne()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 0)")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-2', 'W-2', '1', '현장B', 0)")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-3', 'W-3', '1', '현장C', 3)")
+        Dim ChildWin = Shown(New frm_출고대장관리)
+        ChildWin.TB현장명검색.Text = "현장"
+        ChildWin.bt검색.PerformClick()
+        ' The progress filter starts on 출고대장입력, so the shipped row stays out.
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("S-1", ChildWin.출고대장번호.Text)
+        Assert.Equal("현장A", ChildWin.현장명.Text)
+
+        ChildWin.BT_DELETE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [출고대장번호] FROM [WORKING_ORDER_T] ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("S-2", T.Rows(0)(0))
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+    End Sub
+
+    <Fact> Public Sub IsolationSheetWorksOutLoadDeflectionAndEfficiency()
+        Execute(CNN(), "INSERT INTO [ISOLATION] (업체명, 방진형식, 변위량, MODEL, 허용하중, 스프링상수) VALUES ('명신산업', '스프링마운트', 25, 'SM-200', 200, 10)")
+        RESULTINFO.회전수 = 1200
+        Dim ChildWin = Shown(New frm_MA_방진계산서)
+        ChildWin.cbo_Model.SelectedIndex = 0
+        ChildWin.cbo_Maker.SelectedIndex = 0
+        Assert.Equal("SM-200", ChildWin.cbo_delta2.Text)
+        ChildWin.Edit_Fan_Weight.Text = "400"
+        ChildWin.Edit_Drive_Weight.Text = "200"
+        ChildWin.txtBaseWeight.Text = "100"
+        ' 700 kg on 4 mounts: 175 kg each, 17.5 mm at 10 kg/mm, fn = 15.76 / sqrt(17.5) = 3.77 Hz;
+        ' 1200 rpm = 20 Hz, TR = 1 / ((20 / 3.767)^2 - 1) = 0.0368.
+        Assert.Equal("700.0", ChildWin.lbl_TOWT.Text)
+        Assert.Equal("175.0", ChildWin.lbl_EAWT.Text)
+        Assert.Equal("17.50", ChildWin.lbl_d.Text)
+        Assert.Equal("3.77", ChildWin.lbl_fn.Text)
+        Assert.Equal("96.3", ChildWin.lbl_E.Text)
+        Assert.True(ChildWin.AntiVibLoadOK)
+        ChildWin.txtQty.Text = "3"
+        Assert.False(ChildWin.AntiVibLoadOK)
+    End Sub
+
+    <Fact> Public Sub ClassTreeShowsTheCodesUnderTheirParents()
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
+        Dim ChildWin = Shown(New frm_분류등록)
+        Dim Root = ChildWin.TreeView.Nodes(0)
+        Assert.Equal("@@", Root.Tag)
+        Assert.Equal("도면 ( A )", Root.Nodes(0).Text)
+        Assert.Equal("A01", Root.Nodes(0).Nodes(0).Tag)
+
+        ChildWin.TreeView.SelectedNode = Root.Nodes(0)
+        Assert.Equal("A", ChildWin.lbP_CODE.Text)
+        Dim Codes = CType(ChildWin.TableGrid.DataSource, DataTable)
+        Assert.Equal(1, Codes.Rows.Count)
+        Assert.Equal("01", Codes.Rows(0)("분류코드"))
+    End Sub
+
+    <Fact> Public Sub SupplierIsSavedWithItsContacts()
+        Dim ChildWin = Shown(New _ObnoNia.frm_MA_발주거래처관리)
+        ChildWin.TB_거래처.Text = "가나금속"
+        ChildWin.TB_발주품목.Text = "모타"
+        ChildWin.BT_SAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("모타", T.Rows(0)("발주품목"))
+    End Sub
+
+
+    Private Shared Sub PurchaseOrders()
+        Const 발주 As String = "INSERT INTO [__구매_발주_MASTER_T] (발주번호, REVISION, 거래처, 발주품목, 납기일자, 발주취소) VALUES (?, '', ?, ?, '20261220', 0)"
+        Execute(PROJECT_CNN(), 발주, 년월 & "0001", "가나금속", "모타")
+        Execute(PROJECT_CNN(), 발주, 년월 & "0002", "다라철강", "철판")
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_발주_LIST_T] (발주번호, REVISION, 일련번호, 주문서번호, 품명, 수량, 입고수량) VALUES (?, '', 1, '2612001', '모터 7.5kW', 10, 3)", 년월 & "0001")
+    End Sub
+
+    Private Shared Function DataRows(ByVal GRID As DataGridView) As Integer
+        Return GRID.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow)
+    End Function
+
+    <Fact> Public Sub PurchaseOrderIsFoundWithItsLinesAndCancelled()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주마스터))
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Assert.Equal(년월 & "0001", ChildWin.TB_발주서번호.Text)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주리스트))
+
+        ChildWin.BT_발주서취소.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [발주번호], [발주취소] FROM [__구매_발주_MASTER_T] ORDER BY 1")
+        Assert.Equal(1L, CLng(T.Rows(0)("발주취소")))
+        Assert.Equal(0L, CLng(T.Rows(1)("발주취소")))
+    End Sub
+
+    <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서_입고관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Dim LIST = ChildWin.DataGridView발주리스트
+        Assert.Equal("3", LIST.Item(LIST.Columns("기입고수량").Index, 0).Value.ToString)
+        LIST.Item(LIST.Columns("입고수량").Index, 0).Value = 5
+        ChildWin.BT_등록.PerformClick()
+        ' The line keeps the running total, the history the receipt itself.
+        Assert.Equal(8.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_LIST_T]").Rows(0)(0).ToString))
+        Assert.Equal(5.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_입고_H_T]").Rows(0)(0).ToString))
+
+        Dim History = Shown(New frm_MA_발주서_입고_이력조회)
+        History.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(History.DataGridView발주마스터))
+        Assert.Equal("5", History.DataGridView발주마스터.Item(History.DataGridView발주마스터.Columns("입고수량").Index, 0).Value.ToString)
+    End Sub
+
+
+    <Fact> Public Sub WorkOrderIsFinishedInTheListAndTheShippingRegister()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.DataGridView.Rows(0).Selected = True
+
+        ChildWin.BT_작업완료.PerformClick()
+        ' 작업진행 2 is 작업완료 in Combo_Set.
+        Assert.Equal(2L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_LIST_T]").Rows(0)(0)))
+        Dim T = Rows(CNN(), "SELECT [작업진행], [완료일자] FROM [WORKING_ORDER_T]")
+        Assert.Equal(2L, CLng(T.Rows(0)("작업진행")))
+        Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
+    End Sub
+
+
+    <Fact> Public Sub HomePageLibraryFileIsDownloaded()
+        Execute(CNN(), "INSERT INTO [CODE_T] ([CODE_NAME], [TITLE]) VALUES ('자료그룹', '카다로그,도면')")
+        Execute(CNN(), "INSERT INTO [HOME_PDS] (NO, 자료그룹, 자료명, 화일명, 등록일) VALUES (1, '카다로그', 'SIROCCO 카다로그', 'ma_test_sirocco.pdf', '20261201')")
+        ' pds.example is this machine (README, .ci/run): it serves the file the library names.
+        Dim Server As New Net.HttpListener
+        Server.Prefixes.Add("http://+:80/UpLoad/")
+        Server.Start()
+        Dim Serving = Threading.Tasks.Task.Run(Sub()
+                                                   Dim C = Server.GetContext()
+                                                   Dim Body = Text.Encoding.UTF8.GetBytes("catalogue " & C.Request.Url.AbsolutePath)
+                                                   C.Response.OutputStream.Write(Body, 0, Body.Length)
+                                                   C.Response.Close()
+                                               End Sub)
+        Dim Saved As String = IO.Path.Combine(IO.Path.GetFullPath(App_Path & "\DOC\Download"), "ma_test_sirocco.pdf")
+        Try
+            Dim ChildWin = Shown(New frm_US_홈페이지자료다운받기)
+            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Item(ChildWin.DataGridView.Columns("화일명").Index, 0)
+            Assert.Equal("ma_test_sirocco.pdf", ChildWin.화일명.Text)
+            ChildWin.BTN_DOWNLOAD.PerformClick()
+            Assert.Equal("catalogue /UpLoad/ma_test_sirocco.pdf", IO.File.ReadAllText(Saved))
+        Finally
+            Server.Stop()
+            IO.File.Delete(Saved)
+        End Try
+    End Sub
+
+
+    <Fact> Public Sub SystemMessageIsWrittenListedAndShown()
+        Shown(New _frm_Main_GS)
+        Dim ChildWin As New frm_SYSTEM_MSG
+        ChildWin.고객용 = 0
+        Shown(ChildWin)
+        ChildWin.MSG_TITLE.Text = "서버 점검"
+        ChildWin.DATE_START.Text = Format(Today, "yyyyMMdd")
+        ChildWin.DATE_END.Text = Format(Today, "yyyyMMdd")
+        ChildWin.MSG_CONTENTS.Text = "오후 6시부터 점검합니다."
+        ChildWin.BT_ADD.PerformClick()
+        Dim T = Rows(CNN(), "SELECT DISTINCT [MSG_NO], [MSG_TITLE], [BT_GSIN] FROM [___SYSTEM_MSG_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(Format(Today, "yyyyMM") & "0001", T.Rows(0)("MSG_NO").ToString)
+        Assert.Equal(1L, CLng(T.Rows(0)("BT_GSIN")))
+        Assert.True(DataRows(ChildWin.DataGridView) >= 1)
+
+        ChildWin.BT_TEST.PerformClick()
+        Dim Shows = Application.OpenForms.OfType(Of frm_SYSTEM_MSG_SHOW)().ToList()
+        Opened.AddRange(Shows)
+        Assert.Equal("서버 점검", Shows.Single().MSG_TITLE.Text)
+        Assert.Equal("오후 6시부터 점검합니다.", Shows.Single().MSG_CONTENTS.Text)
+    End Sub
+
+
+    <Fact> Public Sub WorkOrdersOfTheMonthAreCountedByFanType()
+        Const 작업 As String = "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [제품코드], [수량]) VALUES (?, ?, ?, ?)"
+        Dim 오늘 As String = Format(Today, "yyyyMMdd")
+        Execute(CNN(), 작업, 오늘 & "01", "S-1", "SRCDS030SF100", 2)
+        Execute(CNN(), 작업, 오늘 & "02", "S-2", "SRCDS035SF100", 1)
+        Execute(CNN(), 작업, 오늘 & "03", "S-3", "TBODS030SF100", 4)
+        Execute(CNN(), 작업, "20000101" & "01", "S-4", "TBODS030SF100", 9)
+        Dim ChildWin = Shown(New frm_작업지시서통계)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_송풍기종류.Checked = True
+        ChildWin.bt검색.PerformClick()
+        ' The month's orders only: SRC 2 + 1, TBO 4.
+        Assert.Equal(3, DataRows(ChildWin.DataGridViewLIST))
+        Dim 합계 = CType(ChildWin.DataGridViewSUM.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) R("송풍기종류").ToString, Function(R) CLng(R("수량")))
+        Assert.Equal(3L, 합계("SRC"))
+        Assert.Equal(4L, 합계("TBO"))
+    End Sub
+
+End Class
