@@ -6,17 +6,12 @@
 Public Class CurveTests
     Implements IDisposable
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "curve_" & Guid.NewGuid().ToString("N"))
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly Opened As New List(Of Form)
     Private Reply As DialogResult = DialogResult.Yes
 
     Public Sub New()
-        IO.Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        MY_CON = Nothing
-        MY_CON_IDC = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("curve")
         QA_FEG_CURVE_REC = Nothing
         Answerer.Start()
     End Sub

@@ -46,9 +46,8 @@ Public Class frm_DB_정보목록관리
             cboFan.Items.Add(DataReader.GetValue(0))
         Loop
 
-        ' Starts the chain that fills cboFanDetail and the grid; at least one fan type must come
-        ' back or this throws.
-        cboFan.SelectedIndex = 0
+        ' Starts the chain that fills cboFanDetail and the grid when a fan type came back.
+        If cboFan.Items.Count > 0 Then cboFan.SelectedIndex = 0
 
         FORM_LOAD = True
         loadINIT = True

@@ -16,8 +16,7 @@ Partial Public Class frm_CurveManager
 
     ''' <summary>
     ''' Setting cboFan.SelectedIndex fires cboFan_SelectedIndexChanged, which fills cboFanDetail and
-    ''' loads the standard grid, so FORM_LOAD is still unset while those handlers run. If FANInfo
-    ''' has no rows, SelectedIndex 0 throws.
+    ''' loads the standard grid, so FORM_LOAD is still unset while those handlers run.
     ''' </summary>
     Private Sub frm_CurveManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
@@ -33,7 +32,7 @@ Partial Public Class frm_CurveManager
         While dr.Read
             cboFan.Items.Add(dr.GetValue(0))
         End While
-        cboFan.SelectedIndex = 0
+        If cboFan.Items.Count > 0 Then cboFan.SelectedIndex = 0
         FORM_LOAD = True
         Call AMCA_DATA_DISPLAY()
         Call _WINDOWS_COLOR_COMBO_INIT()
