@@ -242,10 +242,6 @@ Public Class CurveTests
             Exec(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', ?, ?, ?, ?, ?, ?, 1, ?, ?)", P(0), P(1), P(2), P(3), P(4), P(5), P(6), P(7))
         Next
         Dim F = Shown(New frm_QA_암카_TEST_Data)
-        ' Mono's grid loses rows that a bound table gets after binding (its load refills the table), so the
-        ' record is shown again into unbound grids, as a fresh open does.
-        F.AMCA_성능_T.DataSource = Nothing : F.AMCA_소음_T.DataSource = Nothing
-        F.DISP_AMCA_MASTER_T()
         Assert.Equal("2026010101", F.TBAMCA_NO.Text)
         F.TBMODEL.Text = "AF-500B"
         Click(F.Button1)

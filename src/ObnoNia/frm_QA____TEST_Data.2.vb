@@ -65,6 +65,8 @@ Partial Public Class frm_QA_암카_TEST_Data
 
         ' Fill appends rows to a table that already has data, so the previous record's points are
         ' cleared first.
+        ' Unbound while refilled: Mono's grid loses rows a bound table gets, and the save reads the grid.
+        AMCA_성능_T.DataSource = Nothing
         CURVE_table.Clear()
         d_Adapter.Fill(CURVE_table)
         AMCA_성능_T.DataSource() = CURVE_table
@@ -78,6 +80,7 @@ Partial Public Class frm_QA_암카_TEST_Data
 
         소음_table.Locale = System.Globalization.CultureInfo.InvariantCulture
 
+        AMCA_소음_T.DataSource = Nothing
         소음_table.Clear()
         d_Adapter.Fill(소음_table)
         AMCA_소음_T.DataSource() = 소음_table
@@ -614,21 +617,20 @@ ErrorHandle:
     End Sub
 
     ''' <summary>
-    ''' Draws the AMCA test points of the grids (Q against Ps, Pt, H, ηs, ηt and the sound LWA) in
+    ''' Draws the AMCA test points of the record (Q against Ps, Pt, H, ηs, ηt and the sound LWA) in
     ''' their own units, plotted from 120 px left and 40 px above the bottom as POINT_DISP_UPDATE
     ''' reads them back, and builds the curves the pointer follows. PRINT also shows the drawing
     ''' in pbGraph_Total.
     ''' </summary>
     Sub DrawGraph_ALL(ByVal PRINT As Boolean)
         Dim Q, PS, PT, H, ES, ET, SQ, SL As New List(Of Single), i As Integer
-        For i = 0 To AMCA_성능_T.RowCount - 1
-            If AMCA_성능_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_성능_T.Item("Q", i).Value) Then Continue For
-            Q.Add(AMCA_성능_T.Item("Q", i).Value) : PS.Add(Val(AMCA_성능_T.Item("Ps", i).Value & "")) : PT.Add(Val(AMCA_성능_T.Item("Pt", i).Value & ""))
-            H.Add(Val(AMCA_성능_T.Item("H", i).Value & "")) : ES.Add(Val(AMCA_성능_T.Item("etas", i).Value & "")) : ET.Add(Val(AMCA_성능_T.Item("etat", i).Value & ""))
+        For Each R As DataRow In CURVE_table.Rows
+            If R.RowState = DataRowState.Deleted OrElse Not IsNumeric(R("Q")) Then Continue For
+            Q.Add(R("Q")) : PS.Add(Val(R("Ps") & "")) : PT.Add(Val(R("Pt") & "")) : H.Add(Val(R("H") & "")) : ES.Add(Val(R("etas") & "")) : ET.Add(Val(R("etat") & ""))
         Next
-        For i = 0 To AMCA_소음_T.RowCount - 1
-            If AMCA_소음_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_소음_T.Item("풍량", i).Value) Then Continue For
-            SQ.Add(AMCA_소음_T.Item("풍량", i).Value) : SL.Add(Val(AMCA_소음_T.Item("LWA", i).Value & ""))
+        For Each R As DataRow In 소음_table.Rows
+            If R.RowState = DataRowState.Deleted OrElse Not IsNumeric(R("풍량")) Then Continue For
+            SQ.Add(R("풍량")) : SL.Add(Val(R("LWA") & ""))
         Next
         MAX_PT = Q.Count : 소음MAX_PT = SQ.Count
         LBL_MAX_PT.Text = MAX_PT

@@ -302,15 +302,17 @@ LINE_EXIT:
     Dim TIP_SPEED_SETTING As Boolean = False
 
     ''' <summary>
-    ''' The test curve of CurveDataGrid (풍량 CMM, 정압 mmAq, 축동력 kW, ETAT) and the sound curve of
-    ''' DataGrid소음 (풍량, LWA), read into arrays ordered by airflow.
+    ''' The test curve bound to CurveDataGrid (풍량 CMM, 정압 mmAq, 축동력 kW, ETAT) and the sound curve
+    ''' bound to DataGrid소음 (풍량, LWA), read from their tables into arrays ordered by airflow.
     ''' </summary>
     Private Function AMCA_CURVE_READ(ByVal GRID As DataGridView, ByVal COLS() As String) As Double()()
         Dim R As New List(Of Double())
-        For i As Integer = 0 To GRID.RowCount - 1
-            If GRID.Rows(i).IsNewRow OrElse Not IsNumeric(GRID.Item(COLS(0), i).Value) Then Continue For
-            R.Add(COLS.Select(Function(C) Val(GRID.Item(C, i).Value & "")).ToArray)
-        Next
+        If TypeOf GRID.DataSource Is DataTable Then
+            For Each ROW As DataRow In CType(GRID.DataSource, DataTable).Rows
+                If ROW.RowState = DataRowState.Deleted OrElse Not IsNumeric(ROW(COLS(0))) Then Continue For
+                R.Add(COLS.Select(Function(C) Val(ROW(C) & "")).ToArray)
+            Next
+        End If
         Return R.OrderBy(Function(P) P(0)).ToArray
     End Function
 
