@@ -519,6 +519,48 @@ ERR_:
         pbGraph.BackgroundImage = frm_CurveManager.CURVE_BITMAP(pbGraph.Width, pbGraph.Height, MAX풍량 * 1.1, LINES)
     End Sub
 
+    ''' <summary>
+    ''' Saves the shown model: its points replace the model's CURVE rows and its search table the SEARCH
+    ''' rows (the old rows kept in 백업테이블), its boxes update 정보목록, and History_Update notes it.
+    ''' </summary>
+    Private Sub BT_SAVE_DATA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_SAVE_DATA.Click
+        On Error GoTo ERR_
+        If DataGridView.CurrentRow Is Nothing OrElse CMM_CHECK() = False Then Exit Sub
+        If MsgBox("표준 자료를 저장하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Dim NO As String = "", FANTYPE As Integer = FanDNo(cboFanDetail.SelectedIndex), CMD_1 As OleDbCommand
+        Dim MODELNAME As String = cboFan.Text & ", " & cboFanDetail.Text & ", #" & TB_MODEL_NO.Text
+        Grid_Data(NO, DataGridView, "NO", -1)
+        DataGrid_SAVE("CURVE_TEMP", CurveDataGrid, 0)
+        서치작성(True)
+        For Each T As String In New String() {"CURVE", "SEARCH"}
+            CMD_1 = New OleDbCommand("INSERT INTO 백업테이블 ( 백업내용, 날짜, 테이블명, 컴퓨터명, 비고, 필드01, 필드02, 필드03, 필드04, 필드05 ) SELECT ?, ?, ?, ?, ?, ?, ?, 풍량, 정압, 축동력 FROM " & T & " WHERE FANTYPE = ? AND MODEL = ?", PROJECT_CNN)
+            For Each V As Object In New Object() {MODELNAME, Format(Now, "yyyyMMdd"), T, System.Net.Dns.GetHostName, NonName.Text, "FanType " & FANTYPE, "FanModel " & NO, FANTYPE, Val(NO)}
+                CMD_1.Parameters.AddWithValue("?", V)
+            Next
+            CMD_1.ExecuteNonQuery()
+            CMD_1 = New OleDbCommand("DELETE FROM " & T & " WHERE FANTYPE = ? AND MODEL = ?", PROJECT_CNN)
+            CMD_1.Parameters.AddWithValue("?", FANTYPE) : CMD_1.Parameters.AddWithValue("?", Val(NO)) : CMD_1.ExecuteNonQuery()
+            CMD_1 = New OleDbCommand("INSERT INTO " & T & " ( FANTYPE, MODEL, 풍량, 정압, 축동력 ) SELECT ?, ?, 풍량, 정압, 축동력 FROM " & T & "_TEMP WHERE Non_Name = ? ORDER BY 풍량", PROJECT_CNN)
+            CMD_1.Parameters.AddWithValue("?", FANTYPE) : CMD_1.Parameters.AddWithValue("?", Val(NO)) : CMD_1.Parameters.AddWithValue("?", Temp_Seq_No(0)) : CMD_1.ExecuteNonQuery()
+        Next
+        Dim B() As TextBox = {tbBOX01, tbBOX02, tbBOX03, tbBOX04, tbBOX05, tbBOX06, tbBOX07, tbBOX08, tbBOX09, tbBOX10, tbBOX11, tbBOX12, tbBOX13, tbBOX14, tbBOX15, tbBOX16}
+        CMD_1 = New OleDbCommand("UPDATE [정보목록] SET [Model] = ?, [날개깃수] = ?, [날개중량] = ?, [팬중량] = ?, [방진갯수] = ?, [SEARCHRPM] = ?, [TEST_TUBE] = ?, [날개경] = ?, [DIA] = ?, [X] = ?, [Y] = ?, [안전율] = ?, [출구유속] = ?, [GD2] = ?, [검색시작풍량] = ?, [검색종료풍량] = ?, [날개각도] = ?, [사용유무] = ? WHERE [FanType] = ? AND [NO] = ?", PROJECT_CNN)
+        CMD_1.Parameters.AddWithValue("?", TB_MODEL_NO.Text)
+        For Each BOX As TextBox In B
+            CMD_1.Parameters.AddWithValue("?", BOX.Text)
+        Next
+        CMD_1.Parameters.AddWithValue("?", IIf(cbUse.Checked, 1, 0)) : CMD_1.Parameters.AddWithValue("?", FANTYPE) : CMD_1.Parameters.AddWithValue("?", Val(NO))
+        CMD_1.ExecuteNonQuery()
+        CMD_1 = New OleDbCommand("INSERT INTO History_Update ( 이력명칭, 날짜, 테이블명, 비고, 컴퓨터명 ) VALUES ( ?, ?, 'CURVE', ?, ? )", PROJECT_CNN)
+        For Each V As Object In New Object() {NonName.Text, Format(Now, "yyyyMMdd"), "표준 " & MODELNAME, System.Net.Dns.GetHostName}
+            CMD_1.Parameters.AddWithValue("?", V)
+        Next
+        CMD_1.ExecuteNonQuery()
+        MsgBox("표준 자료가 저장되었습니다.")
+ERR_:
+        If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+    End Sub
+
     Private Sub BT_GRAPH_DRAW_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_GRAPH_DRAW.Click
         CURVE_FIRST = True
         DrawGraph_ALL()
