@@ -65,6 +65,8 @@ Partial Public Class frm_QA_암카_TEST_Data
 
         ' Fill appends rows to a table that already has data, so the previous record's points are
         ' cleared first.
+        ' Unbound while refilled: Mono's grid loses rows a bound table gets, and the save reads the grid.
+        AMCA_성능_T.DataSource = Nothing
         CURVE_table.Clear()
         d_Adapter.Fill(CURVE_table)
         AMCA_성능_T.DataSource() = CURVE_table
@@ -78,6 +80,7 @@ Partial Public Class frm_QA_암카_TEST_Data
 
         소음_table.Locale = System.Globalization.CultureInfo.InvariantCulture
 
+        AMCA_소음_T.DataSource = Nothing
         소음_table.Clear()
         d_Adapter.Fill(소음_table)
         AMCA_소음_T.DataSource() = 소음_table
@@ -614,21 +617,20 @@ ErrorHandle:
     End Sub
 
     ''' <summary>
-    ''' Draws the AMCA test points of the grids (Q against Ps, Pt, H, ηs, ηt and the sound LWA) in
+    ''' Draws the AMCA test points of the record (Q against Ps, Pt, H, ηs, ηt and the sound LWA) in
     ''' their own units, plotted from 120 px left and 40 px above the bottom as POINT_DISP_UPDATE
     ''' reads them back, and builds the curves the pointer follows. PRINT also shows the drawing
     ''' in pbGraph_Total.
     ''' </summary>
     Sub DrawGraph_ALL(ByVal PRINT As Boolean)
         Dim Q, PS, PT, H, ES, ET, SQ, SL As New List(Of Single), i As Integer
-        For i = 0 To AMCA_성능_T.RowCount - 1
-            If AMCA_성능_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_성능_T.Item("Q", i).Value) Then Continue For
-            Q.Add(AMCA_성능_T.Item("Q", i).Value) : PS.Add(Val(AMCA_성능_T.Item("Ps", i).Value & "")) : PT.Add(Val(AMCA_성능_T.Item("Pt", i).Value & ""))
-            H.Add(Val(AMCA_성능_T.Item("H", i).Value & "")) : ES.Add(Val(AMCA_성능_T.Item("etas", i).Value & "")) : ET.Add(Val(AMCA_성능_T.Item("etat", i).Value & ""))
+        For Each R As DataRow In CURVE_table.Rows
+            If R.RowState = DataRowState.Deleted OrElse Not IsNumeric(R("Q")) Then Continue For
+            Q.Add(R("Q")) : PS.Add(Val(R("Ps") & "")) : PT.Add(Val(R("Pt") & "")) : H.Add(Val(R("H") & "")) : ES.Add(Val(R("etas") & "")) : ET.Add(Val(R("etat") & ""))
         Next
-        For i = 0 To AMCA_소음_T.RowCount - 1
-            If AMCA_소음_T.Rows(i).IsNewRow OrElse Not IsNumeric(AMCA_소음_T.Item("풍량", i).Value) Then Continue For
-            SQ.Add(AMCA_소음_T.Item("풍량", i).Value) : SL.Add(Val(AMCA_소음_T.Item("LWA", i).Value & ""))
+        For Each R As DataRow In 소음_table.Rows
+            If R.RowState = DataRowState.Deleted OrElse Not IsNumeric(R("풍량")) Then Continue For
+            SQ.Add(R("풍량")) : SL.Add(Val(R("LWA") & ""))
         Next
         MAX_PT = Q.Count : 소음MAX_PT = SQ.Count
         LBL_MAX_PT.Text = MAX_PT
@@ -644,6 +646,16 @@ ErrorHandle:
 
         Dim ZIP = Function(A As List(Of Single), B As List(Of Single)) Enumerable.Range(0, A.Count).Select(Function(k) New PointF(A(k), B(k))).ToArray
         pt정압 = ZIP(Q, PS) : pt전압 = ZIP(Q, PT) : pt축동력 = ZIP(Q, H) : pt정압효율 = ZIP(Q, ES) : pt전압효율 = ZIP(Q, ET) : pt소음 = ZIP(SQ, SL)
+        ' The search table takes the tested points; the graph table S_CNT + 1 points of static pressure
+        ' evenly over 풍량시작_CMS to 풍량종료_CMS (the tested range when these are blank).
+        ptSEARCH = pt정압
+        Dim Q0 As Double = IIf(Val(TB풍량시작_CMS.Text) > 0, Val(TB풍량시작_CMS.Text), Q.Min), Q1 As Double = IIf(Val(TB풍량종료_CMS.Text) > 0, Val(TB풍량종료_CMS.Text), Q.Max)
+        ReDim pt_GUGAN_CMM(S_CNT)
+        For i = 0 To S_CNT
+            Dim X As Double = Q0 + (Q1 - Q0) * i / S_CNT, k As Integer = 1
+            Do While k < Q.Count - 1 AndAlso Q(k) < X : k += 1 : Loop
+            pt_GUGAN_CMM(i) = New PointF(X, IIf(Q.Count < 2, PS(0), PS(k - 1) + (PS(k) - PS(k - 1)) * (X - Q(k - 1)) / Math.Max(Q(k) - Q(k - 1), 0.000001)))
+        Next
         Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)) From {
             Tuple.Create(New Pen(Color.Black, 2), pt정압, MAX정압), Tuple.Create(New Pen(Color.Blue, 2), pt전압, MAX정압),
             Tuple.Create(New Pen(Color.Red, 2), pt축동력, MAX축동력), Tuple.Create(New Pen(Color.Green, 2), pt정압효율, 효율MAX),
