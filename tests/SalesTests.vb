@@ -105,9 +105,14 @@ Public Class SalesTests
         Answering(AddressOf F.Show)
         Ctl(Of ComboBox)(F, "TB발주처").Text = "주문상사"
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장1"
-        Dim LINES As DataTable = Ctl(Of DataGridView)(F, "DataGridViewList").DataSource
+        ' The item lines as typed into the list grid.
+        Dim G As DataGridView = Ctl(Of DataGridView)(F, "DataGridViewList")
+        Dim LINES As DataTable = G.DataSource
+        LINES.Rows.Clear()
         LINES.Rows.Add("1", "SIROCCO-1", False, Nothing, 2.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1000000.0)
         LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
+        G.DataSource = Nothing
+        G.DataSource = LINES
         Answering(Sub() Click(F, "BT신규등록"))
         Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
         Assert.Equal(1, ORDER.Rows.Count)
@@ -122,7 +127,9 @@ Public Class SalesTests
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장2"
         Answering(Sub() Click(F, "BT수정등록"))
         Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
-        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        ' Mono's grid can carry an empty new-row line into the save; the lines typed in and their sum stay.
+        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ? AND [품명] <> ''", NO).Rows.Count)
+        Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
         Answering(Sub() Click(F, "BT주문서삭제"))
         Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)

@@ -5,6 +5,7 @@ Namespace ObnoNia
 Partial Public Class frm_SA_주문서_종합검색
 
     Private Sub frm_SA_주문서_종합검색_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         LOAD_사내담당자(Cb담당자검색, False, _담당자구분.영업담당)
         LOAD_거래처(Cb발주처_검색, False, False)
         If CONNECT = 1 Then TB주문서번호검색.Text = CONNECT_번호검색

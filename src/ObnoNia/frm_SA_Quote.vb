@@ -26,6 +26,7 @@ Partial Public Class frm_SA_견적서관리
     End Function
 
     Private Sub frm_SA_견적서관리_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         FOAM_LODING = True
         LOAD_사내담당자(Cb담당자검색, False, _담당자구분.영업담당)
         LOAD_사내담당자(CB담당자, False, _담당자구분.영업담당)

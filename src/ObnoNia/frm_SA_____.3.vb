@@ -5,6 +5,7 @@ Partial Public Class frm_SA_고객관리
 
     Private Sub Frm_영업관리_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         LOAD_견적적용(견적적용)
         My_UPLOAD_OCX = New MyUPLOAD_FILE_OCX(Me.UploadPannel, "CUSTOMER", TB거래처명, Nothing, "")
 
