@@ -14,8 +14,18 @@ Public Class SalesTests
         Return DirectCast(F.Controls.Find(NAME, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' Clicks a button as a user does: the tab pages it sits on are brought up first.
+    ''' </summary>
     Private Shared Sub Click(ByVal F As Control, ByVal NAME As String)
-        Ctl(Of Button)(F, NAME).PerformClick()
+        Dim B As Button = Ctl(Of Button)(F, NAME)
+        Dim C As Control = B
+        Do While C IsNot Nothing
+            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
+            C = C.Parent
+        Loop
+        Application.DoEvents()
+        B.PerformClick()
     End Sub
 
     ''' <summary>
@@ -134,6 +144,41 @@ Public Class SalesTests
         Answering(Sub() Click(F, "BT주문서삭제"))
         Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
         Assert.Equal(0, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CustomerContactsConsultationAndWorkDiary()
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        Ctl(Of TextBox)(F, "TB거래처명").Text = "고객상사"
+        Ctl(Of TextBox)(F, "TB대표자").Text = "홍대표"
+        Answering(Sub() Click(F, "BT거래처저장"))
+        Assert.Equal("홍대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = ?", "고객상사").Rows(0)(0))
+        Assert.Equal("고객상사", Ctl(Of ComboBox)(F, "CB거래처_검색").Text)
+
+        ' A contact typed into the contact grid.
+        Dim G As DataGridView = Ctl(Of DataGridView)(F, "담당자Grid")
+        Dim CONTACTS As DataTable = G.DataSource
+        Dim ROW As DataRow = CONTACTS.NewRow
+        ROW("담당자명") = "김과장"
+        ROW("전화번호1") = "02-123-4567"
+        CONTACTS.Rows.Add(ROW)
+        G.DataSource = Nothing
+        G.DataSource = CONTACTS
+        Answering(Sub() Click(F, "BT거래처담당저장"))
+        Assert.Equal("02-123-4567", Rows("SELECT [전화번호1] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", "고객상사", "김과장").Rows(0)(0))
+
+        Ctl(Of ComboBox)(F, "거래처담당").Text = "김과장"
+        Ctl(Of TextBox)(F, "TB_상담내용").Text = "송풍기 견적 상담"
+        Ctl(Of CheckBox)(F, "TB_업무일지").Checked = True
+        Answering(Sub() Click(F, "BT상담일지_신규등록"))
+        Assert.Equal("송풍기 견적 상담", Rows("SELECT [상담내용] FROM [상담일지] WHERE [거래처] = ? AND [거래처담당] = ?", "고객상사", "김과장").Rows(0)(0))
+        Assert.Equal(1, Ctl(Of DataGridView)(F, "상담일지Grid").RowCount)
+
+        ' This week's work diary lists the consultation (document kind 10).
+        Answering(Sub() Click(F, "BT_업무일지_금주"))
+        Dim DIARY As DataGridView = Ctl(Of DataGridView)(F, "업무일지Grid")
+        Assert.Contains(DIARY.Rows.Cast(Of DataGridViewRow), Function(R) R.Cells("거래처").Value.ToString = "고객상사" And Val(R.Cells("문서구분").Value.ToString) = 10)
         F.Close()
     End Sub
 

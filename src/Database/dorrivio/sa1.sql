@@ -31,4 +31,13 @@ CREATE TABLE IF NOT EXISTS [고객불만_T] ([접수번호] TEXT, [거래처] TE
 
 -- Code lists (CODE_NAME / SUB_NAME / comma-separated TITLE).
 CREATE TABLE IF NOT EXISTS [CODE_T] ([CODE_NAME] TEXT, [SUB_NAME] TEXT, [TITLE] TEXT);
+-- The customer screen's lists (frm_SA_고객관리.LOAD_ETC): 제품그룹 and 관리등급 it needs to open; the others as
+-- the forms' own fixed lists and the work diary's states and places give them.
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '제품그룹', '공조,산업' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '제품그룹');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '관리등급', 'A,B,C' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '관리등급');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '결재방법', '현금,어음,기타' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '결재방법');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '결재월', '당월,익월' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '결재월');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '계산서마감', '납품전,25일마감,월말마감,납품건별마감' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '계산서마감');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '진행상태', '진행,완료,보류,임시저장' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '진행상태');
+INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '상담장소', '업체방문,사무실,전화' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '상담장소');
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
