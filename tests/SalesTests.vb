@@ -29,18 +29,27 @@ Public Class SalesTests
     End Sub
 
     ''' <summary>
-    ''' Answers every message box or dialog that opens while ACTION runs with REPLY, as a user does to go
-    ''' on, and returns their texts.
+    ''' Answers every message box that opens while ACTION runs with REPLY, as a user does to go on, and hands
+    ''' any other dialog to DIALOG (or closes it with REPLY); returns the messages.
     ''' </summary>
-    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes) As List(Of String)
+    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes, Optional ByVal DIALOG As Action(Of Form) = Nothing) As List(Of String)
         Dim TEXTS As New List(Of String)
+        Dim SEEN As New List(Of Form)
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
                                For Each BOX As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                   If Not BOX.Modal Then Continue For
+                                   If Not BOX.Modal Or SEEN.Contains(BOX) Then Continue For
                                    Dim MESSAGE = BOX.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                   TEXTS.Add(If(MESSAGE Is Nothing, BOX.Text, CStr(MESSAGE.GetValue(BOX))))
-                                   BOX.DialogResult = REPLY
+                                   If MESSAGE IsNot Nothing Then
+                                       TEXTS.Add(CStr(MESSAGE.GetValue(BOX)))
+                                       BOX.DialogResult = REPLY
+                                   ElseIf DIALOG IsNot Nothing Then
+                                       SEEN.Add(BOX)
+                                       DIALOG(BOX)
+                                   Else
+                                       TEXTS.Add(BOX.Text)
+                                       BOX.DialogResult = REPLY
+                                   End If
                                Next
                            End Sub
         T.Start()
@@ -180,6 +189,90 @@ Public Class SalesTests
         Dim DIARY As DataGridView = Ctl(Of DataGridView)(F, "업무일지Grid")
         Assert.Contains(DIARY.Rows.Cast(Of DataGridViewRow), Function(R) R.Cells("거래처").Value.ToString = "고객상사" And Val(R.Cells("문서구분").Value.ToString) = 10)
         F.Close()
+    End Sub
+
+    <Fact> Public Sub ContactIsMovedToAnotherCustomer()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
+        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        F.CB거래처_검색.Text = "원거래처"
+        F.거래처_검색_DISP()
+        F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 0)
+        Answering(Sub() F.담당자복사ToolStripMenuItem.PerformClick(), DIALOG:=Sub(D As Form)
+                                                                            Dim COPY As frm_담당자복사 = D
+                                                                            COPY.Cb발주처_검색.Text = "새거래처"
+                                                                            Answering(AddressOf COPY.Button1.PerformClick)
+                                                                        End Sub)
+        Assert.Equal("010-1111-2222", Rows("SELECT [HP] FROM [담당자] WHERE [거래처명] = ? AND [퇴사] = 0", "새거래처").Rows(0)(0))
+        Assert.Equal(True, CBool(Rows("SELECT [퇴사] FROM [담당자] WHERE [거래처명] = ?", "원거래처").Rows(0)(0)))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub ZipCodeLookupFillsTheCustomerAddress()
+        Exec("INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        Answering(Sub() Click(F, "BT_ZIP_CODE"), DIALOG:=Sub(D As Form)
+                                                             Dim ZIP As frm_ZipSelect = D
+                                                             Ctl(Of TextBox)(ZIP, "TB_시군구").Text = "강남"
+                                                             ZIP.BT_SEARCH_.PerformClick()
+                                                             ZIP.DataGrid.CurrentCell = ZIP.DataGrid(0, 0)
+                                                             ZIP.BT_OK.PerformClick()
+                                                         End Sub)
+        Assert.Equal("06236", F.TB우편번호.Text)
+        Assert.StartsWith("서울특별시 강남구", F.TB주소.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CustomerNameChangesInEveryTable()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('옛상사')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
+        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        F.CB거래처_검색.Text = "옛상사"
+        F.거래처_검색_DISP()
+        Answering(Sub() Click(F, "BT거래처명칭변경"), DIALOG:=Sub(D As Form)
+                                                                 Dim RENAME As frm_SA_거래처명변경 = D
+                                                                 RENAME.TB_NEW.Text = "새상사"
+                                                                 Answering(AddressOf RENAME.BT_CHANGE.PerformClick)
+                                                             End Sub)
+        Assert.Equal(1, Rows("SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
+        Assert.Equal("새상사", Rows("SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", Rows("SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", F.CB거래처_검색.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CombinedOrderSearchShowsTheOrderAndItsSum()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기], [주문취소]) VALUES ('2401001', '검색상사', 'A동', '20240105', '20240220', 0), ('2401002', '다른상사', 'B동', '20240106', '20240221', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [주문취소]) VALUES ('2401001', '1', 'FAN-1', 3, 200000, 0), ('2401001', '2', 'FAN-2', 1, 150000, 0)")
+        Dim F As New frm_SA_주문서_종합검색
+        Answering(AddressOf F.Show)
+        F.Cb발주처_검색.Text = "검색상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Assert.Equal("2401001", F.TB주문서번호.Text)
+        Assert.Equal("750,000", F.주문서_합계.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub OrderPickDialogReturnsTheChosenOrderLine()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [납품장소], [주문취소]) VALUES ('2401007', '선택상사', 'C동', '홍길동', '부산', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [출하일자]) VALUES ('2401007', '1', 'SIROCCO', 1, 100, '240301')")
+        Dim F As New frm_SA_주문서검색
+        F.GUBUN_CHK_FALSE()
+        F.Cb발주처_검색.Text = "선택상사"
+        Answering(Sub() F.Show())
+        F.GRID_리스트.CurrentCell = F.GRID_리스트(0, 0)
+        F.BT_OK.PerformClick()
+        Assert.True(F.SERA_OK)
+        Assert.Equal("2401007", F.TB주문서번호)
+        Assert.Equal("부산", F.TB납품처)
+        Assert.Equal("SIROCCO", F.제품명())
+        Assert.Equal("240301", F.출하일자())
+        Assert.Equal("2401007-" & F.TB주문일련번호, F.주문번호(True))
     End Sub
 
 #End Region
