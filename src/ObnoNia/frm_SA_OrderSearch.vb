@@ -17,7 +17,7 @@ Partial Public Class frm_SA_주문서_종합검색
     End Sub
 
     Private Sub DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.SelectionChanged
-        SHOW_CURRENT_LINE()
+        If Not Disposing Then SHOW_CURRENT_LINE()
     End Sub
 
     ''' <summary>

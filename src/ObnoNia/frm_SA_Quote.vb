@@ -70,7 +70,7 @@ Partial Public Class frm_SA_견적서관리
     End Sub
 
     Private Sub DataGridView_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView.SelectionChanged
-        If Not NOW_SEARCH Then SHOW_CURRENT_LINE()
+        If Not NOW_SEARCH And Not Disposing Then SHOW_CURRENT_LINE()
     End Sub
 
     ''' <summary>
