@@ -6,14 +6,12 @@
 Public Class ProductionTests
     Implements IDisposable
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ma_" & Guid.NewGuid().ToString("N"))
     Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
+    Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
     Public Sub New()
-        IO.Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        MY_CON = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("ma")
         WORK_ITEM_T_REC = Nothing
         WORK_STOCK_T_REC = Nothing
         Answerer.Start()
@@ -21,8 +19,8 @@ Public Class ProductionTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            F.Close()
+        For Each F As Form In Opened
+            F.Dispose()
         Next
     End Sub
 
@@ -33,25 +31,31 @@ Public Class ProductionTests
         Next
     End Sub
 
-    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
         For Each V As Object In Values
-            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
         Next
+        Return CMD
+    End Function
+
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
         Dim T As New DataTable
-        Adapter.Fill(T)
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
         Return T
     End Function
 
-    Private Shared Sub Execute(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Dim CMD As New OleDb.OleDbCommand(SQL, Connection)
-        For Each V As Object In Values
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
+    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
     End Sub
 
-    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
         F.Show()
         Application.DoEvents()
         Return F
@@ -156,18 +160,158 @@ Public Class ProductionTests
 
         ChildWin.TreeView.SelectedNode = Root.Nodes(0)
         Assert.Equal("A", ChildWin.lbP_CODE.Text)
-        Assert.Equal(1, ChildWin.TableGrid.RowCount - If(ChildWin.TableGrid.AllowUserToAddRows, 1, 0))
-        Assert.Equal("01", ChildWin.TableGrid.Item(0, 0).Value)
+        Dim Codes = CType(ChildWin.TableGrid.DataSource, DataTable)
+        Assert.Equal(1, Codes.Rows.Count)
+        Assert.Equal("01", Codes.Rows(0)("분류코드"))
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()
-        Dim ChildWin = Shown(New frm_MA_발주거래처관리)
+        Dim ChildWin = Shown(New _ObnoNia.frm_MA_발주거래처관리)
         ChildWin.TB_거래처.Text = "가나금속"
         ChildWin.TB_발주품목.Text = "모타"
         ChildWin.BT_SAVE.PerformClick()
         Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("모타", T.Rows(0)("발주품목"))
+    End Sub
+
+
+    Private Shared Sub PurchaseOrders()
+        Const 발주 As String = "INSERT INTO [__구매_발주_MASTER_T] (발주번호, REVISION, 거래처, 발주품목, 납기일자, 발주취소) VALUES (?, '', ?, ?, '20261220', 0)"
+        Execute(PROJECT_CNN(), 발주, 년월 & "0001", "가나금속", "모타")
+        Execute(PROJECT_CNN(), 발주, 년월 & "0002", "다라철강", "철판")
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_발주_LIST_T] (발주번호, REVISION, 일련번호, 주문서번호, 품명, 수량, 입고수량) VALUES (?, '', 1, '2612001', '모터 7.5kW', 10, 3)", 년월 & "0001")
+    End Sub
+
+    Private Shared Function DataRows(ByVal GRID As DataGridView) As Integer
+        Return GRID.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow)
+    End Function
+
+    <Fact> Public Sub PurchaseOrderIsFoundWithItsLinesAndCancelled()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주마스터))
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Assert.Equal(년월 & "0001", ChildWin.TB_발주서번호.Text)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주리스트))
+
+        ChildWin.BT_발주서취소.PerformClick()
+        Dim T = Rows(PROJECT_CNN(), "SELECT [발주번호], [발주취소] FROM [__구매_발주_MASTER_T] ORDER BY 1")
+        Assert.Equal(1L, CLng(T.Rows(0)("발주취소")))
+        Assert.Equal(0L, CLng(T.Rows(1)("발주취소")))
+    End Sub
+
+    <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()
+        PurchaseOrders()
+        Dim ChildWin = Shown(New frm_MA_발주서_입고관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        Dim LIST = ChildWin.DataGridView발주리스트
+        Assert.Equal("3", LIST.Item(LIST.Columns("기입고수량").Index, 0).Value.ToString)
+        LIST.Item(LIST.Columns("입고수량").Index, 0).Value = 5
+        ChildWin.BT_등록.PerformClick()
+        ' The line keeps the running total, the history the receipt itself.
+        Assert.Equal(8.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_LIST_T]").Rows(0)(0).ToString))
+        Assert.Equal(5.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_입고_H_T]").Rows(0)(0).ToString))
+
+        Dim History = Shown(New frm_MA_발주서_입고_이력조회)
+        History.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(History.DataGridView발주마스터))
+        Assert.Equal("5", History.DataGridView발주마스터.Item(History.DataGridView발주마스터.Columns("입고수량").Index, 0).Value.ToString)
+    End Sub
+
+
+    <Fact> Public Sub WorkOrderIsFinishedInTheListAndTheShippingRegister()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.DataGridView.Rows(0).Selected = True
+
+        ChildWin.BT_작업완료.PerformClick()
+        ' 작업진행 2 is 작업완료 in Combo_Set.
+        Assert.Equal(2L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_LIST_T]").Rows(0)(0)))
+        Dim T = Rows(CNN(), "SELECT [작업진행], [완료일자] FROM [WORKING_ORDER_T]")
+        Assert.Equal(2L, CLng(T.Rows(0)("작업진행")))
+        Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
+    End Sub
+
+
+    <Fact> Public Sub HomePageLibraryFileIsDownloaded()
+        Execute(CNN(), "INSERT INTO [CODE_T] ([CODE_NAME], [TITLE]) VALUES ('자료그룹', '카다로그,도면')")
+        Execute(CNN(), "INSERT INTO [HOME_PDS] (NO, 자료그룹, 자료명, 화일명, 등록일) VALUES (1, '카다로그', 'SIROCCO 카다로그', 'ma_test_sirocco.pdf', '20261201')")
+        ' pds.example is this machine (README, .ci/run): it serves the file the library names.
+        Dim Server As New Net.HttpListener
+        Server.Prefixes.Add("http://+:80/UpLoad/")
+        Server.Start()
+        Dim Serving = Threading.Tasks.Task.Run(Sub()
+                                                   Dim C = Server.GetContext()
+                                                   Dim Body = Text.Encoding.UTF8.GetBytes("catalogue " & C.Request.Url.AbsolutePath)
+                                                   C.Response.OutputStream.Write(Body, 0, Body.Length)
+                                                   C.Response.Close()
+                                               End Sub)
+        Dim Saved As String = IO.Path.Combine(IO.Path.GetFullPath(App_Path & "\DOC\Download"), "ma_test_sirocco.pdf")
+        Try
+            Dim ChildWin = Shown(New frm_US_홈페이지자료다운받기)
+            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Item(ChildWin.DataGridView.Columns("화일명").Index, 0)
+            Assert.Equal("ma_test_sirocco.pdf", ChildWin.화일명.Text)
+            ChildWin.BTN_DOWNLOAD.PerformClick()
+            Assert.Equal("catalogue /UpLoad/ma_test_sirocco.pdf", IO.File.ReadAllText(Saved))
+        Finally
+            Server.Stop()
+            IO.File.Delete(Saved)
+        End Try
+    End Sub
+
+
+    <Fact> Public Sub SystemMessageIsWrittenListedAndShown()
+        Shown(New _frm_Main_GS)
+        Dim ChildWin As New frm_SYSTEM_MSG
+        ChildWin.고객용 = 0
+        Shown(ChildWin)
+        ChildWin.MSG_TITLE.Text = "서버 점검"
+        ChildWin.DATE_START.Text = Format(Today, "yyyyMMdd")
+        ChildWin.DATE_END.Text = Format(Today, "yyyyMMdd")
+        ChildWin.MSG_CONTENTS.Text = "오후 6시부터 점검합니다."
+        ChildWin.BT_ADD.PerformClick()
+        Dim T = Rows(CNN(), "SELECT DISTINCT [MSG_NO], [MSG_TITLE], [BT_GSIN] FROM [___SYSTEM_MSG_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(Format(Today, "yyyyMM") & "0001", T.Rows(0)("MSG_NO").ToString)
+        Assert.Equal(1L, CLng(T.Rows(0)("BT_GSIN")))
+        Assert.True(DataRows(ChildWin.DataGridView) >= 1)
+
+        ChildWin.BT_TEST.PerformClick()
+        Dim Shows = Application.OpenForms.OfType(Of frm_SYSTEM_MSG_SHOW)().ToList()
+        Opened.AddRange(Shows)
+        Assert.Equal("서버 점검", Shows.Single().MSG_TITLE.Text)
+        Assert.Equal("오후 6시부터 점검합니다.", Shows.Single().MSG_CONTENTS.Text)
+    End Sub
+
+
+    <Fact> Public Sub WorkOrdersOfTheMonthAreCountedByFanType()
+        Const 작업 As String = "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [제품코드], [수량]) VALUES (?, ?, ?, ?)"
+        Dim 오늘 As String = Format(Today, "yyyyMMdd")
+        Execute(CNN(), 작업, 오늘 & "01", "S-1", "SRCDS030SF100", 2)
+        Execute(CNN(), 작업, 오늘 & "02", "S-2", "SRCDS035SF100", 1)
+        Execute(CNN(), 작업, 오늘 & "03", "S-3", "TBODS030SF100", 4)
+        Execute(CNN(), 작업, "20000101" & "01", "S-4", "TBODS030SF100", 9)
+        Dim ChildWin = Shown(New frm_작업지시서통계)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_송풍기종류.Checked = True
+        ChildWin.bt검색.PerformClick()
+        ' The month's orders only: SRC 2 + 1, TBO 4.
+        Assert.Equal(3, DataRows(ChildWin.DataGridViewLIST))
+        Dim 합계 = CType(ChildWin.DataGridViewSUM.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) R("송풍기종류").ToString, Function(R) CLng(R("수량")))
+        Assert.Equal(3L, 합계("SRC"))
+        Assert.Equal(4L, 합계("TBO"))
     End Sub
 
 End Class
