@@ -277,4 +277,92 @@ Public Class SalesTests
 
 #End Region
 
+#Region "SA2"
+
+    <Fact> Public Sub CertifiedLetterIsSavedSearchedChangedAndDeleted()
+        Dim F As New frm_SA_내용증명
+        Answering(AddressOf F.Show)
+        F.TB거래처.Text = "미수상사"
+        F.TB담당자.Text = "박부장"
+        F.TB_발행일.Text = "20240301"
+        Answering(Sub() Click(F, "btADD"))
+        Dim NO As String = Rows("SELECT [등록번호] FROM [_내용증명_T] WHERE [거래처] = ?", "미수상사").Rows(0)(0)
+        Assert.Equal(Format(Now, "yyyyMM") & "001", NO)
+
+        F.Cb발주처_검색.Text = "미수"
+        Click(F, "bt검색")
+        Assert.Equal(1, F._내용증명_T.RowCount)
+        F.TB_비고.Text = "2차 발송"
+        Answering(Sub() Click(F, "BT_UPDATE"))
+        Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub GuaranteeBondIsSavedSearchedChangedAndDeleted()
+        Dim F As New frm_SA_보증증권관리
+        Answering(AddressOf F.Show)
+        F.TB_거래처.Text = "보증상사"
+        F.TB_주문서번호.Text = "2401001"
+        F.TB_보증종류.Text = "하자"
+        F.TB_계약금액.Text = "10000000"
+        F.TB_요율.Text = "0.5"
+        F.TB_보험료.Text = "50000"
+        Answering(Sub() Click(F, "btADD"))
+        Dim BOND As DataTable = Rows("SELECT [보증번호], [계약금액] FROM [_보증증권_T] WHERE [거래처] = ?", "보증상사")
+        Assert.Equal(10000000.0, CDbl(BOND.Rows(0)("계약금액")))
+
+        F.TB주문서번호검색.Text = "2401001"
+        Click(F, "bt검색")
+        Assert.Equal(1, F._보증증권_T.RowCount)
+        F.TB_보증종류.Text = "계약"
+        Answering(Sub() Click(F, "BT_UPDATE"))
+        Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub PersonalScheduleIsSavedSearchedAndDeleted()
+        Dim F As New frm_담당자별_일정등록
+        Answering(AddressOf F.Show)
+        F.CB거래처.Text = "일정상사"
+        F.CB담당자.Text = "홍길동"
+        F.TB날짜.Text = "20240315"
+        F.TB업무내용.Text = "현장 방문"
+        Answering(Sub() Click(F, "BT신규등록"))
+        Assert.Equal("현장 방문", Rows("SELECT [업무내용] FROM [담당자별_일정] WHERE [거래처] = ?", "일정상사").Rows(0)(0))
+
+        F.Cb거래처_검색.Text = "일정"
+        Click(F, "bt검색")
+        Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        F.DataGridView.CurrentCell = F.DataGridView(1, 0)
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
+        Dim F As New frm_SA_영업활동계획
+        Answering(AddressOf F.Show)
+        F.거래처.Text = "활동상사"
+        F.담당자.Text = "홍길동"
+        F.목표.Text = "신규 수주"
+        Answering(Sub() Click(F, "BT신규등록"))
+        Dim NO As Object = Rows("SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
+        Assert.Equal(NO.ToString, F.DOC_NO.Text)
+
+        ' A step typed into the detail grid, saved with the plan.
+        Dim STEPS As DataTable = F.DataGridViewList.DataSource
+        STEPS.Rows.Add("20240401", "10:00", "제품 설명회", "")
+        F.DataGridViewList.DataSource = Nothing
+        F.DataGridViewList.DataSource = STEPS
+        Answering(Sub() Click(F, "DB등록"))
+        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        F.Close()
+    End Sub
+
+#End Region
+
 End Class

@@ -30,6 +30,7 @@ Public Class frm_SA_영업활동계획
     Public TABLE_NAME_DETAIL As String = "__SALES_ACTION_DETAIL_T"
 
     Private Sub frm_일정서관리_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
 
 
         Call LOAD_부서명부담당자("", Cb담당자검색)
