@@ -363,6 +363,64 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub ContractAndSalesStatusSumsTheOrdersByMonth()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
+             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0)")
+        Dim F As New frm_SA_계약매출현황
+        Answering(AddressOf F.Show)
+        F.CBYEAR.Text = "24"
+        Answering(Sub() Click(F, "Button2"))
+        Dim MONTHS = F.DataGridView.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToDictionary(Function(R) R.Cells("연월").Value.ToString, Function(R) R)
+        ' January: 200,000 plus 110,000 without VAT (100,000); the cancelled order counts nothing.
+        Assert.Equal(300000.0, CDbl(MONTHS("24-01").Cells("계약합계").Value), 3)
+        Assert.Equal(200000.0, CDbl(MONTHS("24-03").Cells("매출합계").Value), 3)
+        Assert.False(MONTHS.ContainsKey("24-02"))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub YearlySalesReportAddsTheMonthsOfEachCustomer()
+        Exec("INSERT INTO [_ERP_매출_T] ([CUST_NAME], [전표일자], [품명], [공급가액], [부가세]) VALUES " & _
+             "('매출상사', '20130110', 'FAN', 1000000, 100000), ('매출상사', '20130305', 'FAN', 500000, 50000), ('다른상사', '20130110', 'FAN', 700000, 70000)")
+        Exec("INSERT INTO [DZICUBE].[dbo].[STRADE] ([TR_CD], [TR_NM]) VALUES ('T1', '매출상사')")
+        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS] ([CLS_NB], [CLS_DT], [TR_CD]) VALUES ('C1', '20130110', 'T1')")
+        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
+        Dim F As New frm_SA_년매출종합보고서
+        Answering(AddressOf F.Show)
+        F.YEAR_COMBO.SelectedItem = "2013"
+        F.MM_S.SelectedItem = "01"
+        F.MM_E.SelectedItem = "01"
+        F.Cb거래처_검색.Text = "매출상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Dim YEAR As DataGridViewRow = F.DataGridView_년.Rows(0)
+        Assert.Equal("매출상사", YEAR.Cells("CUST_NAME").Value)
+        Assert.Equal(1500000.0, CDbl(YEAR.Cells("년매출").Value), 3)
+        Assert.Equal(1000000.0, CDbl(YEAR.Cells("1월").Value), 3)
+        Assert.Equal(500000.0, CDbl(YEAR.Cells("3월").Value), 3)
+        Assert.Equal(1100000.0, CDbl(F.DataGridView_월.Rows(0).Cells("합계").Value), 3)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub DeliveryRecordsListTheFansDelivered()
+        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
+        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('크기', '450', '', '4.5', '')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5')")
+        Dim F As New frm_SA_납품실적서
+        Answering(AddressOf F.Show)
+        F.TB작성시작일.Text = "2403"
+        F.TB작성종료일.Text = "2403"
+        Click(F, "BTN_QRY")
+        Answering(Sub() Click(F, "BT_검색"))
+        Dim LINE As DataGridViewRow = F.DataGridViewList.Rows(0)
+        Assert.Equal("시로코팬", LINE.Cells("제품명").Value)
+        Assert.Equal("4.5", LINE.Cells("크기").Value)
+        Assert.Equal(3.0, CDbl(LINE.Cells("수량").Value))
+        Assert.Equal(900000.0, CDbl(LINE.Cells("금액").Value))
+        Assert.Equal(900000.0, CDbl(F.DataGridViewSUM.Rows(0).Cells("금액").Value))
+        F.Close()
+    End Sub
+
 #End Region
 
 End Class
