@@ -421,6 +421,36 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub CustomerCodeRegistrationGivesTheCustomerItsErpCode()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('코드상사')")
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C100', '코드상사', '최대표')")
+        ' As an order sheet for a customer without an ERP code opens it.
+        Dim F As New _ObnoNia.frm_SA_거래처코드등록
+        F.거래처_명 = "(주)코드상사"
+        Answering(AddressOf F.Show)
+        Assert.Equal("코드상사", F.거래처입력.Text)
+        Answering(Sub() Click(F, "BT_등록"))
+        Assert.True(F.SAVE_OK)
+        Assert.Equal("C100", Rows("SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub ErpCustomerCheckCopiesTheErpDetails()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [사업자등록번호], [주소]) VALUES ('E200', '확인상사', '123-45-67890', '부산 해운대구')")
+        Dim F As New frm_SA_ERP_거래처확인
+        Answering(AddressOf F.Show)
+        F.거래처입력.Text = "확인"
+        Click(F, "BT_SEARCH")
+        F.ERP_거래처.Text = "확인"
+        Click(F, "ERP거래처검색")
+        F.DataGridView_CUST_T.Rows(0).Selected = True
+        Answering(Sub() Click(F, "BT_등록"))
+        Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
+        Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
+        Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
+        F.Close()
+    End Sub
+
 #End Region
 
 End Class
