@@ -451,6 +451,38 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub CollectionIsAppliedToTheOrderAndItsReceipt()
+        Exec("INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
+        Exec("INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
+        Dim F As New frm_SA_수금관리
+        Answering(AddressOf F.Show)
+        F.Cb발주처_검색.Text = "수금상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
+        Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
+
+        F.DataGridViewList.Rows(0).Cells("수금금액").Value = 600000
+        Answering(Sub() Click(F, "BT_수금확인"))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CollectionCalendarListsTheMonthsReceipts()
+        Dim DAY As String = Format(Today, "yyyyMM") & "15"
+        Exec("INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
+             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', '')", DAY)
+        Dim F As New frm_SA_수금달력_ERP
+        Answering(AddressOf F.Show)
+        Dim LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Single(LISTED)
+        Assert.Equal("달력상사", LISTED(0).Cells("거래처명").Value)
+        F.Close()
+    End Sub
+
 #End Region
 
 End Class
