@@ -483,6 +483,32 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub MonthlyResultsCountTheQuotationsOfEachWriter()
+        Exec("INSERT INTO [tbl_member] ([mem_id], [mem_name]) VALUES ('u1', '홍길동'), ('u2', '김철수')")
+        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
+             "('2403001', '0', 'A상사', '20240305', '1,000,000', 0, 'u1'), ('2403002', '0', 'B상사', '20240310', '2,000,000', 1, 'u1'), " & _
+             "('2403003', '0', 'C상사', '20240312', '500,000', 0, 'u2'), ('2402001', '0', 'D상사', '20240228', '9,000,000', 1, 'u1')")
+        ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
+        Dim CULTURE As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Try
+            Dim F As New frm_SA_월간실적
+            Answering(AddressOf F.Show)
+            F.SDATE.Value = New Date(2024, 3, 1)
+            F.EDATE.Value = New Date(2024, 3, 31)
+            Answering(Sub() Click(F, "bt검색"))
+            Assert.Equal(3, F.DataGridView_견적리스트.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+            Dim WRITER As DataGridViewRow = F.DataGridView_담당자통계.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("작성자").Value.ToString = "홍길동")
+            Assert.Equal(2L, CLng(WRITER.Cells("작성건수").Value))
+            Assert.Equal(3000000L, CLng(WRITER.Cells("견적금액").Value))
+            Assert.Equal(1L, CLng(WRITER.Cells("수주건수").Value))
+            Assert.Equal(2000000L, CLng(WRITER.Cells("수주금액").Value))
+            F.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = CULTURE
+        End Try
+    End Sub
+
 #End Region
 
 End Class
