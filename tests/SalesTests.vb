@@ -88,7 +88,7 @@ Public Class SalesTests
 
 #Region "SA1"
 
-    <Fact> Public Sub QuotationIsSavedSearchedChangedCopiedAndDeleted()
+    <Fact> Public Sub QuotationIsSavedSearchedChangedRevisedAndDeleted()
         Dim F As New frm_SA_견적서관리
         Answering(AddressOf F.Show)
         Ctl(Of ComboBox)(F, "Cb거래처").Text = "견적상사"
@@ -110,7 +110,7 @@ Public Class SalesTests
         Answering(Sub() Click(F, "DB등록"))
         Assert.Equal("B현장", Rows("SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
 
-        Answering(Sub() Click(F, "복사생성"))
+        Answering(Sub() Click(F, "BT수정등록"))
         Dim REVISIONS As DataTable = Rows("SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
         Assert.Equal(New String() {"0", "1"}, REVISIONS.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
 

@@ -184,7 +184,7 @@ Partial Public Class frm_SA_견적서관리
         End If
     End Sub
 
-    Private Sub DB등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB등록.Click, BT수정등록.Click
+    Private Sub DB등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DB등록.Click
         If 견적서_저장(False) Then
             Dim 번호 As String = TB견적서번호.Text
             견적서검색()
@@ -193,9 +193,9 @@ Partial Public Class frm_SA_견적서관리
     End Sub
 
     ''' <summary>
-    ''' 같은 견적서번호의 다음 Revision 으로 복사
+    ''' REVISION등록: 입력칸의 견적서를 같은 견적서번호의 다음 Revision 으로 등록
     ''' </summary>
-    Private Sub 복사생성_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 복사생성.Click
+    Private Sub BT수정등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT수정등록.Click
         If TB견적서번호.Text = "" Then Exit Sub
         Dim CMD As New OleDbCommand("SELECT MAX([Revision]) FROM [견적서관리] WHERE [견적서번호] = ?", PROJECT_CNN)
         CMD.Parameters.AddWithValue("?", TB견적서번호.Text)
@@ -206,7 +206,18 @@ Partial Public Class frm_SA_견적서관리
         If 견적서_저장(True, False) Then
             TB견적서번호검색.Text = 번호
             견적서검색()
-            MsgBox(번호 & "-" & 새REV & " 으로 복사되었습니다.")
+            MsgBox(번호 & "-" & 새REV & " 으로 등록되었습니다.")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 복사생성: 입력칸의 견적서를 새 견적서번호로 등록
+    ''' </summary>
+    Private Sub 복사생성_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 복사생성.Click
+        If TB견적서번호.Text = "" Then Exit Sub
+        If 견적서_저장(True) Then
+            TB견적서번호검색.Text = TB견적서번호.Text
+            견적서검색()
         End If
     End Sub
 
