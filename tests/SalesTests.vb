@@ -126,11 +126,9 @@ Public Class SalesTests
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장1"
         ' The item lines as typed into the list grid.
         Dim G As DataGridView = Ctl(Of DataGridView)(F, "DataGridViewList")
-        Dim LINES As DataTable = G.DataSource
-        LINES.Rows.Clear()
+        Dim LINES As DataTable = CType(G.DataSource, DataTable).Clone
         LINES.Rows.Add("1", "SIROCCO-1", False, Nothing, 2.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1000000.0)
         LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
-        G.DataSource = Nothing
         G.DataSource = LINES
         Answering(Sub() Click(F, "BT신규등록"))
         Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
@@ -140,14 +138,17 @@ Public Class SalesTests
 
         Ctl(Of TextBox)(F, "TB주문서번호검색").Text = NO
         Click(F, "bt검색")
-        Assert.Equal(1, Ctl(Of DataGridView)(F, "DataGridView").RowCount)
+        Dim LIST As DataGridView = Ctl(Of DataGridView)(F, "DataGridView")
+        Assert.Equal(1, LIST.RowCount)
+        ' The order is picked in the list as a user clicks it.
+        LIST.CurrentCell = Nothing
+        LIST.CurrentCell = LIST(0, 0)
         Assert.Equal("2,500,000", Ctl(Of Label)(F, "주문서_합계").Text)
 
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장2"
         Answering(Sub() Click(F, "BT수정등록"))
         Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
-        ' Mono's grid can carry an empty new-row line into the save; the lines typed in and their sum stay.
-        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ? AND [품명] <> ''", NO).Rows.Count)
+        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
         Answering(Sub() Click(F, "BT주문서삭제"))

@@ -107,10 +107,10 @@ Partial Public Class frm_SA_주문서관리
         ' OLE DB parameters are matched by position to the single "?", not by name.
         LIST_Adapter.SelectCommand.Parameters.AddWithValue("?", TB주문서번호.Text)
         d_Adapter = LIST_Adapter
-        ' LIST_table is reused and must already exist. Clear removes the previous order's lines
-        ' before Fill, or they would stay in the list.
+        ' Each order's lines go into a fresh table, so the previous order's lines do not stay in
+        ' the list (Mono's grid does not follow a table that is refilled while it is bound).
+        LIST_table = New DataTable
         LIST_table.Locale = Globalization.CultureInfo.InvariantCulture
-        LIST_table.Clear()
         d_Adapter.Fill(LIST_table)
         DataGridViewList.DataSource = LIST_table
         DataGridViewList.Columns("수량").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

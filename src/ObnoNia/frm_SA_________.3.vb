@@ -110,10 +110,10 @@ Partial Public Class frm_SA_주문서_종합검색
 
         d_Adapter = New System.Data.OleDb.OleDbDataAdapter(sSql, GS_금성외부만적용.PROJECT_CNN)
         CType(d_Adapter, System.Data.OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("?", TB주문서번호.Text)
+        ' Fill adds rows to what the table already holds, so the previous order's items go into a
+        ' fresh table (Mono's grid does not follow a table that is refilled while it is bound).
+        LIST_table = New DataTable
         LIST_table.Locale = System.Globalization.CultureInfo.InvariantCulture
-        ' Fill adds rows to what the table already holds, so the previous order's items are
-        ' cleared first. LIST_table has to exist before this method runs.
-        LIST_table.Clear()
         d_Adapter.Fill(LIST_table)
 
         DataGridViewList.DataSource = LIST_table
