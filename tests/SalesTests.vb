@@ -276,6 +276,28 @@ Public Class SalesTests
         Assert.Equal("2401007-" & F.TB주문일련번호, F.주문번호(True))
     End Sub
 
+    <Fact> Public Sub OrderShowsItsShipmentsSalesAndTechnicalRequest()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [접수일], [요청납기], [주문취소]) VALUES ('2401009', 'ERP상사', 'F동', '홍길동', '20240105', '20240220', 0)")
+        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2401009', '20240210', 700000), ('2409999', '20240211', 1)")
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2401009', '20240215', 700000)")
+        Exec("INSERT INTO [__기술의뢰서_T] ([접수번호], [주문서번호]) VALUES ('T-001', '2401009')")
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB주문서번호검색.Text = "2401009"
+        Click(F, "bt검색")
+        Assert.Equal("기술의뢰서: T-001", F.기술의뢰서_LBL.Text)
+        F.출고확인ToolStripMenuItem.PerformClick()
+        Assert.Equal(700000.0, CDbl(F.GRID_출고.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("출고금액").Value))
+        F.매출확인ToolStripMenuItem.PerformClick()
+        Assert.Equal("20240215", F.GRID_매출.Rows(0).Cells("전표일자").Value)
+        Answering(Sub() Click(F, "기술의뢰서작성_BTN"))
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(X) TypeOf X Is frm_DE_기술의뢰서관리)
+        For Each X As Form In Application.OpenForms.Cast(Of Form).Where(Function(O) TypeOf O Is frm_DE_기술의뢰서관리).ToList
+            X.Close()
+        Next
+        F.Close()
+    End Sub
+
 #End Region
 
 #Region "SA2"
