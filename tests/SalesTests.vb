@@ -298,6 +298,28 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub OrdersWithAMalformedDateAndQuotationsWithoutACustomerAreRefused()
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB발주처.Text = "날짜상사"
+        Dim LINES As DataTable = CType(F.DataGridViewList.DataSource, DataTable).Clone
+        Dim LINE As DataRow = LINES.NewRow
+        LINE("NO") = "1" : LINE("품명") = "FAN" : LINE("수량") = 1 : LINE("단가") = 100 : LINE("납품예정") = "2403"
+        LINES.Rows.Add(LINE)
+        F.DataGridViewList.DataSource = LINES
+        Dim MESSAGES As List(Of String) = Answering(Sub() Click(F, "BT신규등록"))
+        Assert.Contains("납품예정를 정확히 입력바랍니다.", MESSAGES)
+        Assert.Equal(0, Rows("SELECT * FROM [주문서]").Rows.Count)
+        F.Close()
+
+        Dim Q As New frm_SA_견적서관리
+        Answering(AddressOf Q.Show)
+        Q.TB현장명.Text = "거래처 없는 현장"
+        Assert.Contains("거래처를 입력하세요.", Answering(Sub() Click(Q, "BT신규등록")))
+        Assert.Equal(0, Rows("SELECT * FROM [견적서관리]").Rows.Count)
+        Q.Close()
+    End Sub
+
 #End Region
 
 #Region "SA2"
