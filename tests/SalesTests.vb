@@ -14,23 +14,42 @@ Public Class SalesTests
         Return DirectCast(F.Controls.Find(NAME, True)(0), T)
     End Function
 
+    ''' <summary>
+    ''' Clicks a button as a user does: the tab pages it sits on are brought up first.
+    ''' </summary>
     Private Shared Sub Click(ByVal F As Control, ByVal NAME As String)
-        Ctl(Of Button)(F, NAME).PerformClick()
+        Dim B As Button = Ctl(Of Button)(F, NAME)
+        Dim C As Control = B
+        Do While C IsNot Nothing
+            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
+            C = C.Parent
+        Loop
+        Application.DoEvents()
+        B.PerformClick()
     End Sub
 
     ''' <summary>
-    ''' Answers every message box or dialog that opens while ACTION runs with REPLY, as a user does to go
-    ''' on, and returns their texts.
+    ''' Answers every message box that opens while ACTION runs with REPLY, as a user does to go on, and hands
+    ''' any other dialog to DIALOG (or closes it with REPLY); returns the messages.
     ''' </summary>
-    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes) As List(Of String)
+    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes, Optional ByVal DIALOG As Action(Of Form) = Nothing) As List(Of String)
         Dim TEXTS As New List(Of String)
+        Dim SEEN As New List(Of Form)
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
                                For Each BOX As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                   If Not BOX.Modal Then Continue For
+                                   If Not BOX.Modal Or SEEN.Contains(BOX) Then Continue For
                                    Dim MESSAGE = BOX.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                   TEXTS.Add(If(MESSAGE Is Nothing, BOX.Text, CStr(MESSAGE.GetValue(BOX))))
-                                   BOX.DialogResult = REPLY
+                                   If MESSAGE IsNot Nothing Then
+                                       TEXTS.Add(CStr(MESSAGE.GetValue(BOX)))
+                                       BOX.DialogResult = REPLY
+                                   ElseIf DIALOG IsNot Nothing Then
+                                       SEEN.Add(BOX)
+                                       DIALOG(BOX)
+                                   Else
+                                       TEXTS.Add(BOX.Text)
+                                       BOX.DialogResult = REPLY
+                                   End If
                                Next
                            End Sub
         T.Start()
@@ -69,7 +88,7 @@ Public Class SalesTests
 
 #Region "SA1"
 
-    <Fact> Public Sub QuotationIsSavedSearchedChangedCopiedAndDeleted()
+    <Fact> Public Sub QuotationIsSavedSearchedChangedRevisedAndDeleted()
         Dim F As New frm_SA_견적서관리
         Answering(AddressOf F.Show)
         Ctl(Of ComboBox)(F, "Cb거래처").Text = "견적상사"
@@ -91,7 +110,7 @@ Public Class SalesTests
         Answering(Sub() Click(F, "DB등록"))
         Assert.Equal("B현장", Rows("SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
 
-        Answering(Sub() Click(F, "복사생성"))
+        Answering(Sub() Click(F, "BT수정등록"))
         Dim REVISIONS As DataTable = Rows("SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
         Assert.Equal(New String() {"0", "1"}, REVISIONS.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
 
@@ -105,9 +124,12 @@ Public Class SalesTests
         Answering(AddressOf F.Show)
         Ctl(Of ComboBox)(F, "TB발주처").Text = "주문상사"
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장1"
-        Dim LINES As DataTable = Ctl(Of DataGridView)(F, "DataGridViewList").DataSource
+        ' The item lines as typed into the list grid.
+        Dim G As DataGridView = Ctl(Of DataGridView)(F, "DataGridViewList")
+        Dim LINES As DataTable = CType(G.DataSource, DataTable).Clone
         LINES.Rows.Add("1", "SIROCCO-1", False, Nothing, 2.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1000000.0)
         LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
+        G.DataSource = LINES
         Answering(Sub() Click(F, "BT신규등록"))
         Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
         Assert.Equal(1, ORDER.Rows.Count)
@@ -116,18 +138,420 @@ Public Class SalesTests
 
         Ctl(Of TextBox)(F, "TB주문서번호검색").Text = NO
         Click(F, "bt검색")
-        Assert.Equal(1, Ctl(Of DataGridView)(F, "DataGridView").RowCount)
+        Dim LIST As DataGridView = Ctl(Of DataGridView)(F, "DataGridView")
+        Assert.Equal(1, LIST.RowCount)
+        ' The order is picked in the list as a user clicks it.
+        LIST.CurrentCell = Nothing
+        LIST.CurrentCell = LIST(0, 0)
         Assert.Equal("2,500,000", Ctl(Of Label)(F, "주문서_합계").Text)
 
         Ctl(Of TextBox)(F, "TB현장명").Text = "현장2"
         Answering(Sub() Click(F, "BT수정등록"))
         Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
         Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
         Answering(Sub() Click(F, "BT주문서삭제"))
         Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
         Assert.Equal(0, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         F.Close()
+    End Sub
+
+    <Fact> Public Sub CustomerContactsConsultationAndWorkDiary()
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        Ctl(Of TextBox)(F, "TB거래처명").Text = "고객상사"
+        Ctl(Of TextBox)(F, "TB대표자").Text = "홍대표"
+        Answering(Sub() Click(F, "BT거래처저장"))
+        Assert.Equal("홍대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = ?", "고객상사").Rows(0)(0))
+        Assert.Equal("고객상사", Ctl(Of ComboBox)(F, "CB거래처_검색").Text)
+
+        ' A contact typed into the contact grid.
+        Dim G As DataGridView = Ctl(Of DataGridView)(F, "담당자Grid")
+        Dim CONTACTS As DataTable = G.DataSource
+        Dim ROW As DataRow = CONTACTS.NewRow
+        ROW("담당자명") = "김과장"
+        ROW("전화번호1") = "02-123-4567"
+        CONTACTS.Rows.Add(ROW)
+        G.DataSource = Nothing
+        G.DataSource = CONTACTS
+        Answering(Sub() Click(F, "BT거래처담당저장"))
+        Assert.Equal("02-123-4567", Rows("SELECT [전화번호1] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", "고객상사", "김과장").Rows(0)(0))
+
+        Ctl(Of ComboBox)(F, "거래처담당").Text = "김과장"
+        Ctl(Of TextBox)(F, "TB_상담내용").Text = "송풍기 견적 상담"
+        Ctl(Of CheckBox)(F, "TB_업무일지").Checked = True
+        Answering(Sub() Click(F, "BT상담일지_신규등록"))
+        Assert.Equal("송풍기 견적 상담", Rows("SELECT [상담내용] FROM [상담일지] WHERE [거래처] = ? AND [거래처담당] = ?", "고객상사", "김과장").Rows(0)(0))
+        Assert.Equal(1, Ctl(Of DataGridView)(F, "상담일지Grid").RowCount)
+
+        ' This week's work diary lists the consultation (document kind 10).
+        Answering(Sub() Click(F, "BT_업무일지_금주"))
+        Dim DIARY As DataGridView = Ctl(Of DataGridView)(F, "업무일지Grid")
+        Assert.Contains(DIARY.Rows.Cast(Of DataGridViewRow), Function(R) R.Cells("거래처").Value.ToString = "고객상사" And Val(R.Cells("문서구분").Value.ToString) = 10)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub ContactIsMovedToAnotherCustomer()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
+        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        F.CB거래처_검색.Text = "원거래처"
+        F.거래처_검색_DISP()
+        F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 0)
+        Answering(Sub() F.담당자복사ToolStripMenuItem.PerformClick(), DIALOG:=Sub(D As Form)
+                                                                            Dim COPY As frm_담당자복사 = D
+                                                                            COPY.Cb발주처_검색.Text = "새거래처"
+                                                                            Answering(AddressOf COPY.Button1.PerformClick)
+                                                                        End Sub)
+        Assert.Equal("010-1111-2222", Rows("SELECT [HP] FROM [담당자] WHERE [거래처명] = ? AND [퇴사] = 0", "새거래처").Rows(0)(0))
+        Assert.Equal(True, CBool(Rows("SELECT [퇴사] FROM [담당자] WHERE [거래처명] = ?", "원거래처").Rows(0)(0)))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub ZipCodeLookupFillsTheCustomerAddress()
+        Exec("INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        Answering(Sub() Click(F, "BT_ZIP_CODE"), DIALOG:=Sub(D As Form)
+                                                             Dim ZIP As frm_ZipSelect = D
+                                                             Ctl(Of TextBox)(ZIP, "TB_시군구").Text = "강남"
+                                                             ZIP.BT_SEARCH_.PerformClick()
+                                                             ZIP.DataGrid.CurrentCell = ZIP.DataGrid(0, 0)
+                                                             ZIP.BT_OK.PerformClick()
+                                                         End Sub)
+        Assert.Equal("06236", F.TB우편번호.Text)
+        Assert.StartsWith("서울특별시 강남구", F.TB주소.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CustomerNameChangesInEveryTable()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('옛상사')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
+        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        F.CB거래처_검색.Text = "옛상사"
+        F.거래처_검색_DISP()
+        Answering(Sub() Click(F, "BT거래처명칭변경"), DIALOG:=Sub(D As Form)
+                                                                 Dim RENAME As frm_SA_거래처명변경 = D
+                                                                 RENAME.TB_NEW.Text = "새상사"
+                                                                 Answering(AddressOf RENAME.BT_CHANGE.PerformClick)
+                                                             End Sub)
+        Assert.Equal(1, Rows("SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
+        Assert.Equal("새상사", Rows("SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", Rows("SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", F.CB거래처_검색.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CombinedOrderSearchShowsTheOrderAndItsSum()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기], [주문취소]) VALUES ('2401001', '검색상사', 'A동', '20240105', '20240220', 0), ('2401002', '다른상사', 'B동', '20240106', '20240221', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [주문취소]) VALUES ('2401001', '1', 'FAN-1', 3, 200000, 0), ('2401001', '2', 'FAN-2', 1, 150000, 0)")
+        Dim F As New frm_SA_주문서_종합검색
+        Answering(AddressOf F.Show)
+        F.Cb발주처_검색.Text = "검색상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Assert.Equal("2401001", F.TB주문서번호.Text)
+        Assert.Equal("750,000", F.주문서_합계.Text)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub OrderPickDialogReturnsTheChosenOrderLine()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [납품장소], [주문취소]) VALUES ('2401007', '선택상사', 'C동', '홍길동', '부산', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [출하일자]) VALUES ('2401007', '1', 'SIROCCO', 1, 100, '240301')")
+        Dim F As New frm_SA_주문서검색
+        F.GUBUN_CHK_FALSE()
+        F.Cb발주처_검색.Text = "선택상사"
+        Answering(Sub() F.Show())
+        F.GRID_리스트.CurrentCell = F.GRID_리스트(0, 0)
+        F.BT_OK.PerformClick()
+        Assert.True(F.SERA_OK)
+        Assert.Equal("2401007", F.TB주문서번호)
+        Assert.Equal("부산", F.TB납품처)
+        Assert.Equal("SIROCCO", F.제품명())
+        Assert.Equal("240301", F.출하일자())
+        Assert.Equal("2401007-" & F.TB주문일련번호, F.주문번호(True))
+    End Sub
+
+    <Fact> Public Sub OrderShowsItsShipmentsSalesAndTechnicalRequest()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [접수일], [요청납기], [주문취소]) VALUES ('2401009', 'ERP상사', 'F동', '홍길동', '20240105', '20240220', 0)")
+        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2401009', '20240210', 700000), ('2409999', '20240211', 1)")
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2401009', '20240215', 700000)")
+        Exec("INSERT INTO [__기술의뢰서_T] ([접수번호], [주문서번호]) VALUES ('T-001', '2401009')")
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB주문서번호검색.Text = "2401009"
+        Click(F, "bt검색")
+        Assert.Equal("기술의뢰서: T-001", F.기술의뢰서_LBL.Text)
+        F.출고확인ToolStripMenuItem.PerformClick()
+        Assert.Equal(700000.0, CDbl(F.GRID_출고.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("출고금액").Value))
+        F.매출확인ToolStripMenuItem.PerformClick()
+        Assert.Equal("20240215", F.GRID_매출.Rows(0).Cells("전표일자").Value)
+        Answering(Sub() Click(F, "기술의뢰서작성_BTN"))
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(X) TypeOf X Is frm_DE_기술의뢰서관리)
+        For Each X As Form In Application.OpenForms.Cast(Of Form).Where(Function(O) TypeOf O Is frm_DE_기술의뢰서관리).ToList
+            X.Close()
+        Next
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub OrdersWithAMalformedDateAndQuotationsWithoutACustomerAreRefused()
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB발주처.Text = "날짜상사"
+        Dim LINES As DataTable = CType(F.DataGridViewList.DataSource, DataTable).Clone
+        Dim LINE As DataRow = LINES.NewRow
+        LINE("NO") = "1" : LINE("품명") = "FAN" : LINE("수량") = 1 : LINE("단가") = 100 : LINE("납품예정") = "2403"
+        LINES.Rows.Add(LINE)
+        F.DataGridViewList.DataSource = LINES
+        Dim MESSAGES As List(Of String) = Answering(Sub() Click(F, "BT신규등록"))
+        Assert.Contains("납품예정를 정확히 입력바랍니다.", MESSAGES)
+        Assert.Equal(0, Rows("SELECT * FROM [주문서]").Rows.Count)
+        F.Close()
+
+        Dim Q As New frm_SA_견적서관리
+        Answering(AddressOf Q.Show)
+        Q.TB현장명.Text = "거래처 없는 현장"
+        Assert.Contains("거래처를 입력하세요.", Answering(Sub() Click(Q, "BT신규등록")))
+        Assert.Equal(0, Rows("SELECT * FROM [견적서관리]").Rows.Count)
+        Q.Close()
+    End Sub
+
+#End Region
+
+#Region "SA2"
+
+    <Fact> Public Sub CertifiedLetterIsSavedSearchedChangedAndDeleted()
+        Dim F As New frm_SA_내용증명
+        Answering(AddressOf F.Show)
+        F.TB거래처.Text = "미수상사"
+        F.TB담당자.Text = "박부장"
+        F.TB_발행일.Text = "20240301"
+        Answering(Sub() Click(F, "btADD"))
+        Dim NO As String = Rows("SELECT [등록번호] FROM [_내용증명_T] WHERE [거래처] = ?", "미수상사").Rows(0)(0)
+        Assert.Equal(Format(Now, "yyyyMM") & "001", NO)
+
+        F.Cb발주처_검색.Text = "미수"
+        Click(F, "bt검색")
+        Assert.Equal(1, F._내용증명_T.RowCount)
+        F.TB_비고.Text = "2차 발송"
+        Answering(Sub() Click(F, "BT_UPDATE"))
+        Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub GuaranteeBondIsSavedSearchedChangedAndDeleted()
+        Dim F As New frm_SA_보증증권관리
+        Answering(AddressOf F.Show)
+        F.TB_거래처.Text = "보증상사"
+        F.TB_주문서번호.Text = "2401001"
+        F.TB_보증종류.Text = "하자"
+        F.TB_계약금액.Text = "10000000"
+        F.TB_요율.Text = "0.5"
+        F.TB_보험료.Text = "50000"
+        Answering(Sub() Click(F, "btADD"))
+        Dim BOND As DataTable = Rows("SELECT [보증번호], [계약금액] FROM [_보증증권_T] WHERE [거래처] = ?", "보증상사")
+        Assert.Equal(10000000.0, CDbl(BOND.Rows(0)("계약금액")))
+
+        F.TB주문서번호검색.Text = "2401001"
+        Click(F, "bt검색")
+        Assert.Equal(1, F._보증증권_T.RowCount)
+        F.TB_보증종류.Text = "계약"
+        Answering(Sub() Click(F, "BT_UPDATE"))
+        Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub PersonalScheduleIsSavedSearchedAndDeleted()
+        Dim F As New frm_담당자별_일정등록
+        Answering(AddressOf F.Show)
+        F.CB거래처.Text = "일정상사"
+        F.CB담당자.Text = "홍길동"
+        F.TB날짜.Text = "20240315"
+        F.TB업무내용.Text = "현장 방문"
+        Answering(Sub() Click(F, "BT신규등록"))
+        Assert.Equal("현장 방문", Rows("SELECT [업무내용] FROM [담당자별_일정] WHERE [거래처] = ?", "일정상사").Rows(0)(0))
+
+        F.Cb거래처_검색.Text = "일정"
+        Click(F, "bt검색")
+        Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        F.DataGridView.CurrentCell = F.DataGridView(1, 0)
+        Answering(Sub() Click(F, "BTN_DELETE"))
+        Assert.Equal(0, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
+        Dim F As New frm_SA_영업활동계획
+        Answering(AddressOf F.Show)
+        F.거래처.Text = "활동상사"
+        F.담당자.Text = "홍길동"
+        F.목표.Text = "신규 수주"
+        Answering(Sub() Click(F, "BT신규등록"))
+        Dim NO As Object = Rows("SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
+        Assert.Equal(NO.ToString, F.DOC_NO.Text)
+
+        ' A step typed into the detail grid, saved with the plan.
+        Dim STEPS As DataTable = F.DataGridViewList.DataSource
+        STEPS.Rows.Add("20240401", "10:00", "제품 설명회", "")
+        F.DataGridViewList.DataSource = Nothing
+        F.DataGridViewList.DataSource = STEPS
+        Answering(Sub() Click(F, "DB등록"))
+        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub ContractAndSalesStatusSumsTheOrdersByMonth()
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
+             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0)")
+        Dim F As New frm_SA_계약매출현황
+        Answering(AddressOf F.Show)
+        F.CBYEAR.Text = "24"
+        Answering(Sub() Click(F, "Button2"))
+        Dim MONTHS = F.DataGridView.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToDictionary(Function(R) R.Cells("연월").Value.ToString, Function(R) R)
+        ' January: 200,000 plus 110,000 without VAT (100,000); the cancelled order counts nothing.
+        Assert.Equal(300000.0, CDbl(MONTHS("24-01").Cells("계약합계").Value), 3)
+        Assert.Equal(200000.0, CDbl(MONTHS("24-03").Cells("매출합계").Value), 3)
+        Assert.False(MONTHS.ContainsKey("24-02"))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub YearlySalesReportAddsTheMonthsOfEachCustomer()
+        Exec("INSERT INTO [_ERP_매출_T] ([CUST_NAME], [전표일자], [품명], [공급가액], [부가세]) VALUES " & _
+             "('매출상사', '20130110', 'FAN', 1000000, 100000), ('매출상사', '20130305', 'FAN', 500000, 50000), ('다른상사', '20130110', 'FAN', 700000, 70000)")
+        Exec("INSERT INTO [DZICUBE].[dbo].[STRADE] ([TR_CD], [TR_NM]) VALUES ('T1', '매출상사')")
+        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS] ([CLS_NB], [CLS_DT], [TR_CD]) VALUES ('C1', '20130110', 'T1')")
+        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
+        Dim F As New frm_SA_년매출종합보고서
+        Answering(AddressOf F.Show)
+        F.YEAR_COMBO.SelectedItem = "2013"
+        F.MM_S.SelectedItem = "01"
+        F.MM_E.SelectedItem = "01"
+        F.Cb거래처_검색.Text = "매출상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Dim YEAR As DataGridViewRow = F.DataGridView_년.Rows(0)
+        Assert.Equal("매출상사", YEAR.Cells("CUST_NAME").Value)
+        Assert.Equal(1500000.0, CDbl(YEAR.Cells("년매출").Value), 3)
+        Assert.Equal(1000000.0, CDbl(YEAR.Cells("1월").Value), 3)
+        Assert.Equal(500000.0, CDbl(YEAR.Cells("3월").Value), 3)
+        Assert.Equal(1100000.0, CDbl(F.DataGridView_월.Rows(0).Cells("합계").Value), 3)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub DeliveryRecordsListTheFansDelivered()
+        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
+        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('크기', '450', '', '4.5', '')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5')")
+        Dim F As New frm_SA_납품실적서
+        Answering(AddressOf F.Show)
+        F.TB작성시작일.Text = "2403"
+        F.TB작성종료일.Text = "2403"
+        Click(F, "BTN_QRY")
+        Answering(Sub() Click(F, "BT_검색"))
+        Dim LINE As DataGridViewRow = F.DataGridViewList.Rows(0)
+        Assert.Equal("시로코팬", LINE.Cells("제품명").Value)
+        Assert.Equal("4.5", LINE.Cells("크기").Value)
+        Assert.Equal(3.0, CDbl(LINE.Cells("수량").Value))
+        Assert.Equal(900000.0, CDbl(LINE.Cells("금액").Value))
+        Assert.Equal(900000.0, CDbl(F.DataGridViewSUM.Rows(0).Cells("금액").Value))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CustomerCodeRegistrationGivesTheCustomerItsErpCode()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('코드상사')")
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C100', '코드상사', '최대표')")
+        ' As an order sheet for a customer without an ERP code opens it.
+        Dim F As New _ObnoNia.frm_SA_거래처코드등록
+        F.거래처_명 = "(주)코드상사"
+        Answering(AddressOf F.Show)
+        Assert.Equal("코드상사", F.거래처입력.Text)
+        Answering(Sub() Click(F, "BT_등록"))
+        Assert.True(F.SAVE_OK)
+        Assert.Equal("C100", Rows("SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub ErpCustomerCheckCopiesTheErpDetails()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [사업자등록번호], [주소]) VALUES ('E200', '확인상사', '123-45-67890', '부산 해운대구')")
+        Dim F As New frm_SA_ERP_거래처확인
+        Answering(AddressOf F.Show)
+        F.거래처입력.Text = "확인"
+        Click(F, "BT_SEARCH")
+        F.ERP_거래처.Text = "확인"
+        Click(F, "ERP거래처검색")
+        F.DataGridView_CUST_T.Rows(0).Selected = True
+        Answering(Sub() Click(F, "BT_등록"))
+        Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
+        Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
+        Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CollectionIsAppliedToTheOrderAndItsReceipt()
+        Exec("INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
+        Exec("INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
+        Dim F As New frm_SA_수금관리
+        Answering(AddressOf F.Show)
+        F.Cb발주처_검색.Text = "수금상사"
+        Answering(Sub() Click(F, "bt검색"))
+        Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
+        Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
+
+        F.DataGridViewList.Rows(0).Cells("수금금액").Value = 600000
+        Answering(Sub() Click(F, "BT_수금확인"))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows("SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CollectionCalendarListsTheMonthsReceipts()
+        Dim DAY As String = Format(Today, "yyyyMM") & "15"
+        Exec("INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
+             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', '')", DAY)
+        Dim F As New frm_SA_수금달력_ERP
+        Answering(AddressOf F.Show)
+        Dim LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Single(LISTED)
+        Assert.Equal("달력상사", LISTED(0).Cells("거래처명").Value)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub MonthlyResultsCountTheQuotationsOfEachWriter()
+        Exec("INSERT INTO [tbl_member] ([mem_id], [mem_name]) VALUES ('u1', '홍길동'), ('u2', '김철수')")
+        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
+             "('2403001', '0', 'A상사', '20240305', '1,000,000', 0, 'u1'), ('2403002', '0', 'B상사', '20240310', '2,000,000', 1, 'u1'), " & _
+             "('2403003', '0', 'C상사', '20240312', '500,000', 0, 'u2'), ('2402001', '0', 'D상사', '20240228', '9,000,000', 1, 'u1')")
+        ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
+        Dim CULTURE As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Try
+            Dim F As New frm_SA_월간실적
+            Answering(AddressOf F.Show)
+            F.SDATE.Value = New Date(2024, 3, 1)
+            F.EDATE.Value = New Date(2024, 3, 31)
+            Answering(Sub() Click(F, "bt검색"))
+            Assert.Equal(3, F.DataGridView_견적리스트.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+            Dim WRITER As DataGridViewRow = F.DataGridView_담당자통계.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("작성자").Value.ToString = "홍길동")
+            Assert.Equal(2L, CLng(WRITER.Cells("작성건수").Value))
+            Assert.Equal(3000000L, CLng(WRITER.Cells("견적금액").Value))
+            Assert.Equal(1L, CLng(WRITER.Cells("수주건수").Value))
+            Assert.Equal(2000000L, CLng(WRITER.Cells("수주금액").Value))
+            F.Close()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = CULTURE
+        End Try
     End Sub
 
 #End Region
