@@ -101,6 +101,13 @@ Namespace System.Data.OleDb
             End If
             Sqlite = OpenFile(file, Catalog)
             _file = file
+            If b.ContainsKey("Initial Catalog") Then
+                ' The program reads and writes one table through the connections of several catalogs
+                ' (CNN, PROJECT_CNN, ...), so every catalog is attached: a table this one lacks is found there.
+                For Each other In Directory.GetDirectories(Path.Combine(AppFolder, "Database"))
+                    If Path.GetFileName(other).ToLowerInvariant() <> Catalog Then Attach(Path.GetFileName(other).ToLowerInvariant())
+                Next
+            End If
             _state = ConnectionState.Open
         End Sub
 
@@ -116,6 +123,11 @@ Namespace System.Data.OleDb
                 Directory.CreateDirectory(Path.GetDirectoryName(file))
                 con = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = file}.ConnectionString)
                 con.Open()
+                ' Readers of one connection don't block writers of another that reach the file attached.
+                Using wal = con.CreateCommand()
+                    wal.CommandText = "PRAGMA journal_mode=WAL"
+                    wal.ExecuteNonQuery()
+                End Using
                 If Not exists Then
                     Try
                         Dim scripts = Path.Combine(AppFolder, "Database", catalog)

@@ -22,3 +22,9 @@ CREATE TABLE IF NOT EXISTS [주문서] ([AT] REAL, [FAN_NO] REAL, [FanAsmName] T
 CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([AT] REAL, [HP] TEXT, [HZ] INTEGER, [P] REAL, [PAINT1] REAL, [PAINT2] REAL, [S] REAL, [V] REAL, [발주처] REAL, [방향] TEXT, [사양] REAL, [설계담당자] REAL, [수량] REAL, [시트생성] REAL, [옥내외] REAL, [온도] REAL, [임펠라] REAL, [자동생성_C] REAL, [자동생성_D] REAL, [작성일] REAL, [정압] REAL, [축] REAL, [케이싱] REAL, [풍량] REAL, [현장명] REAL);
 CREATE TABLE IF NOT EXISTS [견적서관리_자동검색_T] ([DWG] INTEGER, [SHEET] INTEGER);
 CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([REMARK] TEXT, [FULL_NAME] TEXT, [LOCAL_FILE] TEXT, [FILE_DIR] TEXT);
+-- Part MAIN (main window, fan selection, projects): the tables its jobs read and write, columns as the queries name them
+-- and typed as the fields they fill. A table another part creates too gets the columns it lacks from here.
+CREATE TABLE IF NOT EXISTS [_PrjInfo] ([FTP_PASSWORD] REAL, [FTP_USER] REAL);
+CREATE TABLE IF NOT EXISTS [정보목록] ([RPMMin] REAL, [SEARCHCOUNT] INTEGER, [양흡입x2] REAL, [전동기1대] REAL, [전동기2대] REAL, [양흡입] REAL);
+CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([발주서] REAL, [모터발주서] REAL);
+CREATE TABLE IF NOT EXISTS [_E_MESSAGE_USER_T] ([REVISION_NO] REAL, [MESSAGE] REAL, [DOC_NO] REAL, [USER_NAME] TEXT, [GUBUN] REAL, [MESSAGE_IDATE] REAL, [MESSAGE_TYPE] REAL, [USER_ID] TEXT, [MAKE_NAME] TEXT);
