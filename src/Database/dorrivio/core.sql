@@ -251,25 +251,3 @@ CREATE TABLE IF NOT EXISTS [주문서리스트] (
 );
 CREATE VIEW IF NOT EXISTS [주문서합계금액] AS
     SELECT [주문서번호], SUM([수량] * [단가]) AS [금액] FROM [주문서리스트] GROUP BY [주문서번호];
--- Catalog DORRIVIO_USER (PROJECT_CNN, CNN_IDC_USER): the tables that CORE's modules read and write.
--- Project tables of ModuleProject_Sql: one row per project (PrjNo) and user.
-CREATE TABLE IF NOT EXISTS [_PrjInfo] (
-    [PrjNo] INTEGER, [USER_ID] TEXT, [DWG_STD_FILE_NAME] TEXT, [DWG_WORK_FILE_NAME] TEXT,
-    [AUTO_DWG] INTEGER, [Customer] TEXT, [Customer_Disp] TEXT, [PrjName] TEXT, [Location] TEXT,
-    [SiteName] TEXT, [EquipNo] TEXT, [UserName] TEXT, [EquipName] TEXT, [Date] TEXT, [Qty] INTEGER,
-    [Qty_StandBy] INTEGER, [Prepared] TEXT, [Checked] TEXT, [Approved] TEXT, [Remark] TEXT,
-    [FAN_TYPE] TEXT, [Reference] TEXT
-);
-CREATE TABLE IF NOT EXISTS [제작도면] (
-    [도면번호] TEXT, [PRJNO] INTEGER, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT,
-    [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT,
-    [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [방진종류] TEXT,
-    [IP등급] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [방향] TEXT, [작성일] TEXT, [작성자] TEXT,
-    [REVISION] TEXT, [자동도면] INTEGER, [MOTOR_DIR] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT
-);
-
--- Purchase contacts, drawing approvals and notices (_J_DATA_DEFINE).
-CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] (
-    [거래처] TEXT, [담당자] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT
-);
-CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([견적서번호] TEXT, [REVISION] TEXT);

@@ -12,26 +12,3 @@ CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([주문서번호] TEXT,
 CREATE TABLE IF NOT EXISTS [NS_CURVE_T] ([NS_CURVE_TYPE] TEXT, [NS_MIN] REAL, [NS_MAX] REAL, [PSI] REAL, [EFF] REAL, [안전율] REAL);
 -- Standard drawings (frm_DE_표준도면등록, 표준도면관리)
 CREATE TABLE IF NOT EXISTS [FAN_STD_DWG_T] ([STD_DWG_NAME] TEXT, [STD_DWG_NAME_ZIP] TEXT, [송풍기] TEXT, [구동방식] TEXT, [제작방식] TEXT, [크기] TEXT, [재질] TEXT, [프레임] TEXT, [출구방향] TEXT, [전동기위치] TEXT, [방진재종류] TEXT, [FILE_DATE] TEXT, [UPDATE_DATE] TEXT);
--- NS design sheets (frm_DE_NS_DESIGN)
-CREATE TABLE IF NOT EXISTS [_NS_DESIGN_T] ([설계서번호] TEXT, [작성자] TEXT, [검토자] TEXT, [승인자] TEXT, [작성일자] TEXT, [수량] INTEGER DEFAULT 0, [거래처] TEXT, [현장명] TEXT, [장비번호] TEXT, [설치장소] TEXT, [용도] TEXT, [비고] TEXT, [FAN_TYPE] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [흡입구] TEXT, [토출구_가로] TEXT, [토출구_세로] TEXT, [회전수] TEXT, [안전율] REAL, [모터_POLE] TEXT, [모터_HZ] TEXT, [모터_VOLT] TEXT, [NS_CURVE_TYPE] TEXT, [NS_CURVE_TYPE_LIST] TEXT, [단면적] TEXT, [출구유속] TEXT, [동압] TEXT, [전압] TEXT, [수두] TEXT, [비속도] TEXT, [주속도] TEXT, [외경] TEXT, [이론동력] TEXT, [축동력] TEXT, [전동기출력] TEXT, [D7] TEXT, [D8] TEXT, [D9] TEXT, [D10] TEXT, [C11] TEXT, [D11] TEXT, [D12] TEXT, [I15] TEXT, [I16] TEXT, [G15] TEXT, [G17] TEXT, [G19] TEXT, [G22] TEXT, [G25] TEXT, [G28] TEXT, [I30] TEXT, [I36] TEXT, [G30] TEXT, [G32] TEXT, [G34] TEXT, [I37] TEXT, [G36] TEXT, [A38] TEXT, [KW] TEXT);
--- Load lists (frm_DE_LOAD_LIST)
-CREATE TABLE IF NOT EXISTS [__LOAD_LIST_MASTER_T] ([접수번호] TEXT, [작성자] TEXT, [작성일자] TEXT, [발주처] TEXT, [업체명] TEXT, [현장명] TEXT, [ORG_FILE_NAME] TEXT, [FILE_NAME] TEXT, [EXCELL_PROPERTY] TEXT);
--- Technical requests (frm_DE_기술의뢰서관리)
-CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [작성일자] TEXT, [요청일자] TEXT, [발주처] TEXT, [접수자] TEXT, [견적용] INTEGER DEFAULT 0, [승인용] INTEGER DEFAULT 0, [참고용] INTEGER DEFAULT 0, [승인접수] INTEGER DEFAULT 0, [업체명] TEXT, [현장명] TEXT, [고객명] TEXT, [고객연락처] TEXT, [고객이메일] TEXT, [고객명_원청] TEXT, [고객이메일_원청] TEXT, [고객연락처_원청] TEXT, [첨부서류] TEXT, [담당자] TEXT, [접수일자] TEXT, [처리완료일자] TEXT, [업무구분] TEXT, [구분] TEXT, [특기사항] TEXT, [도면번호] TEXT, [기타사항] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
--- Codes the standard drawing names are made of (frm_DE_표준도면등록 lists them): fan 3 letters, drive,
--- make, size 3 digits, material, frame 4, outlet 2 (fixed in the form), motor side, isolator, one a row.
-CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT, [참고4] TEXT, [참고5] TEXT, [참고6] TEXT);
-INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2])
-SELECT * FROM (SELECT '송풍기', 'SRC', '시로코', '', 'SIROCCO' UNION ALL SELECT '송풍기', 'TBO', '터보', '', 'TURBO'
- UNION ALL SELECT '구동방식', 'D', '직결', '직결', '' UNION ALL SELECT '구동방식', 'B', '벨트', '벨트', ''
- UNION ALL SELECT '제작방식', 'S', '편흡입', '편흡입', '' UNION ALL SELECT '제작방식', 'D', '양흡입', '양흡입', ''
- UNION ALL SELECT '크기', '020', '#2', '', '' UNION ALL SELECT '크기', '025', '#2.5', '', '' UNION ALL SELECT '크기', '030', '#3', '', ''
- UNION ALL SELECT '크기', '035', '#3.5', '', '' UNION ALL SELECT '크기', '040', '#4', '', ''
- UNION ALL SELECT '재질', 'S', 'SS400', '일반강', '' UNION ALL SELECT '재질', 'T', 'STS304', '스테인리스', ''
- UNION ALL SELECT '재질', 'A', 'AL', '알루미늄', '' UNION ALL SELECT '재질', 'G', 'GI', '아연도', ''
- UNION ALL SELECT '프레임', 'F100', '프레임 100', '', ''
- UNION ALL SELECT '전동기위치', 'L', '좌측', '좌측', '' UNION ALL SELECT '전동기위치', 'R', '우측', '우측', ''
- UNION ALL SELECT '방진재종류', '0', '없음', '', '' UNION ALL SELECT '방진재종류', '1', '방진고무', '', ''
- UNION ALL SELECT '방진재종류', '2', '스프링', '', '' UNION ALL SELECT '방진재종류', '3', '행거', '', ''
- UNION ALL SELECT '방진재종류', '4', '방진패드', '', '' UNION ALL SELECT '방진재종류', '5', '스프링마운트', '', '')
-WHERE NOT EXISTS (SELECT 1 FROM [ERPCODE] WHERE [코드그룹] = '방진재종류');

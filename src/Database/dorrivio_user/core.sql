@@ -1,3 +1,12 @@
+-- Catalog DORRIVIO_USER (PROJECT_CNN, CNN_IDC_USER): the tables that CORE's modules read and write.
+-- Project tables of ModuleProject_Sql: one row per project (PrjNo) and user.
+CREATE TABLE IF NOT EXISTS [_PrjInfo] (
+    [PrjNo] INTEGER, [USER_ID] TEXT, [DWG_STD_FILE_NAME] TEXT, [DWG_WORK_FILE_NAME] TEXT,
+    [AUTO_DWG] INTEGER, [Customer] TEXT, [Customer_Disp] TEXT, [PrjName] TEXT, [Location] TEXT,
+    [SiteName] TEXT, [EquipNo] TEXT, [UserName] TEXT, [EquipName] TEXT, [Date] TEXT, [Qty] INTEGER,
+    [Qty_StandBy] INTEGER, [Prepared] TEXT, [Checked] TEXT, [Approved] TEXT, [Remark] TEXT,
+    [FAN_TYPE] TEXT, [Reference] TEXT
+);
 
 CREATE TABLE IF NOT EXISTS [_BasicInfo] (
     [PrjNo] INTEGER, [USER_ID] TEXT, [Location] TEXT, [Capacity] REAL, [Temperature] REAL,
@@ -108,12 +117,25 @@ CREATE TABLE IF NOT EXISTS [자동생성도면] (
     [전동기용량] TEXT, [극수] TEXT, [POLE] TEXT, [프레임] TEXT, [출구방향] TEXT, [전동기위치] TEXT, [베어링종류] TEXT,
     [방진재종류] TEXT, [표준도면] TEXT, [표준도면폴더] TEXT, [저장폴더] TEXT, [표준도면명] TEXT, [작성자] TEXT
 );
+CREATE TABLE IF NOT EXISTS [제작도면] (
+    [도면번호] TEXT, [PRJNO] INTEGER, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT,
+    [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT,
+    [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [방진종류] TEXT,
+    [IP등급] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [방향] TEXT, [작성일] TEXT, [작성자] TEXT,
+    [REVISION] TEXT, [자동도면] INTEGER, [MOTOR_DIR] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT
+);
 CREATE TABLE IF NOT EXISTS [FAN_STD_DWG_DEMAND_T] (
     [STD_DWG_NAME] TEXT, [CREATE_DATE] TEXT, [DEMAND_CNT] INTEGER, [USER_ID] TEXT, [USER_NAME] TEXT
 );
 
 -- Pasted curve points (ModuleProject_Sql.PASTE_GRID_DATA).
 CREATE TABLE IF NOT EXISTS [SEARCH_TEMP] ([Non_Name] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL);
+
+-- Purchase contacts, drawing approvals and notices (_J_DATA_DEFINE).
+CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] (
+    [거래처] TEXT, [담당자] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT
+);
+CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([견적서번호] TEXT, [REVISION] TEXT);
 CREATE TABLE IF NOT EXISTS [_E_MESSAGE_T] (
     [DOC_NO] TEXT, [REVISION_NO] TEXT, [MAKE_NAME] TEXT, [USER_ID] TEXT, [USER_NAME] TEXT, [GUBUN] TEXT,
     [MESSAGE] TEXT, [MESSAGE_IDATE] TEXT, [MESSAGE_TYPE] INTEGER

@@ -8,6 +8,9 @@ CREATE TABLE IF NOT EXISTS [_QA_내부감사_결과_MASTER_T] ([년도] TEXT, [�
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_결과LIST_T] ([년도] TEXT, [감사결과번호] INTEGER, [SEQ_NO] INTEGER, [감사권고사항] TEXT, [완료예정일] TEXT, [완료일자] TEXT, [확인] INTEGER, [만족] INTEGER);
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_종합_T] ([감사번호] INTEGER, [년도] TEXT, [감사대상팀] TEXT, [감사일자] TEXT, [감사범위] TEXT, [감사팀] TEXT, [감사종류] TEXT, [감사결과] TEXT, [감사유효성] TEXT, [유효] TEXT,
   [배포처] TEXT, [작성자] TEXT, [작성일] TEXT, [검토자] TEXT, [검토일] TEXT, [승인자] TEXT, [승인일] TEXT);
+-- frm_QA_오류대장관리
+CREATE TABLE IF NOT EXISTS [_J_QA_ERROR_T] ([ERROR_NO] TEXT, [CREATE_DATE] TEXT, [ERROR_CUST] TEXT, [ERROR_DEPT] TEXT, [ERROR_ORDER] TEXT, [ERROR_TEXT] TEXT, [ERROR_CAUSE] TEXT,
+  [ERROR_RECOVERY] TEXT, [ERROR_MEASURES] TEXT, [ERROR_COST_MAN] REAL, [ERROR_COST_MATERIAL] REAL, [ERROR_FILE_NAME] TEXT);
 -- frm_QA_연구소과제관리
 CREATE TABLE IF NOT EXISTS [_QA_RND_T] ([관리번호] TEXT, [시작년도] TEXT, [완료년도] TEXT, [과제명] TEXT, [주관기관] TEXT, [진행현황] TEXT, [채택여부] TEXT, [진행율] TEXT, [현상태] TEXT, [완료여부] TEXT, [비고] TEXT);
 -- frm_QA_성적서출하대장
@@ -22,6 +25,9 @@ CREATE TABLE IF NOT EXISTS [_QA_시정조치_T] ([시정조치번호] TEXT, [부
   [적용_메뉴얼] INTEGER, [적용_절차서] INTEGER, [적용_규격] INTEGER, [적용_표준] INTEGER, [적용_시방서] INTEGER, [적용_기타] INTEGER, [지적내용] TEXT, [완료내용] TEXT, [작성일자] TEXT, [작성자] TEXT,
   [회신부서명] TEXT, [회신일자] TEXT, [확인일자] TEXT, [확인부서] TEXT, [승인일자] TEXT, [승인자] TEXT, [발행동기] TEXT, [확인결과] TEXT);
 CREATE TABLE IF NOT EXISTS [_QA_시정조치_권고사항_T] ([시정조치번호] TEXT, [SEQ_NO] INTEGER, [권고사항] TEXT, [담당자] TEXT, [권고일자] TEXT, [부서장] TEXT, [권고승인일자] TEXT);
+-- frm_QA_인증서관리대장
+CREATE TABLE IF NOT EXISTS [QA_LICENCE_T] ([IDX] INTEGER PRIMARY KEY AUTOINCREMENT, [LICENCE_TYPE] TEXT, [FanName] TEXT, [FanDName] TEXT, [SIZE] TEXT, [SPEC] TEXT, [LICENCE_NO] TEXT,
+  [LICENCE_DATE] TEXT, [LICENCE_END_DATE] TEXT, [CMM] TEXT, [LICENCE_RANGE] TEXT, [MMAQ] TEXT, [KW] TEXT, [EFF] TEXT, [LICENCE_PLAN] TEXT, [COST] TEXT, [PLAN_EXE] INTEGER, [UPLOAD] INTEGER, [FILE_NAME] TEXT);
 -- frm_QA_시험성적서_이력관리
 CREATE TABLE IF NOT EXISTS [_TestSheetInfo_History] ([출력일] TEXT, [출력자] TEXT, [화면이미지] TEXT, [출력이미지1] TEXT, [출력이미지2] TEXT, [출력이미지3] TEXT);
 -- frm_QA_시험성적서_실테스트 (Test_Project is also read by frm_CurveManager)
@@ -32,3 +38,6 @@ CREATE TABLE IF NOT EXISTS [Test_Project] ([Project_No] TEXT, [Project_00] TEXT,
 CREATE TABLE IF NOT EXISTS [Test_Fan_Data] ([Project_No] TEXT, [Seq_No] INTEGER,
   [Pressure_00] TEXT, [Pressure_01] TEXT, [Pressure_02] TEXT, [Pressure_03] TEXT, [Pressure_04] TEXT, [Pressure_05] TEXT, [Pressure_06] TEXT, [Pressure_07] TEXT, [Pressure_08] TEXT, [Pressure_09] TEXT, [Pressure_10] TEXT, [Pressure_11] TEXT, [Pressure_12] TEXT, [Pressure_13] TEXT, [Pressure_14] TEXT, [Pressure_15] TEXT, [Pressure_16] TEXT, [Pressure_17] TEXT, [Pressure_18] TEXT, [Pressure_19] TEXT, [Pressure_20] TEXT, [Pressure_21] TEXT, [Pressure_22] TEXT, [Pressure_23] TEXT, [Pressure_24] TEXT, [Pressure_25] TEXT, [Pressure_26] TEXT, [Pressure_27] TEXT, [Pressure_28] TEXT, [Pressure_29] TEXT, [Pressure_30] TEXT, [Pressure_31] TEXT, [Pressure_32] TEXT, [Pressure_33] TEXT, [Pressure_34] TEXT, [Pressure_35] TEXT, [Pressure_36] TEXT, [Pressure_37] TEXT, [Pressure_38] TEXT, [Pressure_39] TEXT, [Pressure_40] TEXT, [Pressure_41] TEXT, [Pressure_42] TEXT, [Pressure_43] TEXT, [Pressure_44] TEXT, [Pressure_45] TEXT, [Pressure_46] TEXT, [Pressure_47] TEXT, [Pressure_48] TEXT, [Pressure_49] TEXT, [Pressure_50] TEXT, [Pressure_51] TEXT, [Pressure_52] TEXT, [Pressure_53] TEXT, [Pressure_54] TEXT, [Pressure_55] TEXT);
 CREATE TABLE IF NOT EXISTS [Test_CURVE] ([Project_No] TEXT, [풍량] REAL, [정압] REAL, [전압] REAL, [축동력] REAL);
+-- read by the QA forms through PROJECT_CNN; other parts add their columns
+CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT, [mem_part] TEXT);
+CREATE TABLE IF NOT EXISTS [정보목록] ([Test_Tube] REAL);

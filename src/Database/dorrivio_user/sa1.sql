@@ -1,2 +1,1 @@
--- The customer names the lists show.
-CREATE VIEW IF NOT EXISTS [CUST_ALL_T] AS SELECT [거래처명] AS [거래처] FROM [CUST_T];
+CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
