@@ -8,6 +8,7 @@ Public Class MenuTests
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly ErrorBoxes As New List(Of String)
     Private Current As String = ""
+    Private ModalSeen As Boolean
 
     Public Sub New()
         UseFreshDatabase("menu")
@@ -26,6 +27,7 @@ Public Class MenuTests
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not F.Modal Then Continue For
+            ModalSeen = True
             Dim Text = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If Text IsNot Nothing AndAlso CStr(Text.GetValue(F)).Contains("에러") Then ErrorBoxes.Add(Current & ": " & CStr(Text.GetValue(F)))
             F.DialogResult = DialogResult.Cancel
@@ -51,14 +53,17 @@ Public Class MenuTests
         Main.Show()
         Application.DoEvents()
         Dim Outside() As String = {"도움말", "표준도면다운받기", "단위환산프로그램", "프린터설정", "자료실 다운받기"}
+        ' Branches that open no window: empty ones and the batch drawing runs.
+        Dim Silent() As String = {"고객 DB 업그레이드", "통계(구매자재)", "도면자동생성실행(개발)", "도면자동생성실행(개발)주문서"}
         Dim NoWindow As New List(Of String)
         For Each Item In Leaves(Main.MenuStrip1.Items)
             If Outside.Contains(Item.Text) Then Continue For
             Dim Before = Application.OpenForms.Count
             Current = Item.Text
+            ModalSeen = False
             Item.PerformClick()
             Application.DoEvents()
-            If Application.OpenForms.Count = Before Then NoWindow.Add(Item.Text)
+            If Application.OpenForms.Count = Before And Not ModalSeen And Not Silent.Contains(Item.Text) Then NoWindow.Add(Item.Text)
             For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                 If F IsNot Main Then F.Dispose()
             Next

@@ -53,7 +53,7 @@ Public Class OleDbTests
 
     <Fact> Public Sub ProjectSavedByUpdateProjectLoadsBack()
         AlvaVanUser = True
-        Execute("INSERT INTO CUST_ALL_T (거래처) VALUES (?)", CNN(), "한빛건설")
+        Execute("INSERT INTO CUST_T (거래처명) VALUES (?)", CNN(), "한빛건설")
         READ_CUSTOME_LIST()
         PROJECTINFO = New _ProjectInfo With {.Customer = "한빛건설", .PrjName = "본관 공조", .EquipNo = "AHU-1", .FAN_TYPE = "SIROCCO", .Qty = 2}
         ReDim RESULTINFO.정압입력(2)
