@@ -149,6 +149,9 @@ Public Class MainTests
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
         Main.BT_SAVE.PerformClick()
         Assert.Equal(1, ProjectCount())
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         ' Opened again from the project tree: a double click on the equipment.
         Main.lvModel.Items.Clear()
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
@@ -169,6 +172,22 @@ Public Class MainTests
         Main.BT_시스템분석.PerformClick()
         Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
         Assert.True(SystemPrintSTS)
+    End Sub
+
+    <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()
+        Dim Picker As New Timer With {.Interval = 200}
+        AddHandler Picker.Tick, Sub()
+                                    Dim F As frm_ExitDir = Application.OpenForms.OfType(Of frm_ExitDir).FirstOrDefault
+                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                                    Picker.Stop()
+                                    F.cmdCW90.PerformClick()
+                                    F.cmdOK.PerformClick()
+                                End Sub
+        Picker.Start()
+        Main.pbxExtDir.PerformClick()
+        Assert.Equal(Main.pbxExtDir.ImageIndex + 1, BASICINFO.ExitDirectionFig)
+        Assert.StartsWith(BASICINFO.ExitDirection & " - ", Main.lblExDirect.Text)
+        Assert.Contains("90", BASICINFO.ExitDirection)
     End Sub
 
 End Class

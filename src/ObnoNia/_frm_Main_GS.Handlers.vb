@@ -160,6 +160,16 @@ Partial Public Class _frm_Main_GS
     End Sub
 #End Region
 
+    ''' <summary>The exit direction, picked on the direction form (its button text and figure number).</summary>
+    Private Sub pbxExtDir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles pbxExtDir.Click
+        Dim F As New frm_ExitDir
+        If F.ShowDialog() <> DialogResult.OK Or F.FAN_Direct_No < 1 Then Exit Sub
+        BASICINFO.ExitDirection = F.FAN_Direct : BASICINFO.ExitDirectionFig = F.FAN_Direct_No
+        lblExDirect.Text = F.FAN_Direct & " - " & F.FAN_Direct_No : lblExDirect.Tag = F.FAN_Direct
+        pbxExtDir.Tag = F.FAN_Direct_No
+        pbxExtDir.ImageIndex = F.FAN_Direct_No - 1
+    End Sub
+
 #Region "모델선택"
     Private Sub lvModel_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lvModel.SelectedIndexChanged
         If lvModel.SelectedIndices.Count = 0 Or Loading_STS Then Exit Sub
