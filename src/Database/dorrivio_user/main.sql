@@ -1,9 +1,7 @@
 -- Part MAIN (main window, fan selection, projects): the tables its jobs read and write, columns as the queries name them
 -- and typed as the fields they fill. A table another part creates too gets the columns it lacks from here.
-CREATE TABLE IF NOT EXISTS [_PrjInfo] ([FTP_PASSWORD] REAL, [FTP_USER] REAL);
-CREATE TABLE IF NOT EXISTS [_ModelInfo] ([전동기1대일체형] REAL, [전동기1대분리형] REAL, [FRP] REAL, [양흡입x2] REAL);
 CREATE TABLE IF NOT EXISTS [권한코드발급] ([권한코드] TEXT);
-CREATE TABLE IF NOT EXISTS [정보목록] ([RPMMin] REAL, [SEARCHCOUNT] INTEGER, [양흡입x2] REAL, [전동기1대] REAL, [전동기2대] REAL, [양흡입] REAL);
+CREATE TABLE IF NOT EXISTS [정보목록] ([RPMMin] REAL, [SEARCHCOUNT] INTEGER);
 CREATE TABLE IF NOT EXISTS [_NoiseResult] ([N] REAL);
 CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([AT_MAX] REAL, [AT_MAX_VALUE] REAL, [CMM_INPUT] REAL, [CMM_UNIT] REAL, [DDL_DDH_] REAL, [DOBLE_CMM] REAL, [DOBLE_MMAQ] REAL, [DOUBLE_FAN] REAL, [EA] REAL, [FAN_SIZE] REAL, [FAN_모델] REAL, [HP] TEXT, [HP_UNIT] REAL, [HZ] INTEGER, [LINE_NO] REAL, [MMAQ_INPUT] REAL, [MMAQ_UNIT] REAL, [MOTOR_EDIT] REAL, [OUT_D] REAL, [OUT_E] REAL, [OUT_H_CNT] REAL, [OUT_W] REAL, [OUT_축간거리] REAL, [POLE] INTEGER, [PrjNo] TEXT, [REMARK] TEXT, [금액] REAL, [단가] TEXT, [도면번호] REAL, [도면생성결과] REAL, [모터] REAL, [모터크기] REAL, [모터타입] REAL, [자동검색_OK] REAL, [장비번호] REAL, [재질] REAL, [적용도면코드] TEXT, [토출] REAL, [표준도면코드] TEXT, [품명] REAL, [흡입형태] REAL);
 CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([발주서] REAL, [모터발주서] REAL);
