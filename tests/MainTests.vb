@@ -190,4 +190,16 @@ Public Class MainTests
         Assert.Contains("90", BASICINFO.ExitDirection)
     End Sub
 
+    <Fact> Public Sub HelpMarksTheRegionOfTheChosenTopic()
+        Run(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
+        Run(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
+        Dim Help As New frm_도움말
+        Help.Show()
+        Help.TreeView.SelectedNode = Help.TreeView.Nodes(0).Nodes(1)
+        Application.DoEvents()
+        Assert.Equal("정압입력", Help.SUBJECT.Text)
+        Assert.True(Help.POS_Panel.Visible)
+        Assert.Equal(CInt(120 * Help.PicturePannel.Height / 600), Help.POS_Panel.Top)
+    End Sub
+
 End Class
