@@ -202,4 +202,19 @@ Public Class MainTests
         Assert.Equal(CInt(120 * Help.PicturePannel.Height / 600), Help.POS_Panel.Top)
     End Sub
 
+    <Fact> Public Sub CasingSizeFollowsTheEnteredDimensions()
+        Run(CNN(), "INSERT INTO _분리형_기본자료_T (MODEL, FB, FLANGE, JANNEL_H, JANNEL_W) VALUES (4, 50, 100, 75, 75)")
+        _분리형_기초자료_LST = Nothing
+        Dim Size As New frm_외장_DWG_SIZE
+        Size.Show()
+        Size.E_TEXT.Text = "100" : Size.D_TEXT.Text = "50" : Size.CNT_TEXT.Text = "2"
+        Size.W_TEXT.Text = "1000"
+        ' A = W / 2 + 30, B = A - FLANGE / 2 - 30 - E - D - JANNEL_W, C = FLANGE + B + 2 JANNEL_W, H = (C - 2 JANNEL_W) / CNT
+        Assert.Equal("530", Size.A_TEXT.Text)
+        Assert.Equal("225", Size.B_TEXT.Text)
+        Assert.Equal("475", Size.C_TEXT.Text)
+        Assert.Equal("162.5", Size.H_TEXT.Text)
+        Assert.Equal("20", Size.GAP.Text)
+    End Sub
+
 End Class
