@@ -149,6 +149,9 @@ Public Class MainTests
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
         Main.BT_SAVE.PerformClick()
         Assert.Equal(1, ProjectCount())
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         ' Opened again from the project tree: a double click on the equipment.
         Main.lvModel.Items.Clear()
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
@@ -169,6 +172,49 @@ Public Class MainTests
         Main.BT_시스템분석.PerformClick()
         Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
         Assert.True(SystemPrintSTS)
+    End Sub
+
+    <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()
+        Dim Picker As New Timer With {.Interval = 200}
+        AddHandler Picker.Tick, Sub()
+                                    Dim F As frm_ExitDir = Application.OpenForms.OfType(Of frm_ExitDir).FirstOrDefault
+                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                                    Picker.Stop()
+                                    F.cmdCW90.PerformClick()
+                                    F.cmdOK.PerformClick()
+                                End Sub
+        Picker.Start()
+        Main.pbxExtDir.PerformClick()
+        Assert.Equal(Main.pbxExtDir.ImageIndex + 1, BASICINFO.ExitDirectionFig)
+        Assert.StartsWith(BASICINFO.ExitDirection & " - ", Main.lblExDirect.Text)
+        Assert.Contains("90", BASICINFO.ExitDirection)
+    End Sub
+
+    <Fact> Public Sub HelpMarksTheRegionOfTheChosenTopic()
+        Run(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
+        Run(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
+        Dim Help As New frm_도움말
+        Help.Show()
+        Help.TreeView.SelectedNode = Help.TreeView.Nodes(0).Nodes(1)
+        Application.DoEvents()
+        Assert.Equal("정압입력", Help.SUBJECT.Text)
+        Assert.True(Help.POS_Panel.Visible)
+        Assert.Equal(CInt(120 * Help.PicturePannel.Height / 600), Help.POS_Panel.Top)
+    End Sub
+
+    <Fact> Public Sub CasingSizeFollowsTheEnteredDimensions()
+        Run(CNN(), "INSERT INTO _분리형_기본자료_T (MODEL, FB, FLANGE, JANNEL_H, JANNEL_W) VALUES (4, 50, 100, 75, 75)")
+        _분리형_기초자료_LST = Nothing
+        Dim Size As New frm_외장_DWG_SIZE
+        Size.Show()
+        Size.E_TEXT.Text = "100" : Size.D_TEXT.Text = "50" : Size.CNT_TEXT.Text = "2"
+        Size.W_TEXT.Text = "1000"
+        ' A = W / 2 + 30, B = A - FLANGE / 2 - 30 - E - D - JANNEL_W, C = FLANGE + B + 2 JANNEL_W, H = (C - 2 JANNEL_W) / CNT
+        Assert.Equal("530", Size.A_TEXT.Text)
+        Assert.Equal("225", Size.B_TEXT.Text)
+        Assert.Equal("475", Size.C_TEXT.Text)
+        Assert.Equal("162.5", Size.H_TEXT.Text)
+        Assert.Equal("20", Size.GAP.Text)
     End Sub
 
 End Class
