@@ -17,11 +17,11 @@ Public Class CurveTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
-        ' Hidden, not disposed: Mono hangs disposing a form with a drop target (Frm_GoodSpec_Manager).
+        ' Disposing a grid clears its selection, and a form's handler may show a box then: still answered.
         For Each F As Form In Opened
-            F.Hide()
+            F.Dispose()
         Next
+        Answerer.Stop()
     End Sub
 
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
