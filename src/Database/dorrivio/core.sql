@@ -44,12 +44,8 @@ CREATE TABLE IF NOT EXISTS [CURVE_NON] (
     [FanType] INTEGER, [MODEL] REAL, [Non_Name] TEXT, [MODEL_SIZE] REAL, [풍량] REAL, [정압] REAL, [축동력] REAL
 );
 
-CREATE TABLE IF NOT EXISTS [CUST_ALL_T] (
-    [거래처] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [CUST_T] (
-    [거래처명] TEXT, [제품그룹] TEXT, [ERP_NO] TEXT
+    [IDX] INTEGER PRIMARY KEY AUTOINCREMENT, [거래처명] TEXT, [제품그룹] TEXT, [ERP_NO] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [ERPCODE] (
@@ -248,10 +244,10 @@ CREATE TABLE IF NOT EXISTS [불만유형] ([불만유형] TEXT);
 -- Orders, as Module_영업관리 reads them; 주문서합계금액 is each order's sum of its lines.
 CREATE TABLE IF NOT EXISTS [주문서] (
     [주문서번호] TEXT, [발주처] TEXT, [고객담당자] TEXT, [인수자] TEXT, [작성자] TEXT, [부가세] INTEGER,
-    [예상금액] TEXT, [주문취소] INTEGER
+    [예상금액] TEXT, [주문취소] BIT
 );
 CREATE TABLE IF NOT EXISTS [주문서리스트] (
-    [주문서번호] TEXT, [수량] REAL, [단가] REAL, [납기완료] INTEGER, [계산서일자] TEXT, [주문취소] INTEGER
+    [일련번호] INTEGER PRIMARY KEY AUTOINCREMENT, [주문서번호] TEXT, [수량] REAL, [단가] REAL, [납기완료] BIT, [계산서일자] TEXT, [주문취소] BIT
 );
 CREATE VIEW IF NOT EXISTS [주문서합계금액] AS
     SELECT [주문서번호], SUM([수량] * [단가]) AS [금액] FROM [주문서리스트] GROUP BY [주문서번호];

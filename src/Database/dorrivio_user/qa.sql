@@ -40,5 +40,4 @@ CREATE TABLE IF NOT EXISTS [Test_Fan_Data] ([Project_No] TEXT, [Seq_No] INTEGER,
 CREATE TABLE IF NOT EXISTS [Test_CURVE] ([Project_No] TEXT, [풍량] REAL, [정압] REAL, [전압] REAL, [축동력] REAL);
 -- read by the QA forms through PROJECT_CNN; other parts add their columns
 CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT, [mem_part] TEXT);
-CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT, [참고4] TEXT, [참고5] TEXT, [참고6] TEXT);
 CREATE TABLE IF NOT EXISTS [정보목록] ([Test_Tube] REAL);
