@@ -3,23 +3,10 @@
 ''' ModuleProject_Sql, and program queries that SQLite runs only once their T-SQL is rewritten,
 ''' each giving the rows SQL Server would.
 ''' </summary>
-<Collection("Database")>
 Public Class OleDbTests
-    Implements IDisposable
-
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "oledbtests-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        Dispose()
-    End Sub
-
-    ''' <summary>The program keeps its connections in module variables; fresh ones reach this folder.</summary>
-    Public Sub Dispose() Implements IDisposable.Dispose
-        MY_CON = Nothing
-        MY_CON_IDC = Nothing
-        MY_CON_IDC_USER = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("oledbtests")
     End Sub
 
     ' The tests name no System.Data.OleDb type: System.Data has one of each name as well as App.
