@@ -5,22 +5,19 @@
 Public Class DesignTests
     Implements IDisposable
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "de_" & Guid.NewGuid().ToString("N"))
     Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
     Public Sub New()
-        IO.Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        MY_CON = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("de")
         Answerer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            F.Close()
+        For Each F As Form In Opened
+            F.Dispose()
         Next
     End Sub
 
@@ -31,33 +28,41 @@ Public Class DesignTests
         Next
     End Sub
 
-    Private Shared Function Rows(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim Adapter As New OleDb.OleDbDataAdapter(SQL, Connection)
+    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
         For Each V As Object In Values
-            Adapter.SelectCommand.Parameters.AddWithValue("?", V)
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
         Next
+        Return CMD
+    End Function
+
+    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
         Dim T As New DataTable
-        Adapter.Fill(T)
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
         Return T
     End Function
 
-    Private Shared Sub Execute(ByVal Connection As OleDb.OleDbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Dim CMD As New OleDb.OleDbCommand(SQL, Connection)
-        For Each V As Object In Values
-            CMD.Parameters.AddWithValue("?", V)
-        Next
-        CMD.ExecuteNonQuery()
+    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
     End Sub
 
-    Private Shared Function Shown(Of T As Form)(ByVal F As T) As T
+    Private Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
         F.Show()
         Application.DoEvents()
         Return F
     End Function
 
-    <Fact> Public Sub DrawingRegisterFindsADrawingAndDeletesTheLastOne()
-        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '가나상사', 'SIROCCO')", 년월 & "0001")
-        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델]) VALUES (?, 0, '다라상사', 'TURBO')", 년월 & "0002")
+    <Fact> Public Sub DrawingRegisterFindsChangesAndDeletesDrawings()
+        ' As 신규등록 (ADD_DWG) writes them: every part drawing flag is set.
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "다라상사", "TURBO")
         Dim ChildWin = Shown(New frm_DE_도면관리)
         Assert.Equal(2, ChildWin.DataGridView.RowCount)
 
@@ -67,6 +72,11 @@ Public Class DesignTests
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         Assert.Equal(년월 & "0001", ChildWin.TB도면번호.Text)
         Assert.Equal("SIROCCO", ChildWin.TB모델.Text)
+        Assert.True(ChildWin.TB케이싱도면.Checked)
+
+        ChildWin.TB규격.Text = "#3"
+        ChildWin.BT수정등록.PerformClick()
+        Assert.Equal("#3", Rows(PROJECT_CNN(), "SELECT [규격] FROM [제작도면] WHERE [도면번호] = ?", 년월 & "0001").Rows(0)(0))
 
         ChildWin.BT도면삭제.PerformClick()
         Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")
@@ -87,6 +97,12 @@ Public Class DesignTests
         ChildWin.토출구_가로.Text = "500"
         ChildWin.토출구_세로.Text = "500"
         ChildWin.회전수.Text = "1750"
+        ChildWin.수량.Text = "1"
+        ChildWin.흡입구.Text = "450"
+        ChildWin.안전율.Text = "1.1"
+        ChildWin.모터_POLE.Text = "4"
+        ChildWin.모터_HZ.Text = "60"
+        ChildWin.모터_VOLT.Text = "380"
         ChildWin.BT출력.PerformClick()
         ' Ns = 1750 x sqrt(300 / 60) / Ht^0.75, far above 50: only the high curve fits.
         Assert.Equal("NS-HIGH", ChildWin.NS_CURVE_TYPE.Text)

@@ -14,6 +14,7 @@ Partial Public Class _frm_Main_GS
     Private Sub _frm_Main_GS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         M_Frm = Me
         DATA_LOAD = True
+        ReDim RESULTINFO.정압입력(2)
         RADIO = New RadioButton() {Radio0, Radio1, Radio2, Radio3}
         For Each R As RadioButton In RADIO
             AddHandler R.CheckedChanged, AddressOf Radio_CheckedChanged
@@ -45,6 +46,10 @@ Partial Public Class _frm_Main_GS
         If cbommAq.SelectedIndex < 0 Then cbommAq.SelectedIndex = 0
         BASICINFO.cboCMH = cboCMH.Text : BASICINFO.cbommAq = cbommAq.Text
         If tbTemp.Text = "" Then tbTemp.Text = "20"
+        ' The motor the search and the result start from: 60 Hz, three phase, four poles.
+        If cboMotorCycle.Text = "" Then cboMotorCycle.Text = "60"
+        If cboMotorPhase.Text = "" Then cboMotorPhase.Text = "3"
+        If cboMotorP.Text = "" Then cboMotorP.Text = "4"
         PROJECT_TREE()
         DATA_LOAD = False
         MainLoadOK = True
@@ -63,6 +68,7 @@ Partial Public Class _frm_Main_GS
             N2.Nodes.Add(New TreeNode(R("EquipNo").ToString) With {.Tag = "3@" & R("PrjNo").ToString})
         Loop
         R.Close()
+        BT_일괄출력.Enabled = TreeView.Nodes.Count > 0
     End Sub
 
     Private Function CHILD_NODE(ByVal NODES As TreeNodeCollection, ByVal TEXT As String, ByVal TAG As String) As TreeNode
@@ -103,6 +109,14 @@ Partial Public Class _frm_Main_GS
 #Region "검색조건"
     Private Sub tbCapacityH_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbCapacityH.TextChanged
         CAPACITY_CHANGE_CMH()
+    End Sub
+
+    ''' <summary>The pressures in the unit chosen, as mmAq for the search (BASICINFO.PressureDish/Suct), then a new search.</summary>
+    Private Sub tbPress_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles tbPressDish.TextChanged, tbPressSuct.TextChanged, cbommAq.SelectedIndexChanged
+        If DATA_LOAD Then Exit Sub
+        BASICINFO.cbommAq = cbommAq.Text
+        tbCapacitymmAq_DSP()
+        ReSearch(True)
     End Sub
 
     ''' <summary>Leaving the capacity box shows it in the unit chosen and the pressure in mmAq.</summary>
@@ -150,13 +164,21 @@ Partial Public Class _frm_Main_GS
     Private Sub lvModel_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lvModel.SelectedIndexChanged
         If lvModel.SelectedIndices.Count = 0 Or Loading_STS Then Exit Sub
         SelectedModelIndex = lvModel.SelectedIndices(0)
+        ' The result starts from the smallest standard motor (모터P) that covers the picked model's motor power.
+        LoadHPCombo()
+        For Each KW As Object In cboMotorkw.Items
+            If Val(KW) >= SearchData(SelectedModelIndex).모터KW Then cboMotorkw.SelectedItem = KW : Exit For
+        Next
         SelectModel(SelectedModelIndex)
-        BT_SAVE.Enabled = True
+        ' The command buttons (Tag "CMD": curve, data sheet, calculations, drawing, save) work on the picked model.
+        For Each C As Control In pnlCommands.Controls
+            If CStr(C.Tag) = "CMD" Then C.Enabled = True
+        Next
     End Sub
 
     ''' <summary>A double click on a model opens its curve.</summary>
     Private Sub lvModel_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lvModel.DoubleClick
-        cmdCurveGS.PerformClick()
+        cmdCurveGS_Click(sender, e)
     End Sub
 #End Region
 
@@ -244,17 +266,17 @@ Partial Public Class _frm_Main_GS
         F.Show()
     End Sub
 
-    ''' <summary>AHU outside noise: the octave bands of the selected model (SoundSet).</summary>
+    ''' <summary>AHU outside noise: the octave bands of the selected model (SoundSet), shown in the status bar.</summary>
     Private Sub cmdNoise_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdNoise.Click
         If SelectedModelIndex < 0 Then MsgBox("모델을 선택하여 주십시요") : Exit Sub
         ReDim SOUNDINFO.SOUND1(8)
         SoundSet()
         Dim BAND() As String = {"63Hz", "125Hz", "250Hz", "500Hz", "1KHz", "2KHz", "4KHz", "8KHz", "Total"}
-        Dim T As String = ""
+        Dim T As String = "AHU외부소음 [dB]"
         For I As Integer = 0 To 8
-            T &= BAND(I) & " : " & SOUNDINFO.SOUND1(I) & " dB" & vbCrLf
+            T &= "  " & BAND(I) & ":" & Format(SOUNDINFO.SOUND1(I), "0")
         Next
-        MsgBox(T, MsgBoxStyle.Information, "AHU외부소음")
+        ToolStripStatusLabel2.Text = T
     End Sub
 
     Private Sub cmdShaft_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdShaft.Click
@@ -293,7 +315,11 @@ Partial Public Class _frm_Main_GS
     ''' <summary>The project window: pick a saved project there and it opens here.</summary>
     Private Sub btnOpenPrj_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOpenPrj.Click
         Dim F As New frm_Project_Manager
-        If F.ShowDialog() = DialogResult.OK And ModuleProject_Sql.prjNo > 0 Then LoadProject()
+        F.ShowDialog()
+        If Val(F.SELECT_PRJ_NO) <= 0 Then Exit Sub
+        ModuleProject_Sql.prjNo = Val(F.SELECT_PRJ_NO)
+        LoadProject()
+        DisplayTitle()
     End Sub
 
     ''' <summary>Deletes the equipment selected in the project tree, with all its parts.</summary>
