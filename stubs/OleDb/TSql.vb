@@ -205,7 +205,7 @@ Namespace System.Data.OleDb
                     Continue While
                 ElseIf w = "DELETE" AndAlso i + 1 < items.Count AndAlso IsName(items(i + 1)) Then
                     items.Insert(i + 1, New Node With {.Pre = " ", .Text = "FROM"}) ' DELETE table -> DELETE FROM table
-                ElseIf IsGroup(items, i) AndAlso i > 0 AndAlso IsGroup(items, i - 1) AndAlso Word(items(i).Items(1)) = "SELECT" Then
+                ElseIf IsGroup(items, i) AndAlso i > 0 AndAlso IsGroup(items, i - 1) AndAlso items(i).Items.Count > 2 AndAlso Word(items(i).Items(1)) = "SELECT" Then
                     ' INSERT INTO t (columns) (SELECT ...) -> INSERT INTO t (columns) SELECT ...
                     Dim g = items(i).Items
                     items.RemoveAt(i)
