@@ -217,4 +217,13 @@ Public Class MainTests
         Assert.Equal("20", Size.GAP.Text)
     End Sub
 
+    <Fact> Public Sub AfterSalesComplaintIsRegistered()
+        Dim Service As New frm_AS
+        Service.Show()
+        Service.TB거래처.Text = "ACME" : Service.TB제품명.Text = "SR-500" : Service.TB현장명.Text = "Plant"
+        Service.TB고객불만내용.Text = "소음 과다"
+        Service.BT신규등록.PerformClick()
+        Assert.Equal("SR-500", Run(PROJECT_CNN(), "SELECT 제품명 FROM [고객불만처리] WHERE 거래처 = 'ACME'"))
+    End Sub
+
 End Class

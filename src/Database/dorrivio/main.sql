@@ -22,3 +22,4 @@ CREATE TABLE IF NOT EXISTS [주문서] ([FAN_NO] REAL, [FanAsmName] TEXT, [FanDN
 CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([HP] TEXT, [HZ] INTEGER, [PAINT1] REAL, [PAINT2] REAL, [발주처] REAL, [방향] TEXT, [사양] REAL, [설계담당자] REAL, [수량] REAL, [시트생성] REAL, [옥내외] REAL, [온도] REAL, [임펠라] REAL, [자동생성_C] REAL, [자동생성_D] REAL, [작성일] REAL, [정압] REAL, [축] REAL, [케이싱] REAL, [풍량] REAL, [현장명] REAL);
 CREATE TABLE IF NOT EXISTS [견적서관리_자동검색_T] ([DWG] INTEGER, [SHEET] INTEGER);
 CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([REMARK] TEXT, [FULL_NAME] TEXT, [LOCAL_FILE] TEXT, [FILE_DIR] TEXT);
+CREATE TABLE IF NOT EXISTS [고객불만처리] ([거래처담당자] TEXT, [주문번호] TEXT, [현장담당자] TEXT, [현장담당전화] TEXT, [처리예정일자] TEXT, [불만수량] TEXT, [고객불만내용] TEXT, [처리방안] TEXT, [처리내용] TEXT, [문제점발생요인] TEXT, [재발방지대책] TEXT);

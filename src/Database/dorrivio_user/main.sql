@@ -10,3 +10,4 @@ CREATE TABLE IF NOT EXISTS [_GET_DOC_NO] ([DOC_NO] REAL);
 CREATE TABLE IF NOT EXISTS [_ModelInfo_Search_T] ([RPM] INTEGER, [SEQ_NO] INTEGER, [Set정압] REAL, [prjNo] TEXT, [공기동력전압] REAL, [공기동력정압] REAL, [동압] REAL, [소음] REAL, [전압] REAL, [전압효율] REAL, [정압] REAL, [정압효율] REAL, [축동력] REAL, [풍량] REAL);
 CREATE TABLE IF NOT EXISTS [_ModelInfo_Curve_T] ([RPM] INTEGER, [SEQ_NO] INTEGER, [Set정압] REAL, [prjNo] TEXT, [공기동력전압] REAL, [공기동력정압] REAL, [동압] REAL, [소음] REAL, [전압] REAL, [전압효율] REAL, [정압] REAL, [정압효율] REAL, [축동력] REAL, [풍량] REAL);
 CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([REMARK] TEXT, [FULL_NAME] TEXT, [LOCAL_FILE] TEXT, [FILE_DIR] TEXT);
+CREATE TABLE IF NOT EXISTS [고객불만처리] ([거래처담당자] TEXT, [주문번호] TEXT, [현장담당자] TEXT, [현장담당전화] TEXT, [처리예정일자] TEXT, [불만수량] TEXT, [고객불만내용] TEXT, [처리방안] TEXT, [처리내용] TEXT, [문제점발생요인] TEXT, [재발방지대책] TEXT);
