@@ -14,7 +14,6 @@ CREATE TABLE IF NOT EXISTS [정보목록] (
 CREATE TABLE IF NOT EXISTS [CURVE] ([FANTYPE] INTEGER, [MODEL] REAL, [MODEL_SIZE] REAL, [풍량] REAL, [정압] REAL, [축동력] REAL);
 CREATE TABLE IF NOT EXISTS [SEARCH] ([FANTYPE] INTEGER, [MODEL] REAL, [풍량] REAL, [정압] REAL, [축동력] REAL);
 CREATE TABLE IF NOT EXISTS [CURVE_TEMP] ([Non_Name] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL);
-CREATE TABLE IF NOT EXISTS [SEARCH_TEMP] ([Non_Name] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL);
 CREATE TABLE IF NOT EXISTS [백업테이블] (
     [백업내용] TEXT, [날짜] TEXT, [테이블명] TEXT, [컴퓨터명] TEXT, [비고] TEXT,
     [필드01] TEXT, [필드02] TEXT, [필드03] REAL, [필드04] REAL, [필드05] REAL
@@ -25,14 +24,6 @@ CREATE TABLE IF NOT EXISTS [CURVE_IMSI] ([CURVE_NAME] TEXT, [FANNAME] TEXT, [RPM
 -- frm_TableEdit, frm_TableEdit_Old: the tables offered for editing ([NAME] the table, [TABLE_NAME] the name shown)
 CREATE TABLE IF NOT EXISTS [TABLE_T] ([NAME] TEXT, [TABLE_NAME] TEXT, [VIEW] INTEGER);
 INSERT INTO [TABLE_T] ([NAME], [TABLE_NAME], [VIEW]) VALUES ('정보목록', '정보목록', 1), ('FANInfo', 'FANInfo', 1), ('FAN', 'FAN', 1), ('QA_FEG_T', 'QA_FEG_T', 1);
--- frm_FanPartMaterial_Option lists its options here
-CREATE TABLE IF NOT EXISTS [FANOption] (
-    [OPTION_NO] TEXT, [OPTION_NAME] TEXT, [Damper_In] TEXT, [Damper_Out] TEXT, [Joint] TEXT, [Joint_Position] TEXT,
-    [Silencer] TEXT, [Filter] TEXT, [Packing] TEXT, [CasingSplit] TEXT, [Material_Casing] TEXT, [Material_Wheel] TEXT,
-    [Material_Boss] TEXT, [Material_Shaft] TEXT, [Material_BR_Base] TEXT, [Material_BR_Housing] TEXT, [Material_Flexible] TEXT,
-    [Material_IsolatorBase] TEXT, [Material_isolator] TEXT, [Material_IsolPart] TEXT, [Material_IsolMaker] TEXT,
-    [Material_IsolDelta1] TEXT, [Material_IsolDelta2] TEXT, [Faninfo_No] TEXT
-);
 -- AMCA test data (frm_QA_암카_TEST_Data) and what the catalogue forms read from it
 CREATE TABLE IF NOT EXISTS [AMCA_MASTER_T] (
     [AMCA_NO] TEXT, [MODEL] TEXT, [검사업체] TEXT, [검사일] TEXT, [FAN모델] TEXT, [시험규격_성능] TEXT, [시험형식_성능] TEXT,

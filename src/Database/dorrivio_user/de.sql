@@ -11,9 +11,6 @@ CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [REVISION
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_FILE_T] ([접수번호] TEXT, [REVISION] TEXT, [SEQ_NO] INTEGER DEFAULT 0, [FILE_NAME] TEXT);
 -- Automatic drawing requests of quotations (frm_DE_도면자동생성)
 CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([IDX] INTEGER DEFAULT 0, [견적서번호] TEXT, [Revision] TEXT, [자동생성] INTEGER DEFAULT 0, [SHEET] INTEGER DEFAULT 0, [DWG] INTEGER DEFAULT 0, [도면수량] INTEGER DEFAULT 0, [도면자동등록] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT);
--- Automatic drawings of orders (frm_DE_도면자동생성_주문서), read here joined with 주문서
-CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_MASTER_T] ([주문서번호] TEXT, [설계담당자] TEXT, [작성일] TEXT, [PAINT1] TEXT, [PAINT2] TEXT, [도면수량] INTEGER DEFAULT 0, [자동생성] INTEGER DEFAULT 0, [시트생성] INTEGER DEFAULT 0, [FAN_NO] INTEGER DEFAULT 0, [발주처] TEXT, [현장명] TEXT, [작성자] TEXT);
-CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([주문서번호] TEXT, [LINE_NO] INTEGER DEFAULT 0, [NO] TEXT, [품명] TEXT, [장비번호] TEXT, [도면번호] TEXT, [표준도면] TEXT, [적용도면] TEXT, [결과] TEXT, [방진코드] TEXT, [출구방향] TEXT, [모터방향] TEXT, [자동생성] INTEGER DEFAULT 0, [비고] TEXT, [FanName] TEXT, [FanDName] TEXT, [FanAsmName] TEXT, [FAN_NO] INTEGER DEFAULT 0, [작성자] TEXT);
 -- Standard drawings registered (frm_DE_표준도면등록)
 CREATE TABLE IF NOT EXISTS [표준도면등록이력] ([표준도면] TEXT, [송풍기] TEXT, [구동방식] TEXT, [제작방식] TEXT, [크기] TEXT, [재질] TEXT, [프레임] TEXT, [출구방향] TEXT, [전동기위치] TEXT, [방진재종류] TEXT, [표준도면폴더] TEXT, [표준도면명] TEXT, [작성자] TEXT);
 -- Drawings made by the automatic generation (frm_DE_표준도면관리)
