@@ -1,4 +1,3 @@
-Imports System.Net
 Namespace ObnoNia
 Public Module Mod_FtpNew
     ''' <summary>

@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Namespace ObnoNia
 ''' <summary>
 ''' 분류코드 트리와 속성, 자료를 한 화면에서 다룹니다. TABLES 는 "자료,분류코드,속성" 테이블 이름

@@ -1,4 +1,3 @@
-Imports System.Drawing.Drawing2D
 Namespace ObnoNia
 ''' <summary>
 ''' 서포트 포인트를 직선으로 잇는 곡선. CubicSpline 과 Mod_Spline 이 경로 만드는 법만 바꿉니다.

@@ -1,4 +1,3 @@
-Imports System.Net
 Namespace ObnoNia
 ''' <summary>
 ''' 업데이트와 도움말 화일 받기(WebClient). 서버와 계정은 부를 때의 FTPSITE, FTP_USER, FTP_PW 입니다.

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Globalization
 
 Namespace ObnoNia
 Partial Public Class frm_SA_견적서관리

@@ -6,12 +6,6 @@
 ' document's file, one line each, fields split by tabs. Documents.Open reads such a text back; a
 ' file it cannot read (a real .DWG) opens as an empty drawing. Nothing is drawn, and commands are
 ' recorded, not carried out.
-Imports System.Globalization
-Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.InteropServices
-Imports System.Text
-Imports Autodesk.AutoCAD.Interop.Common
 
 Namespace Autodesk.AutoCAD.Interop
 

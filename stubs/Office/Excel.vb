@@ -6,10 +6,6 @@
 ' A file it cannot read (a real .xls template) opens as an empty workbook whose sheets are made
 ' when the program first asks for them by name. Formatting, pictures and formulas are taken and
 ' not drawn or calculated.
-Imports System.Globalization
-Imports System.IO
-Imports System.Runtime.InteropServices
-Imports System.Text
 
 Namespace Microsoft.Office.Interop.Excel
 

@@ -1,9 +1,6 @@
 ' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite): the command, its parameters and
 ' OleDbType. The text is rewritten from T-SQL (see TSql.vb); ? binds the parameters by position, as
 ' OleDb does, whatever their names.
-Imports System.Collections.Generic
-Imports System.Data.Common
-Imports Mono.Data.Sqlite
 
 Namespace System.Data.OleDb
 

@@ -6,11 +6,6 @@
 ' ALTER TABLE ADD of a column that is there is passed over, so the parts that share a table each
 ' name their own columns. Data Source hosts are never dialled.
 ' All connections to one file share one SQLite connection.
-Imports System.Collections.Generic
-Imports System.Data.Common
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
 
 Namespace System.Data.OleDb
 

@@ -1,6 +1,5 @@
 ' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite): the data adapter and the command
 ' builder. Fill and Update are System.Data.Common's own, through OleDbCommand and OleDbDataReader.
-Imports System.Data.Common
 
 Namespace System.Data.OleDb
 

@@ -1,8 +1,5 @@
 ' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite): the reader hands on to SQLite's,
 ' finds columns by name without regard to case, and converts on the typed getters.
-Imports System.Data.Common
-Imports System.Globalization
-Imports Mono.Data.Sqlite
 
 Namespace System.Data.OleDb
 

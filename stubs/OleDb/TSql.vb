@@ -3,10 +3,6 @@
 ' queries use is rewritten: TOP n, CONVERT(type, x), [db].[dbo].[table] and dbo.table names,
 ' LEFT(...) and ISNULL(...), DELETE without FROM, INSERT ... (SELECT ...), ON [PRIMARY] after
 ' CREATE TABLE, N'..' literals and + between strings.
-Imports System.Collections.Generic
-Imports System.Globalization
-Imports System.Text
-Imports Mono.Data.Sqlite
 
 Namespace System.Data.OleDb
 
