@@ -33,6 +33,7 @@ Partial Public Class _frm_Main_GS
         _FAN_INFO_REC_INIT()
         FAN_FANInfo_ETC_REC_INIT()
         FAN_AIR_SELECT_REC_INIT()
+        축동력배율_READ()
         WATER_MARK = True
         Alvavan_User_WaterMark()
 
@@ -205,6 +206,8 @@ Partial Public Class _frm_Main_GS
     Private Sub cboMotorkw_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboMotorkw.SelectedIndexChanged
         RESULTINFO.MotorKW = cboMotorkw.Text
         RESULTINFO.MotorHP = HPSelect(1, cboMotorkw.Text, True)
+        ' The rated output that the data sheet prints and the curve marks.
+        RESULTINFO.축동력MAX = Val(cboMotorkw.Text)
         If SelectedModelIndex >= 0 Then SearchData(SelectedModelIndex).모터KW = Val(cboMotorkw.Text)
     End Sub
 #End Region
