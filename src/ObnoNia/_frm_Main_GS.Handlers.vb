@@ -343,15 +343,16 @@ Partial Public Class _frm_Main_GS
         PROJECT_TREE()
     End Sub
 
-    ''' <summary>The drawing of the selected model through AutoCAD, after the standard drawing check.</summary>
+    ''' <summary>The drawing of the selected model through AutoCAD.</summary>
     Private Sub BT_도면작성_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BT_도면작성.Click
         If SelectedModelIndex < 0 Then MsgBox("모델을 선택하여 주십시요") : Exit Sub
-        If Not 도면확인(False) Then MsgBox("도면을 작성할 수 없습니다." & vbCrLf & 도면확인_오류내용) : Exit Sub
+        ' The check names the standard drawing (and says what is missing); the drawing is then tried, as the automatic run does.
+        도면확인(False)
         If AutoCADObject_AUTO_DWG Is Nothing Then _ACAD_EXE_RUN(AutoCADObject_AUTO_DWG)
         If 도면작성_AUTO_DWG(CStr(ModuleProject_Sql.prjNo), False) Then
             MsgBox(tbDWGNAME.Text & vbCrLf & "도면작성이 완료되었습니다.")
         Else
-            MsgBox("도면작성에 실패하였습니다.")
+            MsgBox("도면작성에 실패하였습니다." & vbCrLf & 도면확인_오류내용)
         End If
     End Sub
 
