@@ -447,10 +447,13 @@ Partial Public Class _frm_Main_GS
         Return IO.File.Exists(FIG_NO) Or IO.File.Exists(FIG_NO & ".DWG")
     End Function
 
-    ''' <summary>Saves the drawing that AutoCAD holds under E_PATH; True when it was written.</summary>
+    ''' <summary>After the drawing is made from the standard drawing E_PATH: a picture (BMP) of the drawing AutoCAD holds, beside
+    ''' its file, and the drawing saved; True when both are done.</summary>
     Function 그림파일저장(ByVal E_PATH As String) As Boolean
         On Error GoTo 에러
-        AutoCADObject_AUTO_DWG.ActiveDocument.SaveAs(E_PATH)
+        Dim DOC As Object = AutoCADObject_AUTO_DWG.ActiveDocument
+        DOC.SendCommand("_BMPOUT" & vbCr & IO.Path.ChangeExtension(DOC.FullName, ".BMP") & vbCr & "ALL" & vbCr & vbCr)
+        DOC.Save()
         Return True
 에러:
         Return False
