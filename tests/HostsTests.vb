@@ -1,4 +1,3 @@
-Imports System.IO
 
 ''' <summary>
 ''' The jobs that hand their results to Excel and AutoCAD (the stand-ins in stubs/Office and
