@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 
 Namespace ObnoNia
 Partial Public Class _frm_Main_GS
