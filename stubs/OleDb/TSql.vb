@@ -2,7 +2,8 @@
 ' sends into SQLite, and registers the T-SQL functions that SQLite lacks. Only what the program's
 ' queries use is rewritten: TOP n, CONVERT(type, x), [db].[dbo].[table] and dbo.table names,
 ' LEFT(...) and ISNULL(...), DELETE without FROM, INSERT ... (SELECT ...), ON [PRIMARY] after
-' CREATE TABLE, N'..' literals and + between strings.
+' CREATE TABLE, N'..' literals, + between strings, and FROM fn(constants) (a table function of
+' the server, kept as a view of the same name).
 
 Namespace System.Data.OleDb
 
@@ -207,6 +208,10 @@ Namespace System.Data.OleDb
                     items.RemoveAt(i)
                     items.InsertRange(i, g.GetRange(1, g.Count - 2))
                     Continue While
+                ElseIf w = "FROM" AndAlso i + 2 < items.Count AndAlso IsName(items(i + 1)) AndAlso IsGroup(items, i + 2) AndAlso
+                        Word(items(i + 2).Items(1)) <> "SELECT" AndAlso Not items(i + 2).ToString().Contains("?") Then
+                    ' FROM fn(constants): a table function of the server, a view of the same name here
+                    items.RemoveAt(i + 2)
                 ElseIf w = "ON" AndAlso i + 1 < items.Count AndAlso Word(items(i + 1)) = "[PRIMARY]" Then
                     items.RemoveRange(i, 2)
                     Continue While

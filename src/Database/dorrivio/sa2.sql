@@ -36,3 +36,5 @@ CREATE TABLE IF NOT EXISTS [_CUST_T_E] ([CUST_CODE] TEXT PRIMARY KEY, [거래처
 CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT,
   [참고4] TEXT, [참고5] TEXT);
 CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT);
+-- The server's table function _GET_DOC_NO(n): the number the next sales activity plan gets.
+CREATE VIEW IF NOT EXISTS [_GET_DOC_NO] AS SELECT IFNULL(MAX([DOC_NO]), 0) + 1 AS [DOC_NO] FROM [__SALES_ACTION_T];
