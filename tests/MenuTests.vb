@@ -49,6 +49,10 @@ Public Class MenuTests
     End Function
 
     <Fact> Public Sub EveryMenuEntryOpensItsWindow()
+        ' The stock board opens on the third material group, so the groups are there as a user's data has them.
+        Dim CMD As Common.DbCommand = CNN().CreateCommand()
+        CMD.CommandText = "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('철물', 1), ('모터', 1), ('도장', 1)"
+        CMD.ExecuteNonQuery()
         Dim Main As New _frm_Main_GS
         Main.Show()
         Application.DoEvents()

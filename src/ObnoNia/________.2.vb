@@ -93,7 +93,7 @@ Public Class frm_DE_주간업무
         End If
         ' Changing the picker's value raises ValueChanged, which fills the date fields and the
         ' range label.
-        GIJUN_DATE.Text = S_DATE
+        GIJUN_DATE.Value = S_DATE
     End Sub
 
     Private Sub GIJUN_DATE_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GIJUN_DATE.ValueChanged
