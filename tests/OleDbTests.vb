@@ -43,6 +43,8 @@ Public Class OleDbTests
         Execute("INSERT INTO CUST_T (거래처명) VALUES (?)", CNN(), "한빛건설")
         READ_CUSTOME_LIST()
         PROJECTINFO = New _ProjectInfo With {.Customer = "한빛건설", .PrjName = "본관 공조", .EquipNo = "AHU-1", .FAN_TYPE = "SIROCCO", .Qty = 2}
+        RESULTINFO = New _ResultInfo
+        USER_INFO = Nothing
         ReDim RESULTINFO.정압입력(2)
         TestSheet = New _TestSheetInfo With {.Save = True, .Test_Temp = "20", .Test_RPM0 = 1450, .Test_VOLT0 = 380.5, .FanSerial = "S-0001"}
 
