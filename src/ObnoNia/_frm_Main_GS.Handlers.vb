@@ -301,6 +301,10 @@ Partial Public Class _frm_Main_GS
     Private Sub cmdDust_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDust.Click
         If SelectedModelIndex < 0 Then MsgBox("모델을 선택하여 주십시요") : Exit Sub
         Dim F As New frm_MA_방진계산서
+        ' The sheet starts from the isolator chosen here.
+        F.EnterpriseName = cbo_Maker.Text
+        F.Model = cbo_Model.Text
+        F.변위량 = cbo_Delta1.Text
         F.Show()
     End Sub
 
