@@ -388,6 +388,22 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub ScheduleTitleGivesThisMonthsAndThisYearsContractsAndSales()
+        Dim YYMM As String = Format(Now, "yyMM")
+        Exec("INSERT INTO [주문서] ([주문서번호], [접수일], [부가세], [주문취소]) VALUES (?, ?, 0, 0), (?, ?, 0, 0)", YYMM & "001", Format(Now, "yyyyMM") & "01", YYMM & "002", Format(Now, "yyyyMM") & "02")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES (?, 2, 500000, 1, ?, 0), (?, 1, 300000, 0, NULL, 0)", YYMM & "001", YYMM & "10", YYMM & "002")
+        Dim F As New frm_담당자별_일정등록
+        Answering(AddressOf F.Show)
+        Assert.Equal("담당자별 일정관리 => 계약(1,300,000/1,300,000) 매출(1,000,000/1,000,000) 미납300,000(월/년누계)", F.Text)
+        F.Close()
+
+        ' The same figures from the ERP, through the server's table function of the year.
+        Exec("INSERT INTO [_ERP_매출_T] ([전표일자], [공급가액]) VALUES (?, 800000), ('19990101', 5)", Format(Now, "yyyyMM") & "05")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [수금액]) VALUES (?, 300000)", Format(Now, "yyyy") & "0000")
+        Exec("INSERT INTO [_ERP_출고_T] ([출고일], [출고금액]) VALUES (?, 700000)", Format(Now, "yyyyMM") & "06")
+        Assert.Equal("계약(1,300,000/1,300,000)  매출(800,000/800,000) 출고(700,000/700,000) 수금(/300,000) (월/년누계)", 계약매출_SUM(0, "00", True))
+    End Sub
+
     <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
         Dim F As New frm_SA_영업활동계획
         Answering(AddressOf F.Show)
@@ -533,6 +549,13 @@ Public Class SalesTests
         Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
              "('2403001', '0', 'A상사', '20240305', '1,000,000', 0, 'u1'), ('2403002', '0', 'B상사', '20240310', '2,000,000', 1, 'u1'), " & _
              "('2403003', '0', 'C상사', '20240312', '500,000', 0, 'u2'), ('2402001', '0', 'D상사', '20240228', '9,000,000', 1, 'u1')")
+        ' Contracts, sales, collections and deliveries of March and one contract of February, for the server's table function.
+        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹], [영업담당], [ERP_NO]) VALUES ('A상사', '공조', '홍길동', 'E1')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [작성자], [접수일], [부가세], [주문취소]) VALUES ('2403001', 'A상사', '홍길동', '20240305', 0, 0), ('2402009', 'A상사', '홍길동', '20240228', 0, 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [주문취소]) VALUES ('2403001', 2, 500000, 0), ('2402009', 1, 999, 0)")
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2403001', '20240320', 800000)")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [CUST_CODE], [수금액]) VALUES ('20240325', 'E1', 300000)")
+        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2403001', '20240318', 700000)")
         ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
         Dim CULTURE As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
@@ -548,6 +571,11 @@ Public Class SalesTests
             Assert.Equal(3000000L, CLng(WRITER.Cells("견적금액").Value))
             Assert.Equal(1L, CLng(WRITER.Cells("수주건수").Value))
             Assert.Equal(2000000L, CLng(WRITER.Cells("수주금액").Value))
+            For Each TOTALS As DataGridViewRow In {F.DataGridView_주문_담당자통계.Rows(0), F.DataGridView_주문_업종구분통계.Rows(0)}
+                Assert.Equal({"1000000", "800000", "300000", "700000"}, {"계약금액", "매출금액", "수금액", "출고금액"}.Select(Function(C) CLng(TOTALS.Cells(C).Value).ToString))
+            Next
+            Assert.Equal("홍길동", F.DataGridView_주문_담당자통계.Rows(0).Cells("담당자").Value)
+            Assert.Equal("공조", F.DataGridView_주문_업종구분통계.Rows(0).Cells("업종").Value)
             F.Close()
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = CULTURE

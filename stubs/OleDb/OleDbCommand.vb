@@ -74,17 +74,28 @@ Namespace System.Data.OleDb
                 Throw New InvalidOperationException("ExecuteReader requires an open connection.")
             End If
             Dim others As New HashSet(Of String)
-            Dim sql = TSql.Rewrite(CommandText, _connection.Catalog, others)
+            Dim args As New List(Of String), taken As New List(Of Integer)
+            Dim sql = TSql.Rewrite(CommandText, _connection.Catalog, others, args, taken)
             For Each other In others
                 _connection.Attach(other)
             Next
             Dim cmd As New SqliteCommand(sql, _connection.Sqlite)
-            For Each p As OleDbParameter In _parameters
-                Dim v = p.Value
+            Dim argCmd = If(args.Count > 0, New SqliteCommand("SELECT " & String.Join(",", args), _connection.Sqlite), Nothing)
+            For k = 0 To _parameters.Count - 1
+                Dim v = _parameters(k).Value
                 If v Is Nothing Then v = DBNull.Value
                 If TypeOf v Is Single OrElse TypeOf v Is Decimal Then v = Convert.ToDouble(v) ' SQLite would bind a Decimal as text
-                cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+                Dim target = If(taken.Contains(k), argCmd, cmd)
+                target.Parameters.Add(New SqliteParameter With {.Value = v})
             Next
+            If argCmd IsNot Nothing Then
+                ' A table function's arguments, held for TSQL_ARG while this statement runs
+                Using r = argCmd.ExecuteReader()
+                    r.Read()
+                    TSql.Args = Enumerable.Range(0, r.FieldCount).Select(Function(k) r.GetValue(k)).ToArray()
+                End Using
+                argCmd.Dispose()
+            End If
             Return cmd
         End Function
 

@@ -2,8 +2,8 @@
 ' sends into SQLite, and registers the T-SQL functions that SQLite lacks. Only what the program's
 ' queries use is rewritten: TOP n, CONVERT(type, x), [db].[dbo].[table] and dbo.table names,
 ' LEFT(...) and ISNULL(...), DELETE without FROM, INSERT ... (SELECT ...), ON [PRIMARY] after
-' CREATE TABLE, N'..' literals, + between strings, and FROM fn(constants) (a table function of
-' the server, kept as a view of the same name).
+' CREATE TABLE, N'..' literals, + between strings, and FROM fn(arguments) (a table function of
+' the server, kept as a view of the same name that reads the arguments as TSQL_ARG(1), TSQL_ARG(2), ...).
 
 Namespace System.Data.OleDb
 
@@ -33,12 +33,38 @@ Namespace System.Data.OleDb
 
         ''' <summary>
         ''' Rewrites one command's text. catalog is the connection's own catalog (lower case); every other
-        ''' catalog that a three-part name reaches is added to others, to be attached.
+        ''' catalog that a three-part name reaches is added to others, to be attached. The arguments of a
+        ''' table function go to args, and the positions of the ? among them to taken.
         ''' </summary>
-        Public Shared Function Rewrite(sql As String, catalog As String, others As HashSet(Of String)) As String
+        Public Shared Function Rewrite(sql As String, catalog As String, others As HashSet(Of String), args As List(Of String), taken As List(Of Integer)) As String
             Dim root As New Node With {.Items = Parse(sql)}
-            Transform(root.Items, False, catalog, others)
+            Dim marks = Leaves(root.Items).Where(Function(n) n.Text = "?").ToList()
+            Dim calls As New List(Of Node)
+            Transform(root.Items, False, catalog, others, calls)
+            For Each c In calls.Where(Function(g) g.Items.Count > 2)
+                Dim arg As New StringBuilder
+                For k = 1 To c.Items.Count - 1
+                    If k < c.Items.Count - 1 AndAlso c.Items(k).Text <> "," Then arg.Append(c.Items(k).ToString()) : Continue For
+                    args.Add(arg.ToString())
+                    arg.Clear()
+                Next
+                taken.AddRange(Leaves(c.Items).Where(Function(n) n.Text = "?").Select(Function(n) marks.IndexOf(n)))
+            Next
             Return root.ToString()
+        End Function
+
+        Public Shared Args As Object() = {}
+
+        Private Shared Iterator Function Leaves(items As List(Of Node)) As IEnumerable(Of Node)
+            For Each n In items
+                If n.Items Is Nothing Then
+                    Yield n
+                Else
+                    For Each m In Leaves(n.Items)
+                        Yield m
+                    Next
+                End If
+            Next
         End Function
 
         ''' <summary>The statements of a script, split at the semicolons outside literals and parentheses.</summary>
@@ -148,9 +174,9 @@ Namespace System.Data.OleDb
             Return i < items.Count AndAlso items(i).Items IsNot Nothing AndAlso items(i).Items(0).Text = "("
         End Function
 
-        Private Shared Sub Transform(items As List(Of Node), inParens As Boolean, catalog As String, others As HashSet(Of String))
+        Private Shared Sub Transform(items As List(Of Node), inParens As Boolean, catalog As String, others As HashSet(Of String), calls As List(Of Node))
             For Each n In items
-                If n.Items IsNot Nothing Then Transform(n.Items, n.Items(0).Text = "(", catalog, others)
+                If n.Items IsNot Nothing Then Transform(n.Items, n.Items(0).Text = "(", catalog, others, calls)
             Next
             Dim i = 0
             While i < items.Count
@@ -208,10 +234,11 @@ Namespace System.Data.OleDb
                     items.RemoveAt(i)
                     items.InsertRange(i, g.GetRange(1, g.Count - 2))
                     Continue While
-                ElseIf w = "FROM" AndAlso i + 2 < items.Count AndAlso IsName(items(i + 1)) AndAlso IsGroup(items, i + 2) AndAlso
-                        Word(items(i + 2).Items(1)) <> "SELECT" AndAlso Not items(i + 2).ToString().Contains("?") Then
-                    ' FROM fn(constants): a table function of the server, a view of the same name here
-                    items.RemoveAt(i + 2)
+                ElseIf IsGroup(items, i) AndAlso i > 1 AndAlso IsName(items(i - 1)) AndAlso Word(items(i - 2)) = "FROM" AndAlso Word(items(i).Items(1)) <> "SELECT" Then
+                    ' FROM fn(arguments): a table function of the server, a view of the same name here
+                    calls.Add(items(i))
+                    items.RemoveAt(i)
+                    Continue While
                 ElseIf w = "ON" AndAlso i + 1 < items.Count AndAlso Word(items(i + 1)) = "[PRIMARY]" Then
                     items.RemoveRange(i, 2)
                     Continue While
@@ -303,7 +330,7 @@ Namespace System.Data.OleDb
         ''' <summary>Registers the T-SQL functions once, before the first connection opens.</summary>
         Public Shared Sub RegisterFunctions()
             For Each t In {GetType(TSqlPlus), GetType(TSqlLeft), GetType(TSqlLen), GetType(TSqlIsNull), GetType(TSqlStr1),
-                           GetType(TSqlStr2), GetType(TSqlStr3), GetType(TSqlIsNumeric)}
+                           GetType(TSqlStr2), GetType(TSqlStr3), GetType(TSqlIsNumeric), GetType(TSqlArg)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
@@ -399,6 +426,15 @@ Namespace System.Data.OleDb
         Public Overrides Function Invoke(args As Object()) As Object
             Dim d As Double
             Return If(TSql.ToNumber(args(0), d), 1L, 0L)
+        End Function
+    End Class
+
+    ''' <summary>TSQL_ARG(n): the n-th argument (from 1) of the table function that the statement calls.</summary>
+    <SqliteFunction(Name:="TSQL_ARG", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class TSqlArg
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(args As Object()) As Object
+            Return TSql.Args(Convert.ToInt32(args(0)) - 1)
         End Function
     End Class
 

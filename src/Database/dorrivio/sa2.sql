@@ -38,3 +38,22 @@ CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드�
 CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT);
 -- The server's table function _GET_DOC_NO(n): the number the next sales activity plan gets.
 CREATE VIEW IF NOT EXISTS [_GET_DOC_NO] AS SELECT IFNULL(MAX([DOC_NO]), 0) + 1 AS [DOC_NO] FROM [__SALES_ACTION_T];
+-- Each contract (an order as received, its lines without VAT), sale, collection and delivery by its date (yyyyMMdd),
+-- with the person in charge and the customer's trade; the server's table functions below read them.
+CREATE VIEW IF NOT EXISTS [_SALES_SUM_ROWS] AS
+SELECT a.[접수일] AS [일자], a.[작성자] AS [담당자], (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [거래처명] = a.[발주처]) AS [업종구분],
+  (SELECT SUM([수량] * [단가] / (CASE WHEN a.[부가세] = 1 THEN 1.1 ELSE 1 END)) FROM [주문서리스트] WHERE [주문서번호] = a.[주문서번호] AND [주문취소] = 0) AS [계약금액],
+  0 AS [매출금액], 0 AS [수금액], 0 AS [출고금액] FROM [주문서] AS a WHERE a.[주문취소] = 0
+UNION ALL SELECT s.[전표일자], o.[작성자], (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [거래처명] = o.[발주처]), 0, s.[공급가액], 0, 0
+  FROM [_ERP_매출_T] AS s LEFT JOIN [주문서] AS o ON o.[주문서번호] = s.[주문서번호]
+UNION ALL SELECT r.[수금일], (SELECT MAX([영업담당]) FROM [CUST_T] WHERE [ERP_NO] = r.[CUST_CODE]),
+  (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [ERP_NO] = r.[CUST_CODE]), 0, 0, r.[수금액], 0 FROM [_ERP_수금_T] AS r
+UNION ALL SELECT d.[출고일], o.[작성자], (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [거래처명] = o.[발주처]), 0, 0, 0, d.[출고금액]
+  FROM [_ERP_출고_T] AS d LEFT JOIN [주문서] AS o ON o.[주문서번호] = d.[주문서번호];
+-- _SALES_MONTHLY_REPORT_T(from, to): the rows of the period.
+CREATE VIEW IF NOT EXISTS [_SALES_MONTHLY_REPORT_T] AS
+SELECT * FROM [_SALES_SUM_ROWS] WHERE [일자] BETWEEN TSQL_ARG(1) AND TSQL_ARG(2);
+-- VIEW_ERP_SALES_SUM_T(yyyy): the rows of the year, by month.
+CREATE VIEW IF NOT EXISTS [VIEW_ERP_SALES_SUM_T] AS
+SELECT SUBSTR([일자], 1, 6) AS [YYMM], [계약금액] AS [CONT], [매출금액] AS [SALE], [수금액] AS [COLL], [출고금액] AS [DELI]
+  FROM [_SALES_SUM_ROWS] WHERE SUBSTR([일자], 1, 4) = TSQL_ARG(1);
