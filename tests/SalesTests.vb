@@ -84,6 +84,12 @@ Public Class SalesTests
         Command(SQL, VALUES).ExecuteNonQuery()
     End Sub
 
+    ''' <summary>The sheet of the Excel stand-in that a form's export left open (the form keeps it in ExcelApp).</summary>
+    Private Shared Function Sheet(ByVal F As Form, ByVal NAME As Object) As Object
+        Dim EXCEL As Object = F.GetType.GetField("ExcelApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+        Return EXCEL.ActiveWorkbook.Sheets(NAME)
+    End Function
+
 #End Region
 
 #Region "SA1"
@@ -369,7 +375,7 @@ Public Class SalesTests
         F.Close()
     End Sub
 
-    <Fact> Public Sub PersonalScheduleIsSavedSearchedAndDeleted()
+    <Fact> Public Sub PersonalScheduleIsSavedSearchedChangedCopiedAndDeleted()
         Dim F As New frm_담당자별_일정등록
         Answering(AddressOf F.Show)
         F.CB거래처.Text = "일정상사"
@@ -383,8 +389,13 @@ Public Class SalesTests
         Click(F, "bt검색")
         Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
+        F.TB업무내용.Text = "재방문"
+        Answering(Sub() Click(F, "DB등록"))
+        Answering(Sub() Click(F, "복사생성"))
+        Assert.Equal({"재방문", "재방문"}, Rows("SELECT [업무내용] FROM [담당자별_일정]").Rows.Cast(Of DataRow).Select(Function(R) R(0)))
+        F.DataGridView.CurrentCell = F.DataGridView(1, 0)
         Answering(Sub() Click(F, "BTN_DELETE"))
-        Assert.Equal(0, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
+        Assert.Equal(1, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
         F.Close()
     End Sub
 
@@ -419,15 +430,35 @@ Public Class SalesTests
         STEPS.Rows.Add("20240401", "10:00", "제품 설명회", "")
         F.DataGridViewList.DataSource = Nothing
         F.DataGridViewList.DataSource = STEPS
+        F.목표.Text = "재수주"
         Answering(Sub() Click(F, "DB등록"))
         Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        Assert.Equal("재수주", Rows("SELECT [목표] FROM [__SALES_ACTION_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+
+        ' A copy is a new plan with the same steps; the search lists both.
+        Answering(Sub() Click(F, "복사생성"))
+        Assert.NotEqual(NO.ToString, F.DOC_NO.Text)
+        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", F.DOC_NO.Text).Rows(0)(0))
+        F.Cb거래처_검색.Text = "활동"
+        Click(F, "bt검색")
+        Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+
+        ' The plan sheet is a copy of the DOC template, filled and saved under the plan's number.
+        _GS_DATA_Define.App_Path = Path.Combine(Path.GetTempPath(), "sa2plan" & F.DOC_NO.Text)
+        Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
+        File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획.xls", "")
+        Assert.Empty(Answering(Sub() Click(F, "bt_엑셀출력")))
+        Dim SAVED As String = File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & F.DOC_NO.Text)
+        Assert.Contains("[활동계획서]", SAVED)
+        Assert.Contains("활동상사", SAVED)
+        Assert.Contains("제품 설명회", SAVED)
         F.Close()
     End Sub
 
     <Fact> Public Sub ContractAndSalesStatusSumsTheOrdersByMonth()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1)")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1), ('2403001', '다른상사', 0, 0)")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
-             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0)")
+             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0), ('2403001', 1, 50000, 0, NULL, 0)")
         Dim F As New frm_SA_계약매출현황
         Answering(AddressOf F.Show)
         F.CBYEAR.Text = "24"
@@ -437,6 +468,18 @@ Public Class SalesTests
         Assert.Equal(300000.0, CDbl(MONTHS("24-01").Cells("계약합계").Value), 3)
         Assert.Equal(200000.0, CDbl(MONTHS("24-03").Cells("매출합계").Value), 3)
         Assert.False(MONTHS.ContainsKey("24-02"))
+
+        ' Each customer by month, all of them or those the search names, and the shown table to Excel.
+        Answering(Sub() Click(F, "Button3"))
+        Assert.Equal({"계약상사", "다른상사"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("거래처").Value))
+        Dim CUSTOMER As DataGridViewRow = F.DataGridView1.Rows(0)
+        Assert.Equal({300000.0, 200000.0, 300000.0, 200000.0}, {"계약합계", "매출합계", "01계약", "03매출"}.Select(Function(C) Math.Round(CDbl(CUSTOMER.Cells(C).Value))))
+        F.Cb발주처_검색.Text = "다른"
+        ' Enter in the customer box searches (its button stays hidden).
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cb발주처_검색, {New KeyEventArgs(Keys.Enter)})
+        Assert.Equal(50000.0, CDbl(F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("03계약").Value))
+        Answering(Sub() Click(F, "Button1"))
+        Assert.Equal({"다른상사", "50000"}, {Sheet(F, 1).Cells(4, 1).Value.ToString, Sheet(F, 1).Cells(4, 8).Value.ToString})
         F.Close()
     End Sub
 
@@ -464,13 +507,16 @@ Public Class SalesTests
 
     <Fact> Public Sub DeliveryRecordsListTheFansDelivered()
         Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
-        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('크기', '450', '', '4.5', '')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5')")
+        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('송풍기', 'AXF', '축류', '', '축류팬'), ('크기', '450', '', '4.5', '')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0), ('2403002', '납품상사', 'E동', '홍길동', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5'), ('2403002', 'AXF-0450', 1, 200000, '5')")
         Dim F As New frm_SA_납품실적서
         Answering(AddressOf F.Show)
         F.TB작성시작일.Text = "2403"
         F.TB작성종료일.Text = "2403"
+        ' Only the sirocco fans, chosen from the product codes.
+        F.품명_COMBO.Text = "SRF"
+        Click(F, "품명_ADD")
         Click(F, "BTN_QRY")
         Answering(Sub() Click(F, "BT_검색"))
         Dim LINE As DataGridViewRow = F.DataGridViewList.Rows(0)
@@ -479,6 +525,9 @@ Public Class SalesTests
         Assert.Equal(3.0, CDbl(LINE.Cells("수량").Value))
         Assert.Equal(900000.0, CDbl(LINE.Cells("금액").Value))
         Assert.Equal(900000.0, CDbl(F.DataGridViewSUM.Rows(0).Cells("금액").Value))
+        Assert.Equal(1, F.DataGridViewList.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Answering(Sub() Click(F, "BTN_출력"))
+        Assert.Equal({"SRF", "시로코팬", "450"}, {5, 6, 7}.Select(Function(C) Sheet(F, 1).Cells(4, C).Value.ToString))
         F.Close()
     End Sub
 
