@@ -3,10 +3,7 @@
 ''' rows read back through the program's own connections.
 ''' </summary>
 Public Class SalesTests
-
-    Public Sub New()
-        UseFreshDatabase("sales")
-    End Sub
+    Private ReadOnly Folder As String = UseFreshDatabase("sales")
 
 #Region "helpers"
 
@@ -444,7 +441,7 @@ Public Class SalesTests
         Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
 
         ' The plan sheet is a copy of the DOC template, filled and saved under the plan's number.
-        _GS_DATA_Define.App_Path = Path.Combine(Path.GetTempPath(), "sa2plan" & F.DOC_NO.Text)
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획.xls", "")
         Assert.Empty(Answering(Sub() Click(F, "bt_엑셀출력")))
@@ -502,6 +499,10 @@ Public Class SalesTests
         Assert.Equal(1000000.0, CDbl(YEAR.Cells("1월").Value), 3)
         Assert.Equal(500000.0, CDbl(YEAR.Cells("3월").Value), 3)
         Assert.Equal(1100000.0, CDbl(F.DataGridView_월.Rows(0).Cells("합계").Value), 3)
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        Answering(Sub() Click(F, "BT_EXCELL"))
+        Dim SAVED As String = File.ReadAllText(Directory.GetFiles(Folder, "*.xls", SearchOption.AllDirectories).Single())
+        Assert.Contains("1,매출상사,1500000,1000000,0,500000", SAVED)
         F.Close()
     End Sub
 
@@ -558,6 +559,13 @@ Public Class SalesTests
         Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
         Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
         Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
+
+        ' An ERP customer that the program lacks is added with its details.
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E300', '신규상사', '울산 남구')")
+        F.ERP_거래처.Text = "신규"
+        Click(F, "ERP거래처검색")
+        Answering(Sub() Click(F, "BT_신규추가"))
+        Assert.Equal("울산 남구", Rows("SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
         F.Close()
     End Sub
 
@@ -573,7 +581,10 @@ Public Class SalesTests
         Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
-        F.DataGridViewList.Rows(0).Cells("수금금액").Value = 600000
+        ' The receipt is spread over the orders in turn, each up to what it still owes.
+        Click(F, "BT_ORDER_SEQ_SAVE")
+        Assert.Equal(600000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
+        Assert.Equal("600,000", F.TB_총적용금액.Text)
         Answering(Sub() Click(F, "BT_수금확인"))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
@@ -625,6 +636,10 @@ Public Class SalesTests
             Next
             Assert.Equal("홍길동", F.DataGridView_주문_담당자통계.Rows(0).Cells("담당자").Value)
             Assert.Equal("공조", F.DataGridView_주문_업종구분통계.Rows(0).Cells("업종").Value)
+            ' Every grid goes to its own sheet: title, period, headers, rows.
+            Answering(Sub() Click(F, "BT_EXCELL"))
+            Assert.Equal({"2024-03-01 ~ 2024-03-31", "담당자", "홍길동", "1000000"}, {Sheet(F, "주문_담당자통계").Cells(2, 1), Sheet(F, "주문_담당자통계").Cells(3, 1), Sheet(F, "주문_담당자통계").Cells(4, 1), Sheet(F, "주문_담당자통계").Cells(4, 2)}.Select(Function(C) C.Value.ToString))
+            Assert.Equal("2403002", Sheet(F, "견적리스트").Cells(5, 1).Value)
             F.Close()
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = CULTURE
