@@ -58,6 +58,14 @@ Public Class SalesTests
         Return TEXTS
     End Function
 
+    ''' <summary>Answers a file dialog as a user does: the file's path typed as its name, then Open.</summary>
+    Private Shared Function ChooseFile(ByVal FILE As String) As Action(Of Form)
+        Return Sub(D As Form)
+                   D.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = FILE
+                   D.Controls.OfType(Of Button).First(Function(B) B.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
     Private Shared Function Command(ByVal SQL As String, ByVal VALUES() As Object) As Common.DbCommand
         Dim CMD As Common.DbCommand = PROJECT_CNN().CreateCommand()
         CMD.CommandText = SQL
@@ -343,6 +351,12 @@ Public Class SalesTests
         F.TB_비고.Text = "2차 발송"
         Answering(Sub() Click(F, "BT_UPDATE"))
         Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        ' The scanned letter is copied under the letter's number.
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        File.WriteAllText(Path.Combine(Folder, "scan.pdf"), "PDF")
+        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "scan.pdf")))
+        Assert.Equal(NO & ".pdf", Rows("SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Assert.Equal("PDF", File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\내용증명\" & NO & ".pdf"))
         Answering(Sub() Click(F, "BTN_DELETE"))
         Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
         F.Close()
@@ -367,6 +381,10 @@ Public Class SalesTests
         F.TB_보증종류.Text = "계약"
         Answering(Sub() Click(F, "BT_UPDATE"))
         Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        File.WriteAllText(Path.Combine(Folder, "bond.pdf"), "PDF")
+        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "bond.pdf")))
+        Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows("SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         Answering(Sub() Click(F, "BTN_DELETE"))
         Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
         F.Close()
