@@ -613,12 +613,16 @@ Public Class SalesTests
     <Fact> Public Sub CollectionCalendarListsTheMonthsReceipts()
         Dim DAY As String = Format(Today, "yyyyMM") & "15"
         Exec("INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
-             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', '')", DAY)
+             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', ''), " & _
+             "('R3', '19990101', 'C3', '어음상사', '받을어음', '정상', 500000, '19990101', ?)", DAY, DAY)
         Dim F As New frm_SA_수금달력_ERP
         Answering(AddressOf F.Show)
         Dim LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
-        Assert.Single(LISTED)
-        Assert.Equal("달력상사", LISTED(0).Cells("거래처명").Value)
+        Assert.Equal({"달력상사", "어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
+        ' The bills that fall due this month.
+        Ctl(Of ComboBox)(F, "CB_수금종류").SelectedItem = "받을어음만기"
+        LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Equal({"어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
         F.Close()
     End Sub
 
