@@ -42,7 +42,7 @@ CREATE VIEW IF NOT EXISTS [_GET_DOC_NO] AS SELECT IFNULL(MAX([DOC_NO]), 0) + 1 A
 -- with the person in charge and the customer's trade; the server's table functions below read them.
 CREATE VIEW IF NOT EXISTS [_SALES_SUM_ROWS] AS
 SELECT a.[접수일] AS [일자], a.[작성자] AS [담당자], (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [거래처명] = a.[발주처]) AS [업종구분],
-  (SELECT SUM([수량] * [단가] / (CASE WHEN a.[부가세] = 1 THEN 1.1 ELSE 1 END)) FROM [주문서리스트] WHERE [주문서번호] = a.[주문서번호] AND [주문취소] = 0) AS [계약금액],
+  (SELECT ROUND(SUM([수량] * [단가] / (CASE WHEN a.[부가세] = 1 THEN 1.1 ELSE 1 END))) FROM [주문서리스트] WHERE [주문서번호] = a.[주문서번호] AND [주문취소] = 0) AS [계약금액],
   0 AS [매출금액], 0 AS [수금액], 0 AS [출고금액] FROM [주문서] AS a WHERE a.[주문취소] = 0
 UNION ALL SELECT s.[전표일자], o.[작성자], (SELECT MAX([제품그룹]) FROM [CUST_T] WHERE [거래처명] = o.[발주처]), 0, s.[공급가액], 0, 0
   FROM [_ERP_매출_T] AS s LEFT JOIN [주문서] AS o ON o.[주문서번호] = s.[주문서번호]
