@@ -9,11 +9,11 @@ Public Class MainTests
 
     Public Sub New()
         UseFreshDatabase("main")
-        ' No fan type is chosen yet: another class's window may have left one behind in the shared module state.
-        CurFanInfo = Nothing : SelectedModelIndex = -1
+        ' No fan type or exit direction is chosen yet: another window may have left one behind in the shared module state.
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0
         ' One sirocco fan type, one model, its search curve at 3600 rpm (Q in CMM, Ps in mmAq, kW), standard motors, the shaft power scale of the graphs and an isolator maker.
         Run(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
-        Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000)")
+        Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
         Run(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel, Material_IsolMaker) VALUES ('1', 'SS400', 'SS400', '명신산업')")
         Run(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
         Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
@@ -227,6 +227,24 @@ Public Class MainTests
         Service.TB고객불만내용.Text = "소음 과다"
         Service.BT신규등록.PerformClick()
         Assert.Equal("SR-500", Run(PROJECT_CNN(), "SELECT 제품명 FROM [고객불만처리] WHERE 거래처 = 'ACME'"))
+    End Sub
+    <Fact> Public Sub DrawingOfThePickedModelIsMadeFromItsStandardDrawing()
+        ' The codes of the standard drawing's name: fan type and size (drive, make and material keep their places as blanks;
+        ' exit direction 00). The standard drawing as the AutoCAD stand-in keeps it: a border, then tags on layer DATA.
+        Run(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
+        App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
+        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
+        IO.File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
+            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=T"))
+        PickModel()
+        Main.BT_도면작성.PerformClick()
+        ' Made under its drawing number in the month's folder: the duty point (150 CMM, 50 mmAq), the standard drawing's code, its picture.
+        Dim Saved() As String = IO.File.ReadAllLines(App_Path & "\DOC\DWG\" & Mid(자동생성도면.도면번호, 1, 4) & "\" & 자동생성도면.도면번호 & ".DWG")
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 00" & vbTab))
+        Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
     End Sub
 
 End Class

@@ -141,6 +141,7 @@ Partial Public Class _frm_Main_GS
             ' RetriveResultInfo overwrite the boxes. They are restored after SAVE_RESULT_LOAD.
             tb_voltage = tbFan_DType.Text : tb_ModelName = tbModelName.Text
             SelectedData = SearchData(SelectIndex)
+            RESULTINFO.Model = SelectedData.Model : RESULTINFO.ModelName = SelectedData.MODEL_NAME : RESULTINFO.날개경 = SelectedData.날개경
             ' Non-direct (belt) fans take the pole count the user picked, not the searched value.
             If Not CurFanInfo.ImageName.Contains("직결") Then '원심
                 SelectedData.MotorP = CInt(cboMotorP.Text)

@@ -352,7 +352,7 @@ Partial Public Class _frm_Main_GS
         ' The check names the standard drawing (and says what is missing); the drawing is then tried, as the automatic run does.
         도면확인(False)
         If AutoCADObject_AUTO_DWG Is Nothing Then _ACAD_EXE_RUN(AutoCADObject_AUTO_DWG)
-        If 도면작성_AUTO_DWG(CStr(ModuleProject_Sql.prjNo), False) Then
+        If 도면작성_AUTO_DWG(자동생성도면.도면번호, False) Then
             MsgBox(tbDWGNAME.Text & vbCrLf & "도면작성이 완료되었습니다.")
         Else
             MsgBox("도면작성에 실패하였습니다." & vbCrLf & 도면확인_오류내용)

@@ -40,8 +40,8 @@ Partial Public Class _frm_Main_GS
         ModelSearchPrepare()
         lvModel.Items.Clear()
         SelectedModelIndex = -1
-        SearchOK = ModelSearch_()
-        If Not SearchOK Then ToolStripStatusLabel2.Text = "조건에 맞는 모델이 없습니다."
+        MODEL_SEARCH_OK = ModelSearch_()
+        If Not MODEL_SEARCH_OK Then ToolStripStatusLabel2.Text = "조건에 맞는 모델이 없습니다."
         Me.Cursor = Cursors.Default
         MODEL_SEARCH_PROCESS = False
     End Sub
@@ -446,13 +446,15 @@ Partial Public Class _frm_Main_GS
         Return IO.File.Exists(FIG_NO) Or IO.File.Exists(FIG_NO & ".DWG")
     End Function
 
-    ''' <summary>After the drawing is made from the standard drawing E_PATH: a picture (BMP) of the drawing AutoCAD holds, beside
-    ''' its file, and the drawing saved; True when both are done.</summary>
+    ''' <summary>After the drawing is made from the standard drawing E_PATH (DWG_CREATE_AUTO_DWG saves and closes it): a picture
+    ''' (BMP) of the drawing made, beside its file, and the drawing saved; False when there was no standard drawing to make it from.</summary>
     Function 그림파일저장(ByVal E_PATH As String) As Boolean
         On Error GoTo 에러
-        Dim DOC As Object = AutoCADObject_AUTO_DWG.ActiveDocument
-        DOC.SendCommand("_BMPOUT" & vbCr & IO.Path.ChangeExtension(DOC.FullName, ".BMP") & vbCr & "ALL" & vbCr & vbCr)
-        DOC.Save()
+        Dim DWG As String = App_Path & "\DOC\DWG\" & IIf(자동생성도면.저장폴더 = "", "", 자동생성도면.저장폴더 & "\") & DWG_NAME(자동생성도면) & ".DWG"
+        If Not IO.File.Exists(E_PATH) Or Not IO.File.Exists(DWG) Then Return False
+        Dim DOC As Object = AutoCADObject_AUTO_DWG.Documents.Open(DWG)
+        DOC.SendCommand("_BMPOUT" & vbCr & IO.Path.ChangeExtension(DWG, ".BMP") & vbCr & "ALL" & vbCr & vbCr)
+        DOC.Close(True)
         Return True
 에러:
         Return False
