@@ -247,4 +247,45 @@ Public Class MainTests
         Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
     End Sub
 
+    <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
+        PickModel()
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant"
+        For Each EquipNo As String In {"SF-1", "SF-2"}
+            Main.tbEquipNo.Text = EquipNo
+            Main.BT_SAVE.PerformClick()
+        Next
+        ' No printer stands on this machine (Mono refuses to print without one): each document is taken at the printer's
+        ' door, noted with the equipment and model that the window holds, and cancelled.
+        Dim Printed As New List(Of String)
+        AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
+                                                        Printed.Add(PROJECTINFO.EquipNo & " " & RESULTINFO.ModelName)
+                                                        E.Cancel = True
+                                                    End Sub
+        Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0)
+        Main.BT_일괄출력.PerformClick()
+        Assert.Equal({"SF-1 SR-500", "SF-2 SR-500"}, Printed)
+    End Sub
+
+    <Fact> Public Sub ProjectIsFoundAndOpenedInTheProjectWindow()
+        PickModel()
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.BT_SAVE.PerformClick()
+        Main.lvModel.Items.Clear() : PROJECTINFO.Customer = ""
+        Dim Picker As New Timer With {.Interval = 200}
+        AddHandler Picker.Tick, Sub()
+                                    Dim F As frm_Project_Manager = Application.OpenForms.OfType(Of frm_Project_Manager).FirstOrDefault
+                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
+                                    Picker.Stop()
+                                    F.tbCust.Text = "AC"
+                                    F.BT_SEARCH.PerformClick()
+                                    F.BT_PROJECT_OPEN.PerformClick()
+                                End Sub
+        Picker.Start()
+        ' The open button stands on the project panel that this version keeps hidden.
+        Main.HiddenPanel.Visible = True
+        Main.btnOpenPrj.PerformClick()
+        Assert.Equal("ACME", PROJECTINFO.Customer)
+        Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+    End Sub
+
 End Class
