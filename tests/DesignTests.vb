@@ -84,6 +84,26 @@ Public Class DesignTests
         Assert.Equal(년월 & "0001", T.Rows(0)(0))
     End Sub
 
+    <Fact> Public Sub DrawingSearchShowsThisMonthAndFindsByEveryCondition()
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [규격], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO", "#3")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "다라상사", "TURBO", "#3")
+        Execute(PROJECT_CNN(), 도면, "99010001", "가나상사", "TURBO", "#5")
+        ' Opened by no menu entry or form: made as the register's own form is.
+        Dim ChildWin = Shown(New frm_DE_도면검색)
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+
+        ChildWin.TB거래처_검색.Text = "가나"
+        ChildWin.TB모델검색.Text = "TURBO"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridView.RowCount)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        Assert.Equal("99010001", ChildWin.DataGridView.Item(0, 0).Value)
+        Assert.True(ChildWin.REVISION_ADD_SAVE.Enabled)
+    End Sub
+
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")
