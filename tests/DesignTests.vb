@@ -8,9 +8,11 @@ Public Class DesignTests
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
+    Private ReadOnly Folder As String
 
     Public Sub New()
-        UseFreshDatabase("de")
+        Folder = UseFreshDatabase("de")
+        _GS_DATA_Define.App_Path = Folder & "\app"
         Answerer.Start()
     End Sub
 
@@ -21,12 +23,30 @@ Public Class DesignTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file or
+    ' folder dialog (Mono's CommonDialog form) is closed with OK on the path it was given.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = DialogResult.Yes
+            If F.Modal Then F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, DialogResult.Yes)
         Next
     End Sub
+
+    ' The download page's web server (python3's http.server on port 80 of this machine, where the
+    ' program's host names resolve), serving Site.
+    Private Shared Function StartHttpServer(ByVal Site As String) As Diagnostics.Process
+        Dim Server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3",
+            String.Format("-m http.server 80 --bind 127.0.0.1 --directory ""{0}""", Site)) With {.UseShellExecute = False})
+        For Attempt As Integer = 1 To 50
+            Try
+                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", 80)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return Server
+    End Function
 
     ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
     ' System.Data's OleDb types beside the stand-in's.
@@ -102,6 +122,63 @@ Public Class DesignTests
         Assert.Equal(1, ChildWin.DataGridView.RowCount)
         Assert.Equal("99010001", ChildWin.DataGridView.Item(0, 0).Value)
         Assert.True(ChildWin.REVISION_ADD_SAVE.Enabled)
+    End Sub
+
+    <Fact> Public Sub StandardDrawingsGoUpAsOneZipAndComeBackUnpacked()
+        ' STD_DWG\<fan type>\<size>\*.dwg, the tree the automatic drawings read.
+        Directory.CreateDirectory(App_Path & "\STD_DWG\AFD\030")
+        File.WriteAllText(App_Path & "\STD_DWG\AFD\030\afds030s.dwg", "AutoCAD stand-in drawing")
+        Dim Served As String = Nothing
+        Using StartFtpServer("upload_user", "<FTP_PASSWORD>", Served)
+            Dim Upload = Shown(New frm_DE_표준도면업로드)
+            Upload.ListBoxFan.SelectedIndex = 0
+            Upload.CMD_DOWN.PerformClick()
+        End Using
+        Dim Zip As String = Path.Combine(Served, "DORRIVIO", "_STD_DWG", "GS_DWG_AF.ZIP")
+        Assert.True(File.Exists(Zip))
+
+        ' The download page serves that archive; the drawings come back unpacked into the same tree.
+        Directory.Delete(App_Path & "\STD_DWG", True)
+        Dim Site As String = Path.Combine(Folder, "www")
+        Directory.CreateDirectory(Path.Combine(Site, "PGSystem"))
+        File.Copy(Zip, Path.Combine(Site, "PGSystem", "GS_DWG_AF.ZIP"))
+        Dim Http = StartHttpServer(Site)
+        Try
+            ' Opened by no menu entry (표준도면다운받기 opens the download page in a browser).
+            Dim Download = Shown(New frm_CO_표준도면다운로드)
+            Download.ListBoxFan.SetSelected(0, True)
+            Download.CMD_DOWN.PerformClick()
+        Finally
+            Http.Kill()
+            Http.WaitForExit()
+        End Try
+        Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(App_Path & "\STD_DWG\AFD\030\AFDS030S.DWG"))
+    End Sub
+
+    <Fact> Public Sub StandardDrawingFolderIsRegisteredUploadedAndDownloaded()
+        ' A standard drawing's name is its codes: fan SRC, drive D, make S, size 020, material S,
+        ' frame F100, outlet 03, motor side L, isolator 1.
+        _GS_DATA_Define.Application_Dir = Folder & "\picked"
+        Directory.CreateDirectory(Application_Dir & "\SRC")
+        File.WriteAllText(Application_Dir & "\SRC\srcds020sf10003l1.dwg", "AutoCAD stand-in drawing")
+        Dim Served As String = Nothing
+        Using StartFtpServer("drawing_user", "<FTP_PASSWORD>", Served)
+            Dim ChildWin = Shown(New frm_DE_표준도면등록)
+            ChildWin.App_Path_STD_DWG = Folder & "\library"
+            ChildWin.FAN_TYPE_SEARCH.Text = "SRC"
+            ChildWin.BT_STD_DWG_UPLOAD_FOLDER.PerformClick()
+            Assert.True(File.Exists(Path.Combine(Served, "DORRIVIO", "STD_DWG", "SRCDS020SF10003L1.ZIP")))
+            Assert.True(File.Exists(Folder & "\library\SRC\020\SRCDS020SF10003L1.DWG"))
+            Dim T = Rows(CNN_IDC(), "SELECT [송풍기], [크기], [출구방향], [방진재종류] FROM [FAN_STD_DWG_T] WHERE [STD_DWG_NAME] = 'SRCDS020SF10003L1.DWG'")
+            Assert.Equal(New Object() {"SRC", "020", "03", "1"}, T.Rows(0).ItemArray)
+            ' (The IDC server's catalog and the program's own are one file here: the row is written twice.)
+            Assert.Equal("SRCDS020SF10003L1.DWG", ChildWin.GRID_DATA_T.Rows(0).Cells("STD_DWG_NAME").Value)
+
+            ChildWin.GRID_DATA_T.Rows(0).Selected = True
+            ChildWin.BT_STD_DWG_DOWNLOAD.PerformClick()
+        End Using
+        Dim Downloaded = Directory.GetFiles(App_Path & "\STD_DWG", "SRCDS020SF10003L1.DWG", SearchOption.AllDirectories)
+        Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(Downloaded.Single()))
     End Sub
 
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()

@@ -199,7 +199,7 @@ ExceptionFail:
             LabelFile.Text = "2. 압축해제 화일명 : " & ze.Name & "      Count : " & i
             Application.DoEvents()
 
-            aNewFileName = ze.Name.Split("\")
+            aNewFileName = ze.Name.Split("\"c, "/"c)
             newFileName = (FLD_DEST & "\STD_DWG\" & ze.Name)
             If Not IsInsideFolder(FLD_DEST & "\STD_DWG", newFileName) Then
                 Continue Do

@@ -43,7 +43,7 @@ Partial Public Class frm_DE_표준도면등록
                     ' The library path is <library>\<chars 0-2>\<chars 5-7>\<name>, the fan type
                     ' and size folders. The name is at least 8 characters here because shorter
                     ' names make the save return False.
-                    Dim COPY_PATHS As String = UCase(App_Path_STD_DWG & "\" & STD_DWG_NAME.Substring(0, 3) & "\" & STD_DWG_NAME.Substring(5, 3) & "\" & STD_DWG_NAME)
+                    Dim COPY_PATHS As String = App_Path_STD_DWG & "\" & STD_DWG_NAME.Substring(0, 3) & "\" & STD_DWG_NAME.Substring(5, 3) & "\" & STD_DWG_NAME
                     ' When the chosen file is already the library file, it is not copied onto
                     ' itself.
                     If UCase(STD_DWG_NAME_FULL) = UCase(COPY_PATHS) Then GoTo TEST

@@ -425,7 +425,7 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Collects the upper-cased full paths of matching files into UPLOAD_FILE_LIST, then recurses
+    ''' Collects the full paths of matching files into UPLOAD_FILE_LIST, then recurses
     ''' into each subfolder. Returns False after showing the error when one occurs.
     ''' </summary>
     Function ZipProcess(ByVal FLD As DirectoryInfo, Optional ByVal FileExt As String = "*.dwg") As Boolean
@@ -444,7 +444,6 @@ L0:
 
         For Each FI In FLD.GetFiles(FileExt)
             STR_FILE = FI.FullName
-            STR_FILE = UCase(STR_FILE)
             Application.DoEvents()
             ADD_UPLOAD_FILE_LIST(STR_FILE)
         Next
