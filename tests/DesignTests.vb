@@ -181,6 +181,28 @@ Public Class DesignTests
         Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(Downloaded.Single()))
     End Sub
 
+    <Fact> Public Sub DrawingContentIsCopiedAsANewRowWithTheNextNumber()
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [규격], [풍량], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, ?, '300', 1, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO", "#3")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "가나상사", "TURBO", "#5")
+        Execute(PROJECT_CNN(), "INSERT INTO [번호관리] ([구분], [접두], [번호]) VALUES ('2', 'P', 5)")
+        ' Opened from the drawing register's button.
+        Shown(New frm_DE_도면관리).BT_DWG_COPY.PerformClick()
+        Dim ChildWin = Application.OpenForms.OfType(Of frm_DE_도면내용복사)().Single()
+        Opened.Add(ChildWin)
+        ChildWin.TB거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, ChildWin.DataGridViewOrg.RowCount)
+        ChildWin.CB_PROJECT.Checked = True
+        ChildWin.DataGridViewOrg.CurrentCell = ChildWin.DataGridViewOrg.Rows(1).Cells(0) ' newest first: 0001
+
+        ChildWin.BT_COPY_DWG.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridViewOrg.RowCount)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] IS NULL")
+        Assert.Equal(New Object() {"가나상사", "SIROCCO", "#3", "300", 1L}, T.Rows(0).ItemArray)
+        Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
+    End Sub
+
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")

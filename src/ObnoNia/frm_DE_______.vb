@@ -307,9 +307,18 @@ Public Class frm_DE_도면내용복사
         If I >= 0 Then CB.Text = CB.Items(I).ToString
     End Sub
 
-    ''' <summary>Runs a statement on the drawing database; False when it fails.</summary>
+    ''' <summary>
+    ''' Runs a statement on the drawing database; False when it fails. "INSERT INTO t SET a = x, b = y"
+    ''' (as BT_COPY_DWG writes it) goes to the server as INSERT INTO t ([a], [b]) VALUES (x, y).
+    ''' </summary>
     Function S_SQL_EXE(ByVal SQL As String) As Boolean
         Try
+            Dim 삽입 As Match = Regex.Match(SQL, "^INSERT INTO (\S+) SET (.*)$", RegexOptions.Singleline)
+            If 삽입.Success Then
+                Dim 항목 = Regex.Matches(삽입.Groups(2).Value, "(\w+) = ('(?:[^']|'')*'|[^,]*)").Cast(Of Match)()
+                SQL = "INSERT INTO " & 삽입.Groups(1).Value & " (" & String.Join(", ", 항목.Select(Function(M) "[" & M.Groups(1).Value & "]")) &
+                      ") VALUES (" & String.Join(", ", 항목.Select(Function(M) M.Groups(2).Value)) & ")"
+            End If
             Dim CMD As New OleDb.OleDbCommand(SQL, PROJECT_CNN())
             CMD.ExecuteNonQuery()
             Return True
