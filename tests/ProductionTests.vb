@@ -314,4 +314,48 @@ Public Class ProductionTests
         Assert.Equal(4L, 합계("TBO"))
     End Sub
 
+    ' The update forms send the file named LOCAL_FILE beside the program to /DORRIVIO/UPDATE_GS/<FILE_NAME>
+    ' of ftp.vendor.example (this machine), stamp its row and log the run.
+    Private Sub UploadUpdate(ByVal ChildWin As Form, ByVal User As String)
+        Dim Local As String = Application.StartupPath & "\ma_update.txt"
+        IO.File.WriteAllText(Local, "new help text")
+        Dim Folder As String = Nothing
+        Try
+            Using StartFtpServer(User, "<FTP_PASSWORD>", Folder)
+                Shown(ChildWin)
+                CType(ChildWin.Controls.Find("메일", True)(0), CheckBox).Checked = False
+                ChildWin.Controls.Find("TB_UPDATE", True)(0).Text = "도움말 수정"
+                CType(ChildWin.Controls.Find("DataGrid", True)(0), DataGridView).Rows(0).Selected = True
+                CType(ChildWin.Controls.Find("BTN_UPDATE", True)(0), Button).PerformClick()
+            End Using
+        Finally
+            IO.File.Delete(Local)
+        End Try
+        Assert.Equal("new help text", IO.File.ReadAllText(IO.Path.Combine(Folder, "DORRIVIO", "UPDATE_GS", "help.txt")))
+    End Sub
+
+    Private Const 업데이트 As String = "INSERT INTO [___SYSTEM_UPDATE_T] ([IDX], [FILE_DIR], [LOCAL_FILE], [FILE_NAME]) VALUES (7, '', 'ma_update.txt', 'help.txt')"
+
+    Private Shared Sub AssertStampedAndLogged(ByVal Connection As Common.DbConnection)
+        Dim T = Rows(Connection, "SELECT [DATE], [UPDATE_] FROM [___SYSTEM_UPDATE_T]")
+        Assert.Equal("도움말 수정", T.Rows(0)("UPDATE_"))
+        Assert.Equal(Format(Now, "yyyyMMdd"), Left(T.Rows(0)("DATE").ToString, 8))
+        T = Rows(Connection, "SELECT [FILE_NAME], [업데이트] FROM [___SYSTEM_UPDATE_LOG_T]")
+        Assert.Equal("ma_update.txt", T.Rows(0)("FILE_NAME"))
+        Assert.Equal("도움말 수정" & vbCrLf & "7=ma_update.txt", T.Rows(0)("업데이트"))
+    End Sub
+
+    <Fact> Public Sub ProgramUpdateIsUploadedStampedAndLogged()
+        Execute(CNN(), 업데이트)
+        UploadUpdate(New frm_SE_SYSTEM_업데이트_New, "update_user")
+        AssertStampedAndLogged(CNN())
+    End Sub
+
+    <Fact> Public Sub CustomersProgramUpdateIsUploadedToTheirCatalog()
+        Execute(PROJECT_CNN(), 업데이트)
+        UploadUpdate(New frm_SE_SYSTEM_업데이트_User, "<FTP_USER>")
+        AssertStampedAndLogged(PROJECT_CNN())
+        Assert.Equal(0, Rows(CNN(), "SELECT * FROM [___SYSTEM_UPDATE_LOG_T]").Rows.Count)
+    End Sub
+
 End Class

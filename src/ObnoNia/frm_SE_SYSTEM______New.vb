@@ -98,13 +98,11 @@ EXIT_SUB:
             End If
             UPDATE_FILE_NAME = UPDATE_FILE_NAME & FILE_INFO(II).FILE_NAME
             FILE_INFO(II).FILENAME = Application.StartupPath & "\" & FILE_INFO(II).FILE_NAME
-            ' The path is upper-cased first so the .DLL/.EXE test and the DEBUG to RELEASE swap
-            ' match regardless of case; the swap applies to the whole path.
-            FILE_INFO(II).FILENAME = FILE_INFO(II).FILENAME.ToUpper
-
-            If FILE_INFO(II).FILENAME.Contains(".DLL") Or _
-                FILE_INFO(II).FILENAME.Contains(".EXE") Then
-                FILE_INFO(II).FILENAME = FILE_INFO(II).FILENAME.Replace("DEBUG", "RELEASE")
+            ' The .DLL/.EXE test and the DEBUG to RELEASE swap match regardless of case; the path
+            ' keeps its own case (a case-sensitive file system finds it so); the swap applies to the whole path.
+            If UCase(FILE_INFO(II).FILENAME).Contains(".DLL") Or _
+                UCase(FILE_INFO(II).FILENAME).Contains(".EXE") Then
+                FILE_INFO(II).FILENAME = Replace(FILE_INFO(II).FILENAME, "DEBUG", "Release", , , CompareMethod.Text)
             End If
             FILE_INFO(II).FILENAME_UPLOAD = "/DORRIVIO/UPDATE_GS/" & FILE_INFO(II).FILENAME_UPLOAD
             ' A missing local file raises here and jumps to ERR_ before any upload starts.

@@ -93,11 +93,10 @@ ERR_RTN:
                 Me.UPDATE_FILE_NAME = Me.UPDATE_FILE_NAME & UPLOAD_REC(I).FILE_NAME
 
                 UPLOAD_REC(I).FILENAME = Application.StartupPath & "\" & UPLOAD_REC(I).FILE_NAME
-                ' Upper-casing lets the DEBUG to RELEASE swap match any casing; Windows paths are
-                ' case-insensitive, so the file is still found.
-                UPLOAD_REC(I).FILENAME = UPLOAD_REC(I).FILENAME.ToUpper
-                If UPLOAD_REC(I).FILENAME.Contains(".DLL") Or UPLOAD_REC(I).FILENAME.Contains(".EXE") Then
-                    UPLOAD_REC(I).FILENAME = UPLOAD_REC(I).FILENAME.Replace("DEBUG", "RELEASE")
+                ' The DEBUG to RELEASE swap matches any casing; the path keeps its own case, so a
+                ' case-sensitive file system still finds the file.
+                If UCase(UPLOAD_REC(I).FILENAME).Contains(".DLL") Or UCase(UPLOAD_REC(I).FILENAME).Contains(".EXE") Then
+                    UPLOAD_REC(I).FILENAME = Replace(UPLOAD_REC(I).FILENAME, "DEBUG", "Release", , , CompareMethod.Text)
                 End If
                 UPLOAD_REC(I).FILENAME_UPLOAD = "/DORRIVIO/UPDATE_GS/" & UPLOAD_REC(I).FILENAME_UPLOAD
 
