@@ -358,4 +358,29 @@ Public Class ProductionTests
         Assert.Equal(0, Rows(CNN(), "SELECT * FROM [___SYSTEM_UPDATE_LOG_T]").Rows.Count)
     End Sub
 
+    <Fact> Public Sub WorkOrderIsWrittenFromTheShippingRegister()
+        Const 출고 As String = "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [주문서번호], [NO], [현장명], [제품코드], [수량], [납품예정], [작업진행]) VALUES (?, '2612001', '1', ?, 'SRCDS030SF100', 2, '20261220', 0)"
+        Execute(CNN(), 출고, "S-1", "현장A")
+        Execute(CNN(), 출고, "S-2", "현장B")
+        Dim ChildWin = Shown(New frm_작업지시서작성)
+        ChildWin.TB현장명검색.Text = "현장"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, DataRows(ChildWin.DataGridView))
+        ChildWin.DataGridView.ClearSelection()
+        ChildWin.DataGridView.Rows(1).Selected = True
+        ChildWin.bt_Work_Add.PerformClick()
+        Dim 번호 As String = ChildWin.CB요청납기_C.Value.ToString("yyyyMMdd") & "01"
+        Assert.Equal(번호, ChildWin.작업지시서번호.Text)
+
+        ChildWin.BT_SAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [작업지시서번호], [출고대장번호], [현장명], [수량], [작업진행] FROM [WORKING_ORDER_LIST_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(번호, T.Rows(0)("작업지시서번호"))
+        Assert.Equal("S-2", T.Rows(0)("출고대장번호"))
+        Assert.Equal(2L, CLng(T.Rows(0)("수량")))
+        Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T] WHERE [출고대장번호] = 'S-2'").Rows(0)(0)))
+        ' The written entry leaves the register's list.
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
+    End Sub
+
 End Class
