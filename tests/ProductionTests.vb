@@ -226,7 +226,7 @@ Public Class ProductionTests
     End Sub
 
 
-    <Fact> Public Sub WorkOrderIsFinishedInTheListAndTheShippingRegister()
+    <Fact> Public Sub WorkOrderIsFinishedAndShippedInTheListAndTheShippingRegister()
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
         Dim ChildWin = Shown(New frm_작업지시서관리)
@@ -241,6 +241,15 @@ Public Class ProductionTests
         Dim T = Rows(CNN(), "SELECT [작업진행], [완료일자] FROM [WORKING_ORDER_T]")
         Assert.Equal(2L, CLng(T.Rows(0)("작업진행")))
         Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
+
+        ChildWin.BT_출고.PerformClick()
+        ' 3 is 출하; the ship date is today, the finish date stays.
+        T = Rows(CNN(), "SELECT [작업진행], [출하일자], [완료일자] FROM [WORKING_ORDER_LIST_T] UNION ALL SELECT [작업진행], [출하일자], [완료일자] FROM [WORKING_ORDER_T]")
+        Assert.Equal(2, T.Rows.Count)
+        For Each R As DataRow In T.Rows
+            Assert.Equal(3L, CLng(R("작업진행")))
+            Assert.Equal(Format(Now, "yyyyMMdd"), R("출하일자"))
+        Next
     End Sub
 
 
@@ -381,6 +390,30 @@ Public Class ProductionTests
         Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T] WHERE [출고대장번호] = 'S-2'").Rows(0)(0)))
         ' The written entry leaves the register's list.
         Assert.Equal(1, DataRows(ChildWin.DataGridView))
+    End Sub
+
+    <Fact> Public Sub ShippingRegisterListsTheDrawingsOfItsOrders()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [주문서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', '2612001', '1', '현장A', 0)")
+        Execute(CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [주문서번호], [주문일련번호]) VALUES ('ABCD1234', '1', '2612001', '1')")
+        ' App_Path\DOC\DWG\<first 4>\<drawing>-R<revision>[_<part>].DWG, as the program writes the path.
+        Dim Files() As String = {App_Path & "\DOC\DWG\ABCD\ABCD1234-R01.DWG", App_Path & "\DOC\DWG\ABCD\ABCD1234-R01_C.DWG"}
+        For Each F As String In Files
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(F)))
+            IO.File.WriteAllText(F, "DWG")
+        Next
+        Try
+            Dim ChildWin = Shown(New frm_출고대장관리)
+            ChildWin.TB현장명검색.Text = "현장"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.도면출력.PerformClick()
+            Assert.Equal(2, ChildWin.ListDwg.Items.Count)
+            Assert.EndsWith("ABCD1234-R01.DWG", ChildWin.ListDwg.Items(0).ToString)
+            Assert.EndsWith("ABCD1234-R01_C.DWG", ChildWin.ListDwg.Items(1).ToString)
+        Finally
+            For Each F As String In Files
+                IO.File.Delete(F)
+            Next
+        End Try
     End Sub
 
 End Class
