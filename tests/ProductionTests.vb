@@ -24,10 +24,20 @@ Public Class ProductionTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    ' A file the next file dialog chooses.
+    Private FileToChoose As String
+
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file dialog
+    ' gets FileToChoose typed into its file name box and accepted.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = DialogResult.Yes
+            Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown)
+            If F.Modal AndAlso FileName IsNot Nothing Then
+                FileName.Text = FileToChoose
+                CType(F.AcceptButton, Button).PerformClick()
+            ElseIf F.Modal Then
+                F.DialogResult = DialogResult.Yes
+            End If
         Next
     End Sub
 
@@ -413,6 +423,42 @@ Public Class ProductionTests
             For Each F As String In Files
                 IO.File.Delete(F)
             Next
+        End Try
+    End Sub
+
+    <Fact> Public Sub DocumentIsAddedToItsClassWithItsFileAndChanged()
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
+        Execute(CNN(), "INSERT INTO [폼목속성] (P_CODE, PROP1, PROP2) VALUES ('A01', '작성자', '도면번호')")
+        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_조립도.pdf")
+        IO.File.WriteAllText(FileToChoose, "PDF")
+        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.PDF"
+        Try
+            Dim ChildWin = Shown(New frm_문서관리)
+            ' No root node here: the top class is the first node.
+            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0)
+            Assert.Equal("A01", ChildWin.lbP_CODE.Text)
+            Assert.True(ChildWin.tbBOX02.Visible)
+            Assert.False(ChildWin.tbBOX03.Visible)
+            ChildWin.Button1.PerformClick()
+            Assert.Equal(FileToChoose, ChildWin.tbFILE_NAME.Text)
+            ChildWin.tbBOX01.Text = "김철수"
+            ChildWin.Button3.PerformClick()
+            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_CODE], [FILE_NAME], [FILE_EXT], [PROP1] FROM [DOC_T]")
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal("A011", T.Rows(0)("FILE_CODE"))
+            Assert.Equal("A011.PDF", T.Rows(0)("FILE_NAME"))
+            Assert.Equal("김철수", T.Rows(0)("PROP1"))
+            Assert.Equal("PDF", IO.File.ReadAllText(Saved))
+            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+
+            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+            ChildWin.tbBOX01.Text = "이영희"
+            ChildWin.Button2.PerformClick()
+            Assert.Equal("이영희", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T]").Rows(0)(0))
+        Finally
+            IO.File.Delete(Saved)
+            IO.File.Delete(FileToChoose)
         End Try
     End Sub
 
