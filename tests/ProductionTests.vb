@@ -462,4 +462,73 @@ Public Class ProductionTests
         End Try
     End Sub
 
+    Private Shared Sub Classes(ByVal Table As String)
+        Dim 분류 As String = "INSERT INTO [" & Table & "] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES (?, ?, ?, ?, ?, ?, ?)"
+        Execute(CNN(), 분류, "", "A", "도면", 1, "A", "도면", "D1")
+        Execute(CNN(), 분류, "A", "01", "조립도", 2, "A01", "도면-조립도", "D2")
+    End Sub
+
+    ' Nothing opens the code form: the test does what its caller must (table, node, LABEL_INIT, the node's level and name).
+    <Fact> Public Sub CodeTreeSavesTheChildrenOfANode()
+        Classes("분류코드")
+        Dim ChildWin As New frm_TREE_CODE등록 With {.m_Tree_Table = "분류코드", .SelectedNode_Tag = "A"}
+        Shown(ChildWin)
+        ChildWin.LABEL_INIT()
+        ChildWin.LEBEL.Text = "1"
+        ChildWin.COMBI_NAME.Text = "도면"
+        Assert.Equal(2, ChildWin.TableGrid.RowCount)
+        ChildWin.TableGrid.CurrentCell = ChildWin.TableGrid.Item(0, 0)
+        ChildWin.줄삽입ToolStripMenuItem.PerformClick()
+        ChildWin.TableGrid.Item(0, 0).Value = "02"
+        ChildWin.TableGrid.Item(1, 0).Value = "배치도"
+        ChildWin.btSAVE.PerformClick()
+        Assert.True(ChildWin.SAVED)
+        Dim T = Rows(CNN(), "SELECT [C_CODE], [CODELEVEL], [COMBI_CODE], [COMBI_NAME] FROM [분류코드] WHERE [P_CODE] = 'A' ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("02", T.Rows(1)("C_CODE"))
+        Assert.Equal(2L, CLng(T.Rows(1)("CODELEVEL")))
+        Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
+        Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
+    End Sub
+
+    <Fact> Public Sub DocumentClassGetsItsPropertyNames()
+        Classes("DOC_C")
+        Dim ChildWin = Shown(New frm_TREE_VIEW)
+        ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
+        Assert.Equal("A01", ChildWin.lbP_CODE.Text)
+        ChildWin.tbBOX01.Text = "작성자"
+        ChildWin.tbBOX02.Text = "도면번호"
+        ChildWin.btSAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [PROP1], [PROP2], [PROP3] FROM [DOC_P] WHERE [P_CODE] = 'A01'")
+        Assert.Equal("작성자", T.Rows(0)("PROP1"))
+        Assert.Equal("도면번호", T.Rows(0)("PROP2"))
+        Assert.Equal("", T.Rows(0)("PROP3"))
+    End Sub
+
+    <Fact> Public Sub StandardDocumentIsRegisteredUnderItsClass()
+        Classes("DOC_C")
+        Execute(CNN(), "INSERT INTO [DOC_P] (P_CODE, PROP1) VALUES ('A01', '작성자')")
+        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_표준.doc")
+        IO.File.WriteAllText(FileToChoose, "DOC")
+        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.DOC"
+        Try
+            Dim ChildWin = Shown(New frm_TREE_VIEW_DOC)
+            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
+            Assert.True(ChildWin.tbBOX01.Visible)
+            Assert.False(ChildWin.tbBOX02.Visible)
+            ChildWin.Button1.PerformClick()
+            ChildWin.tbBOX01.Text = "김철수"
+            ChildWin.Button3.PerformClick()
+            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_NAME], [PROP1] FROM [DOC_T]")
+            Assert.Equal("A01", T.Rows(0)("DOC_CODE"))
+            Assert.Equal("A011.DOC", T.Rows(0)("FILE_NAME"))
+            Assert.Equal("김철수", T.Rows(0)("PROP1"))
+            Assert.Equal("DOC", IO.File.ReadAllText(Saved))
+            Assert.Equal(1, DataRows(ChildWin.TableGrid))
+        Finally
+            IO.File.Delete(Saved)
+            IO.File.Delete(FileToChoose)
+        End Try
+    End Sub
+
 End Class

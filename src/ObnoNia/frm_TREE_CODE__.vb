@@ -90,6 +90,8 @@ Public Class frm_TREE_CODE등록
         For ROW_i_2 = 0 To TableGrid.RowCount - 1
             ' The first DBNull code ends the insert loop.
             If TypeOf (TableGrid.Item(0, ROW_i_2).Value) Is DBNull Then Exit For
+            ' The new-row placeholder has no code to save, and Mono's grid can't hold a DIR in it.
+            If TableGrid.Rows(ROW_i_2).IsNewRow Then Exit For
 
             If TypeOf (TableGrid.Item(3, ROW_i_2).Value) Is DBNull Then
                 strDir = GET_CODE_DIR(m_Tree_Table)
