@@ -24,10 +24,20 @@ Public Class ProductionTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    ' A file the next file dialog chooses.
+    Private FileToChoose As String
+
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file dialog
+    ' gets FileToChoose typed into its file name box and accepted.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = DialogResult.Yes
+            Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown)
+            If F.Modal AndAlso FileName IsNot Nothing Then
+                FileName.Text = FileToChoose
+                CType(F.AcceptButton, Button).PerformClick()
+            ElseIf F.Modal Then
+                F.DialogResult = DialogResult.Yes
+            End If
         Next
     End Sub
 
@@ -226,7 +236,7 @@ Public Class ProductionTests
     End Sub
 
 
-    <Fact> Public Sub WorkOrderIsFinishedInTheListAndTheShippingRegister()
+    <Fact> Public Sub WorkOrderIsFinishedAndShippedInTheListAndTheShippingRegister()
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
         Dim ChildWin = Shown(New frm_작업지시서관리)
@@ -241,6 +251,15 @@ Public Class ProductionTests
         Dim T = Rows(CNN(), "SELECT [작업진행], [완료일자] FROM [WORKING_ORDER_T]")
         Assert.Equal(2L, CLng(T.Rows(0)("작업진행")))
         Assert.Equal(Format(Now, "yyyyMMdd"), T.Rows(0)("완료일자"))
+
+        ChildWin.BT_출고.PerformClick()
+        ' 3 is 출하; the ship date is today, the finish date stays.
+        T = Rows(CNN(), "SELECT [작업진행], [출하일자], [완료일자] FROM [WORKING_ORDER_LIST_T] UNION ALL SELECT [작업진행], [출하일자], [완료일자] FROM [WORKING_ORDER_T]")
+        Assert.Equal(2, T.Rows.Count)
+        For Each R As DataRow In T.Rows
+            Assert.Equal(3L, CLng(R("작업진행")))
+            Assert.Equal(Format(Now, "yyyyMMdd"), R("출하일자"))
+        Next
     End Sub
 
 
@@ -312,6 +331,204 @@ Public Class ProductionTests
         Dim 합계 = CType(ChildWin.DataGridViewSUM.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) R("송풍기종류").ToString, Function(R) CLng(R("수량")))
         Assert.Equal(3L, 합계("SRC"))
         Assert.Equal(4L, 합계("TBO"))
+    End Sub
+
+    ' The update forms send the file named LOCAL_FILE beside the program to /DORRIVIO/UPDATE_GS/<FILE_NAME>
+    ' of ftp.vendor.example (this machine), stamp its row and log the run.
+    Private Sub UploadUpdate(ByVal ChildWin As Form, ByVal User As String)
+        Dim Local As String = Application.StartupPath & "\ma_update.txt"
+        IO.File.WriteAllText(Local, "new help text")
+        Dim Folder As String = Nothing
+        Try
+            Using StartFtpServer(User, "<FTP_PASSWORD>", Folder)
+                Shown(ChildWin)
+                CType(ChildWin.Controls.Find("메일", True)(0), CheckBox).Checked = False
+                ChildWin.Controls.Find("TB_UPDATE", True)(0).Text = "도움말 수정"
+                CType(ChildWin.Controls.Find("DataGrid", True)(0), DataGridView).Rows(0).Selected = True
+                CType(ChildWin.Controls.Find("BTN_UPDATE", True)(0), Button).PerformClick()
+            End Using
+        Finally
+            IO.File.Delete(Local)
+        End Try
+        Assert.Equal("new help text", IO.File.ReadAllText(IO.Path.Combine(Folder, "DORRIVIO", "UPDATE_GS", "help.txt")))
+    End Sub
+
+    Private Const 업데이트 As String = "INSERT INTO [___SYSTEM_UPDATE_T] ([IDX], [FILE_DIR], [LOCAL_FILE], [FILE_NAME]) VALUES (7, '', 'ma_update.txt', 'help.txt')"
+
+    Private Shared Sub AssertStampedAndLogged(ByVal Connection As Common.DbConnection)
+        Dim T = Rows(Connection, "SELECT [DATE], [UPDATE_] FROM [___SYSTEM_UPDATE_T]")
+        Assert.Equal("도움말 수정", T.Rows(0)("UPDATE_"))
+        Assert.Equal(Format(Now, "yyyyMMdd"), Left(T.Rows(0)("DATE").ToString, 8))
+        T = Rows(Connection, "SELECT [FILE_NAME], [업데이트] FROM [___SYSTEM_UPDATE_LOG_T]")
+        Assert.Equal("ma_update.txt", T.Rows(0)("FILE_NAME"))
+        Assert.Equal("도움말 수정" & vbCrLf & "7=ma_update.txt", T.Rows(0)("업데이트"))
+    End Sub
+
+    <Fact> Public Sub ProgramUpdateIsUploadedStampedAndLogged()
+        Execute(CNN(), 업데이트)
+        UploadUpdate(New frm_SE_SYSTEM_업데이트_New, "update_user")
+        AssertStampedAndLogged(CNN())
+    End Sub
+
+    <Fact> Public Sub CustomersProgramUpdateIsUploadedToTheirCatalog()
+        Execute(PROJECT_CNN(), 업데이트)
+        UploadUpdate(New frm_SE_SYSTEM_업데이트_User, "<FTP_USER>")
+        AssertStampedAndLogged(PROJECT_CNN())
+        Assert.Equal(0, Rows(CNN(), "SELECT * FROM [___SYSTEM_UPDATE_LOG_T]").Rows.Count)
+    End Sub
+
+    <Fact> Public Sub WorkOrderIsWrittenFromTheShippingRegister()
+        Const 출고 As String = "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [주문서번호], [NO], [현장명], [제품코드], [수량], [납품예정], [작업진행]) VALUES (?, '2612001', '1', ?, 'SRCDS030SF100', 2, '20261220', 0)"
+        Execute(CNN(), 출고, "S-1", "현장A")
+        Execute(CNN(), 출고, "S-2", "현장B")
+        Dim ChildWin = Shown(New frm_작업지시서작성)
+        ChildWin.TB현장명검색.Text = "현장"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, DataRows(ChildWin.DataGridView))
+        ChildWin.DataGridView.ClearSelection()
+        ChildWin.DataGridView.Rows(1).Selected = True
+        ChildWin.bt_Work_Add.PerformClick()
+        Dim 번호 As String = ChildWin.CB요청납기_C.Value.ToString("yyyyMMdd") & "01"
+        Assert.Equal(번호, ChildWin.작업지시서번호.Text)
+
+        ChildWin.BT_SAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [작업지시서번호], [출고대장번호], [현장명], [수량], [작업진행] FROM [WORKING_ORDER_LIST_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(번호, T.Rows(0)("작업지시서번호"))
+        Assert.Equal("S-2", T.Rows(0)("출고대장번호"))
+        Assert.Equal(2L, CLng(T.Rows(0)("수량")))
+        Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T] WHERE [출고대장번호] = 'S-2'").Rows(0)(0)))
+        ' The written entry leaves the register's list.
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
+    End Sub
+
+    <Fact> Public Sub ShippingRegisterListsTheDrawingsOfItsOrders()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [주문서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', '2612001', '1', '현장A', 0)")
+        Execute(CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [주문서번호], [주문일련번호]) VALUES ('ABCD1234', '1', '2612001', '1')")
+        ' App_Path\DOC\DWG\<first 4>\<drawing>-R<revision>[_<part>].DWG, as the program writes the path.
+        Dim Files() As String = {App_Path & "\DOC\DWG\ABCD\ABCD1234-R01.DWG", App_Path & "\DOC\DWG\ABCD\ABCD1234-R01_C.DWG"}
+        For Each F As String In Files
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(F)))
+            IO.File.WriteAllText(F, "DWG")
+        Next
+        Try
+            Dim ChildWin = Shown(New frm_출고대장관리)
+            ChildWin.TB현장명검색.Text = "현장"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.도면출력.PerformClick()
+            Assert.Equal(2, ChildWin.ListDwg.Items.Count)
+            Assert.EndsWith("ABCD1234-R01.DWG", ChildWin.ListDwg.Items(0).ToString)
+            Assert.EndsWith("ABCD1234-R01_C.DWG", ChildWin.ListDwg.Items(1).ToString)
+        Finally
+            For Each F As String In Files
+                IO.File.Delete(F)
+            Next
+        End Try
+    End Sub
+
+    <Fact> Public Sub DocumentIsAddedToItsClassWithItsFileAndChanged()
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
+        Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
+        Execute(CNN(), "INSERT INTO [폼목속성] (P_CODE, PROP1, PROP2) VALUES ('A01', '작성자', '도면번호')")
+        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_조립도.pdf")
+        IO.File.WriteAllText(FileToChoose, "PDF")
+        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.PDF"
+        Try
+            Dim ChildWin = Shown(New frm_문서관리)
+            ' No root node here: the top class is the first node.
+            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0)
+            Assert.Equal("A01", ChildWin.lbP_CODE.Text)
+            Assert.True(ChildWin.tbBOX02.Visible)
+            Assert.False(ChildWin.tbBOX03.Visible)
+            ChildWin.Button1.PerformClick()
+            Assert.Equal(FileToChoose, ChildWin.tbFILE_NAME.Text)
+            ChildWin.tbBOX01.Text = "김철수"
+            ChildWin.Button3.PerformClick()
+            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_CODE], [FILE_NAME], [FILE_EXT], [PROP1] FROM [DOC_T]")
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal("A011", T.Rows(0)("FILE_CODE"))
+            Assert.Equal("A011.PDF", T.Rows(0)("FILE_NAME"))
+            Assert.Equal("김철수", T.Rows(0)("PROP1"))
+            Assert.Equal("PDF", IO.File.ReadAllText(Saved))
+            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+
+            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+            ChildWin.tbBOX01.Text = "이영희"
+            ChildWin.Button2.PerformClick()
+            Assert.Equal("이영희", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T]").Rows(0)(0))
+        Finally
+            IO.File.Delete(Saved)
+            IO.File.Delete(FileToChoose)
+        End Try
+    End Sub
+
+    Private Shared Sub Classes(ByVal Table As String)
+        Dim 분류 As String = "INSERT INTO [" & Table & "] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES (?, ?, ?, ?, ?, ?, ?)"
+        Execute(CNN(), 분류, "", "A", "도면", 1, "A", "도면", "D1")
+        Execute(CNN(), 분류, "A", "01", "조립도", 2, "A01", "도면-조립도", "D2")
+    End Sub
+
+    ' Nothing opens the code form: the test does what its caller must (table, node, LABEL_INIT, the node's level and name).
+    <Fact> Public Sub CodeTreeSavesTheChildrenOfANode()
+        Classes("분류코드")
+        Dim ChildWin As New frm_TREE_CODE등록 With {.m_Tree_Table = "분류코드", .SelectedNode_Tag = "A"}
+        Shown(ChildWin)
+        ChildWin.LABEL_INIT()
+        ChildWin.LEBEL.Text = "1"
+        ChildWin.COMBI_NAME.Text = "도면"
+        Assert.Equal(2, ChildWin.TableGrid.RowCount)
+        ChildWin.TableGrid.CurrentCell = ChildWin.TableGrid.Item(0, 0)
+        ChildWin.줄삽입ToolStripMenuItem.PerformClick()
+        ChildWin.TableGrid.Item(0, 0).Value = "02"
+        ChildWin.TableGrid.Item(1, 0).Value = "배치도"
+        ChildWin.btSAVE.PerformClick()
+        Assert.True(ChildWin.SAVED)
+        Dim T = Rows(CNN(), "SELECT [C_CODE], [CODELEVEL], [COMBI_CODE], [COMBI_NAME] FROM [분류코드] WHERE [P_CODE] = 'A' ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("02", T.Rows(1)("C_CODE"))
+        Assert.Equal(2L, CLng(T.Rows(1)("CODELEVEL")))
+        Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
+        Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
+    End Sub
+
+    <Fact> Public Sub DocumentClassGetsItsPropertyNames()
+        Classes("DOC_C")
+        Dim ChildWin = Shown(New frm_TREE_VIEW)
+        ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
+        Assert.Equal("A01", ChildWin.lbP_CODE.Text)
+        ChildWin.tbBOX01.Text = "작성자"
+        ChildWin.tbBOX02.Text = "도면번호"
+        ChildWin.btSAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [PROP1], [PROP2], [PROP3] FROM [DOC_P] WHERE [P_CODE] = 'A01'")
+        Assert.Equal("작성자", T.Rows(0)("PROP1"))
+        Assert.Equal("도면번호", T.Rows(0)("PROP2"))
+        Assert.Equal("", T.Rows(0)("PROP3"))
+    End Sub
+
+    <Fact> Public Sub StandardDocumentIsRegisteredUnderItsClass()
+        Classes("DOC_C")
+        Execute(CNN(), "INSERT INTO [DOC_P] (P_CODE, PROP1) VALUES ('A01', '작성자')")
+        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_표준.doc")
+        IO.File.WriteAllText(FileToChoose, "DOC")
+        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.DOC"
+        Try
+            Dim ChildWin = Shown(New frm_TREE_VIEW_DOC)
+            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
+            Assert.True(ChildWin.tbBOX01.Visible)
+            Assert.False(ChildWin.tbBOX02.Visible)
+            ChildWin.Button1.PerformClick()
+            ChildWin.tbBOX01.Text = "김철수"
+            ChildWin.Button3.PerformClick()
+            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_NAME], [PROP1] FROM [DOC_T]")
+            Assert.Equal("A01", T.Rows(0)("DOC_CODE"))
+            Assert.Equal("A011.DOC", T.Rows(0)("FILE_NAME"))
+            Assert.Equal("김철수", T.Rows(0)("PROP1"))
+            Assert.Equal("DOC", IO.File.ReadAllText(Saved))
+            Assert.Equal(1, DataRows(ChildWin.TableGrid))
+        Finally
+            IO.File.Delete(Saved)
+            IO.File.Delete(FileToChoose)
+        End Try
     End Sub
 
 End Class
