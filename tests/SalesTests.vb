@@ -561,6 +561,14 @@ Public Class SalesTests
         Answering(Sub() Click(F, "BT_등록"))
         Assert.True(F.SAVE_OK)
         Assert.Equal("C100", Rows("SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
+
+        ' A customer the program lacks is taken over from the ERP as a new one.
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C200', '새코드상사', '한대표')")
+        F = New _ObnoNia.frm_SA_거래처코드등록
+        F.거래처_명 = "새코드상사"
+        Answering(AddressOf F.Show)
+        Answering(Sub() Click(F, "BT_신규추가"))
+        Assert.Equal("한대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = '새코드상사' AND [ERP_NO] = 'C200'").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub ErpCustomerCheckCopiesTheErpDetails()
@@ -599,7 +607,11 @@ Public Class SalesTests
         Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
-        ' The receipt is spread over the orders in turn, each up to what it still owes.
+        ' Up to the invoiced amount, or spread over the orders in turn, each up to what it still owes.
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [합계금액]) VALUES ('2401001', 440000)")
+        Answering(Sub() Click(F, "bt검색"))
+        Click(F, "BT_TAX_수금처리")
+        Assert.Equal(440000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
         Click(F, "BT_ORDER_SEQ_SAVE")
         Assert.Equal(600000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
         Assert.Equal("600,000", F.TB_총적용금액.Text)
