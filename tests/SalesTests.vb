@@ -391,9 +391,13 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub PersonalScheduleIsSavedSearchedChangedCopiedAndDeleted()
+        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [전화번호1], [부서명]) VALUES ('일정상사', '이과장', '과장', '02-123-4567', '설비팀')")
         Dim F As New frm_담당자별_일정등록
         Answering(AddressOf F.Show)
-        F.CB거래처.Text = "일정상사"
+        ' Choosing the customer brings up its contact with phone and department.
+        F.CB거래처.Items.Add("일정상사")
+        F.CB거래처.SelectedItem = "일정상사"
+        Assert.Equal({"이과장", "02-123-4567", "설비팀"}, {F.CB고객담당자.Text, F.TBTEL.Text, F.TB고객부서.Text})
         F.CB담당자.Text = "홍길동"
         F.TB날짜.Text = "20240315"
         F.TB업무내용.Text = "현장 방문"
