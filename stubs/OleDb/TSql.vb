@@ -53,6 +53,7 @@ Namespace System.Data.OleDb
             Return root.ToString()
         End Function
 
+        ''' <summary>The arguments of the table function that the running statement calls, for TSQL_ARG.</summary>
         Public Shared Args As Object() = {}
 
         Private Shared Iterator Function Leaves(items As List(Of Node)) As IEnumerable(Of Node)
