@@ -8,7 +8,7 @@ Partial Public Class _frm_Main_GS
 #Region "시작"
     ''' <summary>
     ''' The start: the connections, the code tables CORE loads, the licence check (an unlicensed run prints with the
-    ''' watermark), the fan types, the project tree, then the generic handlers of the input boxes.
+    ''' watermark), the fan types, the project tree and its customers (the 발주처 list), then the generic handlers of the input boxes.
     ''' </summary>
     Private Sub _frm_Main_GS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         M_Frm = Me
@@ -26,7 +26,8 @@ Partial Public Class _frm_Main_GS
             AddHandler C.Leave, AddressOf Control_Leave
         Next
 
-        CNN() : PROJECT_CNN()
+        ' HOME_CON: the company's tables that an outside user's quotations read (AlvaVanUser reads them through CNN).
+        CNN() : PROJECT_CNN() : HOME_CON = CNN_IDC()
         _CODE_T_REC_INIT_READ()
         _ERPCODE_REC_INIT()
         _FAN_INFO_REC_INIT()
@@ -51,6 +52,7 @@ Partial Public Class _frm_Main_GS
         If cboMotorPhase.Text = "" Then cboMotorPhase.Text = "3"
         If cboMotorP.Text = "" Then cboMotorP.Text = "4"
         PROJECT_TREE()
+        LOAD_거래처(tbCustomer, True)
         DATA_LOAD = False
         MainLoadOK = True
         DisplayTitle()

@@ -41,7 +41,7 @@ Partial Public Class _frm_Main_GS
         lvModel.Items.Clear()
         SelectedModelIndex = -1
         MODEL_SEARCH_OK = ModelSearch_()
-        If Not MODEL_SEARCH_OK Then ToolStripStatusLabel2.Text = "조건에 맞는 모델이 없습니다."
+        ToolStripStatusLabel2.Text = IIf(MODEL_SEARCH_OK, "", "조건에 맞는 모델이 없습니다.")
         Me.Cursor = Cursors.Default
         MODEL_SEARCH_PROCESS = False
     End Sub
