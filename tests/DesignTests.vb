@@ -23,11 +23,19 @@ Public Class DesignTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file or
-    ' folder dialog (Mono's CommonDialog form) is closed with OK on the path it was given.
+    ' A modal box (MsgBox, a form of the program) gets the answer a user gives to go on: Yes. A file
+    ' dialog (Mono's own form, with its name box) is answered with its Open button on the name it was
+    ' given, a folder dialog with OK on the path it was given.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, DialogResult.Yes)
+            If Not F.Modal Then Continue For
+            If F.GetType().Name = "MessageBoxForm" OrElse F.GetType().Namespace <> "System.Windows.Forms" Then
+                F.DialogResult = DialogResult.Yes
+            ElseIf TypeOf F.AcceptButton Is Button AndAlso F.Controls.OfType(Of ComboBox)().Any() Then
+                CType(F.AcceptButton, Button).PerformClick()
+            Else
+                F.DialogResult = DialogResult.OK
+            End If
         Next
     End Sub
 
@@ -201,6 +209,49 @@ Public Class DesignTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] IS NULL")
         Assert.Equal(New Object() {"가나상사", "SIROCCO", "#3", "300", 1L}, T.Rows(0).ItemArray)
         Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestAttachmentsAreAddedSavedAndDeleted()
+        Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명]) VALUES ('26120101', '00', '가나상사', '현장A')")
+        Dim Attached As String = Path.Combine(Folder, "사양서.txt")
+        File.WriteAllText(Attached, "사양")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.TB접수번호.Text = "26120101"
+        ChildWin.TB_REVISION.Text = "00"
+
+        ChildWin.OpenFileDialog1.FileName = Attached
+        ChildWin.BT_첨부화일추가.PerformClick()
+        Assert.Equal("1 New File => 사양서.txt", ChildWin.LB_첨부화일.Items(0))
+        ChildWin.BT_첨부화일저장.PerformClick()
+        Dim Saved As String = App_Path & "\DOC\기술의뢰서\2612\26120101_00\사양서.txt"
+        Assert.Equal("사양", File.ReadAllText(Saved))
+        Assert.Equal("사양서.txt", ChildWin.LB_첨부화일.Items(0))
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [__기술의뢰서_FILE_T] WHERE [접수번호] = '26120101'").Rows.Count)
+
+        ChildWin.LB_첨부화일.SelectedIndex = 0
+        ChildWin.BT_첨부화일삭제.PerformClick()
+        Assert.False(File.Exists(Saved))
+        Assert.Equal(0, ChildWin.LB_첨부화일.Items.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [__기술의뢰서_FILE_T]").Rows.Count)
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestOpensItsQuotationAndItsOrder()
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120005', '가나상사', '현장A', '20261201', '20261231')")
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120006', '다라상사', '현장B', '20261202', '20261231')")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.TB견적서번호.Text = "2612"
+        ChildWin.BT_견적서열기.PerformClick()
+        Dim Quotation = Application.OpenForms.OfType(Of frm_SA_견적서관리)().Single()
+        Opened.Add(Quotation)
+        Assert.Equal("2612", Quotation.CONNECT_번호검색)
+
+        ChildWin.TB_주문서번호.Text = "26120006"
+        ChildWin.BT_주문서열기.PerformClick()
+        Dim Order = Application.OpenForms.OfType(Of frm_SA_주문서관리)().Single()
+        Opened.Add(Order)
+        Assert.Equal(1, Order.DataGridView.RowCount)
+        Assert.Equal("다라상사", Order.DataGridView.Rows(0).Cells("발주처").Value)
     End Sub
 
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()

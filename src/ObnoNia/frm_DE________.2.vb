@@ -341,12 +341,15 @@ ERROR_PROCESS:
         F.Show()
     End Sub
 
-    ''' <summary>Opens the order management on the request's order number.</summary>
+    ''' <summary>
+    ''' Opens the order management on the request's order number (shown first: its lists are laid out
+    ''' at load, before the order's line is shown).
+    ''' </summary>
     Private Sub BT_주문서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_주문서열기.Click
         If TB_주문서번호.Text = "" Then Exit Sub
         Dim FORM As New frm_SA_주문서관리
-        FORM.PRE_SQL_EXCUTE(TB_주문서번호.Text)
         FORM.Show()
+        FORM.PRE_SQL_EXCUTE(TB_주문서번호.Text)
     End Sub
 
     ''' <summary>
