@@ -3,10 +3,7 @@
 ''' rows read back through the program's own connections.
 ''' </summary>
 Public Class SalesTests
-
-    Public Sub New()
-        UseFreshDatabase("sales")
-    End Sub
+    Private ReadOnly Folder As String = UseFreshDatabase("sales")
 
 #Region "helpers"
 
@@ -61,6 +58,14 @@ Public Class SalesTests
         Return TEXTS
     End Function
 
+    ''' <summary>Answers a file dialog as a user does: the file's path typed as its name, then Open.</summary>
+    Private Shared Function ChooseFile(ByVal FILE As String) As Action(Of Form)
+        Return Sub(D As Form)
+                   D.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = FILE
+                   D.Controls.OfType(Of Button).First(Function(B) B.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
     Private Shared Function Command(ByVal SQL As String, ByVal VALUES() As Object) As Common.DbCommand
         Dim CMD As Common.DbCommand = PROJECT_CNN().CreateCommand()
         CMD.CommandText = SQL
@@ -83,6 +88,12 @@ Public Class SalesTests
     Private Shared Sub Exec(ByVal SQL As String, ByVal ParamArray VALUES() As Object)
         Command(SQL, VALUES).ExecuteNonQuery()
     End Sub
+
+    ''' <summary>The sheet of the Excel stand-in that a form's export left open (the form keeps it in ExcelApp).</summary>
+    Private Shared Function Sheet(ByVal F As Form, ByVal NAME As Object) As Object
+        Dim EXCEL As Object = F.GetType.GetField("ExcelApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+        Return EXCEL.ActiveWorkbook.Sheets(NAME)
+    End Function
 
 #End Region
 
@@ -340,6 +351,12 @@ Public Class SalesTests
         F.TB_비고.Text = "2차 발송"
         Answering(Sub() Click(F, "BT_UPDATE"))
         Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        ' The scanned letter is copied under the letter's number.
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        File.WriteAllText(Path.Combine(Folder, "scan.pdf"), "PDF")
+        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "scan.pdf")))
+        Assert.Equal(NO & ".pdf", Rows("SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Assert.Equal("PDF", File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\내용증명\" & NO & ".pdf"))
         Answering(Sub() Click(F, "BTN_DELETE"))
         Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
         F.Close()
@@ -364,12 +381,16 @@ Public Class SalesTests
         F.TB_보증종류.Text = "계약"
         Answering(Sub() Click(F, "BT_UPDATE"))
         Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        File.WriteAllText(Path.Combine(Folder, "bond.pdf"), "PDF")
+        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "bond.pdf")))
+        Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows("SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         Answering(Sub() Click(F, "BTN_DELETE"))
         Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
         F.Close()
     End Sub
 
-    <Fact> Public Sub PersonalScheduleIsSavedSearchedAndDeleted()
+    <Fact> Public Sub PersonalScheduleIsSavedSearchedChangedCopiedAndDeleted()
         Dim F As New frm_담당자별_일정등록
         Answering(AddressOf F.Show)
         F.CB거래처.Text = "일정상사"
@@ -383,9 +404,30 @@ Public Class SalesTests
         Click(F, "bt검색")
         Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
+        F.TB업무내용.Text = "재방문"
+        Answering(Sub() Click(F, "DB등록"))
+        Answering(Sub() Click(F, "복사생성"))
+        Assert.Equal({"재방문", "재방문"}, Rows("SELECT [업무내용] FROM [담당자별_일정]").Rows.Cast(Of DataRow).Select(Function(R) R(0)))
+        F.DataGridView.CurrentCell = F.DataGridView(1, 0)
         Answering(Sub() Click(F, "BTN_DELETE"))
-        Assert.Equal(0, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
+        Assert.Equal(1, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
         F.Close()
+    End Sub
+
+    <Fact> Public Sub ScheduleTitleGivesThisMonthsAndThisYearsContractsAndSales()
+        Dim YYMM As String = Format(Now, "yyMM")
+        Exec("INSERT INTO [주문서] ([주문서번호], [접수일], [부가세], [주문취소]) VALUES (?, ?, 0, 0), (?, ?, 0, 0)", YYMM & "001", Format(Now, "yyyyMM") & "01", YYMM & "002", Format(Now, "yyyyMM") & "02")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES (?, 2, 500000, 1, ?, 0), (?, 1, 300000, 0, NULL, 0)", YYMM & "001", YYMM & "10", YYMM & "002")
+        Dim F As New frm_담당자별_일정등록
+        Answering(AddressOf F.Show)
+        Assert.Equal("담당자별 일정관리 => 계약(1,300,000/1,300,000) 매출(1,000,000/1,000,000) 미납300,000(월/년누계)", F.Text)
+        F.Close()
+
+        ' The same figures from the ERP, through the server's table function of the year.
+        Exec("INSERT INTO [_ERP_매출_T] ([전표일자], [공급가액]) VALUES (?, 800000), ('19990101', 5)", Format(Now, "yyyyMM") & "05")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [수금액]) VALUES (?, 300000)", Format(Now, "yyyy") & "0000")
+        Exec("INSERT INTO [_ERP_출고_T] ([출고일], [출고금액]) VALUES (?, 700000)", Format(Now, "yyyyMM") & "06")
+        Assert.Equal("계약(1,300,000/1,300,000)  매출(800,000/800,000) 출고(700,000/700,000) 수금(/300,000) (월/년누계)", 계약매출_SUM(0, "00", True))
     End Sub
 
     <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
@@ -403,15 +445,35 @@ Public Class SalesTests
         STEPS.Rows.Add("20240401", "10:00", "제품 설명회", "")
         F.DataGridViewList.DataSource = Nothing
         F.DataGridViewList.DataSource = STEPS
+        F.목표.Text = "재수주"
         Answering(Sub() Click(F, "DB등록"))
         Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        Assert.Equal("재수주", Rows("SELECT [목표] FROM [__SALES_ACTION_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+
+        ' A copy is a new plan with the same steps; the search lists both.
+        Answering(Sub() Click(F, "복사생성"))
+        Assert.NotEqual(NO.ToString, F.DOC_NO.Text)
+        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", F.DOC_NO.Text).Rows(0)(0))
+        F.Cb거래처_검색.Text = "활동"
+        Click(F, "bt검색")
+        Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+
+        ' The plan sheet is a copy of the DOC template, filled and saved under the plan's number.
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
+        File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획.xls", "")
+        Assert.Empty(Answering(Sub() Click(F, "bt_엑셀출력")))
+        Dim SAVED As String = File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & F.DOC_NO.Text)
+        Assert.Contains("[활동계획서]", SAVED)
+        Assert.Contains("활동상사", SAVED)
+        Assert.Contains("제품 설명회", SAVED)
         F.Close()
     End Sub
 
     <Fact> Public Sub ContractAndSalesStatusSumsTheOrdersByMonth()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1)")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1), ('2403001', '다른상사', 0, 0)")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
-             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0)")
+             "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0), ('2403001', 1, 50000, 0, NULL, 0)")
         Dim F As New frm_SA_계약매출현황
         Answering(AddressOf F.Show)
         F.CBYEAR.Text = "24"
@@ -421,6 +483,18 @@ Public Class SalesTests
         Assert.Equal(300000.0, CDbl(MONTHS("24-01").Cells("계약합계").Value), 3)
         Assert.Equal(200000.0, CDbl(MONTHS("24-03").Cells("매출합계").Value), 3)
         Assert.False(MONTHS.ContainsKey("24-02"))
+
+        ' Each customer by month, all of them or those the search names, and the shown table to Excel.
+        Answering(Sub() Click(F, "Button3"))
+        Assert.Equal({"계약상사", "다른상사"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("거래처").Value))
+        Dim CUSTOMER As DataGridViewRow = F.DataGridView1.Rows(0)
+        Assert.Equal({300000.0, 200000.0, 300000.0, 200000.0}, {"계약합계", "매출합계", "01계약", "03매출"}.Select(Function(C) Math.Round(CDbl(CUSTOMER.Cells(C).Value))))
+        F.Cb발주처_검색.Text = "다른"
+        ' Enter in the customer box searches (its button stays hidden).
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cb발주처_검색, {New KeyEventArgs(Keys.Enter)})
+        Assert.Equal(50000.0, CDbl(F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("03계약").Value))
+        Answering(Sub() Click(F, "Button1"))
+        Assert.Equal({"다른상사", "50000"}, {Sheet(F, 1).Cells(4, 1).Value.ToString, Sheet(F, 1).Cells(4, 8).Value.ToString})
         F.Close()
     End Sub
 
@@ -443,18 +517,25 @@ Public Class SalesTests
         Assert.Equal(1000000.0, CDbl(YEAR.Cells("1월").Value), 3)
         Assert.Equal(500000.0, CDbl(YEAR.Cells("3월").Value), 3)
         Assert.Equal(1100000.0, CDbl(F.DataGridView_월.Rows(0).Cells("합계").Value), 3)
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        Answering(Sub() Click(F, "BT_EXCELL"))
+        Dim SAVED As String = File.ReadAllText(Directory.GetFiles(Folder, "*.xls", SearchOption.AllDirectories).Single())
+        Assert.Contains("1,매출상사,1500000,1000000,0,500000", SAVED)
         F.Close()
     End Sub
 
     <Fact> Public Sub DeliveryRecordsListTheFansDelivered()
         Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
-        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('크기', '450', '', '4.5', '')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5')")
+        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('송풍기', 'AXF', '축류', '', '축류팬'), ('크기', '450', '', '4.5', '')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0), ('2403002', '납품상사', 'E동', '홍길동', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5'), ('2403002', 'AXF-0450', 1, 200000, '5')")
         Dim F As New frm_SA_납품실적서
         Answering(AddressOf F.Show)
         F.TB작성시작일.Text = "2403"
         F.TB작성종료일.Text = "2403"
+        ' Only the sirocco fans, chosen from the product codes.
+        F.품명_COMBO.Text = "SRF"
+        Click(F, "품명_ADD")
         Click(F, "BTN_QRY")
         Answering(Sub() Click(F, "BT_검색"))
         Dim LINE As DataGridViewRow = F.DataGridViewList.Rows(0)
@@ -463,6 +544,9 @@ Public Class SalesTests
         Assert.Equal(3.0, CDbl(LINE.Cells("수량").Value))
         Assert.Equal(900000.0, CDbl(LINE.Cells("금액").Value))
         Assert.Equal(900000.0, CDbl(F.DataGridViewSUM.Rows(0).Cells("금액").Value))
+        Assert.Equal(1, F.DataGridViewList.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        Answering(Sub() Click(F, "BTN_출력"))
+        Assert.Equal({"SRF", "시로코팬", "450"}, {5, 6, 7}.Select(Function(C) Sheet(F, 1).Cells(4, C).Value.ToString))
         F.Close()
     End Sub
 
@@ -493,6 +577,13 @@ Public Class SalesTests
         Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
         Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
         Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
+
+        ' An ERP customer that the program lacks is added with its details.
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E300', '신규상사', '울산 남구')")
+        F.ERP_거래처.Text = "신규"
+        Click(F, "ERP거래처검색")
+        Answering(Sub() Click(F, "BT_신규추가"))
+        Assert.Equal("울산 남구", Rows("SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
         F.Close()
     End Sub
 
@@ -508,7 +599,10 @@ Public Class SalesTests
         Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
-        F.DataGridViewList.Rows(0).Cells("수금금액").Value = 600000
+        ' The receipt is spread over the orders in turn, each up to what it still owes.
+        Click(F, "BT_ORDER_SEQ_SAVE")
+        Assert.Equal(600000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
+        Assert.Equal("600,000", F.TB_총적용금액.Text)
         Answering(Sub() Click(F, "BT_수금확인"))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
@@ -519,12 +613,16 @@ Public Class SalesTests
     <Fact> Public Sub CollectionCalendarListsTheMonthsReceipts()
         Dim DAY As String = Format(Today, "yyyyMM") & "15"
         Exec("INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
-             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', '')", DAY)
+             "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', ''), " & _
+             "('R3', '19990101', 'C3', '어음상사', '받을어음', '정상', 500000, '19990101', ?)", DAY, DAY)
         Dim F As New frm_SA_수금달력_ERP
         Answering(AddressOf F.Show)
         Dim LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
-        Assert.Single(LISTED)
-        Assert.Equal("달력상사", LISTED(0).Cells("거래처명").Value)
+        Assert.Equal({"달력상사", "어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
+        ' The bills that fall due this month.
+        Ctl(Of ComboBox)(F, "CB_수금종류").SelectedItem = "받을어음만기"
+        LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Assert.Equal({"어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
         F.Close()
     End Sub
 
@@ -533,6 +631,13 @@ Public Class SalesTests
         Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
              "('2403001', '0', 'A상사', '20240305', '1,000,000', 0, 'u1'), ('2403002', '0', 'B상사', '20240310', '2,000,000', 1, 'u1'), " & _
              "('2403003', '0', 'C상사', '20240312', '500,000', 0, 'u2'), ('2402001', '0', 'D상사', '20240228', '9,000,000', 1, 'u1')")
+        ' Contracts, sales, collections and deliveries of March and one contract of February, for the server's table function.
+        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹], [영업담당], [ERP_NO]) VALUES ('A상사', '공조', '홍길동', 'E1')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [작성자], [접수일], [부가세], [주문취소]) VALUES ('2403001', 'A상사', '홍길동', '20240305', 0, 0), ('2402009', 'A상사', '홍길동', '20240228', 0, 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [주문취소]) VALUES ('2403001', 2, 500000, 0), ('2402009', 1, 999, 0)")
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2403001', '20240320', 800000)")
+        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [CUST_CODE], [수금액]) VALUES ('20240325', 'E1', 300000)")
+        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2403001', '20240318', 700000)")
         ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
         Dim CULTURE As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
@@ -548,6 +653,15 @@ Public Class SalesTests
             Assert.Equal(3000000L, CLng(WRITER.Cells("견적금액").Value))
             Assert.Equal(1L, CLng(WRITER.Cells("수주건수").Value))
             Assert.Equal(2000000L, CLng(WRITER.Cells("수주금액").Value))
+            For Each TOTALS As DataGridViewRow In {F.DataGridView_주문_담당자통계.Rows(0), F.DataGridView_주문_업종구분통계.Rows(0)}
+                Assert.Equal({"1000000", "800000", "300000", "700000"}, {"계약금액", "매출금액", "수금액", "출고금액"}.Select(Function(C) CLng(TOTALS.Cells(C).Value).ToString))
+            Next
+            Assert.Equal("홍길동", F.DataGridView_주문_담당자통계.Rows(0).Cells("담당자").Value)
+            Assert.Equal("공조", F.DataGridView_주문_업종구분통계.Rows(0).Cells("업종").Value)
+            ' Every grid goes to its own sheet: title, period, headers, rows.
+            Answering(Sub() Click(F, "BT_EXCELL"))
+            Assert.Equal({"2024-03-01 ~ 2024-03-31", "담당자", "홍길동", "1000000"}, {Sheet(F, "주문_담당자통계").Cells(2, 1), Sheet(F, "주문_담당자통계").Cells(3, 1), Sheet(F, "주문_담당자통계").Cells(4, 1), Sheet(F, "주문_담당자통계").Cells(4, 2)}.Select(Function(C) C.Value.ToString))
+            Assert.Equal("2403002", Sheet(F, "견적리스트").Cells(5, 1).Value)
             F.Close()
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = CULTURE
