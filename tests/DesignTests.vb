@@ -254,6 +254,23 @@ Public Class DesignTests
         Assert.Equal("다라상사", Order.DataGridView.Rows(0).Cells("발주처").Value)
     End Sub
 
+    <Fact> Public Sub WeeklyReportListsLastWeeksDrawingsAndCountsThemByDesigner()
+        Dim ChildWin = Shown(New frm_DE_주간업무)
+        ChildWin.GIJUN_DATE.Value = New Date(2026, 11, 30)
+        Assert.Equal("20261130 - 20261206 - 20261213", ChildWin.SEARCH_DATE.Text)
+        Const 의뢰 As String = "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [담당자], [작성일자], [발주처], [현장명], [구분], [도면번호]) VALUES (?, '00', ?, ?, '가나상사', '현장A', '승인도', ?)"
+        Execute(PROJECT_CNN(), 의뢰, "26113001", "김설계", "20261130", "26110001")
+        Execute(PROJECT_CNN(), 의뢰, "26120201", "김설계", "20261202", "26120001")
+        Execute(PROJECT_CNN(), 의뢰, "26120601", "이설계", "20261206", "26120002")
+        Execute(PROJECT_CNN(), 의뢰, "26120701", "이설계", "20261207", "26120003")
+        Execute(PROJECT_CNN(), 의뢰, "26120301", "박설계", "20261203", "")
+
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridView_DWG.RowCount)
+        Dim 건수 = ChildWin.DataGridView_DWG_SUM.Rows.Cast(Of DataGridViewRow)().Select(Function(R) R.Cells("담당자").Value & "=" & R.Cells("건수").Value)
+        Assert.Equal(New String() {"김설계=2", "이설계=1"}, 건수.ToArray())
+    End Sub
+
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")

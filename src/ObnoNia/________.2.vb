@@ -141,6 +141,16 @@ Public Class frm_DE_주간업무
         CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@E_DATE", E_DATE)
         table_도면작성_리스트.Locale = System.Globalization.CultureInfo.InvariantCulture
         table_도면작성_리스트.Clear()
+        dataAdapter.Fill(table_도면작성_리스트)
+        DataGridView_DWG.DataSource = table_도면작성_리스트
+
+        '도면작성 통계: 담당자별 건수
+        table_도면작성_건수 = New DataTable
+        dataAdapter = New OleDb.OleDbDataAdapter("SELECT 담당자, COUNT(*) AS 건수 FROM _DEVELOP_CALENDAR_DWG ( ?, ? ) AS A GROUP BY 담당자 ORDER BY 담당자", PROJECT_CNN)
+        CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@S_DATE", S_DATE)
+        CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@E_DATE", E_DATE)
+        dataAdapter.Fill(table_도면작성_건수)
+        DataGridView_DWG_SUM.DataSource = table_도면작성_건수
 
     End Sub
 

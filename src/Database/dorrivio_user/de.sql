@@ -36,3 +36,8 @@ SELECT * FROM (SELECT '송풍기', 'SRC', '시로코', '', 'SIROCCO' UNION ALL S
  UNION ALL SELECT '방진재종류', '2', '스프링', '', '' UNION ALL SELECT '방진재종류', '3', '행거', '', ''
  UNION ALL SELECT '방진재종류', '4', '방진패드', '', '' UNION ALL SELECT '방진재종류', '5', '스프링마운트', '', '')
 WHERE NOT EXISTS (SELECT 1 FROM [ERPCODE] WHERE [코드그룹] = '방진재종류');
+-- _DEVELOP_CALENDAR_DWG(from, to): the drawings of the technical requests written in the period, by their designer
+-- (frm_DE_주간업무)
+CREATE VIEW IF NOT EXISTS [_DEVELOP_CALENDAR_DWG] AS
+SELECT [담당자], [작성일자] AS [작성일], [발주처] AS [거래처], [현장명], [구분], [도면번호] FROM [__기술의뢰서_T]
+ WHERE [도면번호] <> '' AND [작성일자] BETWEEN TSQL_ARG(1) AND TSQL_ARG(2);
