@@ -271,6 +271,46 @@ Public Class DesignTests
         Assert.Equal(New String() {"김설계=2", "이설계=1"}, 건수.ToArray())
     End Sub
 
+    <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
+        ' A sirocco fan type with one model of size 500 (its search curve at 3600 rpm), as the main window selects it.
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
+        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
+        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
+        For I As Integer = 0 To Q.Length - 1
+            Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+        Next
+        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60)")
+        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel) VALUES ('1', 'SS400', 'SS400')")
+        Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
+        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1) VALUES ('크기', '050', '#5', '500')")
+        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
+        Directory.CreateDirectory(Path.GetDirectoryName(표준도면))
+        File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
+            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C"))
+        ' An order with one line (150 CMM at 50 mmAq), its drawing number given and its drawing made once.
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
+        Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0)")
+        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 1, 2, 0)")
+        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_LIST_T] ([주문서번호], [NO], [도면번호], [장비번호], [표준도면], [자동생성], [FanName], [FanDName], [FanAsmName], [FAN_NO]) VALUES ('26120010', '1', '26120001', 'EF-1', 'SRC  050 00', 0, 'SIROCCO', '편흡입', '전동기분리형', 1)")
+
+        Dim ChildWin = Shown(New _ObnoNia.frm_DE_도면자동생성_주문서)
+        ChildWin.TB주문서번호검색_1.Text = "26120010"
+        ChildWin.BT_자동생성검색.PerformClick()
+        Assert.Equal("26120010", ChildWin.LA_주문서번호.Text)
+        ChildWin.전체도면_재생성하기MenuItem.PerformClick()
+        Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
+
+        ' The main window's timer runs the requests through AutoCAD (its stand-in here).
+        Dim Main = Shown(New _frm_Main_GS)
+        Main.RUNAutoDWG_주문서()
+        Dim Saved() As String = File.ReadAllLines(App_Path & "\DOC\DWG\2612\26120001.DWG")
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.Equal(2L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
+    End Sub
+
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")

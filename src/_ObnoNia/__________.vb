@@ -806,7 +806,7 @@ ERR_:
 
 
     Private Sub DataGridView_자동생성_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridView_자동생성.SelectionChanged
-        SHOW_CURRENT_LINE_자동생성()
+        If Not Disposing Then SHOW_CURRENT_LINE_자동생성()
     End Sub
 
     ''' <summary>
