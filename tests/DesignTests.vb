@@ -311,6 +311,34 @@ Public Class DesignTests
         Assert.Equal(2L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
     End Sub
 
+    <Fact> Public Sub StandardDrawingsAreMovedToTheOriginAndGetTheirLimitsOnce()
+        ' The library on this PC: STD_DWG beside the program.
+        Dim Library As String = Application.StartupPath & "\STD_DWG"
+        Dim Drawing As String = Library & "\SRC\050\SRC  050 00.DWG"
+        Directory.CreateDirectory(Path.GetDirectoryName(Drawing))
+        Try
+            File.WriteAllText(Drawing, String.Join(vbLf, "AutoCAD stand-in drawing",
+                "AcDbLine" & vbTab & "StartPoint=100,50,0" & vbTab & "EndPoint=400,250,0", "AcDbLine" & vbTab & "StartPoint=150,60,0" & vbTab & "EndPoint=200,80,0"))
+            Dim ChildWin = Shown(New frm_DE_표준도면관리)
+            ChildWin.CB_NOW_PC.Checked = True
+            ChildWin.DWG_OPEN.PerformClick()
+            Dim Saved() As String = File.ReadAllLines(Drawing)
+            Assert.Contains(Saved, Function(L) L.Contains("MOVE all  100,50 0,0"))
+            Assert.Contains(Saved, Function(L) L.Contains("LIMITS 0,0 300,200"))
+            Dim Done = Rows(PROJECT_CNN(), "SELECT [도면명], [ERR_TEXT] FROM [__LIMIT_PROCESS]")
+            Assert.Equal(Path.GetFullPath(Drawing), Path.GetFullPath(Done.Rows(0)(0)))
+            Assert.Equal(DBNull.Value, Done.Rows(0)(1))
+
+            ' The next run (the list of drawings done is read when the form opens) leaves it alone.
+            Dim NextRun = Shown(New frm_DE_표준도면관리)
+            NextRun.CB_NOW_PC.Checked = True
+            NextRun.DWG_OPEN.PerformClick()
+            Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [__LIMIT_PROCESS]").Rows.Count)
+        Finally
+            Directory.Delete(Library, True)
+        End Try
+    End Sub
+
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")

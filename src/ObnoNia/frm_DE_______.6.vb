@@ -89,9 +89,10 @@ Public Class frm_DE_표준도면관리
 
         SUB_FOLDERS = Directory.GetDirectories(FOLDERNAME)
         FILE_NAME = Directory.GetFiles(FOLDERNAME, "*.DWG")
-        SP = FOLDERNAME.Split("\")
+        SP = FOLDERNAME.Split("\"c, "/"c)
         ' Files are handled only from five path segments upward. "W:\AlvavanFan\STD_DWG\A\B"
-        ' qualifies, while files in STD_DWG or STD_DWG\A are skipped.
+        ' qualifies, while files in STD_DWG or STD_DWG\A are skipped. The folders listed below a
+        ' folder come with "/" on Linux, so both separators count.
         If SP.GetUpperBound(0) >= 4 Then
             For I = 0 To FILE_NAME.GetUpperBound(0)
                 ' The timer is kept off for every file. It is turned back on only after the whole
@@ -99,7 +100,6 @@ Public Class frm_DE_표준도면관리
                 If AUTODWG = True Then
                     M_Frm.TimerAutoDWG.Enabled = False
                 End If
-                FILE_NAME(I) = UCase(FILE_NAME(I))
                 TB표준도면코드.Text = FILE_NAME(I)
                 FLAG = False
                 For J = 0 To LIMIT_LIST.GetUpperBound(0)
