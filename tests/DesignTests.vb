@@ -23,11 +23,19 @@ Public Class DesignTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file or
-    ' folder dialog (Mono's CommonDialog form) is closed with OK on the path it was given.
+    ' A modal box (MsgBox, a form of the program) gets the answer a user gives to go on: Yes. A file
+    ' dialog (Mono's own form, with its name box) is answered with its Open button on the name it was
+    ' given, a folder dialog with OK on the path it was given.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, DialogResult.Yes)
+            If Not F.Modal Then Continue For
+            If F.GetType().Name = "MessageBoxForm" OrElse F.GetType().Namespace <> "System.Windows.Forms" Then
+                F.DialogResult = DialogResult.Yes
+            ElseIf TypeOf F.AcceptButton Is Button AndAlso F.Controls.OfType(Of ComboBox)().Any() Then
+                CType(F.AcceptButton, Button).PerformClick()
+            Else
+                F.DialogResult = DialogResult.OK
+            End If
         Next
     End Sub
 
@@ -201,6 +209,134 @@ Public Class DesignTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] IS NULL")
         Assert.Equal(New Object() {"가나상사", "SIROCCO", "#3", "300", 1L}, T.Rows(0).ItemArray)
         Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestAttachmentsAreAddedSavedAndDeleted()
+        Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명]) VALUES ('26120101', '00', '가나상사', '현장A')")
+        Dim Attached As String = Path.Combine(Folder, "사양서.txt")
+        File.WriteAllText(Attached, "사양")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.TB접수번호.Text = "26120101"
+        ChildWin.TB_REVISION.Text = "00"
+
+        ChildWin.OpenFileDialog1.FileName = Attached
+        ChildWin.BT_첨부화일추가.PerformClick()
+        Assert.Equal("1 New File => 사양서.txt", ChildWin.LB_첨부화일.Items(0))
+        ChildWin.BT_첨부화일저장.PerformClick()
+        Dim Saved As String = App_Path & "\DOC\기술의뢰서\2612\26120101_00\사양서.txt"
+        Assert.Equal("사양", File.ReadAllText(Saved))
+        Assert.Equal("사양서.txt", ChildWin.LB_첨부화일.Items(0))
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [__기술의뢰서_FILE_T] WHERE [접수번호] = '26120101'").Rows.Count)
+
+        ChildWin.LB_첨부화일.SelectedIndex = 0
+        ChildWin.BT_첨부화일삭제.PerformClick()
+        Assert.False(File.Exists(Saved))
+        Assert.Equal(0, ChildWin.LB_첨부화일.Items.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [__기술의뢰서_FILE_T]").Rows.Count)
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestOpensItsQuotationAndItsOrder()
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120005', '가나상사', '현장A', '20261201', '20261231')")
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120006', '다라상사', '현장B', '20261202', '20261231')")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.TB견적서번호.Text = "2612"
+        ChildWin.BT_견적서열기.PerformClick()
+        Dim Quotation = Application.OpenForms.OfType(Of frm_SA_견적서관리)().Single()
+        Opened.Add(Quotation)
+        Assert.Equal("2612", Quotation.CONNECT_번호검색)
+
+        ChildWin.TB_주문서번호.Text = "26120006"
+        ChildWin.BT_주문서열기.PerformClick()
+        Dim Order = Application.OpenForms.OfType(Of frm_SA_주문서관리)().Single()
+        Opened.Add(Order)
+        Assert.Equal(1, Order.DataGridView.RowCount)
+        Assert.Equal("다라상사", Order.DataGridView.Rows(0).Cells("발주처").Value)
+    End Sub
+
+    <Fact> Public Sub WeeklyReportListsLastWeeksDrawingsAndCountsThemByDesigner()
+        Dim ChildWin = Shown(New frm_DE_주간업무)
+        ChildWin.GIJUN_DATE.Value = New Date(2026, 11, 30)
+        Assert.Equal("20261130 - 20261206 - 20261213", ChildWin.SEARCH_DATE.Text)
+        Const 의뢰 As String = "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [담당자], [작성일자], [발주처], [현장명], [구분], [도면번호]) VALUES (?, '00', ?, ?, '가나상사', '현장A', '승인도', ?)"
+        Execute(PROJECT_CNN(), 의뢰, "26113001", "김설계", "20261130", "26110001")
+        Execute(PROJECT_CNN(), 의뢰, "26120201", "김설계", "20261202", "26120001")
+        Execute(PROJECT_CNN(), 의뢰, "26120601", "이설계", "20261206", "26120002")
+        Execute(PROJECT_CNN(), 의뢰, "26120701", "이설계", "20261207", "26120003")
+        Execute(PROJECT_CNN(), 의뢰, "26120301", "박설계", "20261203", "")
+
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridView_DWG.RowCount)
+        Dim 건수 = ChildWin.DataGridView_DWG_SUM.Rows.Cast(Of DataGridViewRow)().Select(Function(R) R.Cells("담당자").Value & "=" & R.Cells("건수").Value)
+        Assert.Equal(New String() {"김설계=2", "이설계=1"}, 건수.ToArray())
+    End Sub
+
+    <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
+        ' A sirocco fan type with one model of size 500 (its search curve at 3600 rpm), as the main window selects it.
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
+        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
+        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
+        For I As Integer = 0 To Q.Length - 1
+            Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+        Next
+        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60)")
+        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel) VALUES ('1', 'SS400', 'SS400')")
+        Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
+        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1) VALUES ('크기', '050', '#5', '500')")
+        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
+        Directory.CreateDirectory(Path.GetDirectoryName(표준도면))
+        File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
+            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C"))
+        ' An order with one line (150 CMM at 50 mmAq), its drawing number given and its drawing made once.
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
+        Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0)")
+        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 1, 2, 0)")
+        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_LIST_T] ([주문서번호], [NO], [도면번호], [장비번호], [표준도면], [자동생성], [FanName], [FanDName], [FanAsmName], [FAN_NO]) VALUES ('26120010', '1', '26120001', 'EF-1', 'SRC  050 00', 0, 'SIROCCO', '편흡입', '전동기분리형', 1)")
+
+        Dim ChildWin = Shown(New _ObnoNia.frm_DE_도면자동생성_주문서)
+        ChildWin.TB주문서번호검색_1.Text = "26120010"
+        ChildWin.BT_자동생성검색.PerformClick()
+        Assert.Equal("26120010", ChildWin.LA_주문서번호.Text)
+        ChildWin.전체도면_재생성하기MenuItem.PerformClick()
+        Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
+
+        ' The main window's timer runs the requests through AutoCAD (its stand-in here).
+        Dim Main = Shown(New _frm_Main_GS)
+        Main.RUNAutoDWG_주문서()
+        Dim Saved() As String = File.ReadAllLines(App_Path & "\DOC\DWG\2612\26120001.DWG")
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.Equal(2L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub StandardDrawingsAreMovedToTheOriginAndGetTheirLimitsOnce()
+        ' The library on this PC: STD_DWG beside the program.
+        Dim Library As String = Application.StartupPath & "\STD_DWG"
+        Dim Drawing As String = Library & "\SRC\050\SRC  050 00.DWG"
+        Directory.CreateDirectory(Path.GetDirectoryName(Drawing))
+        Try
+            File.WriteAllText(Drawing, String.Join(vbLf, "AutoCAD stand-in drawing",
+                "AcDbLine" & vbTab & "StartPoint=100,50,0" & vbTab & "EndPoint=400,250,0", "AcDbLine" & vbTab & "StartPoint=150,60,0" & vbTab & "EndPoint=200,80,0"))
+            Dim ChildWin = Shown(New frm_DE_표준도면관리)
+            ChildWin.CB_NOW_PC.Checked = True
+            ChildWin.DWG_OPEN.PerformClick()
+            Dim Saved() As String = File.ReadAllLines(Drawing)
+            Assert.Contains(Saved, Function(L) L.Contains("MOVE all  100,50 0,0"))
+            Assert.Contains(Saved, Function(L) L.Contains("LIMITS 0,0 300,200"))
+            Dim Done = Rows(PROJECT_CNN(), "SELECT [도면명], [ERR_TEXT] FROM [__LIMIT_PROCESS]")
+            Assert.Equal(Path.GetFullPath(Drawing), Path.GetFullPath(Done.Rows(0)(0)))
+            Assert.Equal(DBNull.Value, Done.Rows(0)(1))
+
+            ' The next run (the list of drawings done is read when the form opens) leaves it alone.
+            Dim NextRun = Shown(New frm_DE_표준도면관리)
+            NextRun.CB_NOW_PC.Checked = True
+            NextRun.DWG_OPEN.PerformClick()
+            Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [__LIMIT_PROCESS]").Rows.Count)
+        Finally
+            Directory.Delete(Library, True)
+        End Try
     End Sub
 
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
