@@ -159,7 +159,7 @@ Public Class ProductionTests
         Assert.False(ChildWin.AntiVibLoadOK)
     End Sub
 
-    <Fact> Public Sub ClassTreeShowsTheCodesUnderTheirParents()
+    <Fact> Public Sub ClassTreeShowsAndSavesTheCodesUnderTheirParents()
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
         Dim ChildWin = Shown(New frm_분류등록)
@@ -173,6 +173,19 @@ Public Class ProductionTests
         Dim Codes = CType(ChildWin.TableGrid.DataSource, DataTable)
         Assert.Equal(1, Codes.Rows.Count)
         Assert.Equal("01", Codes.Rows(0)("분류코드"))
+        ' The grid shows them too (Mono's grid, bound anew).
+        Assert.Equal(1, DataRows(ChildWin.TableGrid))
+
+        ' A new code (a row of the grid's table, as its new-row line adds one) and a property name are saved.
+        Codes.Rows.Add("02", "배치도", "")
+        Assert.Equal(2, DataRows(ChildWin.TableGrid))
+        ChildWin.tbBOX01.Text = "작성자"
+        ChildWin.btSAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [C_CODE], [COMBI_CODE], [COMBI_NAME] FROM [분류코드] WHERE [P_CODE] = 'A' ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
+        Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
+        Assert.Equal("작성자", Rows(CNN(), "SELECT [PROP1] FROM [폼목속성] WHERE [P_CODE] = 'A'").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()

@@ -54,6 +54,8 @@ Public Class frm_분류등록
             DA.SelectCommand.Parameters.AddWithValue("?", CStr(Me.TreeView.SelectedNode.Tag))
         End If
 
+        ' Let go while the table is refilled: Mono's grid does not follow a bound table's refill.
+        TableGrid.DataSource = Nothing
         Nd_table.Locale = System.Globalization.CultureInfo.InvariantCulture
         ' The same table is reused for every selection. Clearing it first stops the previous
         ' node's rows from mixing with the new ones.
