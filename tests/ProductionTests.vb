@@ -544,4 +544,43 @@ Public Class ProductionTests
         End Try
     End Sub
 
+    <Fact> Public Sub PurchaseOrderIsChangedAndPrinted()
+        PurchaseOrders()
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자], [전화번호]) VALUES ('가나금속', '김부장', '02-123-4567')")
+        ' The order sheet is printed into a copy of the DOC\발주서.xls template (the Excel stand-in writes it as text).
+        Dim Template As String = App_Path & "\DOC\발주서.xls"
+        IO.File.WriteAllText(Template, "")
+        Dim Printed As String = _J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "")
+        Try
+            Dim ChildWin = Shown(New frm_MA_발주서관리)
+            ChildWin.cbAND검색.Checked = True
+            ChildWin.CB_거래처_검색.Text = "가나"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+            ChildWin.TB_납기일자.Text = "20270115"
+            ChildWin.CB_담당자.Text = "김부장"
+            Dim LIST = ChildWin.DataGridView발주리스트
+            LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
+            ChildWin.BT_등록.PerformClick()
+
+            Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
+            Assert.Equal("20270115", T.Rows(0)("납기일자"))
+            Assert.Equal("김부장", T.Rows(0)("담당자"))
+            T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal(12L, CLng(T.Rows(0)("수량")))
+            Assert.Equal("20270115", T.Rows(0)("납기일자"))
+            Dim Sheet As String = IO.File.ReadAllText(Printed)
+            Assert.Contains("발주번호 : " & 년월 & "0001", Sheet)
+            Assert.Contains("TEL ☎: 02-123-4567", Sheet)
+            Assert.Contains("모터 7.5kW", Sheet)
+            Assert.Contains("납기일자 : 2027.01.15", Sheet)
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(Printed)
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "00"))
+        End Try
+    End Sub
+
 End Class
