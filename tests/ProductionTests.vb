@@ -583,4 +583,25 @@ Public Class ProductionTests
         End Try
     End Sub
 
+    <Fact> Public Sub WorkOrderListIsPrintedToTheSheet()
+        Dim 번호 As String = Format(Now, "yyyyMMdd") & "01"
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [주문서번호], [NO], [현장명], [납품처], [품명], [수량], [작업진행], [작성일]) VALUES (?, 'S-1', '2612001', '1', '현장A', '가나건설', '시로코팬', 2, 1, ?)", 번호, Format(Now, "yyyyMMdd") & "_00")
+        Dim Template As String = App_Path & "\DOC\작업지시서.xls"
+        IO.File.WriteAllText(Template, "")
+        Dim Printed As String = App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS"
+        Try
+            Dim ChildWin = Shown(New frm_작업지시서관리)
+            ChildWin.bt검색.PerformClick()
+            ChildWin.BT_EXCELL.PerformClick()
+            Dim Sheet As String = IO.File.ReadAllText(Printed)
+            Assert.Contains("현장A", Sheet)
+            Assert.Contains("가나건설", Sheet)
+            Assert.Contains("시로코팬", Sheet)
+            Assert.Contains(Mid(번호, 1, 4) & " 년 " & Mid(번호, 5, 2) & " 월 " & Mid(번호, 7, 2) & " 일", Sheet)
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(Printed)
+        End Try
+    End Sub
+
 End Class
