@@ -8,9 +8,11 @@ Public Class DesignTests
     Private WithEvents Answerer As New Timer With {.Interval = 50}
     Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
+    Private ReadOnly Folder As String
 
     Public Sub New()
-        UseFreshDatabase("de")
+        Folder = UseFreshDatabase("de")
+        _GS_DATA_Define.App_Path = Folder & "\app"
         Answerer.Start()
     End Sub
 
@@ -21,12 +23,30 @@ Public Class DesignTests
         Next
     End Sub
 
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
+    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file or
+    ' folder dialog (Mono's CommonDialog form) is closed with OK on the path it was given.
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = DialogResult.Yes
+            If F.Modal Then F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, DialogResult.Yes)
         Next
     End Sub
+
+    ' The download page's web server (python3's http.server on port 80 of this machine, where the
+    ' program's host names resolve), serving Site.
+    Private Shared Function StartHttpServer(ByVal Site As String) As Diagnostics.Process
+        Dim Server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3",
+            String.Format("-m http.server 80 --bind 127.0.0.1 --directory ""{0}""", Site)) With {.UseShellExecute = False})
+        For Attempt As Integer = 1 To 50
+            Try
+                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", 80)
+                End Using
+                Exit For
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return Server
+    End Function
 
     ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
     ' System.Data's OleDb types beside the stand-in's.
@@ -82,6 +102,105 @@ Public Class DesignTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(년월 & "0001", T.Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub DrawingSearchShowsThisMonthAndFindsByEveryCondition()
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [규격], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO", "#3")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "다라상사", "TURBO", "#3")
+        Execute(PROJECT_CNN(), 도면, "99010001", "가나상사", "TURBO", "#5")
+        ' Opened by no menu entry or form: made as the register's own form is.
+        Dim ChildWin = Shown(New frm_DE_도면검색)
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+
+        ChildWin.TB거래처_검색.Text = "가나"
+        ChildWin.TB모델검색.Text = "TURBO"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridView.RowCount)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        Assert.Equal("99010001", ChildWin.DataGridView.Item(0, 0).Value)
+        Assert.True(ChildWin.REVISION_ADD_SAVE.Enabled)
+    End Sub
+
+    <Fact> Public Sub StandardDrawingsGoUpAsOneZipAndComeBackUnpacked()
+        ' STD_DWG\<fan type>\<size>\*.dwg, the tree the automatic drawings read.
+        Directory.CreateDirectory(App_Path & "\STD_DWG\AFD\030")
+        File.WriteAllText(App_Path & "\STD_DWG\AFD\030\afds030s.dwg", "AutoCAD stand-in drawing")
+        Dim Served As String = Nothing
+        Using StartFtpServer("upload_user", "<FTP_PASSWORD>", Served)
+            Dim Upload = Shown(New frm_DE_표준도면업로드)
+            Upload.ListBoxFan.SelectedIndex = 0
+            Upload.CMD_DOWN.PerformClick()
+        End Using
+        Dim Zip As String = Path.Combine(Served, "DORRIVIO", "_STD_DWG", "GS_DWG_AF.ZIP")
+        Assert.True(File.Exists(Zip))
+
+        ' The download page serves that archive; the drawings come back unpacked into the same tree.
+        Directory.Delete(App_Path & "\STD_DWG", True)
+        Dim Site As String = Path.Combine(Folder, "www")
+        Directory.CreateDirectory(Path.Combine(Site, "PGSystem"))
+        File.Copy(Zip, Path.Combine(Site, "PGSystem", "GS_DWG_AF.ZIP"))
+        Dim Http = StartHttpServer(Site)
+        Try
+            ' Opened by no menu entry (표준도면다운받기 opens the download page in a browser).
+            Dim Download = Shown(New frm_CO_표준도면다운로드)
+            Download.ListBoxFan.SetSelected(0, True)
+            Download.CMD_DOWN.PerformClick()
+        Finally
+            Http.Kill()
+            Http.WaitForExit()
+        End Try
+        Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(App_Path & "\STD_DWG\AFD\030\AFDS030S.DWG"))
+    End Sub
+
+    <Fact> Public Sub StandardDrawingFolderIsRegisteredUploadedAndDownloaded()
+        ' A standard drawing's name is its codes: fan SRC, drive D, make S, size 020, material S,
+        ' frame F100, outlet 03, motor side L, isolator 1.
+        _GS_DATA_Define.Application_Dir = Folder & "\picked"
+        Directory.CreateDirectory(Application_Dir & "\SRC")
+        File.WriteAllText(Application_Dir & "\SRC\srcds020sf10003l1.dwg", "AutoCAD stand-in drawing")
+        Dim Served As String = Nothing
+        Using StartFtpServer("drawing_user", "<FTP_PASSWORD>", Served)
+            Dim ChildWin = Shown(New frm_DE_표준도면등록)
+            ChildWin.App_Path_STD_DWG = Folder & "\library"
+            ChildWin.FAN_TYPE_SEARCH.Text = "SRC"
+            ChildWin.BT_STD_DWG_UPLOAD_FOLDER.PerformClick()
+            Assert.True(File.Exists(Path.Combine(Served, "DORRIVIO", "STD_DWG", "SRCDS020SF10003L1.ZIP")))
+            Assert.True(File.Exists(Folder & "\library\SRC\020\SRCDS020SF10003L1.DWG"))
+            Dim T = Rows(CNN_IDC(), "SELECT [송풍기], [크기], [출구방향], [방진재종류] FROM [FAN_STD_DWG_T] WHERE [STD_DWG_NAME] = 'SRCDS020SF10003L1.DWG'")
+            Assert.Equal(New Object() {"SRC", "020", "03", "1"}, T.Rows(0).ItemArray)
+            ' (The IDC server's catalog and the program's own are one file here: the row is written twice.)
+            Assert.Equal("SRCDS020SF10003L1.DWG", ChildWin.GRID_DATA_T.Rows(0).Cells("STD_DWG_NAME").Value)
+
+            ChildWin.GRID_DATA_T.Rows(0).Selected = True
+            ChildWin.BT_STD_DWG_DOWNLOAD.PerformClick()
+        End Using
+        Dim Downloaded = Directory.GetFiles(App_Path & "\STD_DWG", "SRCDS020SF10003L1.DWG", SearchOption.AllDirectories)
+        Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(Downloaded.Single()))
+    End Sub
+
+    <Fact> Public Sub DrawingContentIsCopiedAsANewRowWithTheNextNumber()
+        Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [규격], [풍량], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, ?, '300', 1, 0, 1, 0, 0, 0, 0, 0)"
+        Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO", "#3")
+        Execute(PROJECT_CNN(), 도면, 년월 & "0002", "가나상사", "TURBO", "#5")
+        Execute(PROJECT_CNN(), "INSERT INTO [번호관리] ([구분], [접두], [번호]) VALUES ('2', 'P', 5)")
+        ' Opened from the drawing register's button.
+        Shown(New frm_DE_도면관리).BT_DWG_COPY.PerformClick()
+        Dim ChildWin = Application.OpenForms.OfType(Of frm_DE_도면내용복사)().Single()
+        Opened.Add(ChildWin)
+        ChildWin.TB거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, ChildWin.DataGridViewOrg.RowCount)
+        ChildWin.CB_PROJECT.Checked = True
+        ChildWin.DataGridViewOrg.CurrentCell = ChildWin.DataGridViewOrg.Rows(1).Cells(0) ' newest first: 0001
+
+        ChildWin.BT_COPY_DWG.PerformClick()
+        Assert.Equal(3, ChildWin.DataGridViewOrg.RowCount)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] IS NULL")
+        Assert.Equal(New Object() {"가나상사", "SIROCCO", "#3", "300", 1L}, T.Rows(0).ItemArray)
+        Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
