@@ -547,7 +547,8 @@ Public Class ProductionTests
     <Fact> Public Sub PurchaseOrderIsChangedAndPrinted()
         PurchaseOrders()
         Execute(PROJECT_CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
-        Execute(PROJECT_CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자], [전화번호]) VALUES ('가나금속', '김부장', '02-123-4567')")
+        ' The supplier form writes its contacts through CNN; the order form and its print read them through PROJECT_CNN.
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자], [전화번호]) VALUES ('가나금속', '김부장', '02-123-4567')")
         ' The order sheet is printed into a copy of the DOC\발주서.xls template (the Excel stand-in writes it as text).
         Dim Template As String = App_Path & "\DOC\발주서.xls"
         IO.File.WriteAllText(Template, "")
