@@ -605,4 +605,35 @@ Public Class ProductionTests
         End Try
     End Sub
 
+    <Fact> Public Sub PurchaseOrderRevisionKeepsTheOriginalAndPrintsTheRevision()
+        PurchaseOrders()
+        Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자]) VALUES ('가나금속', '김부장')")
+        Dim 번호 As String = 년월 & "0001"
+        Dim Template As String = App_Path & "\DOC\발주서.xls"
+        IO.File.WriteAllText(Template, "")
+        Try
+            Dim ChildWin = Shown(New frm_MA_발주서관리)
+            ChildWin.cbAND검색.Checked = True
+            ChildWin.CB_거래처_검색.Text = "가나"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+            ChildWin.BT_REVISION_등록.PerformClick()
+            ' The first revision keeps the original as 00, stores 01 and a working copy of it.
+            Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [거래처], [발주품목] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ? ORDER BY 1", 번호)
+            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+            Assert.Equal("가나금속", T.Rows(0)("거래처"))
+            Assert.Equal("모타", T.Rows(0)("발주품목"))
+            T = Rows(CNN(), "SELECT [REVISION], [품명], [수량] FROM [__구매_발주_LIST_T] ORDER BY 1")
+            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+            Assert.Equal("모터 7.5kW", T.Rows(0)("품명"))
+            Assert.Equal(10L, CLng(T.Rows(0)("수량")))
+            Assert.Contains("발주번호 : " & 번호 & " - 01", IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(번호, "01")))
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, ""))
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, "01"))
+        End Try
+    End Sub
+
 End Class

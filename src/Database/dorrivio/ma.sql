@@ -41,9 +41,9 @@ CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_LOG_T] ([IDX] INTEGER PRIMARY KEY, 
 CREATE TABLE IF NOT EXISTS [__구매_거래처_T] ([거래처] TEXT, [발주품목] TEXT, [업체상태] TEXT, [ERPCODE] TEXT, [암호] TEXT, [비고] TEXT, [전화번호] TEXT, [팩스번호] TEXT);
 -- Supplier contacts as written
 CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([거래처] TEXT, [담당자] TEXT, [담당업무] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT, [문자여부] INTEGER DEFAULT 0, [비고] TEXT);
--- Purchase order lines as 발주서관리 inserts them and the work orders read them (CNN)
-CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품목코드] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [단가] REAL, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT);
--- Purchase orders (frm_MA_발주서관리, 발주서_입고관리; the revision number is read through CNN, the rest through PROJECT_CNN)
-CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] ([발주번호] TEXT, [REVISION] TEXT, [주문서번호] TEXT, [작성자] TEXT, [발주일자] TEXT, [납기일자] TEXT, [납기일수] INTEGER DEFAULT 0, [발주품목] TEXT, [거래처] TEXT, [담당자] TEXT, [특기사항] TEXT, [발주취소] INTEGER DEFAULT 0);
+-- Purchase order lines as 발주서관리 inserts them and the work orders read them (CNN); columns in the order its revision copy (INSERT ... SELECT) takes them
+CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT, [품목코드] TEXT, [단가] REAL);
+-- Purchase orders (frm_MA_발주서관리, 발주서_입고관리; the revision number is read through CNN, the rest through PROJECT_CNN; columns in the order its revision copy takes them)
+CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] ([발주번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [발주일자] TEXT, [납기일자] TEXT, [거래처] TEXT, [발주품목] TEXT, [특기사항] TEXT, [주문서번호] TEXT, [납기일수] TEXT, [담당자] TEXT, [발주취소] INTEGER DEFAULT 0);
 -- Home-page library (frm_US_홈페이지자료다운받기)
 CREATE TABLE IF NOT EXISTS [HOME_PDS] ([NO] TEXT, [자료그룹] TEXT, [자료명] TEXT, [자료설명] TEXT, [화일명] TEXT, [등록담당자] TEXT, [등록일] TEXT, [다운로드] INTEGER DEFAULT 0);
