@@ -636,4 +636,23 @@ Public Class ProductionTests
         End Try
     End Sub
 
+    <Fact> Public Sub WorkOrderIsChangedAndDeleted()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_00")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("현장A", ChildWin.현장명.Text)
+        ChildWin.현장명.Text = "현장B"
+        ChildWin.납품예정.Text = "20270110"
+        ChildWin.BT_UPDATE.PerformClick()
+        Assert.Equal("현장B", Rows(CNN(), "SELECT [현장명] FROM [WORKING_ORDER_LIST_T]").Rows(0)(0))
+        Assert.Equal("20270110", Rows(CNN(), "SELECT [납품예정] FROM [WORKING_ORDER_T]").Rows(0)(0))
+
+        ' Deleting the work order hands its register entry back (작업진행 0).
+        ChildWin.BT_DELETE.PerformClick()
+        Assert.Equal(0, Rows(CNN(), "SELECT * FROM [WORKING_ORDER_LIST_T]").Rows.Count)
+        Assert.Equal(0L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T]").Rows(0)(0)))
+    End Sub
+
 End Class
