@@ -189,13 +189,28 @@ Public Class ProductionTests
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()
+        ' Written where the form writes them (CNN); it reads them through PROJECT_CNN.
+        Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('다라철강', '철판')")
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자]) VALUES ('다라철강', '이과장')")
         Dim ChildWin = Shown(New _ObnoNia.frm_MA_발주거래처관리)
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(0).Cells(0)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView담당자))
+        Assert.Equal("이과장", ChildWin.DataGridView담당자.Item(ChildWin.DataGridView담당자.Columns("담당자").Index, 0).Value)
+
+        ' A new supplier. (Mono's grid doesn't show a row added to its contacts' table, so none is typed here.)
+        ChildWin.BT_CLEAR.PerformClick()
         ChildWin.TB_거래처.Text = "가나금속"
         ChildWin.TB_발주품목.Text = "모타"
         ChildWin.BT_SAVE.PerformClick()
-        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
-        Assert.Equal(1, T.Rows.Count)
+        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T] ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
         Assert.Equal("모타", T.Rows(0)("발주품목"))
+        Assert.Equal(2, DataRows(ChildWin.DataGridView거래처))
+        ' Each supplier picked shows its own contacts.
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(0).Cells(0)
+        Assert.Equal(0, DataRows(ChildWin.DataGridView담당자))
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(1).Cells(0)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView담당자))
     End Sub
 
 
