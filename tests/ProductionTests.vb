@@ -159,7 +159,7 @@ Public Class ProductionTests
         Assert.False(ChildWin.AntiVibLoadOK)
     End Sub
 
-    <Fact> Public Sub ClassTreeShowsTheCodesUnderTheirParents()
+    <Fact> Public Sub ClassTreeShowsAndSavesTheCodesUnderTheirParents()
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
         Dim ChildWin = Shown(New frm_분류등록)
@@ -173,16 +173,44 @@ Public Class ProductionTests
         Dim Codes = CType(ChildWin.TableGrid.DataSource, DataTable)
         Assert.Equal(1, Codes.Rows.Count)
         Assert.Equal("01", Codes.Rows(0)("분류코드"))
+        ' The grid shows them too (Mono's grid, bound anew).
+        Assert.Equal(1, DataRows(ChildWin.TableGrid))
+
+        ' A new code (a row of the grid's table, as its new-row line adds one) and a property name are saved.
+        Codes.Rows.Add("02", "배치도", "")
+        Assert.Equal(2, DataRows(ChildWin.TableGrid))
+        ChildWin.tbBOX01.Text = "작성자"
+        ChildWin.btSAVE.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [C_CODE], [COMBI_CODE], [COMBI_NAME] FROM [분류코드] WHERE [P_CODE] = 'A' ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
+        Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
+        Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
+        Assert.Equal("작성자", Rows(CNN(), "SELECT [PROP1] FROM [폼목속성] WHERE [P_CODE] = 'A'").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()
+        ' Written where the form writes them (CNN); it reads them through PROJECT_CNN.
+        Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('다라철강', '철판')")
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자]) VALUES ('다라철강', '이과장')")
         Dim ChildWin = Shown(New _ObnoNia.frm_MA_발주거래처관리)
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(0).Cells(0)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView담당자))
+        Assert.Equal("이과장", ChildWin.DataGridView담당자.Item(ChildWin.DataGridView담당자.Columns("담당자").Index, 0).Value)
+
+        ' A new supplier. (Mono's grid doesn't show a row added to its contacts' table, so none is typed here.)
+        ChildWin.BT_CLEAR.PerformClick()
         ChildWin.TB_거래처.Text = "가나금속"
         ChildWin.TB_발주품목.Text = "모타"
         ChildWin.BT_SAVE.PerformClick()
-        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T]")
-        Assert.Equal(1, T.Rows.Count)
+        Dim T = Rows(CNN(), "SELECT [거래처], [발주품목] FROM [__구매_거래처_T] ORDER BY 1")
+        Assert.Equal(2, T.Rows.Count)
         Assert.Equal("모타", T.Rows(0)("발주품목"))
+        Assert.Equal(2, DataRows(ChildWin.DataGridView거래처))
+        ' Each supplier picked shows its own contacts.
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(0).Cells(0)
+        Assert.Equal(0, DataRows(ChildWin.DataGridView담당자))
+        ChildWin.DataGridView거래처.CurrentCell = ChildWin.DataGridView거래처.Rows(1).Cells(0)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView담당자))
     End Sub
 
 
@@ -529,6 +557,117 @@ Public Class ProductionTests
             IO.File.Delete(Saved)
             IO.File.Delete(FileToChoose)
         End Try
+    End Sub
+
+    <Fact> Public Sub PurchaseOrderIsChangedAndPrinted()
+        PurchaseOrders()
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
+        ' The supplier form writes its contacts through CNN; the order form and its print read them through PROJECT_CNN.
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자], [전화번호]) VALUES ('가나금속', '김부장', '02-123-4567')")
+        ' The order sheet is printed into a copy of the DOC\발주서.xls template (the Excel stand-in writes it as text).
+        Dim Template As String = App_Path & "\DOC\발주서.xls"
+        IO.File.WriteAllText(Template, "")
+        Dim Printed As String = _J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "")
+        Try
+            Dim ChildWin = Shown(New frm_MA_발주서관리)
+            ChildWin.cbAND검색.Checked = True
+            ChildWin.CB_거래처_검색.Text = "가나"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+            ChildWin.TB_납기일자.Text = "20270115"
+            ChildWin.CB_담당자.Text = "김부장"
+            Dim LIST = ChildWin.DataGridView발주리스트
+            LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
+            ChildWin.BT_등록.PerformClick()
+
+            Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
+            Assert.Equal("20270115", T.Rows(0)("납기일자"))
+            Assert.Equal("김부장", T.Rows(0)("담당자"))
+            T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
+            Assert.Equal(1, T.Rows.Count)
+            Assert.Equal(12L, CLng(T.Rows(0)("수량")))
+            Assert.Equal("20270115", T.Rows(0)("납기일자"))
+            Dim Sheet As String = IO.File.ReadAllText(Printed)
+            Assert.Contains("발주번호 : " & 년월 & "0001", Sheet)
+            Assert.Contains("TEL ☎: 02-123-4567", Sheet)
+            Assert.Contains("모터 7.5kW", Sheet)
+            Assert.Contains("납기일자 : 2027.01.15", Sheet)
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(Printed)
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "00"))
+        End Try
+    End Sub
+
+    <Fact> Public Sub WorkOrderListIsPrintedToTheSheet()
+        Dim 번호 As String = Format(Now, "yyyyMMdd") & "01"
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [주문서번호], [NO], [현장명], [납품처], [품명], [수량], [작업진행], [작성일]) VALUES (?, 'S-1', '2612001', '1', '현장A', '가나건설', '시로코팬', 2, 1, ?)", 번호, Format(Now, "yyyyMMdd") & "_00")
+        Dim Template As String = App_Path & "\DOC\작업지시서.xls"
+        IO.File.WriteAllText(Template, "")
+        Dim Printed As String = App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS"
+        Try
+            Dim ChildWin = Shown(New frm_작업지시서관리)
+            ChildWin.bt검색.PerformClick()
+            ChildWin.BT_EXCELL.PerformClick()
+            Dim Sheet As String = IO.File.ReadAllText(Printed)
+            Assert.Contains("현장A", Sheet)
+            Assert.Contains("가나건설", Sheet)
+            Assert.Contains("시로코팬", Sheet)
+            Assert.Contains(Mid(번호, 1, 4) & " 년 " & Mid(번호, 5, 2) & " 월 " & Mid(번호, 7, 2) & " 일", Sheet)
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(Printed)
+        End Try
+    End Sub
+
+    <Fact> Public Sub PurchaseOrderRevisionKeepsTheOriginalAndPrintsTheRevision()
+        PurchaseOrders()
+        Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
+        Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자]) VALUES ('가나금속', '김부장')")
+        Dim 번호 As String = 년월 & "0001"
+        Dim Template As String = App_Path & "\DOC\발주서.xls"
+        IO.File.WriteAllText(Template, "")
+        Try
+            Dim ChildWin = Shown(New frm_MA_발주서관리)
+            ChildWin.cbAND검색.Checked = True
+            ChildWin.CB_거래처_검색.Text = "가나"
+            ChildWin.bt검색.PerformClick()
+            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+            ChildWin.BT_REVISION_등록.PerformClick()
+            ' The first revision keeps the original as 00, stores 01 and a working copy of it.
+            Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [거래처], [발주품목] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ? ORDER BY 1", 번호)
+            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+            Assert.Equal("가나금속", T.Rows(0)("거래처"))
+            Assert.Equal("모타", T.Rows(0)("발주품목"))
+            T = Rows(CNN(), "SELECT [REVISION], [품명], [수량] FROM [__구매_발주_LIST_T] ORDER BY 1")
+            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+            Assert.Equal("모터 7.5kW", T.Rows(0)("품명"))
+            Assert.Equal(10L, CLng(T.Rows(0)("수량")))
+            Assert.Contains("발주번호 : " & 번호 & " - 01", IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(번호, "01")))
+        Finally
+            IO.File.Delete(Template)
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, ""))
+            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, "01"))
+        End Try
+    End Sub
+
+    <Fact> Public Sub WorkOrderIsChangedAndDeleted()
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_00")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 1)")
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("현장A", ChildWin.현장명.Text)
+        ChildWin.현장명.Text = "현장B"
+        ChildWin.납품예정.Text = "20270110"
+        ChildWin.BT_UPDATE.PerformClick()
+        Assert.Equal("현장B", Rows(CNN(), "SELECT [현장명] FROM [WORKING_ORDER_LIST_T]").Rows(0)(0))
+        Assert.Equal("20270110", Rows(CNN(), "SELECT [납품예정] FROM [WORKING_ORDER_T]").Rows(0)(0))
+
+        ' Deleting the work order hands its register entry back (작업진행 0).
+        ChildWin.BT_DELETE.PerformClick()
+        Assert.Equal(0, Rows(CNN(), "SELECT * FROM [WORKING_ORDER_LIST_T]").Rows.Count)
+        Assert.Equal(0L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T]").Rows(0)(0)))
     End Sub
 
 End Class
