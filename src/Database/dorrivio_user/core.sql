@@ -131,10 +131,7 @@ CREATE TABLE IF NOT EXISTS [FAN_STD_DWG_DEMAND_T] (
 -- Pasted curve points (ModuleProject_Sql.PASTE_GRID_DATA).
 CREATE TABLE IF NOT EXISTS [SEARCH_TEMP] ([Non_Name] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL);
 
--- Purchase contacts, drawing approvals and notices (_J_DATA_DEFINE).
-CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] (
-    [거래처] TEXT, [담당자] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT
-);
+-- Drawing approvals and notices (_J_DATA_DEFINE); purchase contacts stand in dorrivio/ma.sql.
 CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([견적서번호] TEXT, [REVISION] TEXT);
 CREATE TABLE IF NOT EXISTS [_E_MESSAGE_T] (
     [DOC_NO] TEXT, [REVISION_NO] TEXT, [MAKE_NAME] TEXT, [USER_ID] TEXT, [USER_NAME] TEXT, [GUBUN] TEXT,
