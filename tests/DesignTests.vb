@@ -18,6 +18,8 @@ Public Class DesignTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Answerer.Stop()
+        ' The automatic run leaves its order's drawing in the module state the main window draws from.
+        _GS_DATA_Define.자동생성도면 = Nothing
         For Each F As Form In Opened
             F.Dispose()
         Next
@@ -216,9 +218,11 @@ Public Class DesignTests
         Dim Attached As String = Path.Combine(Folder, "사양서.txt")
         File.WriteAllText(Attached, "사양")
         Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ' A click on the request's row, as the grid raises it.
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
-        ChildWin.TB접수번호.Text = "26120101"
-        ChildWin.TB_REVISION.Text = "00"
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ChildWin.DataGridView, {New DataGridViewCellEventArgs(0, 0)})
+        Assert.Equal("26120101", ChildWin.TB접수번호.Text)
+        Assert.Equal("현장A", ChildWin.TB현장명.Text)
 
         ChildWin.OpenFileDialog1.FileName = Attached
         ChildWin.BT_첨부화일추가.PerformClick()

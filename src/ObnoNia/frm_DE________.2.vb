@@ -443,6 +443,30 @@ ERROR_PROCESS:
         첨부화일_LOAD()
     End Sub
 
+    ''' <summary>
+    ''' The request clicked in the list goes into the fields (the columns _수정등록 writes from them) and
+    ''' its saved attachments into the list; the fields a quotation hands over at load stay.
+    ''' </summary>
+    Private Sub DataGridView_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView.CellClick
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
+        Dim 칸() As Control = {TB접수번호, TB_REVISION, TB작성일자, CB작성자, TB요청일자, Cb발주처, TB접수자, CB고객명, TB현장명, TB고객이메일, TB고객연락처, Cb원청사, Cb고객명_원청,
+            TB고객이메일_원청, TB고객연락처_원청, TB첨부서류, TB접수일자, TB담당자, TB처리완료일자, cb구분, CB_업무구분, TB특기사항, TB도면번호, TB기타사항, TB_주문서번호, TB견적서번호}
+        Dim 열() As String = {"접수번호", "REVISION", "작성일자", "작성자", "요청일자", "발주처", "접수자", "고객명", "현장명", "고객이메일", "고객연락처", "업체명", "고객명_원청",
+            "고객이메일_원청", "고객연락처_원청", "첨부서류", "접수일자", "담당자", "처리완료일자", "구분", "업무구분", "특기사항", "도면번호", "기타사항", "주문서번호", "견적서번호"}
+        Dim 값 As String = ""
+        For I As Integer = 0 To 칸.GetUpperBound(0)
+            Grid_Data(값, DataGridView, 열(I), -1)
+            칸(I).Text = 값
+        Next
+        Dim 표시() As CheckBox = {견적용, 승인용, 참고용, 승인접수}
+        Dim 표시열() As String = {"견적용", "승인용", "참고용", "승인접수"}
+        For I As Integer = 0 To 표시.GetUpperBound(0)
+            Grid_Data(값, DataGridView, 표시열(I), -1)
+            표시(I).Checked = Val(값) <> 0
+        Next
+        첨부화일_LOAD()
+    End Sub
+
     ''' <summary>Lists the saved attachments of the request in SEQ_NO order.</summary>
     Sub 첨부화일_LOAD()
         LB_첨부화일.Items.Clear()
