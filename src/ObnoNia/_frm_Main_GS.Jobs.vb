@@ -320,11 +320,12 @@ Partial Public Class _frm_Main_GS
 #End Region
 
 #Region "프로젝트"
-    ''' <summary>Saves the current selection as a project (ModuleProject_Sql.UpdateProject).</summary>
+    ''' <summary>Saves the current selection as a project (ModuleProject_Sql.UpdateProject), dated by its registration date.</summary>
     Public Sub SAVE_PROJECT()
         PROJECTINFO.Customer = tbCustomer.Text
         PROJECTINFO.PrjName = tbPrjName.Text
         PROJECTINFO.EquipNo = tbEquipNo.Text
+        PROJECTINFO.WorkDate = dateRegist.Value.Date
         UpdateProject(MODEL_SEARCH_PROCESS)
     End Sub
 

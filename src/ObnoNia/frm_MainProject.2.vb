@@ -20,7 +20,7 @@ Partial Public Class frm_MainProject
     '2020-03-10
     '자동도면작성 FTP DOWN LOAD
 
-    Private Sub BT_DWG_DOWN_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BT_DWG_DOWN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_DWG_DOWN.Click
 
 
         _GS_DATA_Define.FTPSITE = "ftp://files.example"
@@ -65,7 +65,7 @@ Partial Public Class frm_MainProject
 
     End Sub
 
-    Private Sub BT_SELECT_DWG_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BT_SELECT_DWG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_SELECT_DWG.Click
         Dim Selected_Prjno As Integer
 
         On Error GoTo ERR_RTN
@@ -101,7 +101,7 @@ ERR_RTN:
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
     End Sub
-    Private Sub BT_ALL_DWG_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BT_ALL_DWG_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BT_ALL_DWG.Click
         Dim Selected_Prjno As Integer
 
         On Error GoTo ERR_RTN
@@ -132,7 +132,7 @@ ERR_RTN:
         End If
     End Sub
 
-    Private Sub DWG_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DWG_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DWG_Timer.Tick
         Dim AUTO_DWG As String = ""
 
         On Error GoTo ERR_RTN
@@ -187,7 +187,7 @@ ERR_RTN:
 
     End Sub
 
-    Private Sub DataGridViewEQUIP_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewEQUIP_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewEQUIP.SelectionChanged
         Dim Fan_Qty As String
         Grid_Data(PrjNo.Text, DataGridViewEQUIP, "PrjNo", -1)
         Grid_Data(Customer_DISP.Text, DataGridViewEQUIP, "Customer_DISP", -1)
@@ -224,7 +224,7 @@ ERR_RTN:
         Grid_Data(USER_NAME.Text, DataGridViewEQUIP, "USER_NAME", -1)
 
     End Sub
-    Private Sub BT_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_CLEAR.Click
         CType(Customer, ComboBox).Text = "" : PrjName.Text = "" : Customer_DISP.Text = "" : EquipNo.Text = "" : EquipName.Text = ""
         ' These defaults match the floors used when a row is selected: first fan type, quantity 1,
         ' standby blank.
@@ -236,7 +236,7 @@ ERR_RTN:
 
     End Sub
 
-    Private Sub BT_CUSTOMER_CHANGE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_CUSTOMER_CHANGE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_CUSTOMER_CHANGE.Click
         Dim FORM As New frm_SA_거래처명변경
         FORM.TB_ORIGINAL_text(CType(Customer, ComboBox).Text)
         FORM.Show()

@@ -10,7 +10,7 @@ Partial Public Class frm_MainProject
     ''' Asks for confirmation, reads the grid rows, loads their _BasicInfo and _ResultInfo records,
     ''' and fills a copy of the equipment template.
     ''' </summary>
-    Private Sub BT_EQUIPMENT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_EQUIPMENT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_EQUIPMENT.Click
         Dim FAN_TYPE As String
         ' Any runtime error skips all remaining steps and jumps to EventExit. A reader or Excel
         ' instance opened before the error is not closed there.
