@@ -75,6 +75,16 @@ Public Class MainTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Picks the model and saves it as equipment EquipNos of customer ACME's site Plant.</summary>
+    Private Sub SaveEquipment(ParamArray EquipNos() As String)
+        PickModel()
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant"
+        For Each EquipNo As String In EquipNos
+            Main.tbEquipNo.Text = EquipNo
+            Main.BT_SAVE.PerformClick()
+        Next
+    End Sub
+
     Private Function ProjectCount() As Integer
         Return CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo"))
     End Function
@@ -248,12 +258,7 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
-        PickModel()
-        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant"
-        For Each EquipNo As String In {"SF-1", "SF-2"}
-            Main.tbEquipNo.Text = EquipNo
-            Main.BT_SAVE.PerformClick()
-        Next
+        SaveEquipment("SF-1", "SF-2")
         ' No printer stands on this machine (Mono refuses to print without one): each document is taken at the printer's
         ' door, noted with the equipment and model that the window holds, and cancelled.
         Dim Printed As New List(Of String)
@@ -286,6 +291,47 @@ Public Class MainTests
         Main.btnOpenPrj.PerformClick()
         Assert.Equal("ACME", PROJECTINFO.Customer)
         Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+    End Sub
+
+    <Fact> Public Sub ProjectWindowShowsThePickedEquipmentAndClearsIt()
+        Main.dateRegist.Value = New Date(2026, 3, 2)
+        SaveEquipment("SF-1", "SF-2")
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
+        Assert.Equal("SF-2", Projects.EquipNo.Text)
+        Assert.Equal(New Date(2026, 3, 2), Projects.C_DATE.Value.Date)
+        Projects.BT_CLEAR.PerformClick()
+        Assert.Equal("", Projects.EquipNo.Text)
+    End Sub
+
+    <Fact> Public Sub EquipmentListHasARowForEachEquipment()
+        SaveEquipment("SF-1", "SF-2")
+        ' The list's form (a real workbook; the Excel stand-in opens it as an empty one).
+        App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
+        IO.File.WriteAllText(App_Path & "\EqupmentFan.xls", "")
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Projects.BT_EQUIPMENT.PerformClick()
+        ' From row 6: equipment number, units, ..., flow (CMM), static pressure, model.
+        Dim Sheet As Object = COMMON_ExcelApp.ActiveSheet
+        Assert.Equal({"SF-1", "SF-2"}, {CStr(Sheet.Range("A6").Value), CStr(Sheet.Range("A7").Value)})
+        Assert.Equal(150.0, CDbl(Sheet.Range("F6").Value))
+        Assert.Equal("SR-500", CStr(Sheet.Range("H7").Value))
+    End Sub
+
+    <Fact> Public Sub DrawingsAreRequestedForEveryListedProject()
+        SaveEquipment("SF-1", "SF-2")
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Projects.BT_ALL_DWG.PerformClick()
+        Assert.Equal(2, CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo WHERE AUTO_DWG = 1")))
+        ' The window then watches the requests: the workstation has made none yet.
+        Dim Until As Date = Now.AddSeconds(5)
+        Do While Projects.MSG_LABEL.Text = "도면작성상태" And Now < Until
+            Application.DoEvents()
+        Loop
+        Assert.Contains("작성요청 : (2)", Projects.MSG_LABEL.Text)
     End Sub
 
 End Class
