@@ -334,4 +334,38 @@ Public Class MainTests
         Assert.Contains("작성요청 : (2)", Projects.MSG_LABEL.Text)
     End Sub
 
+    <Fact> Public Sub ProjectWindowFindsProjectsByFieldOrByMonth()
+        SaveEquipment("SF-1", "SF-2")
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Projects.SEARCH_0.SelectedItem = "장비번호" : Projects.SEARCH_0_TEXT.Text = "-2"
+        Projects.BT_SEARCH.PerformClick()
+        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
+        Assert.Equal("SF-2", Projects.EquipNo.Text)
+        ' No text: the month's registrations, as the check box offers; one registered long ago is left out.
+        Run(PROJECT_CNN(), "UPDATE _PrjInfo SET [Date] = '2020-01-02' WHERE EquipNo = 'SF-1'")
+        Projects.SEARCH_0_TEXT.Text = "" : Projects.CB_MONTH.Checked = True
+        Projects.BT_SEARCH.PerformClick()
+        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
+        Assert.Equal("SF-2", Projects.EquipNo.Text)
+    End Sub
+
+    <Fact> Public Sub ProjectWindowUpdatesOpensAndDeletesThePickedProject()
+        SaveEquipment("SF-1", "SF-2")
+        Dim Projects As New frm_MainProject
+        Projects.Show()
+        Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
+        Projects.EquipNo.Text = "SF-2A" : Projects.Remark.Text = "옥상"
+        Projects.BT_PRJ_UPDATE.PerformClick()
+        Assert.Equal("옥상", Run(PROJECT_CNN(), "SELECT Remark FROM _PrjInfo WHERE EquipNo = 'SF-2A'"))
+        Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
+        Main.lvModel.Items.Clear()
+        Projects.BT_PRJ_OPEN.PerformClick()
+        Assert.Equal("SF-2A", Main.tbEquipNo.Text)
+        Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+        Projects.BT_PRJ_DELETE.PerformClick()
+        Assert.Equal(1, ProjectCount())
+        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
+    End Sub
+
 End Class

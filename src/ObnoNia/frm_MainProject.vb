@@ -100,7 +100,7 @@ Partial Public Class frm_MainProject
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 
     Private FIELD_NAME_() As String = {"프로젝트번호", "발주처출력", "장비번호", "장비용도", "장비위치", "설치장소", "작성자", "발주처담당", "비고", "참조"}
-    Private FIELD_COLUMN_() As String = {"prjno", "EquipNo", "EquipName", "Location", "SiteName", "Prepared", "UserName", "Remark", "Reference"}
+    Private FIELD_COLUMN_() As String = {"prjno", "Customer_DISP", "EquipNo", "EquipName", "Location", "SiteName", "Prepared", "UserName", "Remark", "Reference"}
     ''' <summary>
     ''' A new window starts with no project open and an empty project number.
     ''' </summary>
