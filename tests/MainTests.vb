@@ -357,7 +357,7 @@ Public Class MainTests
         Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
         Projects.EquipNo.Text = "SF-2A" : Projects.Remark.Text = "옥상"
         Projects.BT_PRJ_UPDATE.PerformClick()
-        Assert.Equal("옥상", Run(PROJECT_CNN(), "SELECT Remark FROM _PrjInfo WHERE EquipNo = 'SF-2A'"))
+        Assert.Equal("옥상 ACME", Run(PROJECT_CNN(), "SELECT Remark || ' ' || Customer FROM _PrjInfo WHERE EquipNo = 'SF-2A'"))
         Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
         Main.lvModel.Items.Clear()
         Projects.BT_PRJ_OPEN.PerformClick()

@@ -55,12 +55,12 @@ Partial Public Class frm_MainProject
         M_Frm.Activate()
     End Sub
 
-    ''' <summary>Writes the boxes back to the picked project.</summary>
+    ''' <summary>Writes the boxes back to the picked project; its customer and site stay (the grid does not fill their boxes; 발주처명 변경 renames).</summary>
     Private Sub BT_PRJ_UPDATE_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BT_PRJ_UPDATE.Click
         If Val(PrjNo.Text) <= 0 Then Exit Sub
-        Dim CMD As New OleDbCommand("UPDATE _PrjInfo SET Customer = ?, Customer_DISP = ?, PrjName = ?, EquipNo = ?, EquipName = ?, Location = ?, SiteName = ?, " &
+        Dim CMD As New OleDbCommand("UPDATE _PrjInfo SET Customer_DISP = ?, EquipNo = ?, EquipName = ?, Location = ?, SiteName = ?, " &
             "FAN_TYPE = ?, Qty = ?, Qty_StandBy = ?, [Date] = ?, Prepared = ?, Checked = ?, Approved = ?, UserName = ?, Remark = ?, Reference = ? WHERE PrjNo = ?" & WHERE_ADD_USER_ID(), PROJECT_CNN())
-        For Each V As Object In New Object() {CType(Customer, ComboBox).Text, Customer_DISP.Text, PrjName.Text, EquipNo.Text, EquipName.Text, Location_.Text, SiteName.Text,
+        For Each V As Object In New Object() {Customer_DISP.Text, EquipNo.Text, EquipName.Text, Location_.Text, SiteName.Text,
                 FAN_TYPE.SelectedIndex + 1, Val(Qty.Text), Val(Qty_StandBy.Text), Format(C_DATE.Value, "yyyy-MM-dd"), Prepared.Text, Checked.Text, Approved.Text, UserName.Text,
                 Remark.Text, Reference.Text, Val(PrjNo.Text)}
             CMD.Parameters.AddWithValue("?", V)
