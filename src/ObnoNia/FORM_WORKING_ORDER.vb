@@ -53,6 +53,11 @@ PPP:
     End Sub
 
     Private Sub 도면출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 도면출력.Click
+        도면출력_Click(DataGridView, 주문서번호, ListDwg, DWG_FILE_NAMES)
+    End Sub
+
+    ''' <summary>The drawing list of 도면출력 on the grid, order number box and list handed in: frm_출고대장관리 shows its list through it too.</summary>
+    Friend Shared Sub 도면출력_Click(ByVal DataGridView As DataGridView, ByVal 주문서번호 As TextBox, ByVal ListDwg As ListBox, ByRef DWG_FILE_NAMES(,) As String)
 
         On Error GoTo ERR_PRO
         Dim CMD As OleDb.OleDbCommand
@@ -62,15 +67,15 @@ PPP:
         Dim i, k As Integer
         Dim 리스트() As String
         Dim UPDATE_WORK_RECORD() As WORKING_ORDER_RECORD
-        ReDim UPDATE_WORK_RECORD(Me.DataGridView.RowCount - 1)
+        ReDim UPDATE_WORK_RECORD(DataGridView.RowCount - 1)
 
         SQL = "SELECT count(*) as cnt FROM 제작도면 WHERE 주문서번호 in ( " & 주문서번호LIST & ")"
         If MsgBox("검색된 전체 리스트의 도면을 OPEN할까요?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             주문서번호LIST = ""
-            For i = 0 To Me.DataGridView.RowCount - 1
-                Grid_Data(UPDATE_WORK_RECORD(i).출고대장번호, Me.DataGridView, "출고대장번호", i)
-                Grid_Data(UPDATE_WORK_RECORD(i).주문서번호, Me.DataGridView, "주문서번호", i)
-                Grid_Data(UPDATE_WORK_RECORD(i).NO, Me.DataGridView, "NO", i)
+            For i = 0 To DataGridView.RowCount - 1
+                Grid_Data(UPDATE_WORK_RECORD(i).출고대장번호, DataGridView, "출고대장번호", i)
+                Grid_Data(UPDATE_WORK_RECORD(i).주문서번호, DataGridView, "주문서번호", i)
+                Grid_Data(UPDATE_WORK_RECORD(i).NO, DataGridView, "NO", i)
                 If UPDATE_WORK_RECORD(i).NO.Contains("~") Then
                     UPDATE_WORK_RECORD(i).일련번호 = UPDATE_WORK_RECORD(i).NO.Split("~")
                 Else
@@ -112,7 +117,7 @@ PPP:
                 Exit Sub
             End If
         Else
-            주문서번호LIST = "'" & Replace(Me.주문서번호.Text, "'", "''") & "'"
+            주문서번호LIST = "'" & Replace(주문서번호.Text, "'", "''") & "'"
             ' Only the order number in the text box is queried, with a single record slot.
             ReDim UPDATE_WORK_RECORD(0)
         End If
@@ -186,7 +191,7 @@ PPP:
         ' Clearing ListDwg keeps both open buttons from acting. DWG_FILE_NAMES still holds the
         ' previous result, and the buttons check only the list's item count.
         If DWG_NAME01 = "" Then
-            Me.ListDwg.Items.Clear()
+            ListDwg.Items.Clear()
             Exit Sub
         End If
 
@@ -205,9 +210,9 @@ PPP:
                 DWG_FILE_NAMES(i, 1) = 리스트(i)
             End If
         Next
-        Me.ListDwg.Items.Clear()
+        ListDwg.Items.Clear()
         For i = 0 To 리스트.GetUpperBound(0)
-            Me.ListDwg.Items.Add(DWG_FILE_NAMES(i, 0))
+            ListDwg.Items.Add(DWG_FILE_NAMES(i, 0))
         Next
         Exit Sub
 ERR_PRO:
@@ -218,9 +223,13 @@ ERR_PRO:
 
 
     Private Sub BT_DWG_OPEN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_DWG_OPEN.Click
+        BT_DWG_OPEN_Click(ListDwg, DWG_FILE_NAMES)
+    End Sub
+
+    Friend Shared Sub BT_DWG_OPEN_Click(ByVal ListDwg As ListBox, ByVal DWG_FILE_NAMES(,) As String)
         Dim i As Integer
-        If Me.ListDwg.Items.Count <= 0 Then Exit Sub
-        i = Me.ListDwg.SelectedIndex
+        If ListDwg.Items.Count <= 0 Then Exit Sub
+        i = ListDwg.SelectedIndex
         If i < 0 Then Exit Sub
         ' Process.Start opens the file with its associated program, or opens the folder in
         ' Explorer.
@@ -228,8 +237,12 @@ ERR_PRO:
     End Sub
 
     Private Sub BT_DWG_OPEN_ALL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_DWG_OPEN_ALL.Click
+        BT_DWG_OPEN_ALL_Click(ListDwg, DWG_FILE_NAMES)
+    End Sub
+
+    Friend Shared Sub BT_DWG_OPEN_ALL_Click(ByVal ListDwg As ListBox, ByVal DWG_FILE_NAMES(,) As String)
         Dim i As Integer
-        If Me.ListDwg.Items.Count <= 0 Then Exit Sub
+        If ListDwg.Items.Count <= 0 Then Exit Sub
 
         For i = 0 To DWG_FILE_NAMES.GetUpperBound(0)
             Process.Start(DWG_FILE_NAMES(i, 1))
