@@ -37,10 +37,19 @@ Partial Public Class frm_SA_주문서관리
         If Not Disposing Then SHOW_CURRENT_LINE()
     End Sub
 
-    ''' <summary>
-    ''' PRE_CONDITION 이 비면 검색칸으로, 아니면 주문서번호 하나로 찾는다.
-    ''' </summary>
     Public Sub 주문서검색(Optional ByVal PRE_CONDITION As String = "")
+        주문서검색(PRE_CONDITION, SELECT_STRING, cbAND검색, Cb발주처_검색, TB주문서번호검색, TB현장명검색, CB고객관리번호, Cb담당자검색, Cb고객담당자검색, _
+                   TB작성시작일, TB작성종료일, TB요청시작일, TB요청종료일, DataGridView, d_Adapter, ERP_주문서번호, 정보목록_table)
+        Me.Text = "수주사양서관리 => " + 계약매출_SUM(0, "00", False)
+    End Sub
+
+    ''' <summary>
+    ''' PRE_CONDITION 이 비면 검색칸으로, 아니면 주문서번호 하나로 찾는다. 넘겨받은 칸과 그리드로 (frm_SA_주문서_종합검색 도 쓴다).
+    ''' </summary>
+    Friend Shared Sub 주문서검색(ByVal PRE_CONDITION As String, ByVal SELECT_STRING As String, ByVal cbAND검색 As CheckBox, ByVal Cb발주처_검색 As ComboBox, _
+            ByVal TB주문서번호검색 As TextBox, ByVal TB현장명검색 As TextBox, ByVal CB고객관리번호 As TextBox, ByVal Cb담당자검색 As ComboBox, ByVal Cb고객담당자검색 As ComboBox, _
+            ByVal TB작성시작일 As TextBox, ByVal TB작성종료일 As TextBox, ByVal TB요청시작일 As TextBox, ByVal TB요청종료일 As TextBox, ByVal DataGridView As DataGridView, _
+            ByRef d_Adapter As Common.DbDataAdapter, ByRef ERP_주문서번호 As String, ByRef 정보목록_table As DataTable)
         Dim 조건 As New List(Of String)
         Dim 값 As New List(Of String)
         Dim 연결 As String = IIf(cbAND검색.Checked, " and ", " or ")
@@ -74,13 +83,16 @@ Partial Public Class frm_SA_주문서관리
         정보목록_table.Locale = CultureInfo.InvariantCulture
         d_Adapter.Fill(정보목록_table)
         DataGridView.DataSource = 정보목록_table
-        Me.Text = "수주사양서관리 => " + 계약매출_SUM(0, "00", False)
     End Sub
 
     ''' <summary>
     ''' 현재 주문서의 ERP 출고, 매출, 수금내역 과 발주처의 ERP 수금 전체를 표시
     ''' </summary>
     Public Sub ERP_GRID_DISP()
+        ERP_GRID_DISP(GRID_출고, GRID_매출, GRID_수금, GRID_수금_ALL, TB발주처, TB주문서번호, ERP_table)
+    End Sub
+    Friend Shared Sub ERP_GRID_DISP(ByVal GRID_출고 As DataGridView, ByVal GRID_매출 As DataGridView, ByVal GRID_수금 As DataGridView, ByVal GRID_수금_ALL As DataGridView, _
+            ByVal TB발주처 As ComboBox, ByVal TB주문서번호 As TextBox, ByVal ERP_table() As DataTable)
         Dim SQL() As String = {"SELECT * FROM [_ERP_출고_T] WHERE [주문서번호] = ? ORDER BY [출고일]", _
                                "SELECT * FROM [_ERP_매출_T] WHERE [주문서번호] = ? ORDER BY [전표일자]", _
                                "SELECT * FROM [_수금_H_T] WHERE [주문서번호] = ? ORDER BY [수금일]", _
@@ -133,6 +145,9 @@ Partial Public Class frm_SA_주문서관리
     ''' 주문서 리비전 (주문서번호-n) 이 있으면 그 번호를 표시
     ''' </summary>
     Public Sub _주문서_RIVISION_확인()
+        _주문서_RIVISION_확인(TB주문서번호, LABEL_REVISION, BT_REVISON)
+    End Sub
+    Friend Shared Sub _주문서_RIVISION_확인(ByVal TB주문서번호 As TextBox, ByVal LABEL_REVISION As Label, ByVal BT_REVISON As Button)
         Dim cmd As New OleDbCommand("SELECT [주문서번호] FROM [주문서] WHERE [주문서번호] LIKE ? ORDER BY [주문서번호]", PROJECT_CNN)
         cmd.Parameters.AddWithValue("?", TB주문서번호.Text & "-%")
         Dim rd As OleDbDataReader = cmd.ExecuteReader

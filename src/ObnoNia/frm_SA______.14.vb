@@ -162,6 +162,10 @@ CAN_LINE:
 
     End Sub
     Private Sub DataGridViewList_RowsAdded()
+        DataGridViewList_RowsAdded(DataGridViewList, CB요청납기_C)
+    End Sub
+    ''' <summary>This and the shared subs below work on the controls handed in: frm_SA_주문서_종합검색 runs them on its own.</summary>
+    Friend Shared Sub DataGridViewList_RowsAdded(ByVal DataGridViewList As DataGridView, ByVal CB요청납기_C As DateTimePicker)
         Dim i As Integer
         Dim ROW_CNT As Integer
 
@@ -224,6 +228,9 @@ NOMAL_LINE:
         End If
     End Sub
     Public Sub TB출하일_SETTING()
+        TB출하일_SETTING(DataGridViewList, TB출하일)
+    End Sub
+    Friend Shared Sub TB출하일_SETTING(ByVal DataGridViewList As DataGridView, ByVal TB출하일 As TextBox)
         Dim 측하일 As String
         Dim i As Integer
 
@@ -267,6 +274,9 @@ NOMAL_LINE:
         End If
     End Sub
     Public Sub DataGridViewList_ColorChange()
+        DataGridViewList_ColorChange(DataGridViewList, CB요청납기_C, TB주문취소)
+    End Sub
+    Friend Shared Sub DataGridViewList_ColorChange(ByVal DataGridViewList As DataGridView, ByVal CB요청납기_C As DateTimePicker, ByVal TB주문취소 As CheckBox)
         Dim AA As Color
         Dim BB As Color
         Dim i As Integer
@@ -419,14 +429,17 @@ EROOR_PRO:
         End If
     End Sub
     Public Sub 주문취소_COLOR()
+        주문취소_COLOR(DataGridViewList, CB요청납기_C, TB주문취소)
+    End Sub
+    Friend Shared Sub 주문취소_COLOR(ByVal DataGridViewList As DataGridView, ByVal CB요청납기_C As DateTimePicker, ByVal TB주문취소 As CheckBox)
         If TB주문취소.Checked = True Then
             ' The grid's default row colour depends on the cancel checkbox.
             ' DataGridViewList_ColorChange then sets per-cell colours over it.
             DataGridViewList.RowsDefaultCellStyle.BackColor = Color.Cyan
-            DataGridViewList_ColorChange()
+            DataGridViewList_ColorChange(DataGridViewList, CB요청납기_C, TB주문취소)
         Else
             DataGridViewList.RowsDefaultCellStyle.BackColor = Color.LightYellow
-            DataGridViewList_ColorChange()
+            DataGridViewList_ColorChange(DataGridViewList, CB요청납기_C, TB주문취소)
         End If
     End Sub
     Private Sub DataGridViewList_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewList.CellValueChanged
