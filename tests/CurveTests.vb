@@ -4,61 +4,12 @@
 ''' get the answer in Reply (Yes unless a test says otherwise).
 ''' </summary>
 Public Class CurveTests
-    Implements IDisposable
-
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
-    Private ReadOnly Opened As New List(Of Form)
-    Private Reply As DialogResult = DialogResult.Yes
+    Inherits FormTests
 
     Public Sub New()
         UseFreshDatabase("curve")
         QA_FEG_CURVE_REC = Nothing
-        Answerer.Start()
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        ' Disposing a grid clears its selection, and a form's handler may show a box then: still answered.
-        For Each F As Form In Opened
-            F.Dispose()
-        Next
-        Answerer.Stop()
-    End Sub
-
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then
-                ' The box's own text fields, written to the test log so that a failed step tells its message.
-                Dim T As String = F.Text
-                For Each FI In F.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                    If FI.FieldType Is GetType(String) Then T &= " | " & CStr(FI.GetValue(F))
-                Next
-                Console.Error.WriteLine("MSGBOX: " & T.Replace(vbCr, " ").Replace(vbLf, " "))
-                F.DialogResult = Reply
-            End If
-        Next
-    End Sub
-
-    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type.
-    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim T As New DataTable
-        T.Load(Command(Connection, SQL, Values).ExecuteReader())
-        Return T
-    End Function
-
-    Private Shared Sub Exec(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Command(Connection, SQL, Values).ExecuteNonQuery()
-    End Sub
-
-    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
-        Dim CMD As Common.DbCommand = Connection.CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In Values
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Return CMD
-    End Function
 
     Private Shared Function Find(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
         Return CType(F.Controls.Find(Name, True)(0), T)
@@ -93,28 +44,21 @@ Public Class CurveTests
         Application.DoEvents()
     End Sub
 
-    Private Function Shown(Of T As Form)(ByVal F As T) As T
-        Opened.Add(F)
-        F.Show()
-        Application.DoEvents()
-        Return F
-    End Function
-
     ' A fan type "TEST FAN / 편흡입" (FanNo 7) with model No 1: 날개경 500, a test curve at 1000 RPM.
     Private Shared Sub SeedStandardModel()
-        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
-        Exec(PROJECT_CNN(), "INSERT INTO 정보목록 (FanType, No, Model, SEARCHRPM, 날개경, DIA, X, Y) VALUES (7, 1, 500, 1000, 500, 0, 400, 300)")
+        Execute(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        Execute(PROJECT_CNN(), "INSERT INTO 정보목록 (FanType, No, Model, SEARCHRPM, 날개경, DIA, X, Y) VALUES (7, 1, 500, 1000, 500, 0, 400, 300)")
         For Each P As Double() In {New Double() {100, 80, 3}, New Double() {200, 60, 4}, New Double() {300, 30, 4.5}}
-            Exec(PROJECT_CNN(), "INSERT INTO CURVE (FANTYPE, MODEL, 풍량, 정압, 축동력) VALUES (7, 1, ?, ?, ?)", P(0), P(1), P(2))
+            Execute(PROJECT_CNN(), "INSERT INTO CURVE (FANTYPE, MODEL, 풍량, 정압, 축동력) VALUES (7, 1, ?, ?, ?)", P(0), P(1), P(2))
         Next
     End Sub
 
     ' AMCA test record 2026010101 at 1000 RPM: airflow (CMM), static pressure (mmAq), power (kW) and a sound curve.
     Private Shared Sub SeedAmcaRecord()
-        Exec(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, FAN모델, RPM, RPM_SOUND, InletArea_dia_mm, 암카단위기준) VALUES ('2026010101', 'AF-500', 'AF500', '1000', '1000', '500', 'SI')")
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, FAN모델, RPM, RPM_SOUND, InletArea_dia_mm, 암카단위기준) VALUES ('2026010101', 'AF-500', 'AF500', '1000', '1000', '500', 'SI')")
         For Each P As Double() In {New Double() {0, 100, 2}, New Double() {100, 80, 3}, New Double() {200, 40, 4}}
-            Exec(PROJECT_CNN(), "INSERT INTO AMCA_SEARCH_GRAPH_T (AMCA_NO, 풍량, 정압, 축동력, ETAT) VALUES ('2026010101', ?, ?, ?, 0.7)", P(0), P(1), P(2))
-            Exec(PROJECT_CNN(), "INSERT INTO AMCA_소음_T (AMCA_NO, NO, 풍량, 정압, LWA) VALUES ('2026010101', ?, ?, ?, 90)", P(0) / 100, P(0), P(1))
+            Execute(PROJECT_CNN(), "INSERT INTO AMCA_SEARCH_GRAPH_T (AMCA_NO, 풍량, 정압, 축동력, ETAT) VALUES ('2026010101', ?, ?, ?, 0.7)", P(0), P(1), P(2))
+            Execute(PROJECT_CNN(), "INSERT INTO AMCA_소음_T (AMCA_NO, NO, 풍량, 정압, LWA) VALUES ('2026010101', ?, ?, ?, 90)", P(0) / 100, P(0), P(1))
         Next
     End Sub
 
@@ -161,7 +105,7 @@ Public Class CurveTests
 
     <Fact> Public Sub CurveMadeFromPointsIsSavedAndReadBack()
         For Each P As Double() In {New Double() {0, 75, 2}, New Double() {20, 50, 5}, New Double() {50, 30, 6}, New Double() {80, 20, 4}}
-            Exec(PROJECT_CNN(), "INSERT INTO CURVE_IMSI (CURVE_NAME, RPM, 풍량, 정압, 축동력) VALUES ('AF-500', 1450, ?, ?, ?)", P(0), P(1), P(2))
+            Execute(PROJECT_CNN(), "INSERT INTO CURVE_IMSI (CURVE_NAME, RPM, 풍량, 정압, 축동력) VALUES ('AF-500', 1450, ?, ?, ?)", P(0), P(1), P(2))
         Next
         Dim F = Shown(New frm_Curve생성2)
         ' The saved curve is read back into the grid, then saved again under a new name and speed.
@@ -178,7 +122,7 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub ReferenceTableRowIsEditedInTheGrid()
-        Exec(PROJECT_CNN(), "INSERT INTO FAN (FanType, Name, TYPENAME) VALUES (5, 'AIR FOIL', 'AF')")
+        Execute(PROJECT_CNN(), "INSERT INTO FAN (FanType, Name, TYPENAME) VALUES (5, 'AIR FOIL', 'AF')")
         Dim F = Shown(New frm_TableEdit)
         Dim TableBox = Find(Of ComboBox)(F, "cboTableName")
         TableBox.SelectedIndex = TableBox.Items.IndexOf("FAN")
@@ -197,7 +141,7 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub InformationListModelIsAdded()
-        Exec(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
+        Execute(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
         Dim F = Shown(New frm_DB_정보목록관리)
         F.TB_NO.Text = "3"
         F.TB_MODEL.Text = "630"
@@ -211,8 +155,8 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub ProductSpecLinesAreSavedForTheModel()
-        Exec(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, FanDName) VALUES (1001, 7, 'TEST FAN', '편흡입')")
-        Exec(CNN(), "INSERT INTO 정보목록 (FanType, Model, MODEL_NAME) VALUES (7, 500, 'AF-500')")
+        Execute(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, FanDName) VALUES (1001, 7, 'TEST FAN', '편흡입')")
+        Execute(CNN(), "INSERT INTO 정보목록 (FanType, Model, MODEL_NAME) VALUES (7, 500, 'AF-500')")
         Dim F = Shown(New Frm_GoodSpec_Manager)
         Dim Spec = Find(Of DataGridView)(F, "DataGridViewGood")
         TypeRow(Spec, "풍량", "100 CMM")
@@ -237,9 +181,9 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub AmcaTestRecordIsSavedWithItsSearchTables()
-        Exec(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, RPM, Pb, SHR, 암카단위기준) VALUES ('2026010101', 'AF-500', '1000', '29.92', '1.4', 'SI')")
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, MODEL, RPM, Pb, SHR, 암카단위기준) VALUES ('2026010101', 'AF-500', '1000', '29.92', '1.4', 'SI')")
         For Each P As Double() In {New Double() {1, 85, 5, 80, 100, 3, 0.72, 0.68}, New Double() {2, 60, 10, 50, 150, 3.5, 0.7, 0.6}, New Double() {3, 45, 20, 25, 200, 4, 0.6, 0.55}}
-            Exec(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', ?, ?, ?, ?, ?, ?, 1, ?, ?)", P(0), P(1), P(2), P(3), P(4), P(5), P(6), P(7))
+            Execute(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', ?, ?, ?, ?, ?, ?, 1, ?, ?)", P(0), P(1), P(2), P(3), P(4), P(5), P(6), P(7))
         Next
         Dim F = Shown(New frm_QA_암카_TEST_Data)
         Assert.Equal("2026010101", F.TBAMCA_NO.Text)
@@ -281,7 +225,7 @@ Public Class CurveTests
 
     <Fact> Public Sub OldCatalogueShowsItsAmcaDataAndOutlet()
         SeedAmcaRecord()
-        Exec(PROJECT_CNN(), "INSERT INTO AMCA_CATALOG_T (CAT_NO, 송풍기종류, 흡입방법, 호수, 성능자료, 소음자료, 날개경, 토출X, 토출Y, RPM) VALUES (1, 'AIR FOIL', '편흡입', '5', '2026010101', '2026010101', '500', '400', '300', '1000,1200')")
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_CATALOG_T (CAT_NO, 송풍기종류, 흡입방법, 호수, 성능자료, 소음자료, 날개경, 토출X, 토출Y, RPM) VALUES (1, 'AIR FOIL', '편흡입', '5', '2026010101', '2026010101', '500', '400', '300', '1000,1200')")
         Dim F = Shown(New frm_QA_암카카다로그생성_OLD)
         F.CATGRID_T.CurrentCell = Nothing
         F.CATGRID_T.CurrentCell = F.CATGRID_T.Rows(0).Cells("CAT_NO")
@@ -294,7 +238,7 @@ Public Class CurveTests
 
     <Fact> Public Sub FanEfficiencyGradeIsWorkedOutAndSaved()
         For Each G As Object() In {New Object() {"FEG85", 300, 60}, New Object() {"FEG85", 1000, 70}, New Object() {"FEG80", 300, 55}, New Object() {"FEG80", 1000, 65}}
-            Exec(CNN(), "INSERT INTO QA_FEG_CURVE_T (FEG, DIA, EFF) VALUES (?, ?, ?)", G)
+            Execute(CNN(), "INSERT INTO QA_FEG_CURVE_T (FEG, DIA, EFF) VALUES (?, ?, ?)", G)
         Next
         Dim F = Shown(New _ObnoNia.frm_QA_FEG_관리)
         Find(Of Control)(F, "CUSTOMER").Text = "가나상사"

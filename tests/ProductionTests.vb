@@ -4,72 +4,15 @@
 ''' program's own connections. Message boxes are answered Yes/OK.
 ''' </summary>
 Public Class ProductionTests
-    Implements IDisposable
+    Inherits FormTests
 
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
-    Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
     Public Sub New()
         UseFreshDatabase("ma")
         WORK_ITEM_T_REC = Nothing
         WORK_STOCK_T_REC = Nothing
-        Answerer.Start()
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
-        For Each F As Form In Opened
-            F.Dispose()
-        Next
-    End Sub
-
-    ' A file the next file dialog chooses.
-    Private FileToChoose As String
-
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK; a file dialog
-    ' gets FileToChoose typed into its file name box and accepted.
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown)
-            If F.Modal AndAlso FileName IsNot Nothing Then
-                FileName.Text = FileToChoose
-                CType(F.AcceptButton, Button).PerformClick()
-            ElseIf F.Modal Then
-                F.DialogResult = DialogResult.Yes
-            End If
-        Next
-    End Sub
-
-    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
-    ' System.Data's OleDb types beside the stand-in's.
-    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
-        Dim CMD As Common.DbCommand = Connection.CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In Values
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Return CMD
-    End Function
-
-    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim T As New DataTable
-        T.Load(Command(Connection, SQL, Values).ExecuteReader())
-        Return T
-    End Function
-
-    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Command(Connection, SQL, Values).ExecuteNonQuery()
-    End Sub
-
-    Private Function Shown(Of T As Form)(ByVal F As T) As T
-        Opened.Add(F)
-        F.Show()
-        Application.DoEvents()
-        Return F
-    End Function
 
     Private Shared Function Stock(ByVal ITEM_CODE As String) As Long
         Return CLng(Rows(CNN(), "SELECT [ITEM_STOCK] FROM [WORK_STOCK_T] WHERE [ITEM_CODE] = ?", ITEM_CODE).Rows(0)(0))

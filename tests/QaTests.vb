@@ -3,48 +3,16 @@
 ''' from the catalog files through the program's own connections. Message boxes are answered Yes/OK.
 ''' </summary>
 Public Class QaTests
-    Implements IDisposable
+    Inherits FormTests
 
     Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "qa_" & Guid.NewGuid().ToString("N"))
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
-    Private ReadOnly Opened As New List(Of Form)
 
     Public Sub New()
         IO.Directory.CreateDirectory(Folder)
         Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
         MY_CON = Nothing
         PJ_CON = Nothing
-        Answerer.Start()
     End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
-        For Each F As Form In Opened
-            F.Dispose()
-        Next
-    End Sub
-
-    ' A modal box (MsgBox, a dialog) gets the answer a user gives to go on: Yes, else OK.
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If F.Modal Then F.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
-    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
-    ' System.Data's OleDb types beside the stand-in's.
-    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim CMD As Common.DbCommand = Connection.CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In Values
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Dim T As New DataTable
-        T.Load(CMD.ExecuteReader())
-        Return T
-    End Function
 
     ' Brings up the tab pages a control sits on, as a user does before typing into it or clicking it.
     Private Shared Sub Reveal(ByVal C As Control)
@@ -63,13 +31,6 @@ Public Class QaTests
     ' An input box of the live test form, by the name its designer gives it (FAN_08, 측정값_01, ...).
     Private Shared Function Box(ByVal F As Form, ByVal Name As String) As TextBox
         Return F.Controls.Find(Name, True)(0)
-    End Function
-
-    Private Function Shown(Of T As Form)(ByVal F As T) As T
-        Opened.Add(F)
-        F.Show()
-        Application.DoEvents()
-        Return F
     End Function
 
     <Fact> Public Sub PaidServiceIsSavedWithItsCostSums()

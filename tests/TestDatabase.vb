@@ -54,3 +54,79 @@ Public Module TestDatabase
     End Class
 
 End Module
+
+''' <summary>
+''' What the form tests share: the forms a test shows through Shown are disposed after it, a modal box
+''' (MsgBox, a dialog) gets the answer in Reply (Yes, else OK) as a user gives it to go on, a file dialog
+''' the file in FileToChoose, and SQL runs
+''' through the program's own connections (CNN, PROJECT_CNN), named by their base type: the test project
+''' sees System.Data's OleDb types beside the stand-in's.
+''' </summary>
+Public MustInherit Class FormTests
+    Implements IDisposable
+
+    Private WithEvents Answerer As New Timer With {.Interval = 50}
+    Protected ReadOnly Opened As New List(Of Form)
+    Protected Reply As DialogResult = DialogResult.Yes
+    Protected FileToChoose As String
+
+    Protected Sub New()
+        Answerer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' Disposing a grid clears its selection, and a form's handler may show a box then: still answered.
+        For Each F As Form In Opened
+            F.Dispose()
+        Next
+        Answerer.Stop()
+    End Sub
+
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown)
+            If F.Modal AndAlso FileName IsNot Nothing Then
+                ' A file dialog gets FileToChoose typed into its file name box and accepted.
+                FileName.Text = FileToChoose
+                CType(F.AcceptButton, Button).PerformClick()
+            ElseIf F.Modal Then
+                ' The box's own text fields, written to the test log so that a failed step tells its message.
+                Dim T As String = F.Text
+                For Each FI In F.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    If FI.FieldType Is GetType(String) Then T &= " | " & CStr(FI.GetValue(F))
+                Next
+                Console.Error.WriteLine("MSGBOX: " & T.Replace(vbCr, " ").Replace(vbLf, " "))
+                F.DialogResult = Reply
+            End If
+        Next
+    End Sub
+
+    Protected Function Shown(Of T As Form)(ByVal F As T) As T
+        Opened.Add(F)
+        F.Show()
+        Application.DoEvents()
+        Return F
+    End Function
+
+    Protected Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
+        For Each V As Object In Values
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
+        Next
+        Return CMD
+    End Function
+
+    Protected Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
+        Return T
+    End Function
+
+    Protected Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
+    End Sub
+
+End Class
