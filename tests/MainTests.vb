@@ -308,7 +308,7 @@ Public Class MainTests
     <Fact> Public Sub EquipmentListHasARowForEachEquipment()
         SaveEquipment("SF-1", "SF-2")
         ' The list's form (a real workbook; the Excel stand-in opens it as an empty one).
-        App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
+        App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
         IO.File.WriteAllText(App_Path & "\EqupmentFan.xls", "")
         Dim Projects As New frm_MainProject
         Projects.Show()

@@ -4,7 +4,8 @@
 
 ''' <summary>
 ''' Points the program at a fresh, empty data folder: DB_FOLDER is set and the connections the program
-''' keeps are dropped, so the next CNN()/PROJECT_CNN()/... makes the catalogs anew from Database/*.sql.
+''' keeps are dropped, so the next CNN()/PROJECT_CNN()/... makes the catalogs anew from Database/*.sql;
+''' the user is an outside one again, as at start.
 ''' </summary>
 Public Module TestDatabase
 
@@ -20,6 +21,7 @@ Public Module TestDatabase
         PJ_CON = Nothing
         HOME_CON = Nothing
         USER_CON = Nothing
+        AlvaVanUser = False
         Return Folder
     End Function
 
