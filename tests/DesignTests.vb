@@ -248,7 +248,7 @@ Public Class DesignTests
         ChildWin.BT_견적서열기.PerformClick()
         Dim Quotation = Application.OpenForms.OfType(Of frm_SA_견적서관리)().Single()
         Opened.Add(Quotation)
-        Assert.Equal("2612", Quotation.CONNECT_번호검색)
+        Assert.Equal("2612", Quotation.TB견적서번호검색.Text)
 
         ChildWin.TB_주문서번호.Text = "26120006"
         ChildWin.BT_주문서열기.PerformClick()

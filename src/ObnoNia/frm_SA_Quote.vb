@@ -32,6 +32,7 @@ Partial Public Class frm_SA_견적서관리
         LOAD_거래처(Cb거래처, False, False)
         LOAD_견적적용(견적적용)
         화면정리_()
+        If CONNECT = 1 Then TB견적서번호검색.Text = CONNECT_번호검색
         견적서검색()
         FOAM_LODING = False
     End Sub
