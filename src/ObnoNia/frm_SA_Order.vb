@@ -15,7 +15,7 @@ Partial Public Class frm_SA_주문서관리
         ElseIf CONNECT_거래처 <> "" Then
             TB발주처.Text = CONNECT_거래처
             TB고객담당자.Text = CONNECT_고객담당자
-        Else
+        ElseIf Not PreSelectOrder Then
             주문서검색()
         End If
         If PreSelectOrder Then
@@ -24,7 +24,9 @@ Partial Public Class frm_SA_주문서관리
         End If
     End Sub
 
+    ''' <summary>Lists one order before the form is shown; its Load then shows that order's lines.</summary>
     Public Sub PRE_SQL_EXCUTE(ByVal PRE_주문서NO As String)
+        frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
         주문서검색(PRE_주문서NO)
         PreSelectOrder = True
     End Sub
