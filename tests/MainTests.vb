@@ -9,8 +9,9 @@ Public Class MainTests
 
     Public Sub New()
         UseFreshDatabase("main")
-        ' No fan type or exit direction is chosen yet: another window may have left one behind in the shared module state.
-        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0
+        ' No fan type or exit direction is chosen yet, and the user is an outside one, as this build starts: another class
+        ' may have left these behind in the shared module state.
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False
         ' One sirocco fan type, one model, its search curve at 3600 rpm (Q in CMM, Ps in mmAq, kW), standard motors, the shaft power scale of the graphs and an isolator maker.
         Run(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
         Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
