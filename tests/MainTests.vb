@@ -159,6 +159,7 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub ProjectIsSavedOpenedAndDeleted()
+        Main.dateRegist.Value = New Date(2026, 3, 2)
         PickModel()
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
         Main.BT_SAVE.PerformClick()
@@ -167,13 +168,14 @@ Public Class MainTests
         Projects.Show()
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         ' Opened again from the project tree: a double click on the equipment.
-        Main.lvModel.Items.Clear()
+        Main.lvModel.Items.Clear() : Main.dateRegist.Value = Today
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
         ModuleProject_Sql.prjNo = -1
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.TreeView, {EventArgs.Empty})
         Assert.True(ModuleProject_Sql.prjNo > 0)
         Assert.Equal("ACME", PROJECTINFO.Customer)
         Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+        Assert.Equal(New Date(2026, 3, 2), Main.dateRegist.Value.Date)
         ' Deleted from the project tree, on the project panel that this version keeps hidden.
         Main.HiddenPanel.Visible = True
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)

@@ -352,7 +352,7 @@ Partial Public Class _frm_Main_GS
         If 설계담당자 <> "" Then PROJECTINFO.Prepared = 설계담당자
     End Sub
 
-    ''' <summary>Reads project prjNo back into the window: its customer, site and equipment (_PrjInfo), the duty point and fan type
+    ''' <summary>Reads project prjNo back into the window: its customer, site, equipment and registration date (_PrjInfo), the duty point and fan type
     ''' (_BasicInfo), then the saved model list, result, shaft, isolator and sound parts, with no new search.</summary>
     Public Sub LoadProject()
         Loading_STS = True : DATA_LOAD = True
@@ -362,6 +362,7 @@ Partial Public Class _frm_Main_GS
             DATA_READ_DB(R, "Customer", PROJECTINFO.Customer) : DATA_READ_DB(R, "PrjName", PROJECTINFO.PrjName)
             DATA_READ_DB(R, "EquipNo", PROJECTINFO.EquipNo) : DATA_READ_DB(R, "Location", PROJECTINFO.Location)
             DATA_READ_DB(R, "FAN_TYPE", PROJECTINFO.FAN_TYPE)
+            If IsDate(R("Date")) Then dateRegist.Value = CDate(R("Date"))
         End If
         R.Close()
         tbCustomer.Text = PROJECTINFO.Customer : tbPrjName.Text = PROJECTINFO.PrjName
