@@ -636,6 +636,7 @@ Module Module_영업관리
         End If
     End Sub
     Public Sub READ_CUSTOME_LIST_ADDCHECK(ByVal CURSTOMER_ADD As String)
+        If CUSTOMER_LIST Is Nothing Then READ_CUSTOME_LIST() : Exit Sub
         For ii As Integer = 0 To CUSTOMER_LIST.GetUpperBound(0)
             If CUSTOMER_LIST(ii) = CURSTOMER_ADD Then
                 Exit For
