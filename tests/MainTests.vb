@@ -116,6 +116,11 @@ Public Class MainTests
         Application.DoEvents()
         Assert.Same(Main.PrintDocument1, Main.PrintPreviewDialog1.Document)
         Assert.True(Main.PrintPreviewDialog1.Visible)
+        ' The sheet is drawn as the preview draws it: one page (a printer queue is installed, .ci/run).
+        Dim Pages As New Drawing.Printing.PreviewPrintController
+        Main.PrintDocument1.PrintController = Pages
+        Main.PrintDocument1.Print()
+        Assert.Single(Pages.GetPreviewPageInfo())
     End Sub
 
     <Fact> Public Sub NoiseGivesTheOctaveBandsAndTheirTotal()

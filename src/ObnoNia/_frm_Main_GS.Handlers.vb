@@ -34,7 +34,8 @@ Partial Public Class _frm_Main_GS
         FAN_FANInfo_ETC_REC_INIT()
         FAN_AIR_SELECT_REC_INIT()
         축동력배율_READ()
-        WATER_MARK = True
+        ' The mark an unlicensed print carries: the picture of the window's mark box.
+        WATER_MARK = True : MarkTEXTImage = MARKTEXT_PictureBox.Image
         Alvavan_User_WaterMark()
 
         cboFan.Items.Clear()
@@ -45,6 +46,8 @@ Partial Public Class _frm_Main_GS
         End If
         If cboCMH.SelectedIndex < 0 Then cboCMH.SelectedIndex = 0
         If cbommAq.SelectedIndex < 0 Then cbommAq.SelectedIndex = 0
+        ' The distance the data sheet's sound pressure levels are taken at (a blank one gives no level).
+        If SPL_DIST.SelectedIndex < 0 Then SPL_DIST.SelectedIndex = 0
         BASICINFO.cboCMH = cboCMH.Text : BASICINFO.cbommAq = cbommAq.Text
         If tbTemp.Text = "" Then tbTemp.Text = "20"
         ' The motor the search and the result start from: 60 Hz, three phase, four poles.
