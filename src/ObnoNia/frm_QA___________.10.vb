@@ -43,6 +43,15 @@ Partial Public Class frm_QA_시험성적서_이력관리
     ''' Call it after those values are set.
     ''' </summary>
     Sub Data_Display()
+        Data_Display(Fan_Model, Capacity, stPress, FanSpeed, FanBearing, SpGravity, BaPress, TubeArea, TestTube, DisCharge, TestTemp, MotorType, RatedOutput, Pole, Phase, _
+                     MotorEff, Insulation, lvData1, TestVolt, MotorEfficeincy, PowerFactor, tB_RPM, SettingRPM수정, SettingRPM, Set_Temp, CHK, Test_RPM, Test_VOLT, P_VGraphData, PRINT_MAX)
+    End Sub
+    ''' <summary>Data_Display on the labels, list and values handed in: frm_Graph_GS shows its own through it too.</summary>
+    Friend Shared Sub Data_Display(ByVal Fan_Model As Control, ByVal Capacity As Label, ByVal stPress As Label, ByVal FanSpeed As Label, ByVal FanBearing As Label, ByVal SpGravity As Label, _
+            ByVal BaPress As Label, ByVal TubeArea As Label, ByVal TestTube As ComboBox, ByVal DisCharge As Label, ByVal TestTemp As Label, ByVal MotorType As Label, ByVal RatedOutput As Label, _
+            ByVal Pole As Label, ByVal Phase As Label, ByVal MotorEff As Label, ByVal Insulation As Label, ByVal lvData1 As ListView, ByVal TestVolt As ComboBox, ByVal MotorEfficeincy As TextBox, _
+            ByVal PowerFactor As TextBox, ByVal tB_RPM As TextBox, ByVal SettingRPM수정 As Double, ByVal SettingRPM As Double, ByVal Set_Temp As Double, ByVal CHK() As Integer, _
+            ByVal Test_RPM() As Integer, ByVal Test_VOLT() As Double, ByVal P_VGraphData(,) As 베지어스플라인정보, ByVal PRINT_MAX As Integer)
         Fan_Model.Text = "Fan Model : " & RESULTINFO.ModelName
         Fan_Model.Text &= " [" & CurFanInfo.FanTypeName & "-"
         ' A detail name containing "양" is shown as double inlet; every other name is single inlet.
@@ -235,6 +244,9 @@ Partial Public Class frm_QA_시험성적서_이력관리
     ''' Copies the edit boxes into the arrays and then into the ten TestSheet fields of each kind.
     ''' </summary>
     Sub GET_RPM_EDIT()
+        GET_RPM_EDIT(LOAD_FORM_CHK, GroupBox1, Test_VOLT, Test_RPM, Test_Temp)
+    End Sub
+    Friend Shared Sub GET_RPM_EDIT(ByVal LOAD_FORM_CHK As Boolean, ByVal GroupBox1 As GroupBox, ByVal Test_VOLT() As Double, ByVal Test_RPM() As Integer, ByVal Test_Temp As TextBox)
         Dim c As Control
         ' Nothing is copied until LOAD_FORM_CHK is set, so the arrays and TestSheet keep their
         ' loaded values while the form is still filling.
