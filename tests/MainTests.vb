@@ -263,12 +263,13 @@ Public Class MainTests
         Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
         Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 00" & vbTab))
         Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
+        Assert.Equal(1, CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호)))
     End Sub
 
     <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
         SaveEquipment("SF-1", "SF-2")
-        ' No printer stands on this machine (Mono refuses to print without one): each document is taken at the printer's
-        ' door, noted with the equipment and model that the window holds, and cancelled.
+        ' Each document is taken at the printer's door, noted with the equipment and model that the window holds, and
+        ' cancelled.
         Dim Printed As New List(Of String)
         AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
                                                         Printed.Add(PROJECTINFO.EquipNo & " " & RESULTINFO.ModelName)
