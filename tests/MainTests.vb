@@ -108,6 +108,14 @@ Public Class MainTests
         Application.DoEvents()
         Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
         Assert.NotNull(Curve.pbGraph2.BackgroundImage)
+        ' Its report (리포트): the curves, then the measurement table; the curves by frequency as a third page.
+        For Each HZ As Boolean In {False, True}
+            Curve.HZ_PRINT.Checked = HZ
+            Dim Pages As New Drawing.Printing.PreviewPrintController
+            Curve.PrintDocument1.PrintController = Pages
+            Curve.PrintDocument1.Print()
+            Assert.Equal(If(HZ, 3, 2), Pages.GetPreviewPageInfo().Length)
+        Next
     End Sub
 
     <Fact> Public Sub DataSheetOfThePickedModelIsPreviewed()

@@ -140,5 +140,25 @@ Partial Public Class frm_Graph_GS
     End Sub
 
 
+    ''' <summary>The report: the curves, the measurement table, and the curves by frequency when HZ그래프출력 is checked.</summary>
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
+        PrintPreviewDialog1.ShowDialog()
+    End Sub
+
+    Private 리포트쪽 As Integer
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        리포트쪽 = 1
+        HZ_ARRAY = TB_HZ.Text.Split(","c) ' the frequencies (변경HZ) the third page draws the curves at
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' The curves are drawn on the form's graphic, which in print mode is to be the page.
+        graphic = e.Graphics
+        PRINT_PAGE(graphic, 리포트쪽)
+        리포트쪽 += 1
+        e.HasMorePages = 리포트쪽 = 2 Or (리포트쪽 = 3 And HZ_PRINT.Checked)
+    End Sub
+
 End Class
 End Namespace
