@@ -5,8 +5,7 @@ Partial Class frm_DE_도면검색
     Inherits System.Windows.Forms.Form
 
     Public Sub GRID_DISP()
-        Dim cmdText As String, SRC As String, DB_Adapter As DbDataAdapter, DB_Table As DataTable, temp_숫자 As Integer = 0, AND_OR As String
-        Dim 조건값 As New List(Of String)
+        Dim cmdText As String
 
         cmdText = "SELECT [도면번호], [주문서번호], [주문일련번호], [거래처], [모델], [규격], [풍량], [정압], [온도], [HP], [p], [Hz], [Volt], "
         cmdText = cmdText & " [RPM], [F_BEARING], [M_BEARING], [EQUIP_NO], [PROJECT], [DRIVER], [방진], [댐퍼], [조인트], [소음기], [IVD], [방향], [케이싱], "
@@ -22,6 +21,13 @@ Partial Class frm_DE_도면검색
         cmdText = cmdText & " [비고1], [비고2], [비고3], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면], [기타도면1], "
         cmdText = cmdText & " [기타도면2], [기타도면3], [기타도면4], [자동도면], [PRJNO], [작성자], [작성일], [REVISION] "
         cmdText = cmdText & " FROM [제작도면] "
+        GRID_DISP(cmdText, cbAND검색, TB거래처_검색, TB도면번호검색, TB모델검색, TB규격검색, TB풍량검색, TB정압검색, TB마력검색, TBPROJECT검색, DataGridView, REVISION_ADD_SAVE, 부품도면)
+    End Sub
+
+    ''' <summary>The search of GRID_DISP on the select text and controls handed in: frm_DE_도면관리 lists its drawings through it too.</summary>
+    Friend Shared Sub GRID_DISP(ByVal cmdText As String, ByVal cbAND검색 As CheckBox, ByVal TB거래처_검색 As ComboBox, ByVal TB도면번호검색 As TextBox, ByVal TB모델검색 As Control, ByVal TB규격검색 As TextBox, ByVal TB풍량검색 As TextBox, ByVal TB정압검색 As TextBox, ByVal TB마력검색 As TextBox, ByVal TBPROJECT검색 As TextBox, ByVal DataGridView As DataGridView, ByVal REVISION_ADD_SAVE As Button, ByVal 부품도면() As String)
+        Dim SRC As String, DB_Adapter As DbDataAdapter, DB_Table As DataTable, temp_숫자 As Integer = 0, AND_OR As String
+        Dim 조건값 As New List(Of String)
 
         If cbAND검색.Checked = True Then
             AND_OR = " and "
@@ -134,6 +140,10 @@ Partial Class frm_DE_도면검색
     End Sub
 
     Private Sub BT엑셀로_Click(sender As System.Object, e As System.EventArgs) Handles BT엑셀로.Click
+        BT엑셀로_Click(DataGridView, ExcelApp, xlBook, mysheet)
+    End Sub
+
+    Friend Shared Sub BT엑셀로_Click(ByVal DataGridView As DataGridView, ByRef ExcelApp As Object, ByRef xlBook As Object, ByRef mysheet As Object)
         Dim Excel_Row As Integer, Excel_Col As Integer, top_row As Integer
 
         ' An empty grid exits before Excel is started, so no blank workbook is left open.

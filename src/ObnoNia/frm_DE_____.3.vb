@@ -205,6 +205,9 @@ ERR_Renamed:
         End If
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Button3_Click(sender, TB케이싱도면, TB날개도면, TB축도면, TBBOSS도면, TBMOTOR도면, TBM_BASE도면, TB기타도면1, TB기타도면2, TB기타도면3, TB기타도면4, OPEN_FILENAME, AddressOf DWG_NAME_1, 부품도면명)
+    End Sub
+    Friend Shared Sub Button3_Click(ByVal sender As System.Object, ByVal TB케이싱도면 As CheckBox, ByVal TB날개도면 As CheckBox, ByVal TB축도면 As CheckBox, ByVal TBBOSS도면 As CheckBox, ByVal TBMOTOR도면 As CheckBox, ByVal TBM_BASE도면 As CheckBox, ByVal TB기타도면1 As CheckBox, ByVal TB기타도면2 As CheckBox, ByVal TB기타도면3 As CheckBox, ByVal TB기타도면4 As CheckBox, ByRef OPEN_FILENAME As String, ByVal DWG_NAME_1 As Func(Of String), ByVal 부품도면명() As String)
             Dim BTN As Button = CType(sender, Button)
             Dim TAG As Integer = BTN.Tag '1-케이싱 2-날개 3-축, 4-BOSS, 5-MOTOR, 6_M_BASE 7-기타도면1, 8-기타도면2, 9-기타도면3, 10-기타도면4
             Dim CHK As CheckBox = TB케이싱도면 '초기화
@@ -239,6 +242,9 @@ ERR_Renamed:
     Call 화면정리_FORM() ' FORM 정리
   End Sub
     Public Sub 화면정리_FORM() 'FORM 정리
+    화면정리_FORM(TB도면번호, TB주문서번호, TB주문일련번호, TB거래처, TB모델, TB규격, TB풍량, TB정압, TB온도, TBHP, TBP, TBHZ, TBVOLT, TBRPM, TBF_BEARING, TBM_BEARING, TBEQUIP, TBPROJECT, TBDRIVER, TB댐퍼, TB조인트, TB소음기, TB방진, TBIVD, TB방향, TB비고1, TB비고2, TB비고3, TB케이싱도면, TB날개도면, TB축도면, TBBOSS도면, TBMOTOR도면, TBM_BASE도면, TB기타도면명1, TB기타도면명2, TB기타도면명3, TB기타도면명4, TB기타도면1, TB기타도면2, TB기타도면3, TB기타도면4, TB도면, FILE_CHK, 부품도면)
+  End Sub
+    Friend Shared Sub 화면정리_FORM(ByVal TB도면번호 As TextBox, ByVal TB주문서번호 As TextBox, ByVal TB주문일련번호 As TextBox, ByVal TB거래처 As ComboBox, ByVal TB모델 As ComboBox, ByVal TB규격 As TextBox, ByVal TB풍량 As TextBox, ByVal TB정압 As TextBox, ByVal TB온도 As TextBox, ByVal TBHP As TextBox, ByVal TBP As TextBox, ByVal TBHZ As TextBox, ByVal TBVOLT As TextBox, ByVal TBRPM As TextBox, ByVal TBF_BEARING As ComboBox, ByVal TBM_BEARING As ComboBox, ByVal TBEQUIP As TextBox, ByVal TBPROJECT As TextBox, ByVal TBDRIVER As ComboBox, ByVal TB댐퍼 As ComboBox, ByVal TB조인트 As ComboBox, ByVal TB소음기 As ComboBox, ByVal TB방진 As CheckBox, ByVal TBIVD As CheckBox, ByVal TB방향 As TextBox, ByVal TB비고1 As TextBox, ByVal TB비고2 As TextBox, ByVal TB비고3 As TextBox, ByVal TB케이싱도면 As CheckBox, ByVal TB날개도면 As CheckBox, ByVal TB축도면 As CheckBox, ByVal TBBOSS도면 As CheckBox, ByVal TBMOTOR도면 As CheckBox, ByVal TBM_BASE도면 As CheckBox, ByVal TB기타도면명1 As TextBox, ByVal TB기타도면명2 As TextBox, ByVal TB기타도면명3 As TextBox, ByVal TB기타도면명4 As TextBox, ByVal TB기타도면1 As CheckBox, ByVal TB기타도면2 As CheckBox, ByVal TB기타도면3 As CheckBox, ByVal TB기타도면4 As CheckBox, ByVal TB도면 As TextBox, ByRef FILE_CHK As Boolean, ByVal 부품도면() As String) 'FORM 정리
     TB도면번호.Text = ""
     TB주문서번호.Text = ""
     TB주문일련번호.Text = ""
@@ -295,12 +301,15 @@ ERR_Renamed:
         부품도면(I) = ""
     Next
   End Sub
-    Private Sub TB_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Shared Sub TB_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim S As TextBox = CType(sender, TextBox)
         ' Selecting all lets typing replace the value. An empty box has nothing to select.
         If Not S.Text = "" Then S.SelectAll()
     End Sub
     Private Sub BT도면삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        BT도면삭제_Click(AddressOf GRID_DISP)
+    End Sub
+    Friend Shared Sub BT도면삭제_Click(ByVal GRID_DISP As Action)
         If Not MsgBox("마지막 도면을 삭제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Exit Sub
         On Error GoTo ERR_Renamed
         ' "Last" means the first row under this sort: highest drawing number, then highest

@@ -1,4 +1,3 @@
-Imports System.Data.Common
 Imports System.Data.OleDb
 Imports System.Threading
 
@@ -244,113 +243,7 @@ ERR_Renamed:
     End Sub
 
     Public Sub GRID_DISP()
-        Dim cmdText As String, SRC As String, DB_Adapter As DbDataAdapter, DB_Table As DataTable, temp_숫자 As Integer = 0, AND_OR As String
-        Dim 조건값 As New List(Of String)
-
-        cmdText = SELECT_STR
-
-        If cbAND검색.Checked = True Then
-            AND_OR = " and "
-        Else
-            AND_OR = " or "
-        End If
-
-        ' temp_숫자 counts how many conditions have been added so far. AND_OR is placed only in
-        ' front of the second and later conditions, so SRC never starts with a connector.
-        SRC = ""
-        If TB거래처_검색.Text <> "" Then
-            SRC = "[거래처] like ? "
-            조건값.Add("%" & TB거래처_검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        If TB도면번호검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[도면번호] like ? "
-            조건값.Add("%" & TB도면번호검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        If TB모델검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[모델] like ? "
-            조건값.Add("%" & TB모델검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        If TB규격검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[규격] like ? "
-            조건값.Add("%" & TB규격검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        If TB풍량검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[풍량] like ? "
-            조건값.Add("%" & TB풍량검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        ' 정압 must match exactly, unlike the text fields above, which match anywhere with %...%.
-        If TB정압검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[정압] = ?  "
-            조건값.Add(TB정압검색.Text)
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        ' 마력 keeps rows at or above the entered value. The value is passed as text, so the
-        ' provider decides how it is compared.
-        If TB마력검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[마력] >= ?  "
-            조건값.Add(TB마력검색.Text)
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        If TBPROJECT검색.Text <> "" Then
-            If temp_숫자 > 0 Then SRC = SRC & AND_OR
-            SRC = SRC & "[PROJECT] LIKE ?  "
-            조건값.Add("%" & TBPROJECT검색.Text & "%")
-            temp_숫자 = temp_숫자 + 1
-        End If
-
-        ' With no condition, the WHERE clause matches drawing numbers that contain the current
-        ' two-digit year followed by the two-digit month, four digits in all. This value is built
-        ' in code, not from user input, so it is placed directly in the SQL.
-        If temp_숫자 > 0 Then
-            SRC = " WHERE " & SRC
-        Else
-            '아무조건도 없으면 이번 달만 표시
-            SRC = " WHERE [도면번호] like '%" & Format(Today.Year Mod 100, "00") & Format(Today.Month, "00") & "%' "
-        End If
-        cmdText = cmdText & SRC & " ORDER BY [도면번호] DESC "
-
-        DB_Table = New DataTable
-        DB_Adapter = New OleDb.OleDbDataAdapter(cmdText, GS_금성외부만적용.PROJECT_CNN())
-        ' OLE DB matches "?" markers by position, not by name. The values in 조건값 must be added in
-        ' the same order as their markers appear in SRC.
-        For Each 값 As String In 조건값
-            CType(DB_Adapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("?", 값)
-        Next
-        DB_Table.Locale = Globalization.CultureInfo.InvariantCulture  '//한글 정렬순서에 영향주는구문
-        DB_Table.Clear()   '//내용지움
-        DB_Adapter.Fill(DB_Table)       '//테이블 채움
-        DataGridView.DataSource = DB_Table  '//그리드에 채움
-
-        ' Revision saving is allowed only when the search returned at least one row.
-        If DataGridView.RowCount >= 1 Then
-            REVISION_ADD_SAVE.Enabled = True
-        Else
-            REVISION_ADD_SAVE.Enabled = False
-        End If
-
-        ' Clears 부품도면 entries 0 to 10, so the array needs an upper bound of at least 10.
-        For temp_숫자 = 0 To 10
-            부품도면(temp_숫자) = ""
-        Next
-
+        frm_DE_도면검색.GRID_DISP(SELECT_STR, cbAND검색, TB거래처_검색, TB도면번호검색, TB모델검색, TB규격검색, TB풍량검색, TB정압검색, TB마력검색, TBPROJECT검색, DataGridView, REVISION_ADD_SAVE, 부품도면)
     End Sub
 
     Private Sub bt검색_Click(sender As System.Object, e As System.EventArgs) Handles bt검색.Click
@@ -360,83 +253,11 @@ ERR_Renamed:
     End Sub
 
     Private Sub BT엑셀로_Click(sender As System.Object, e As System.EventArgs) Handles BT엑셀로.Click
-        Dim Excel_Row As Integer, Excel_Col As Integer, top_row As Integer
-
-        ' An empty grid exits before Excel is started, so no blank workbook is left open.
-        If DataGridView.RowCount <= 0 Then Exit Sub
-
-        ExcelApp = START_EXCELL()   '엑셀 객체 생성 
-        ExcelApp.visible = True     '화면에 보여주기 
-        xlBook = ExcelApp.Workbooks.Add     '화일생성 
-        mysheet = xlBook.Worksheets(1)      '첫번째 sheet 
-        ' Row 1 holds the title, row 2 the reference date and row 3 the headers, so data starts at
-        ' top_row + 1 = 4. Excel cells are 1-based, which is why every grid index has 1 added.
-        top_row = 3
-
-        mysheet.Cells(1, 1).Value = "도면대장"
-
-        mysheet.Cells(2, 1).Value = "기준일 : " & Today()
-
-        For Excel_Col = 0 To DataGridView.ColumnCount - 1
-            ' Headers use DataPropertyName, which is the database column name, not the grid
-            ' caption.
-            mysheet.Cells(3, Excel_Col + 1).Value = DataGridView.Columns(Excel_Col).DataPropertyName
-
-        Next
-
-
-        For Excel_Row = 0 To DataGridView.RowCount - 1
-            For Excel_Col = 0 To DataGridView.ColumnCount - 1
-                ' DBNull is written as an empty cell. True is written as "O" and False as empty,
-                ' so the flag columns read as marks.
-                If TypeOf DataGridView.Item(Excel_Col, Excel_Row).Value Is DBNull Then
-                    mysheet.Cells(top_row + 1 + Excel_Row, Excel_Col + 1).Value = ""
-                ElseIf TypeOf DataGridView.Item(Excel_Col, Excel_Row).Value Is Boolean Then
-                    If DataGridView.Item(Excel_Col, Excel_Row).Value = True Then
-                        mysheet.Cells(top_row + 1 + Excel_Row, Excel_Col + 1).Value = "O"
-                    Else
-                        mysheet.Cells(top_row + 1 + Excel_Row, Excel_Col + 1).Value = ""
-                    End If
-                Else
-                    mysheet.Cells(top_row + 1 + Excel_Row, Excel_Col + 1).Value = DataGridView.Item(Excel_Col, Excel_Row).Value
-                End If
-            Next
-        Next
-
-        mysheet.Cells.EntireColumn().AutoFit()
-
+        frm_DE_도면검색.BT엑셀로_Click(DataGridView, ExcelApp, xlBook, mysheet)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
-            Dim BTN As Button = CType(sender, Button)
-            Dim TAG As Integer = BTN.Tag '1-케이싱 2-날개 3-축, 4-BOSS, 5-MOTOR, 6_M_BASE 7-기타도면1, 8-기타도면2, 9-기타도면3, 10-기타도면4
-            Dim CHK As CheckBox = TB케이싱도면 '초기화
-            ' A Tag outside 1 to 10 leaves the casing box selected.
-            Select Case TAG
-                Case 1 : CHK = TB케이싱도면
-                Case 2 : CHK = TB날개도면
-                Case 3 : CHK = TB축도면
-                Case 4 : CHK = TBBOSS도면
-                Case 5 : CHK = TBMOTOR도면
-                Case 6 : CHK = TBM_BASE도면
-                Case 7 : CHK = TB기타도면1
-                Case 8 : CHK = TB기타도면2
-                Case 9 : CHK = TB기타도면3
-                Case 10 : CHK = TB기타도면4
-            End Select
-            If CHK.Checked = True Then
-                OPEN_FILENAME = App_Path & "\DOC\DWG\" & DWG_NAME_1() & "_" & 부품도면명(TAG) & ".DWG"
-                If FileIO.FileSystem.GetFileInfo(OPEN_FILENAME).Exists Then
-                    ' Opens the drawing with whatever program Windows associates with .DWG.
-                    System.Diagnostics.Process.Start(OPEN_FILENAME)
-                Else
-                    ' Unchecking fires TB도면_CheckedChanged, which clears the slot without showing
-                    ' a dialog.
-                    CHK.Checked = False
-                End If
-            Else
-                CHK.Checked = False
-            End If
+        frm_DE_도면검색.Button3_Click(sender, TB케이싱도면, TB날개도면, TB축도면, TBBOSS도면, TBMOTOR도면, TBM_BASE도면, TB기타도면1, TB기타도면2, TB기타도면3, TB기타도면4, OPEN_FILENAME, AddressOf DWG_NAME_1, 부품도면명)
     End Sub
 
     Private Sub 화면정리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 화면정리.Click
@@ -444,98 +265,15 @@ ERR_Renamed:
   End Sub
 
     Public Sub 화면정리_FORM() 'FORM 정리
-    TB도면번호.Text = ""
-    TB주문서번호.Text = ""
-    TB주문일련번호.Text = ""
-    TB거래처.Text = ""
-    TB모델.Text = ""
-    TB규격.Text = ""
-    TB풍량.Text = ""
-    TB정압.Text = ""
-    TB온도.Text = ""
-    TBHP.Text = ""
-    TBP.Text = ""
-    TBHZ.Text = ""
-    TBVOLT.Text = ""
-    TBRPM.Text = ""
-    TBF_BEARING.Text = ""
-    TBM_BEARING.Text = ""
-    TBEQUIP.Text = ""
-    TBPROJECT.Text = ""
-    TBDRIVER.Text = ""
-    TB댐퍼.Text = ""
-    TB조인트.Text = ""
-    TB소음기.Text = ""
-    TB방진.Checked = False
-    TBIVD.Checked = False
-    TB방향.Text = ""
-    TB비고1.Text = ""
-    TB비고2.Text = ""
-    TB비고3.Text = ""
-    ' Each uncheck also fires TB도면_CheckedChanged. With the drawing number already blank, that
-    ' takes the clearing branch.
-    TB케이싱도면.Checked = False
-    TB날개도면.Checked = False
-    TB축도면.Checked = False
-    TBBOSS도면.Checked = False
-    TBMOTOR도면.Checked = False
-    TBM_BASE도면.Checked = False
-    TB기타도면명1.Text = ""
-    TB기타도면명2.Text = ""
-    TB기타도면명3.Text = ""
-    TB기타도면명4.Text = ""
-    TB기타도면1.Checked = False
-    TB기타도면2.Checked = False
-    TB기타도면3.Checked = False
-    TB기타도면4.Checked = False
-    TB도면.Text = ""
-    FILE_CHK = False
-    TB기타도면명1.Enabled = False
-    TB기타도면명2.Enabled = False
-    TB기타도면명3.Enabled = False
-    TB기타도면명4.Enabled = False
-    Dim I As Integer
-    ' Slots 1 to 10 are used by tags, so the array must hold at least 11 entries.
-    For I = 0 To 10
-        부품도면(I) = ""
-    Next
+    frm_DE_도면검색.화면정리_FORM(TB도면번호, TB주문서번호, TB주문일련번호, TB거래처, TB모델, TB규격, TB풍량, TB정압, TB온도, TBHP, TBP, TBHZ, TBVOLT, TBRPM, TBF_BEARING, TBM_BEARING, TBEQUIP, TBPROJECT, TBDRIVER, TB댐퍼, TB조인트, TB소음기, TB방진, TBIVD, TB방향, TB비고1, TB비고2, TB비고3, TB케이싱도면, TB날개도면, TB축도면, TBBOSS도면, TBMOTOR도면, TBM_BASE도면, TB기타도면명1, TB기타도면명2, TB기타도면명3, TB기타도면명4, TB기타도면1, TB기타도면2, TB기타도면3, TB기타도면4, TB도면, FILE_CHK, 부품도면)
   End Sub
 
     Private Sub TB_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TBEQUIP.GotFocus, TBHP.GotFocus, TBHZ.GotFocus, TBP.GotFocus, TBPROJECT.GotFocus, TBRPM.GotFocus, TBVOLT.GotFocus, TB규격.GotFocus, TB기타도면명1.GotFocus, TB기타도면명2.GotFocus, TB기타도면명3.GotFocus, TB기타도면명4.GotFocus, TB도면.GotFocus, TB도면번호.GotFocus, TB방향.GotFocus, TB비고1.GotFocus, TB비고2.GotFocus, TB비고3.GotFocus, TB온도.GotFocus, TB정압.GotFocus, TB주문서번호.GotFocus, TB주문일련번호.GotFocus, TB풍량.GotFocus
-        Dim S As TextBox = CType(sender, TextBox)
-        ' Selecting all lets typing replace the value. An empty box has nothing to select.
-        If Not S.Text = "" Then S.SelectAll()
+        frm_DE_도면검색.TB_GotFocus(sender, e)
     End Sub
 
     Private Sub BT도면삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT도면삭제.Click
-        If Not MsgBox("마지막 도면을 삭제하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Exit Sub
-        On Error GoTo ERR_Renamed
-        ' "Last" means the first row under this sort: highest drawing number, then highest
-        ' revision. Only that single row is read.
-        Dim SQL As String = "SELECT  [도면번호], [REVISION] FROM [제작도면]  order by [도면번호] desc, [REVISION] desc "
-        Dim CMD As New OleDbCommand(SQL, PROJECT_CNN)
-        Dim RS As OleDbDataReader = CMD.ExecuteReader
-        Dim MAX_KEY As String = ""
-        Dim MAX_REV As String = ""
-        If RS.Read Then
-            ' A null key or revision can't be put into a String, so it jumps to the error handler.
-            MAX_KEY = RS.GetValue(0)
-            MAX_REV = RS.GetValue(1)
-        End If
-        ' The reader is closed before the DELETE runs on the same connection.
-        RS.Close()
-        ' An empty table exits here without any message.
-        If MAX_KEY = "" Then Exit Sub
-        Dim SQL1 As String = "DELETE FROM [제작도면] WHERE [도면번호] = ? AND [REVISION] = " & Val(MAX_REV)
-        CMD = New OleDbCommand(SQL1, PROJECT_CNN)
-        CMD.Parameters.AddWithValue("@도면번호", MAX_KEY)
-        CMD.ExecuteNonQuery()
-        MsgBox("마지막 도면이 삭제되었습니다")
-        ' The grid is reloaded because a whole row is gone.
-        Call GRID_DISP()
-        Exit Sub
-ERR_Renamed:
-        If Not Err.Number = 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        frm_DE_도면검색.BT도면삭제_Click(AddressOf GRID_DISP)
     End Sub
 
 
