@@ -3,90 +3,21 @@
 ''' from the catalog files through the program's own connections. Message boxes are answered Yes/OK.
 ''' </summary>
 Public Class DesignTests
-    Implements IDisposable
+    Inherits FormTests
 
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
-    Private ReadOnly Opened As New List(Of Form)
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
     Private ReadOnly Folder As String
 
     Public Sub New()
         Folder = UseFreshDatabase("de")
         _GS_DATA_Define.App_Path = Folder & "\app"
-        Answerer.Start()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
+    Public Overrides Sub Dispose()
         ' The automatic run leaves its order's drawing in the module state the main window draws from.
         _GS_DATA_Define.자동생성도면 = Nothing
-        For Each F As Form In Opened
-            F.Dispose()
-        Next
+        MyBase.Dispose()
     End Sub
-
-    ' A modal box (MsgBox, a form of the program) gets the answer a user gives to go on: Yes. A file
-    ' dialog (Mono's own form, with its name box) is answered with its Open button on the name it was
-    ' given, a folder dialog with OK on the path it was given.
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Not F.Modal Then Continue For
-            If F.GetType().Name = "MessageBoxForm" OrElse F.GetType().Namespace <> "System.Windows.Forms" Then
-                F.DialogResult = DialogResult.Yes
-            ElseIf TypeOf F.AcceptButton Is Button AndAlso F.Controls.OfType(Of ComboBox)().Any() Then
-                CType(F.AcceptButton, Button).PerformClick()
-            Else
-                F.DialogResult = DialogResult.OK
-            End If
-        Next
-    End Sub
-
-    ' The download page's web server (python3's http.server on port 80 of this machine, where the
-    ' program's host names resolve), serving Site.
-    Private Shared Function StartHttpServer(ByVal Site As String) As Diagnostics.Process
-        Dim Server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3",
-            String.Format("-m http.server 80 --bind 127.0.0.1 --directory ""{0}""", Site)) With {.UseShellExecute = False})
-        For Attempt As Integer = 1 To 50
-            Try
-                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", 80)
-                End Using
-                Exit For
-            Catch ex As Net.Sockets.SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        Return Server
-    End Function
-
-    ' Through the program's own connection (CNN, PROJECT_CNN), named by its base type: the test project sees
-    ' System.Data's OleDb types beside the stand-in's.
-    Private Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
-        Dim CMD As Common.DbCommand = Connection.CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In Values
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Return CMD
-    End Function
-
-    Private Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim T As New DataTable
-        T.Load(Command(Connection, SQL, Values).ExecuteReader())
-        Return T
-    End Function
-
-    Private Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Command(Connection, SQL, Values).ExecuteNonQuery()
-    End Sub
-
-    Private Function Shown(Of T As Form)(ByVal F As T) As T
-        Opened.Add(F)
-        F.Show()
-        Application.DoEvents()
-        Return F
-    End Function
 
     <Fact> Public Sub DrawingRegisterFindsChangesAndDeletesDrawings()
         ' As 신규등록 (ADD_DWG) writes them: every part drawing flag is set.
@@ -152,7 +83,8 @@ Public Class DesignTests
         Dim Site As String = Path.Combine(Folder, "www")
         Directory.CreateDirectory(Path.Combine(Site, "PGSystem"))
         File.Copy(Zip, Path.Combine(Site, "PGSystem", "GS_DWG_AF.ZIP"))
-        Dim Http = StartHttpServer(Site)
+        ' The download page's web server: python3's http.server on port 80 of this machine, where the program's host names resolve.
+        Dim Http = StartServer(String.Format("-m http.server 80 --bind 127.0.0.1 --directory ""{0}""", Site), 80)
         Try
             ' Opened by no menu entry (표준도면다운받기 opens the download page in a browser).
             Dim Download = Shown(New frm_CO_표준도면다운로드)
@@ -224,7 +156,7 @@ Public Class DesignTests
         Assert.Equal("26120101", ChildWin.TB접수번호.Text)
         Assert.Equal("현장A", ChildWin.TB현장명.Text)
 
-        ChildWin.OpenFileDialog1.FileName = Attached
+        FileToChoose = Attached
         ChildWin.BT_첨부화일추가.PerformClick()
         Assert.Equal("1 New File => 사양서.txt", ChildWin.LB_첨부화일.Items(0))
         ChildWin.BT_첨부화일저장.PerformClick()

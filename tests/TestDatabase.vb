@@ -32,18 +32,22 @@ Public Module TestDatabase
     Public Function StartFtpServer(ByVal User As String, ByVal Password As String, ByRef Folder As String) As IDisposable
         Folder = IO.Path.Combine(IO.Path.GetTempPath(), "ftp_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
-        Dim Server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3",
-            String.Format("-m pyftpdlib -p 21 -w -u ""{0}"" -P ""{1}"" -d ""{2}""", User, Password, Folder)) With {.UseShellExecute = False})
+        Return New FtpServer With {.Server = StartServer(String.Format("-m pyftpdlib -p 21 -w -u ""{0}"" -P ""{1}"" -d ""{2}""", User, Password, Folder), 21)}
+    End Function
+
+    ''' <summary>Starts python3 with Arguments (a server module) and waits until Port of this machine answers.</summary>
+    Public Function StartServer(ByVal Arguments As String, ByVal Port As Integer) As Diagnostics.Process
+        Dim Server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("/usr/bin/python3", Arguments) With {.UseShellExecute = False})
         For Attempt As Integer = 1 To 50
             Try
-                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", 21)
+                Using Probe As New Net.Sockets.TcpClient("127.0.0.1", Port)
                 End Using
                 Exit For
             Catch ex As Net.Sockets.SocketException
                 Threading.Thread.Sleep(100)
             End Try
         Next
-        Return New FtpServer With {.Server = Server}
+        Return Server
     End Function
 
     Private Class FtpServer
@@ -60,7 +64,7 @@ End Module
 ''' <summary>
 ''' What the form tests share: the forms a test shows through Shown are disposed after it, a modal box
 ''' (MsgBox, a dialog) gets the answer in Reply (Yes, else OK) as a user gives it to go on, a file dialog
-''' the file in FileToChoose, and SQL runs
+''' the file in FileToChoose, a folder dialog (Mono's DialogForm without a name box) OK on its path, and SQL runs
 ''' through the program's own connections (CNN, PROJECT_CNN), named by their base type: the test project
 ''' sees System.Data's OleDb types beside the stand-in's.
 ''' </summary>
@@ -76,7 +80,7 @@ Public MustInherit Class FormTests
         Answerer.Start()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         ' Disposing a grid clears its selection, and a form's handler may show a box then: still answered.
         For Each F As Form In Opened
             F.Dispose()
@@ -98,7 +102,7 @@ Public MustInherit Class FormTests
                     If FI.FieldType Is GetType(String) Then T &= " | " & CStr(FI.GetValue(F))
                 Next
                 Console.Error.WriteLine("MSGBOX: " & T.Replace(vbCr, " ").Replace(vbLf, " "))
-                F.DialogResult = Reply
+                F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, Reply)
             End If
         Next
     End Sub
