@@ -43,6 +43,11 @@ Public Class DesignTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(년월 & "0001", T.Rows(0)(0))
+
+        ' 도면선등록: the next two drawing numbers are registered ahead.
+        ChildWin.TB도면선등록.Text = "2"
+        ChildWin.도면선등록.PerformClick()
+        Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]").Rows.Count)
     End Sub
 
     <Fact> Public Sub DrawingSearchShowsThisMonthAndFindsByEveryCondition()
@@ -63,6 +68,12 @@ Public Class DesignTests
         Assert.Equal(1, ChildWin.DataGridView.RowCount)
         Assert.Equal("99010001", ChildWin.DataGridView.Item(0, 0).Value)
         Assert.True(ChildWin.REVISION_ADD_SAVE.Enabled)
+        ' 도면등록 hands the picked drawing's number to the caller and closes.
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ChildWin.DataGridView, {New DataGridViewCellEventArgs(0, 0)})
+        ChildWin.도면등록.PerformClick()
+        Assert.Equal("99010001", ChildWin.Result_DWGNO)
+        Assert.False(ChildWin.Visible)
     End Sub
 
     <Fact> Public Sub StandardDrawingsGoUpAsOneZipAndComeBackUnpacked()

@@ -306,7 +306,7 @@ ERR_Renamed:
         ' Selecting all lets typing replace the value. An empty box has nothing to select.
         If Not S.Text = "" Then S.SelectAll()
     End Sub
-    Private Sub BT도면삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT도면삭제_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT도면삭제.Click
         BT도면삭제_Click(AddressOf GRID_DISP)
     End Sub
     Friend Shared Sub BT도면삭제_Click(ByVal GRID_DISP As Action)
@@ -408,7 +408,7 @@ ERR_Renamed:
 ERR_Renamed:
         If Not Err.Number = 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]") '에러 넘버와 내용을 표시
     End Sub
-    Private Sub BT_EXIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_EXIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_EXIT.Click
         ' Only OK changes the direction. The text becomes the direction, " - Fig ", then its
         ' figure number.
         Dim FRM_출구방향 As New frm_ExitDir

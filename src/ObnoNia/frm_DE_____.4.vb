@@ -123,7 +123,7 @@ ERR_Renamed:
 
     End Sub
 
-    Private Sub 도면등록_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 도면등록_Click(sender As System.Object, e As System.EventArgs) Handles 도면등록.Click
         REVISION_ADD = False
         ' A drawing number is returned only after a search has filled the grid.
         If DataGridView.RowCount < 1 Then

@@ -8,7 +8,7 @@ Namespace ObnoNia
 Partial Public Class frm_DE_도면관리
     Inherits System.Windows.Forms.Form
 
-    Private Sub 도면선등록_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 도면선등록_Click(sender As System.Object, e As System.EventArgs) Handles 도면선등록.Click
         On Error GoTo E_RTN
 
         If TB도면선등록.Text = "" Then Exit Sub
