@@ -80,7 +80,7 @@ Partial Public Class frm_DE_도면자동생성
 ERR_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", , "표준도면체크")
     End Sub
-    Private Sub DataGridViewList_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub DataGridViewList_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridViewList.CellEndEdit
         On Error GoTo ERR_Renamed
 
         Dim col_name As String
@@ -166,7 +166,7 @@ ERR_Renamed:
 ERR_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", , "표준도면생성")
     End Sub
-    Private Sub BT_DETAIL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT_DETAIL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_DETAIL.Click
         Dim SQL As String
         Dim DATACNT As Integer
         Dim CMD As OleDb.OleDbCommand
@@ -314,7 +314,7 @@ ERR_Renamed:
 ERR_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", , "BT_자동생성요청")
     End Sub
-    Private Sub 현재선택한_도면열기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 현재선택한_도면열기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 현재선택한_도면열기MenuItem.Click
         On Error GoTo ERR_Renamed
         Dim DRAWING_NO As String
         Dim FILE_PATH As String
@@ -335,10 +335,10 @@ ERR_Renamed:
 ERR_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", , "현재선택한_도면열기")
     End Sub
-    Private Sub 적용된도면으로표준도면만들기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 적용된도면으로표준도면만들기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 적용된도면으로표준도면만들기ToolStripMenuItem.Click
         표준도면생성()
     End Sub
-    Private Sub 폴더로_모으기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 폴더로_모으기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 폴더로_모으기MenuItem.Click
         On Error GoTo ERR_Renamed
         Dim ROW As Integer
         Dim drawing_no As String
@@ -394,7 +394,7 @@ ERR_Renamed:
         Me.Cursor = Cursors.Default
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", , "폴더로_모으기")
     End Sub
-    Private Sub 프로젝트열기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 프로젝트열기MenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 프로젝트열기MenuItem.Click
         On Error GoTo ERR_Renamed
 
         Dim PRJNO As Integer

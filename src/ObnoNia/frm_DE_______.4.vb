@@ -5,7 +5,7 @@ Partial Public Class frm_DE_도면자동생성
 
     Public WithEvents TB_Customer_DISP As System.Windows.Forms.TextBox
 
-    Private Sub 현재도면만_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 현재도면만_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 현재도면만_재생성하기MenuItem.Click
         ' Any error jumps to ERR_ROW. The normal path also falls through to it, where Err.Number
         ' is 0, so no message is shown.
         On Error GoTo ERR_ROW
@@ -58,7 +58,7 @@ ERR_ROW:
         End If
     End Sub
 
-    Private Sub 전체도면_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 전체도면_재생성하기MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 전체도면_재생성하기MenuItem.Click
         On Error GoTo ERR_ROW
 
         If MsgBox("전체도면 및 승인서류를 재생성 하시겠습니까?", vbYesNo) <> vbYes Then Exit Sub
@@ -103,7 +103,7 @@ ERR_ROW:
         End If
     End Sub
 
-    Private Sub 자동생성체크한내용만도면재생성하기ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 자동생성체크한내용만도면재생성하기ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 자동생성체크한내용만도면재생성하기ToolStripMenuItem.Click
         On Error GoTo ERR_ROW
 
         Dim 도면번호 As String
@@ -163,7 +163,7 @@ ERR_ROW:
         End If
     End Sub
 
-    Private Sub 발주처출력변경_Click(sender As Object, e As EventArgs)
+    Private Sub 발주처출력변경_Click(sender As Object, e As EventArgs) Handles 발주처출력변경.Click
         On Error GoTo ERR_ROW
         Dim 검색문구 As String
         If DataGridViewList.RowCount <= 0 Then Exit Sub
@@ -195,11 +195,11 @@ ERR_ROW:
     ''' <summary>
     ''' Both events call the preview, so one click may run it twice. It only reads the current row.
     ''' </summary>
-    Private Sub DataGridViewList_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridViewList_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewList.CellEnter
         외장_화면표시()
     End Sub
 
-    Private Sub DataGridViewList_SelectionChanged(sender As Object, e As EventArgs)
+    Private Sub DataGridViewList_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridViewList.SelectionChanged
         외장_화면표시()
     End Sub
 

@@ -12,7 +12,7 @@ Namespace ObnoNia
         ''' quoted unit. Any runtime error jumps to ERROR_RTN, which resets the cursor and shows the
         ''' error number and text.
         ''' </summary>
-        Private Sub BT_승인서류작성_Click(sender As Object, e As EventArgs)
+        Private Sub BT_승인서류작성_Click(sender As Object, e As EventArgs) Handles BT_승인서류작성.Click
             On Error GoTo ERROR_RTN
             ' With an empty grid the method exits before any folder or file is created.
             If DataGridView.RowCount <= 0 Then Exit Sub
