@@ -8,7 +8,7 @@ Public Class AutoDrawingTests
 
     Public Sub New()
         _GS_DATA_Define.App_Path = UseFreshDatabase("autodwg") & "\app"
-        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing : 자동생성도면 = Nothing
     End Sub
 
     <Fact> Public Sub QuotationLineDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
