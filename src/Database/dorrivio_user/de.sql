@@ -9,8 +9,6 @@ CREATE TABLE IF NOT EXISTS [__LOAD_LIST_MASTER_T] ([접수번호] TEXT, [작성�
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [작성일자] TEXT, [요청일자] TEXT, [발주처] TEXT, [접수자] TEXT, [견적용] INTEGER DEFAULT 0, [승인용] INTEGER DEFAULT 0, [참고용] INTEGER DEFAULT 0, [승인접수] INTEGER DEFAULT 0, [업체명] TEXT, [현장명] TEXT, [고객명] TEXT, [고객연락처] TEXT, [고객이메일] TEXT, [고객명_원청] TEXT, [고객이메일_원청] TEXT, [고객연락처_원청] TEXT, [첨부서류] TEXT, [담당자] TEXT, [접수일자] TEXT, [처리완료일자] TEXT, [업무구분] TEXT, [구분] TEXT, [특기사항] TEXT, [도면번호] TEXT, [기타사항] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);
 -- Attachments of the technical requests
 CREATE TABLE IF NOT EXISTS [__기술의뢰서_FILE_T] ([접수번호] TEXT, [REVISION] TEXT, [SEQ_NO] INTEGER DEFAULT 0, [FILE_NAME] TEXT);
--- Automatic drawing requests of quotations (frm_DE_도면자동생성)
-CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([IDX] INTEGER DEFAULT 0, [견적서번호] TEXT, [Revision] TEXT, [자동생성] INTEGER DEFAULT 0, [SHEET] INTEGER DEFAULT 0, [DWG] INTEGER DEFAULT 0, [도면수량] INTEGER DEFAULT 0, [도면자동등록] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT);
 -- Standard drawings registered (frm_DE_표준도면등록)
 CREATE TABLE IF NOT EXISTS [표준도면등록이력] ([표준도면] TEXT, [송풍기] TEXT, [구동방식] TEXT, [제작방식] TEXT, [크기] TEXT, [재질] TEXT, [프레임] TEXT, [출구방향] TEXT, [전동기위치] TEXT, [방진재종류] TEXT, [표준도면폴더] TEXT, [표준도면명] TEXT, [작성자] TEXT);
 -- Drawings made by the automatic generation (frm_DE_표준도면관리)
