@@ -219,17 +219,7 @@ Public Class DesignTests
     End Sub
 
     <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
-        ' A sirocco fan type with one model of size 500 (its search curve at 3600 rpm), as the main window selects it.
-        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
-        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
-        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
-        For I As Integer = 0 To Q.Length - 1
-            Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-        Next
-        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60)")
-        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel) VALUES ('1', 'SS400', 'SS400')")
-        Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
+        SeedSiroccoModel()
         CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
         Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1) VALUES ('크기', '050', '#5', '500')")
         Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
