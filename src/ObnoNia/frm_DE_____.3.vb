@@ -54,7 +54,7 @@ Partial Public Class frm_DE_도면검색
         '임으로 변경해주지 않는다.(이벤트 ROW발생시키지 않는다.)
     End Sub
 
-    Private Sub BT수정등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT수정등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT수정등록.Click
         On Error GoTo ERR_Renamed
         SQL = "UPDATE [제작도면] SET "
         SQL = SQL & " [도면번호] = ?,  "
@@ -204,7 +204,7 @@ ERR_Renamed:
             CHK.Checked = False
         End If
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
         Button3_Click(sender, TB케이싱도면, TB날개도면, TB축도면, TBBOSS도면, TBMOTOR도면, TBM_BASE도면, TB기타도면1, TB기타도면2, TB기타도면3, TB기타도면4, OPEN_FILENAME, AddressOf DWG_NAME_1, 부품도면명)
     End Sub
     Friend Shared Sub Button3_Click(ByVal sender As System.Object, ByVal TB케이싱도면 As CheckBox, ByVal TB날개도면 As CheckBox, ByVal TB축도면 As CheckBox, ByVal TBBOSS도면 As CheckBox, ByVal TBMOTOR도면 As CheckBox, ByVal TBM_BASE도면 As CheckBox, ByVal TB기타도면1 As CheckBox, ByVal TB기타도면2 As CheckBox, ByVal TB기타도면3 As CheckBox, ByVal TB기타도면4 As CheckBox, ByRef OPEN_FILENAME As String, ByVal DWG_NAME_1 As Func(Of String), ByVal 부품도면명() As String)
@@ -238,7 +238,7 @@ ERR_Renamed:
                 CHK.Checked = False
             End If
     End Sub
-    Private Sub 화면정리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 화면정리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 화면정리.Click
     Call 화면정리_FORM() ' FORM 정리
   End Sub
     Public Sub 화면정리_FORM() 'FORM 정리

@@ -5,7 +5,7 @@ Namespace ObnoNia
 Partial Public Class frm_DE_도면관리
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         On Error GoTo ERR_Renamed
 
         Dim K, L, TEXT_DATA As Integer

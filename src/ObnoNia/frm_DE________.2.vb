@@ -190,7 +190,7 @@ Partial Public Class frm_DE_기술의뢰서관리
         _수정등록(False)
     End Sub
 
-    Private Sub BT출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BT출력_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT출력.Click
         ' Any error shows its number and description instead of propagating.
         On Error GoTo ERROR_PROCESS
         If DataGridView.RowCount <= 0 Then Exit Sub
