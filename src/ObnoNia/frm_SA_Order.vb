@@ -152,12 +152,7 @@ Partial Public Class frm_SA_주문서관리
     Friend Shared Sub _주문서_RIVISION_확인(ByVal TB주문서번호 As TextBox, ByVal LABEL_REVISION As Label, ByVal BT_REVISON As Button)
         Dim cmd As New OleDbCommand("SELECT [주문서번호] FROM [주문서] WHERE [주문서번호] LIKE ? ORDER BY [주문서번호]", PROJECT_CNN)
         cmd.Parameters.AddWithValue("?", TB주문서번호.Text & "-%")
-        Dim rd As OleDbDataReader = cmd.ExecuteReader
-        Dim LIST As New List(Of String)
-        Do While rd.Read
-            LIST.Add(rd(0).ToString)
-        Loop
-        rd.Close()
+        Dim LIST As List(Of String) = 첫열(cmd)
         LABEL_REVISION.Text = String.Join(", ", LIST.ToArray)
         BT_REVISON.BackColor = IIf(LIST.Count > 0, Color.Yellow, SystemColors.Control)
     End Sub
@@ -172,14 +167,20 @@ Friend Module SA_기술의뢰서
         If 번호 = "" Then Return ""
         Dim cmd As New OleDbCommand("SELECT [접수번호] FROM [__기술의뢰서_T] WHERE " & 필드 & " = ? ORDER BY [접수번호]", PROJECT_CNN)
         cmd.Parameters.AddWithValue("?", 번호)
+        Dim LIST As List(Of String) = 첫열(cmd)
+        If LIST.Count = 0 Then Return ""
+        Return "기술의뢰서: " & String.Join(", ", LIST.ToArray)
+    End Function
+
+    ''' <summary>cmd 가 돌려주는 행들의 첫 열</summary>
+    Public Function 첫열(ByVal cmd As OleDbCommand) As List(Of String)
         Dim rd As OleDbDataReader = cmd.ExecuteReader
         Dim LIST As New List(Of String)
         Do While rd.Read
             LIST.Add(rd(0).ToString)
         Loop
         rd.Close()
-        If LIST.Count = 0 Then Return ""
-        Return "기술의뢰서: " & String.Join(", ", LIST.ToArray)
+        Return LIST
     End Function
 End Module
 End Namespace
