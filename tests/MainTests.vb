@@ -12,18 +12,11 @@ Public Class MainTests
         ' No fan type or exit direction is chosen yet, and the user is an outside one, as this build starts: another class
         ' may have left these behind in the shared module state.
         CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False
-        ' One sirocco fan type, one model, its search curve at 3600 rpm (Q in CMM, Ps in mmAq, kW), standard motors, the shaft power scale of the graphs and an isolator maker.
-        Run(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
-        Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
-        Run(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel, Material_IsolMaker) VALUES ('1', 'SS400', 'SS400', '명신산업')")
-        Run(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
-        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
-        For I As Integer = 0 To Q.Length - 1
-            Run(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-            Run(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-        Next
+        ' The sirocco model (SeedSiroccoModel), a larger standard motor, the shaft power scale of the graphs and an isolator maker.
+        SeedSiroccoModel()
+        Run(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
+        Run(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (7.5, 4, 60)")
         Run(CNN(), "INSERT INTO 축동력배율 ([INDEX], [VALUE]) VALUES (10, 1), (50, 5)")
-        Run(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60), (7.5, 4, 60)")
         Run(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25'), ('명신산업', '스프링마운트', 40, 'SMB-40')")
         AnswerMessageBoxes()
         Main = New _frm_Main_GS

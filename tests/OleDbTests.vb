@@ -10,25 +10,10 @@ Public Class OleDbTests
     End Sub
 
     ' The tests name no System.Data.OleDb type: System.Data has one of each name as well as App.
-    Private Shared Function Command(connection As Common.DbConnection, sql As String, values() As Object) As Common.DbCommand
-        Dim cmd = connection.CreateCommand()
-        cmd.CommandText = sql
-        For Each v In values
-            Dim p = cmd.CreateParameter()
-            p.Value = v
-            cmd.Parameters.Add(p)
-        Next
-        Return cmd
-    End Function
-
-    Private Shared Sub Execute(sql As String, connection As Common.DbConnection, ParamArray values() As Object)
-        Command(connection, sql, values).ExecuteNonQuery()
-    End Sub
-
     ''' <summary>Each row's values, joined by "|".</summary>
     Private Shared Function Rows(sql As String, connection As Common.DbConnection) As String()
         Dim list As New List(Of String)
-        Using reader = Command(connection, sql, {}).ExecuteReader()
+        Using reader = TestDatabase.Command(connection, sql, {}).ExecuteReader()
             While reader.Read()
                 Dim values(reader.FieldCount - 1) As Object
                 reader.GetValues(values)
@@ -40,7 +25,7 @@ Public Class OleDbTests
 
     <Fact> Public Sub ProjectSavedByUpdateProjectLoadsBack()
         AlvaVanUser = True
-        Execute("INSERT INTO CUST_T (거래처명) VALUES (?)", CNN(), "한빛건설")
+        Execute(CNN(), "INSERT INTO CUST_T (거래처명) VALUES (?)", "한빛건설")
         READ_CUSTOME_LIST()
         PROJECTINFO = New _ProjectInfo With {.Customer = "한빛건설", .PrjName = "본관 공조", .EquipNo = "AHU-1", .FAN_TYPE = "SIROCCO", .Qty = 2}
         RESULTINFO = New _ResultInfo
@@ -67,10 +52,10 @@ Public Class OleDbTests
     End Sub
 
     <Fact> Public Sub TopGivesTheContactOfTheLatestOrder()
-        Execute("INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", CNN(), "한빛건설", "김민수", "과장")
-        Execute("INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", CNN(), "한빛건설", "이지은", "대리")
+        Execute(CNN(), "INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", "한빛건설", "김민수", "과장")
+        Execute(CNN(), "INSERT INTO 담당자 (거래처명, 담당자명, 직급) VALUES (?, ?, ?)", "한빛건설", "이지은", "대리")
         For Each order In {({"2401001", "김민수"}), ({"2403002", "이지은"}), ({"2402001", "김민수"})}
-            Execute("INSERT INTO 주문서 (주문서번호, 발주처, 고객담당자) VALUES (?, ?, ?)", CNN(), order(0), "한빛건설", order(1))
+            Execute(CNN(), "INSERT INTO 주문서 (주문서번호, 발주처, 고객담당자) VALUES (?, ?, ?)", order(0), "한빛건설", order(1))
         Next
         Dim combo As New ComboBox
         LOAD_거래처담당자("한빛건설", combo, 1)
@@ -79,16 +64,16 @@ Public Class OleDbTests
 
     <Fact> Public Sub ThreePartNameReachesTheErpCatalog()
         Assert.False(ERP_품목코드_체크("FAN-100"))
-        Execute("INSERT INTO [DZICUBE].[dbo].[SITEM] (ITEM_CD) VALUES (?)", CNN(), "FAN-100")
+        Execute(CNN(), "INSERT INTO [DZICUBE].[dbo].[SITEM] (ITEM_CD) VALUES (?)", "FAN-100")
         Assert.True(ERP_품목코드_체크("FAN-100"))
         Assert.False(ERP_품목코드_체크("FAN-200"))
     End Sub
 
     ''' <summary>The sums per product of frm_SA_월간실적 (CONVERT) and the months of frm_SA_계약매출현황 (string +).</summary>
     <Fact> Public Sub ConvertAndStringPlusGiveSqlServersRows()
-        Execute("CREATE TABLE IF NOT EXISTS [_ERP_매출_T] (품목코드 TEXT, 수량 TEXT, 공급가액 TEXT, 전표일자 TEXT)", PROJECT_CNN())
+        Execute(PROJECT_CNN(), "CREATE TABLE IF NOT EXISTS [_ERP_매출_T] (품목코드 TEXT, 수량 TEXT, 공급가액 TEXT, 전표일자 TEXT)")
         For Each sale In {({"SAF-100", "2", "3000000000", "20240105"}), ({"SAF-200", "3", "1500", "20240210"}), ({"TAB-100", "1", "700", "20231231"})}
-            Execute("INSERT INTO [_ERP_매출_T] (품목코드, 수량, 공급가액, 전표일자) VALUES (?, ?, ?, ?)", PROJECT_CNN(), sale)
+            Execute(PROJECT_CNN(), "INSERT INTO [_ERP_매출_T] (품목코드, 수량, 공급가액, 전표일자) VALUES (?, ?, ?, ?)", sale)
         Next
         Dim sql = "select SUBSTRING(품목코드,1,3) AS 제품, SUM(CONVERT(INT,수량)) AS 수량, SUM(CONVERT(BIGINT, 공급가액)) as 매출액 "
         sql = sql & vbNewLine & "		from [_ERP_매출_T] "
@@ -96,9 +81,9 @@ Public Class OleDbTests
         sql = sql & vbNewLine & "		GROUP BY SUBSTRING(품목코드,1,3)"
         Assert.Equal({"SAF|5|3000001500"}, Rows(sql, PROJECT_CNN()))
 
-        Execute("CREATE TABLE IF NOT EXISTS [계매수] ([YM] TEXT, [계약] REAL, [매출] REAL)", PROJECT_CNN())
+        Execute(PROJECT_CNN(), "CREATE TABLE IF NOT EXISTS [계매수] ([YM] TEXT, [계약] REAL, [매출] REAL)")
         For Each yearMonth In {({"2403", 100, 40}), ({"2403", 50, 10}), ({"2411", 7, 0})}
-            Execute("INSERT INTO [계매수] ([YM], [계약], [매출]) VALUES (?, ?, ?)", PROJECT_CNN(), yearMonth)
+            Execute(PROJECT_CNN(), "INSERT INTO [계매수] ([YM], [계약], [매출]) VALUES (?, ?, ?)", yearMonth)
         Next
         sql = "SELECT Left([YM],2) + '-' + SUBSTRING([YM],3,2) AS 연월, Sum(계약) AS 계약합계, Sum(매출) AS [매출합계]"
         sql = sql & " FROM 계매수"

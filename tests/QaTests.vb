@@ -5,13 +5,8 @@
 Public Class QaTests
     Inherits FormTests
 
-    Private ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "qa_" & Guid.NewGuid().ToString("N"))
-
     Public Sub New()
-        IO.Directory.CreateDirectory(Folder)
-        Environment.SetEnvironmentVariable("DB_FOLDER", Folder)
-        MY_CON = Nothing
-        PJ_CON = Nothing
+        UseFreshDatabase("qa")
     End Sub
 
     ' Brings up the tab pages a control sits on, as a user does before typing into it or clicking it.

@@ -66,27 +66,12 @@ Public Class SalesTests
                End Sub
     End Function
 
-    Private Shared Function Command(ByVal SQL As String, ByVal VALUES() As Object) As Common.DbCommand
-        Dim CMD As Common.DbCommand = PROJECT_CNN().CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In VALUES
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Return CMD
-    End Function
-
     Private Shared Function Rows(ByVal SQL As String, ByVal ParamArray VALUES() As Object) As DataTable
-        Dim TABLE As New DataTable
-        Using READER As Common.DbDataReader = Command(SQL, VALUES).ExecuteReader()
-            TABLE.Load(READER)
-        End Using
-        Return TABLE
+        Return TestDatabase.Rows(PROJECT_CNN(), SQL, VALUES)
     End Function
 
     Private Shared Sub Exec(ByVal SQL As String, ByVal ParamArray VALUES() As Object)
-        Command(SQL, VALUES).ExecuteNonQuery()
+        TestDatabase.Execute(PROJECT_CNN(), SQL, VALUES)
     End Sub
 
     ''' <summary>The sheet of the Excel stand-in that a form's export left open (the form keeps it in ExcelApp).</summary>

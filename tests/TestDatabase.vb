@@ -59,14 +59,49 @@ Public Module TestDatabase
         End Sub
     End Class
 
+    ''' <summary>A sirocco fan type with one model of size 500 (its search curve at 3600 rpm), as the main window selects it.</summary>
+    Public Sub SeedSiroccoModel()
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
+        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
+        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
+        For I As Integer = 0 To Q.Length - 1
+            Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
+        Next
+        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60)")
+        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel) VALUES ('1', 'SS400', 'SS400')")
+        Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
+    End Sub
+
+    ' SQL through the program's own connections (CNN, PROJECT_CNN), named by their base type: the test project sees
+    ' System.Data's OleDb types beside the stand-in's.
+    Public Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
+        Dim CMD As Common.DbCommand = Connection.CreateCommand()
+        CMD.CommandText = SQL
+        For Each V As Object In Values
+            Dim P As Common.DbParameter = CMD.CreateParameter()
+            P.Value = V
+            CMD.Parameters.Add(P)
+        Next
+        Return CMD
+    End Function
+
+    Public Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
+        Dim T As New DataTable
+        T.Load(Command(Connection, SQL, Values).ExecuteReader())
+        Return T
+    End Function
+
+    Public Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
+        Command(Connection, SQL, Values).ExecuteNonQuery()
+    End Sub
+
 End Module
 
 ''' <summary>
 ''' What the form tests share: the forms a test shows through Shown are disposed after it, a modal box
 ''' (MsgBox, a dialog) gets the answer in Reply (Yes, else OK) as a user gives it to go on, a file dialog
-''' the file in FileToChoose, a folder dialog (Mono's DialogForm without a name box) OK on its path, and SQL runs
-''' through the program's own connections (CNN, PROJECT_CNN), named by their base type: the test project
-''' sees System.Data's OleDb types beside the stand-in's.
+''' the file in FileToChoose, and a folder dialog (Mono's DialogForm without a name box) OK on its path.
 ''' </summary>
 Public MustInherit Class FormTests
     Implements IDisposable
@@ -113,40 +148,5 @@ Public MustInherit Class FormTests
         Application.DoEvents()
         Return F
     End Function
-
-    ''' <summary>A sirocco fan type with one model of size 500 (its search curve at 3600 rpm), as the main window selects it.</summary>
-    Protected Shared Sub SeedSiroccoModel()
-        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, Fan_DType, CASING, WHEEL, TOCHUL) VALUES (1, 1, 'SIROCCO', 1, '편흡입', 1, '전동기분리형', 1, 1, 'BF', 'SS400', 'SS400', 0)")
-        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 1, 500, 'SR-500', 1, 500, 40, 500, 400, 1.15, 3600, 25, 500, 0, 1000, 450)")
-        Dim Q() As Double = {0, 50, 100, 150, 200, 250, 300}, P() As Double = {60, 59, 57, 52, 44, 32, 15}, K() As Double = {2, 2.6, 3.2, 3.8, 4.3, 4.6, 4.8}
-        For I As Integer = 0 To Q.Length - 1
-            Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 1, 500, ?, ?, ?)", Q(I), P(I), K(I))
-        Next
-        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (2.2, 4, 60), (3.7, 4, 60), (5.5, 4, 60)")
-        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Casing, Material_Wheel) VALUES ('1', 'SS400', 'SS400')")
-        Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
-    End Sub
-
-    Protected Shared Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
-        Dim CMD As Common.DbCommand = Connection.CreateCommand()
-        CMD.CommandText = SQL
-        For Each V As Object In Values
-            Dim P As Common.DbParameter = CMD.CreateParameter()
-            P.Value = V
-            CMD.Parameters.Add(P)
-        Next
-        Return CMD
-    End Function
-
-    Protected Shared Function Rows(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object) As DataTable
-        Dim T As New DataTable
-        T.Load(Command(Connection, SQL, Values).ExecuteReader())
-        Return T
-    End Function
-
-    Protected Shared Sub Execute(ByVal Connection As Common.DbConnection, ByVal SQL As String, ParamArray Values() As Object)
-        Command(Connection, SQL, Values).ExecuteNonQuery()
-    End Sub
 
 End Class
