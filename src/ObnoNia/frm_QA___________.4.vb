@@ -125,7 +125,16 @@ L0:
     Sub CurveProcess(ByVal PrintMode As Boolean, ByVal COLOR_NO As Color, ByVal LineType As Integer, ByVal EFF_ONLY As Boolean)
         ' Points of one flow only give no flow scale: nothing to draw.
         If Double.IsInfinity(ScaleX) OrElse Double.IsNaN(OrgX) Then Exit Sub
-        Dim N As Integer = VGraphData.GetUpperBound(0)
+        Dim pts()() As PointF = 곡선점(VGraphData, VGraphData.GetUpperBound(0), ScaleX, ScaleY, GVar)
+        Dim aPen As New Pen(COLOR_NO)
+        For k As Integer = IIf(EFF_ONLY, 3, 0) To 3
+            DrawCurve(pts(k), aPen, graphic, PrintMode, GX, GY, OrgX, k, LineType)
+            POINT_DISPLAY(aPen, pts(k))
+        Next
+    End Sub
+
+    ''' <summary>The points of curves 0 to N: static and total pressure, shaft power (each by its scale) and static efficiency.</summary>
+    Friend Shared Function 곡선점(ByVal VGraphData() As 베지어스플라인정보, ByVal N As Integer, ByVal ScaleX As Double, ByVal ScaleY As Double, ByVal GVar As GraphControlVar) As PointF()()
         Dim pts(3)() As PointF
         For k As Integer = 0 To 3
             ReDim pts(k)(N)
@@ -137,12 +146,8 @@ L0:
             pts(2)(i) = New PointF(X, VGraphData(i).축동력 * ScaleY * GVar.축동력배율)
             pts(3)(i) = New PointF(X, VGraphData(i).정압효율 * ScaleY)
         Next
-        Dim aPen As New Pen(COLOR_NO)
-        For k As Integer = IIf(EFF_ONLY, 3, 0) To 3
-            DrawCurve(pts(k), aPen, graphic, PrintMode, GX, GY, OrgX, k, LineType)
-            POINT_DISPLAY(aPen, pts(k))
-        Next
-    End Sub
+        Return pts
+    End Function
 
     ' 시험점의 회전수(목록 RPM 열, VGraphData.소음)를 MIN_RPM~MAX_RPM 눈금으로 그림 아래쪽 40%에 그린다.
     Sub RPMCurv(Optional ByVal PRINT As Integer = 0)

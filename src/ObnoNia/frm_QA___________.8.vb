@@ -166,17 +166,7 @@ Partial Public Class frm_QA_시험성적서_이력관리
         If Double.IsInfinity(ScaleX) OrElse Double.IsNaN(OrgX) Then Exit Sub
         Dim N As Integer = Math.Min(PT_MAX, VGraphData.Length) - 1
         If N < 1 Then Exit Sub
-        Dim pts(3)() As PointF
-        For k As Integer = 0 To 3
-            ReDim pts(k)(N)
-        Next
-        For i As Integer = 0 To N
-            Dim X As Single = VGraphData(i).풍량 * ScaleX
-            pts(0)(i) = New PointF(X, VGraphData(i).정압 * ScaleY * GVar.정압배율)
-            pts(1)(i) = New PointF(X, VGraphData(i).전압 * ScaleY * GVar.정압배율)
-            pts(2)(i) = New PointF(X, VGraphData(i).축동력 * ScaleY * GVar.축동력배율)
-            pts(3)(i) = New PointF(X, VGraphData(i).정압효율 * ScaleY)
-        Next
+        Dim pts()() As PointF = frm_QA_시험성적서_실테스트.곡선점(VGraphData, N, ScaleX, ScaleY, GVar)
         Dim aPen As New Pen(COLOR_NO)
         For k As Integer = IIf(EFF_ONLY, 3, 0) To 3
             DrawCurve(pts(k), aPen, graphic, PrintMode, GX, GY, OrgX, k, LineType)
