@@ -103,6 +103,25 @@ Public Class CurveTests
         Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
+    <Fact> Public Sub ComparedCurvesAreShownInExcel()
+        SeedStandardModel()
+        Dim F = Shown(New frm_CurveManager)
+        Front(F.DataGridViewStd)
+        F.DataGridViewStd.CurrentCell = F.DataGridViewStd.Rows(0).Cells("NO")
+        F.TB_STD_RPM_EDIT.Text = "2000"
+        F.TB_STD_IMPELLER_EDIT.Text = "500"
+        F.TB_STD_DENSITY.Text = "1.2"
+        Click(F.BT_STD_ADD)
+        Dim Book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel", "Book1")
+        File.Delete(Book)
+        ' Excel is shown before the sheet is filled; the stand-in writes what it holds once the program is idle.
+        Click(F.BT_EXCELL)
+        Application.RaiseIdle(EventArgs.Empty)
+        Dim Sheet As String = File.ReadAllText(Book)
+        Assert.Contains("C-NO,CURVE TYPE,INDEX,RPM,변환RPM", Sheet)
+        Assert.Contains(",1000,2000,", Sheet)
+    End Sub
+
     <Fact> Public Sub CurveMadeFromPointsIsSavedAndReadBack()
         For Each P As Double() In {New Double() {0, 75, 2}, New Double() {20, 50, 5}, New Double() {50, 30, 6}, New Double() {80, 20, 4}}
             Execute(PROJECT_CNN(), "INSERT INTO CURVE_IMSI (CURVE_NAME, RPM, 풍량, 정압, 축동력) VALUES ('AF-500', 1450, ?, ?, ?)", P(0), P(1), P(2))
@@ -176,8 +195,11 @@ Public Class CurveTests
         Click(Find(Of Button)(F, "BT_ADD"))
 
         Dim T = Rows(CNN(), "SELECT OPTION_NAME, Material_Casing FROM FANOption WHERE OPTION_NO = 'OPT-9'")
-        Assert.True(T.Rows.Count >= 1)
+        Assert.Equal(1, T.Rows.Count)
         Assert.Equal("SUS304", T.Rows(0)("Material_Casing"))
+        ' The IDC server gets its own copy; the list shows the row once.
+        Assert.Equal(1, Rows(CNN_IDC(), "SELECT * FROM FANOption").Rows.Count)
+        Assert.Equal(1, Find(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
     End Sub
 
     <Fact> Public Sub AmcaTestRecordIsSavedWithItsSearchTables()

@@ -124,7 +124,8 @@ Public Class DesignTests
             Assert.True(File.Exists(Folder & "\library\SRC\020\SRCDS020SF10003L1.DWG"))
             Dim T = Rows(CNN_IDC(), "SELECT [송풍기], [크기], [출구방향], [방진재종류] FROM [FAN_STD_DWG_T] WHERE [STD_DWG_NAME] = 'SRCDS020SF10003L1.DWG'")
             Assert.Equal(New Object() {"SRC", "020", "03", "1"}, T.Rows(0).ItemArray)
-            ' (The IDC server's catalog and the program's own are one file here: the row is written twice.)
+            ' Written to the IDC server and to the program's own, listed (from the IDC server) once.
+            Assert.Equal(1, ChildWin.GRID_DATA_T.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
             Assert.Equal("SRCDS020SF10003L1.DWG", ChildWin.GRID_DATA_T.Rows(0).Cells("STD_DWG_NAME").Value)
 
             ChildWin.GRID_DATA_T.Rows(0).Selected = True

@@ -236,7 +236,8 @@ Public Class ProductionTests
 
     <Fact> Public Sub HomePageLibraryFileIsDownloaded()
         Execute(CNN(), "INSERT INTO [CODE_T] ([CODE_NAME], [TITLE]) VALUES ('자료그룹', '카다로그,도면')")
-        Execute(CNN(), "INSERT INTO [HOME_PDS] (NO, 자료그룹, 자료명, 화일명, 등록일) VALUES (1, '카다로그', 'SIROCCO 카다로그', 'ma_test_sirocco.pdf', '20261201')")
+        ' The home page's library is the IDC server's (CNN_IDC); nothing in the program writes it.
+        Execute(CNN_IDC(), "INSERT INTO [HOME_PDS] (NO, 자료그룹, 자료명, 화일명, 등록일) VALUES (1, '카다로그', 'SIROCCO 카다로그', 'ma_test_sirocco.pdf', '20261201')")
         ' pds.example is this machine (README, .ci/run): it serves the file the library names.
         Dim Server As New Net.HttpListener
         Server.Prefixes.Add("http://+:80/UpLoad/")
@@ -272,11 +273,13 @@ Public Class ProductionTests
         ChildWin.DATE_END.Text = Format(Today, "yyyyMMdd")
         ChildWin.MSG_CONTENTS.Text = "오후 6시부터 점검합니다."
         ChildWin.BT_ADD.PerformClick()
-        Dim T = Rows(CNN(), "SELECT DISTINCT [MSG_NO], [MSG_TITLE], [BT_GSIN] FROM [___SYSTEM_MSG_T]")
+        Dim T = Rows(CNN(), "SELECT [MSG_NO], [MSG_TITLE], [BT_GSIN] FROM [___SYSTEM_MSG_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(Format(Today, "yyyyMM") & "0001", T.Rows(0)("MSG_NO").ToString)
         Assert.Equal(1L, CLng(T.Rows(0)("BT_GSIN")))
-        Assert.True(DataRows(ChildWin.DataGridView) >= 1)
+        ' Written to the program's server and to the IDC server, listed once.
+        Assert.Equal(1, Rows(CNN_IDC(), "SELECT * FROM [___SYSTEM_MSG_T]").Rows.Count)
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
 
         ChildWin.BT_TEST.PerformClick()
         Dim Shows = Application.OpenForms.OfType(Of frm_SYSTEM_MSG_SHOW)().ToList()

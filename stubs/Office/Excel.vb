@@ -3,6 +3,9 @@
 ' the class below from its ProgId. It holds only the members the program calls. Cells are kept in
 ' memory; Save and SaveAs write a plain text file at the path the program names, every sheet as a
 ' line "[sheet name]" followed by its cells as CSV rows, and Workbooks.Open reads that text back.
+' A workbook shown to the user (Visible = True) is written the same way to the file named after it
+' in the folder "Excel" beside App.exe, at once and again once the program is idle, since it is
+' often filled after it is shown.
 ' A file it cannot read (a real .xls template) opens as an empty workbook whose sheets are made
 ' when the program first asks for them by name. Formatting, pictures and formulas are taken and
 ' not drawn or calculated.
@@ -11,7 +14,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     <ProgId("Excel.Application")>
     Public Class Application
-        Public Visible As Object
+        Private Shown As Object = False
         Public DisplayAlerts As Object
         Public ReadOnly Workbooks As Workbooks
         Public ReadOnly ActiveWindow As New Window
@@ -21,6 +24,27 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public Sub New()
             Workbooks = New Workbooks(Me)
+        End Sub
+
+        Public Property Visible As Object
+            Get
+                Return Shown
+            End Get
+            Set(ByVal value As Object)
+                Shown = value
+                If Not CBool(value) Then Return
+                Show(Nothing, EventArgs.Empty)
+                AddHandler System.Windows.Forms.Application.Idle, AddressOf Show
+            End Set
+        End Property
+
+        ' Writes the workbooks the user sees to Excel\<workbook name> beside App.exe.
+        Private Sub Show(ByVal sender As Object, ByVal e As EventArgs)
+            If sender IsNot Nothing Then RemoveHandler System.Windows.Forms.Application.Idle, AddressOf Show
+            If Not CBool(Shown) Then Return
+            For Each book As Workbook In Workbooks.Books
+                book.Write(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel", book.Name))
+            Next
         End Sub
 
         Public ReadOnly Property ActiveWorkbook As Workbook
@@ -77,7 +101,7 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Workbooks
         Private ReadOnly App As Application
-        Private ReadOnly Books As New List(Of Workbook)
+        Friend ReadOnly Books As New List(Of Workbook)
 
         Friend Sub New(ByVal app As Application)
             Me.App = app
@@ -155,16 +179,16 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Sub Save()
-            If FullName <> "" Then Write()
+            If FullName <> "" Then Write(FullName)
         End Sub
 
         Public Sub SaveAs(ByVal FileName As String)
             FullName = FileName
             Name = Path.GetFileName(FileName)
-            Write()
+            Write(FullName)
         End Sub
 
-        Private Sub Write()
+        Friend Sub Write(ByVal FullName As String)
             Dim text As New StringBuilder
             For Each sheet As Worksheet In Sheets.List
                 text.Append("[").Append(sheet.Name).Append("]").Append(vbLf)

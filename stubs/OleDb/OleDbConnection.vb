@@ -1,10 +1,11 @@
 ' Stands in for System.Data.OleDb over SQLite (Mono.Data.Sqlite); Mono has no working OleDb and no
 ' SQL Server runs here. A SQLOLEDB Initial Catalog X is the file <x in lower case>.db in the folder
-' that the environment variable DB_FOLDER names (default: "data" beside App.exe); a Jet Data Source
-' is its own file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name
-' order; a CREATE TABLE of a table that an earlier file made adds the columns that it lacks, and an
-' ALTER TABLE ADD of a column that is there is passed over, so the parts that share a table each
-' name their own columns. Data Source hosts are never dialled.
+' that the environment variable DB_FOLDER names (default: "data" beside App.exe), but the IDC
+' server's own dorrivio (Data Source db.example) is dorrivio_idc.db; a Jet Data Source is its own
+' file. A missing file is made by running Database/<catalog>/*.sql beside App.exe in name order; a
+' CREATE TABLE of a table that an earlier file made adds the columns that it lacks, and an ALTER
+' TABLE ADD of a column that is there is passed over, so the parts that share a table each name
+' their own columns. Data Source hosts are never dialled.
 ' All connections to one file share one SQLite connection.
 
 Namespace System.Data.OleDb
@@ -87,7 +88,9 @@ Namespace System.Data.OleDb
             Dim file As String
             If b.ContainsKey("Initial Catalog") Then
                 Catalog = CStr(b("Initial Catalog")).ToLowerInvariant()
-                file = Path.Combine(DataFolder, Catalog & ".db")
+                Dim name As String = Nothing
+                If Not ServerCopies.TryGetValue(If(b.ContainsKey("Data Source"), CStr(b("Data Source")), "") & "|" & Catalog, name) Then name = Catalog
+                file = Path.Combine(DataFolder, name & ".db")
             ElseIf b.ContainsKey("Data Source") Then
                 file = Path.GetFullPath(CStr(b("Data Source")).Replace("\"c, Path.DirectorySeparatorChar))
                 Catalog = Path.GetFileNameWithoutExtension(file).ToLowerInvariant()
@@ -105,6 +108,13 @@ Namespace System.Data.OleDb
             End If
             _state = ConnectionState.Open
         End Sub
+
+        ''' <summary>
+        ''' A catalog that a second server holds apart from DB_SERVER's: the IDC server db.example has a dorrivio
+        ''' of its own (CNN_IDC beside CNN), made from the same scripts. The other catalogs, and every catalog
+        ''' that a connection attaches, are DB_SERVER's files.
+        ''' </summary>
+        Private Shared ReadOnly ServerCopies As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {{"db.example|dorrivio", "dorrivio_idc"}}
 
         ''' <summary>The shared SQLite connection of a file; a missing file is made from its catalog's scripts.</summary>
         Private Shared Function OpenFile(file As String, catalog As String) As SqliteConnection
