@@ -111,8 +111,8 @@ Namespace System.Data.OleDb
 
         ''' <summary>
         ''' A catalog that a second server holds apart from DB_SERVER's: the IDC server db.example has a dorrivio
-        ''' of its own (CNN_IDC beside CNN), made from the same scripts. The other catalogs, and every catalog
-        ''' that a connection attaches, are DB_SERVER's files.
+        ''' of its own (CNN_IDC beside CNN), made from the same scripts. A connection attaches the other
+        ''' catalogs' own files, never this copy.
         ''' </summary>
         Private Shared ReadOnly ServerCopies As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {{"db.example|dorrivio", "dorrivio_idc"}}
 
