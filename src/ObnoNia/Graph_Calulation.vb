@@ -883,11 +883,11 @@ Function GET_장치(ByVal FORMAT_ As Boolean) As String
 End Function
 
 ''' <summary>
-''' The licence key issued for a device id: nine digits taken from the id's MD5 hash.
+''' Stand-in for the maker's key issuing, which is not rebuilt: it issues no key for the device id, only a fresh
+''' random value each call, which no stored SYSTEM_T.VER can be made to equal, so the licence check stays in force.
 ''' </summary>
 Function GET_권한생성(ByVal 장치 As String) As String
-    Dim HASH() As Byte = System.Security.Cryptography.MD5.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(장치))
-    Return Format(BitConverter.ToUInt64(HASH, 0) Mod 1000000000UL, "000000000")
+    Return Guid.NewGuid().ToString()
 End Function
 
 ''' <summary>
