@@ -52,12 +52,18 @@ Public Class MainTests
         Application.DoEvents()
     End Sub
 
+    ' The texts of the message boxes answered.
+    Private ReadOnly Boxes As New List(Of String)
+
     ''' <summary>Answers every message box the program shows with Yes, as the user who goes on does.</summary>
     Private Sub AnswerMessageBoxes()
         Answering = New Timer With {.Interval = 100}
         AddHandler Answering.Tick, Sub()
                                        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If F.Modal AndAlso F.GetType.Name = "MessageBoxForm" Then F.DialogResult = DialogResult.Yes
+                                           If F.Modal AndAlso F.GetType.Name = "MessageBoxForm" Then
+                                               Boxes.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
+                                               F.DialogResult = DialogResult.Yes
+                                           End If
                                        Next
                                    End Sub
         Answering.Start()
@@ -376,6 +382,20 @@ Public Class MainTests
         Projects.BT_PRJ_DELETE.PerformClick()
         Assert.Equal(1, ProjectCount())
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
+    End Sub
+
+    <Fact> Public Sub BackgroundColourPickedFromTheListPaintsTheWindow()
+        Main.CB_COLOR.SelectedItem = "PaleGreen"
+        Assert.Equal(Color.PaleGreen.ToArgb, Main.BackColor.ToArgb)
+    End Sub
+
+    <Fact> Public Sub TechnicalRequestSavedAfterTheStartShowsNoErrorBox()
+        Dim Request As New frm_DE_기술의뢰서관리
+        Request.Show()
+        Request.CB작성자.Text = "홍길동" : Request.Cb원청사.Text = "원청건설" : Request.TB요청일자.Text = "20261220"
+        Request.BT_REVISION.PerformClick()
+        Assert.Equal("원청건설", Run(PROJECT_CNN(), "SELECT 업체명 FROM __기술의뢰서_T"))
+        Assert.DoesNotContain(Boxes, Function(B) B.Contains("_E_MESSAGE_T_SETTING"))
     End Sub
 
 End Class

@@ -381,8 +381,7 @@ ErrorPROC:
 
         MSG_TYPE = ""
         i = 0
-        ' _E_MESSAGE_TYPE_REC must be loaded before this is called. If it is Nothing, the call
-        ' goes straight to the error box.
+        ' _E_MESSAGE_TYPE_REC is loaded at start (the main window's Load); it is empty where no types are loaded.
         Do Until (i > _E_MESSAGE_TYPE_REC.GetUpperBound(0))
             If _E_MESSAGE_TYPE_REC(i).MESSAGE_NAME = MESSAGE_NAME Then
                 MSG_TYPE = "MSG_" & _E_MESSAGE_TYPE_REC(i).MESSAGE_TYPE

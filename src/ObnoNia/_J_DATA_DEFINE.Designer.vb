@@ -150,6 +150,8 @@ PROC_ERR:
         Dim Temp_DbDataReader As OleDb.OleDbDataReader
         Dim I As Integer
 
+        ' Empty, not Nothing, where no types are loaded: a message then finds no type and sends no notice.
+        ReDim _E_MESSAGE_TYPE_REC(-1)
         If GS_금성외부만적용.AlvaVanUser = True Then
             cmd_temp = New OleDb.OleDbCommand("SELECT count(*) as CNT FROM _E_MESSAGE_TYPE_T", GS_금성외부만적용.CNN)
             Temp_DbDataReader = cmd_temp.ExecuteReader

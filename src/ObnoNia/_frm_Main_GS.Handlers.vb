@@ -33,7 +33,9 @@ Partial Public Class _frm_Main_GS
         _FAN_INFO_REC_INIT()
         FAN_FANInfo_ETC_REC_INIT()
         FAN_AIR_SELECT_REC_INIT()
+        _E_MESSAGE_TYPE_REC_INIT()
         축동력배율_READ()
+        _WINDOWS_COLOR_T_INIT(CB_COLOR.ComboBox)
         ' The mark an unlicensed print carries: the picture of the window's mark box.
         WATER_MARK = True : MarkTEXTImage = MARKTEXT_PictureBox.Image
         Alvavan_User_WaterMark()
