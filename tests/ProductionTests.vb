@@ -448,27 +448,26 @@ Public Class ProductionTests
         Execute(CNN(), 분류, "A", "01", "조립도", 2, "A01", "도면-조립도", "D2")
     End Sub
 
-    ' Nothing opens the code form: the test does what its caller must (table, node, LABEL_INIT, the node's level and name).
-    <Fact> Public Sub CodeTreeSavesTheChildrenOfANode()
-        Classes("분류코드")
-        Dim ChildWin As New frm_TREE_CODE등록 With {.m_Tree_Table = "분류코드", .SelectedNode_Tag = "A"}
-        Shown(ChildWin)
-        ChildWin.LABEL_INIT()
-        ChildWin.LEBEL.Text = "1"
-        ChildWin.COMBI_NAME.Text = "도면"
+    <Fact> Public Sub ClassTreeAddsAChildClassThroughTheCodeForm()
+        Classes("DOC_C")
+        Dim Tree = Shown(New frm_TREE_VIEW)
+        Dim A As TreeNode = Tree.TreeView.Nodes(0).Nodes(0)
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tree.TreeView, {New TreeNodeMouseClickEventArgs(A, MouseButtons.Left, 2, 0, 0)})
+        Dim ChildWin = Application.OpenForms.OfType(Of frm_TREE_CODE등록)().Single()
+        Opened.Add(ChildWin)
         Assert.Equal(2, ChildWin.TableGrid.RowCount)
         ChildWin.TableGrid.CurrentCell = ChildWin.TableGrid.Item(0, 0)
         ChildWin.줄삽입ToolStripMenuItem.PerformClick()
         ChildWin.TableGrid.Item(0, 0).Value = "02"
         ChildWin.TableGrid.Item(1, 0).Value = "배치도"
         ChildWin.btSAVE.PerformClick()
-        Assert.True(ChildWin.SAVED)
-        Dim T = Rows(CNN(), "SELECT [C_CODE], [CODELEVEL], [COMBI_CODE], [COMBI_NAME] FROM [분류코드] WHERE [P_CODE] = 'A' ORDER BY 1")
+        Dim T = Rows(CNN(), "SELECT [C_CODE], [CODELEVEL], [COMBI_CODE], [COMBI_NAME] FROM [DOC_C] WHERE [P_CODE] = 'A' ORDER BY 1")
         Assert.Equal(2, T.Rows.Count)
         Assert.Equal("02", T.Rows(1)("C_CODE"))
-        Assert.Equal(2L, CLng(T.Rows(1)("CODELEVEL")))
+        Assert.Equal(1L, CLng(T.Rows(1)("CODELEVEL")))
         Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
         Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
+        Assert.Equal("배치도 ( A02 )", Tree.TreeView.Nodes(0).Nodes(0).Nodes(1).Text)
     End Sub
 
     <Fact> Public Sub DocumentClassGetsItsPropertyNames()

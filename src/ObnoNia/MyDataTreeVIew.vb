@@ -4,7 +4,8 @@ Namespace ObnoNia
 ''' (예: "DOC_T,DOC_C,DOC_P"). 분류코드 테이블은 MAKE_TREE 의 열, 속성 테이블은 P_CODE, PROP1~PROP20,
 ''' 자료 테이블은 &lt;이름&gt;_CODE(DOC_T → DOC_CODE, _PART_T → PART_CODE), SEQ_NO, FILE_CODE, FILE_NAME,
 ''' FILE_EXT, PROP1~PROP20 열을 가집니다.
-''' MODE 0: 분류마다 속성 이름(tbBOXnn)을 정하고 저장(btSAVE), 상위 분류의 속성 복사(Button1).
+''' MODE 0: 분류마다 속성 이름(tbBOXnn)을 정하고 저장(btSAVE), 상위 분류의 속성 복사(Button1),
+''' 분류를 두 번 누르면 그 하위 분류를 frm_TREE_CODE등록 에서 등록합니다.
 ''' MODE 1: 분류마다 문서를 등록합니다: 화일 선택(Button1), 수정등록(Button2), 추가등록(Button3),
 ''' 문서열기(Button4), 화면정리(BT_CLEAR). 화일은 App_Path\DOC\문서\분류코드 에 둡니다.
 ''' </summary>
@@ -28,6 +29,7 @@ Public Class MyDataTreeVIew
         If MODE = 0 Then
             HOOK(CODE_GROUP, "btSAVE", AddressOf 속성저장)
             HOOK(CODE_GROUP, "Button1", AddressOf 상위속성복사)
+            AddHandler TreeView.NodeMouseDoubleClick, AddressOf 하위분류등록
         Else
             HOOK(GroupProp, "Button1", AddressOf 화일선택)
             HOOK(GroupProp, "Button2", AddressOf 수정등록)
@@ -95,7 +97,7 @@ Public Class MyDataTreeVIew
         Dim TIP As String = If(e.Node.ToolTipText, "")
         FIND("lbP_CODE").Text = CODE
         FIND("LEBEL").Text = If(TIP.Contains("@"), TIP.Substring(0, TIP.IndexOf("@")), "0")
-        FIND("COMBI_NAME").Text = If(TIP.Contains("@"), TIP.Substring(TIP.IndexOf("@") + 1), e.Node.Text)
+        FIND("COMBI_NAME").Text = If(TIP.Contains("@"), TIP.Substring(TIP.IndexOf("@") + 1), "")
         PROP_STR = READ_PROP(CODE)
         If MODE = 0 Then
             For Each BOX As TextBox In PROP_BOXES(Of TextBox)()
@@ -171,6 +173,22 @@ Public Class MyDataTreeVIew
         For Each BOX As TextBox In PROP_BOXES(Of TextBox)()
             BOX.Text = PROP(CInt(BOX.Tag))
         Next
+    End Sub
+
+    ''' <summary>선택한 분류의 하위 분류를 등록하고, 저장되면 트리를 다시 만듭니다.</summary>
+    Private Sub 하위분류등록(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs)
+        TreeView.SelectedNode = e.Node
+        Dim FORM As New frm_TREE_CODE등록 With {.m_Tree_Table = 분류_C, .SelectedNode_Tag = CStr(e.Node.Tag), .SelectedNode_Name = e.Node.Text}
+        FORM.LABEL_INIT()
+        FORM.LEBEL.Text = FIND("LEBEL").Text
+        FORM.COMBI_NAME.Text = FIND("COMBI_NAME").Text
+        ' The dialog closes itself with Dispose, which ends no modal loop under Mono: shown modeless.
+        AddHandler FORM.Disposed, Sub()
+                                      If Not FORM.SAVED Then Exit Sub
+                                      MAKE_TREE(TreeView, True, 분류_C)
+                                      FIND_TREVIEW(TreeView, e.Node.Text)
+                                  End Sub
+        FORM.Show(TreeView.FindForm())
     End Sub
 
     Private Function 문서폴더() As String
