@@ -121,6 +121,49 @@ Public Class CurveTests
         Assert.Equal(30.0, CDbl(T.Rows(2)(2)))
     End Sub
 
+    <Fact> Public Sub FineAdjustmentPutsAPointAddedOnTheGraphIntoTheCurve()
+        Dim F = Shown(New frm_Curve생성2)
+        Click(F.Button1)
+        ' A click at pixel (300, 150) adds a point at X 30.56, Y 56.67 (calibration 80..800 = 0..100, 320..20 = 0..100).
+        Dim Raise = Sub(Name As String, Button As MouseButtons) GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.pbGraph, {New MouseEventArgs(Button, 1, 300, 150, 0)})
+        Raise("OnMouseMove", MouseButtons.None)
+        Raise("OnMouseDown", MouseButtons.Left)
+        Click(F.BT_미세조정)
+
+        Dim Points = F.DataGrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDbl(R.Cells(0).Value) & "/" & CDbl(R.Cells(1).Value)).ToArray
+        Assert.Equal({"0/75", "20/50", "30.5556/56.6667", "50/30", "80/20"}, Points)
+    End Sub
+
+    <Fact> Public Sub ProductSpecShowsTheOutlineImageOfThePickedFan()
+        Execute(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, ImageName) VALUES (1001, 7, 'TEST FAN', '1001_outline.png'), (1002, 8, 'SR FAN', '')")
+        IO.Directory.CreateDirectory(APP_PATH_FAN_IMAGE)
+        Using Outline As New Bitmap(8, 8), File = IO.File.Create(APP_PATH_FAN_IMAGE & "\1001_outline.png")
+            Outline.Save(File, Imaging.ImageFormat.Png)
+        End Using
+        Dim F = Shown(New Frm_GoodSpec_Manager)
+        F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
+        Assert.Null(F.IMAGE_FILE_PIC.BackgroundImage)
+        F.DataGridView.CurrentCell = F.DataGridView.Rows(0).Cells(0)
+        Assert.Equal(APP_PATH_FAN_IMAGE & "\1001_outline.png", F.IMAGENAME.Text)
+        Assert.NotNull(F.IMAGE_FILE_PIC.BackgroundImage)
+    End Sub
+
+    <Fact> Public Sub AmcaCurveEfficienciesAreShownInPercent()
+        Execute(CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, FAN모델, RPM, InletArea_dia_mm) VALUES ('2026010101', 'AF500', '1000', '500')")
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, etat, etas) VALUES ('2026010101', 1, 85, 5, 80, 100, 3, 0.72, 0.68)")
+        Dim F = Shown(New frm_CurveManager)
+        Front(F.DataGridViewAmca)
+        F.DataGridViewAmca.CurrentCell = F.DataGridViewAmca.Rows(0).Cells(0)
+        F.TB_AMCA_RPM_EDIT.Text = "1000"
+        F.TB_AMCA_IMPELLER_EDIT.Text = "500"
+        Click(F.BT_AMCA_ADD)
+        Click(F.BT_CURVE_DISP)
+
+        ' Columns Pt Pv Ps Q H ηt ηs: the fractions 0.72 and 0.68 on the same 0-100 axis as the other curves.
+        Assert.Equal("72.0", F.DataCurve.Items(0).SubItems(5).Text)
+        Assert.Equal("68.0", F.DataCurve.Items(0).SubItems(6).Text)
+    End Sub
+
     <Fact> Public Sub ReferenceTableRowIsEditedInTheGrid()
         Execute(PROJECT_CNN(), "INSERT INTO FAN (FanType, Name, TYPENAME) VALUES (5, 'AIR FOIL', 'AF')")
         Dim F = Shown(New frm_TableEdit)

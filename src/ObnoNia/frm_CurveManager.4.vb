@@ -85,7 +85,7 @@ Partial Public Class frm_CurveManager
                     PT.풍량 = Val(dr.GetValue(0) & "") : PT.정압 = Val(dr.GetValue(1) & "") : PT.축동력 = Val(dr.GetValue(2) & "")
                     If .CURVE_TYPE = CURVE_TYPE___.AMCA Then
                         PT.전압 = Val(dr.GetValue(2) & "") : PT.동압 = Val(dr.GetValue(3) & "") : PT.축동력 = Val(dr.GetValue(4) & "")
-                        PT.전압효율 = Val(dr.GetValue(5) & "") : PT.정압효율 = Val(dr.GetValue(6) & "")
+                        PT.전압효율 = Val(dr.GetValue(5) & "") * 100 : PT.정압효율 = Val(dr.GetValue(6) & "") * 100
                     Else
                         If .CURVE_TYPE = CURVE_TYPE___.STD Then
                             PT.동압 = CalcDynamicPress(PT.풍량, .X, .Y)

@@ -159,11 +159,11 @@ err_debug:
         d_table.Columns.Add("Y1_축")
 
 
+        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
+        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
+        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
+        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
         DataGrid.DataSource = d_table
-        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
-        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
-        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
-        Call LINE_INSERT_GRID(Me.DataGrid, d_table)
         DataGrid.Update()
         DataGrid.Item(0, 0).Value = 0
         DataGrid.Item(1, 0).Value = 75
@@ -192,12 +192,11 @@ err_debug:
     ''' </summary>
     Public Sub LINE_INSERT_GRID(ByRef CurveDataGrid As DataGridView, ByRef d_table As DataTable)
         Dim NewRow As DataRow = d_table.NewRow()
-        d_table.Rows.Add(NewRow)
-        CurveDataGrid.Update()
         Dim CNT As Integer
-        For CNT = 0 To CurveDataGrid.Columns.Count - 1
-            CurveDataGrid.Item(CNT, CurveDataGrid.RowCount - 1).Value = "0"
+        For CNT = 0 To d_table.Columns.Count - 1
+            NewRow(CNT) = "0"
         Next
+        d_table.Rows.Add(NewRow)
         CurveDataGrid.Update()
     End Sub
 
@@ -400,7 +399,7 @@ err_debug:
         Call POINT_DISP(Sender.Location)
     End Sub
 
-    Public Sub POINT_DISP(ByVal LOCATION As PointF)
+    Public Function POINT_DISP(ByVal LOCATION As PointF) As PointF
         Dim X_VAL, Y_VAL As Double
 
         ' Linear map from pixel to value. With the defaults X_POS 80..800 and X_VALUE 0..100,
@@ -418,7 +417,8 @@ err_debug:
             Y_VAL = (CurveGrid.Y1_POS(0) - LOCATION.Y) * (CurveGrid.Y1_VALUE(1) - CurveGrid.Y1_VALUE(0)) / (CurveGrid.Y1_POS(0) - CurveGrid.Y1_POS(1)) + CurveGrid.Y1_VALUE(0)
             Me.Label_MouseMove.Text = "X(" & Format(X_VAL, "0.##") & ") Y-1축(" & Format(Y_VAL, "0.###") & ")" & LOCATION.ToString
         End If
-    End Sub
+        POINT_DISP = New PointF(X_VAL, Y_VAL)
+    End Function
     Private Sub _Pointer_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _Pointer.VisibleChanged
         With CType(sender, DrawPoint)
             If Not .Visible Then
@@ -582,20 +582,22 @@ err_debug:
             CNT += 1
         Loop
 
-        ' The old rows are deleted only after their values were copied into tX and tY.
-        For cnt_i = 0 To Me.DataGrid.RowCount - 2
-            d_table.Rows(0).Delete()
-            Me.DataGrid.Update()
-            Application.DoEvents()
-        Next
-        Me.DataGrid.Update()
         MAX_PT = _SupportPoints.Count
         For CNT = 0 To MAX_PT - 1
             Call LINE_INSERT_GRID(Me.DataGrid, d_table)
             Application.DoEvents()
         Next
+        ' The old rows are deleted only after their values were copied into tX and tY, and after the
+        ' new rows were added, so the bound table is never empty.
+        For cnt_i = 0 To Me.DataGrid.RowCount - 2 - MAX_PT
+            d_table.Rows.RemoveAt(0)
+            Me.DataGrid.Update()
+            Application.DoEvents()
+        Next
+        Me.DataGrid.Update()
 
         For CNT = 0 To MAX_PT - 1
+            _SupportPoints(CNT).LogicalPT = POINT_DISP(_SupportPoints(CNT).Location)
             X_PT = _SupportPoints(CNT).LogicalPT.X
             If Me.CB커브선택.SelectedIndex = 0 Then
                 Y_PT = _SupportPoints(CNT).LogicalPT.Y
@@ -741,8 +743,9 @@ err_debug:
         _table.Locale = System.Globalization.CultureInfo.InvariantCulture
         _table.Clear()
         d_Adapter.Fill(_table)
-        ' From here the grid is bound to _table, not d_table.
+        ' From here the grid is bound to _table, and the fine adjustment works on it as d_table.
         Me.DataGrid.DataSource = _table
+        d_table = _table
         ' Only one row is read for RPM, because every row of a curve is saved with the same RPM.
         QUERY = "SELECT TOP 1 CURVE_NAME, RPM, 풍량 AS X_축, 정압 AS Y_축, 축동력 AS Y1_축 FROM CURVE_IMSI " & _
         "WHERE CURVE_NAME = ?"

@@ -94,7 +94,7 @@ ERR_PRO:
             DISP_CNT0 = 1
         End If
 
-        Call Grid_Data(IMAGENAME, DataGridView, "IMAGENAME", -1)
+        Call Grid_Data(IMAGENAME, DataGridView, "ImageName", -1)
 
         If IMAGENAME.Text <> "" Then
             ' Only the file name from the stored IMAGENAME is used, and the local path is rebuilt
@@ -482,7 +482,7 @@ ERR_PRO:
             Command.Parameters.AddWithValue("@DISP_SEQ", DISP_SEQ)
             Command.ExecuteNonQuery()
 
-            Call Grid_Set_Data(TARGET_FILENAME, DataGridView, "IMAGENAME", -1)
+            Call Grid_Set_Data(TARGET_FILENAME, DataGridView, "ImageName", -1)
 
         End If
 
