@@ -93,6 +93,58 @@ Public Class QaTests
         Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [_QA_내부감사_결과_MASTER_T]").Rows.Count)
     End Sub
 
+    <Fact> Public Sub ComplaintLooksUpTheOrderLinePickedInTheOrderSearch()
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [납품장소], [주문취소]) VALUES ('2601005', '가나공조', '서울병원', '김영업', '서울', 0)")
+        Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [방향]) VALUES ('2512001', '1', 'OLD', 'LH'), ('2601005', '1', 'SIROCCO #3', 'LH'), ('2601005', '2', 'SIROCCO #4', 'RH')")
+        Dim ChildWin = Shown(New frm_QA_고객불만관리)
+        ChildWin.TB거래처.Text = "가나공조"
+        ' The user picks the order's second line in the search dialog and chooses it (no other answer closes it).
+        Reply = DialogResult.None
+        Using Pick As New Timer With {.Interval = 20, .Enabled = True}
+            AddHandler Pick.Tick, Sub()
+                                      Dim Search = Application.OpenForms.OfType(Of frm_SA_주문서검색)().SingleOrDefault()
+                                      If Search Is Nothing OrElse Search.GRID_리스트.RowCount < 2 Then Exit Sub
+                                      Pick.Stop()
+                                      Search.GRID_리스트.CurrentCell = Search.GRID_리스트(0, 1)
+                                      Search.BT_OK.PerformClick()
+                                  End Sub
+            Press(ChildWin.TB주문서선택)
+        End Using
+        Assert.Equal("2601005-2", ChildWin.TB주문번호.Text)
+        Assert.Equal("SIROCCO#4방향(RH)", ChildWin.장비번호.Text)
+    End Sub
+
+    <Fact> Public Sub AuditPlanIsPrefilledAndSavedForEveryTeam()
+        Execute(PROJECT_CNN(), "INSERT INTO [tbl_member] ([mem_id], [mem_name], [mem_part]) VALUES ('kim', '김철수', '영업팀'), ('lee', '이영희', '품질팀'), ('park', '박민수', '설계팀')")
+        Dim ChildWin = Shown(New frm_QA_내부감사)
+        ChildWin.감사계획서_년도.SelectedIndex = 0
+        Dim Grid = ChildWin.DataGridView감사년도
+        Assert.Equal({"영업팀", "품질팀", "설계팀"}, Grid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("팀명").Value)).ToArray)
+        Grid.Item(Grid.Columns("_3월").Index, 1).Value = 1
+        Press(ChildWin.감사계획_SAVE)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [팀명], [_3월] FROM [_QA_내부감사_MASTER_T] ORDER BY [_3월] DESC")
+        Assert.Equal(3, T.Rows.Count)
+        Assert.Equal("품질팀", T.Rows(0)("팀명"))
+    End Sub
+
+    <Fact> Public Sub AuditPlanIsPrintedWithItsTeamsAndNotes()
+        Execute(PROJECT_CNN(), "INSERT INTO [_QA_내부감사_MASTER_T] ([년도], [팀명], [_3월], [감사적용]) VALUES ('2025', '영업팀', 1, '정기감사'), ('2025', '품질팀', 0, '')")
+        ' The empty template that the build puts beside App.exe, where the program looks for it.
+        IO.Directory.CreateDirectory(App_Path & "\DOC")
+        If Not IO.File.Exists(App_Path & "\DOC\감사절차서.xls") Then IO.File.WriteAllText(App_Path & "\DOC\감사절차서.xls", "")
+        Dim 문서 As String = App_Path & "\DOC\감사절차서\2025.xls"
+        IO.File.Delete(문서)
+        Dim ChildWin = Shown(New frm_QA_내부감사)
+        ChildWin.감사계획서_년도.SelectedIndex = ChildWin.감사계획서_년도.Items.IndexOf("2025")
+        Press(ChildWin.BT_감사계획출력)
+        ' Each team takes two sheet rows from row 6: its name in column A, its note in column N.
+        Dim Sheet = IO.File.ReadAllLines(문서)
+        Dim Top = Array.IndexOf(Sheet, "[감사계획서]")
+        Assert.StartsWith("영업팀,", Sheet(Top + 6))
+        Assert.EndsWith(",정기감사", Sheet(Top + 6))
+        Assert.StartsWith("품질팀,", Sheet(Top + 8))
+    End Sub
+
     <Fact> Public Sub ErrorRegisterEntryKeepsItsCostsAsNumbers()
         Dim ChildWin = Shown(New frm_QA_오류대장관리)
         ChildWin.TB_오류현황.Text = "도면 치수 오류"
@@ -159,11 +211,12 @@ Public Class QaTests
     <Fact> Public Sub CertificateIsRegistered()
         _FAN_INFO_REC_INIT()
         Dim ChildWin = Shown(New _ObnoNia.frm_QA_인증서관리대장)
-        ChildWin.CB_LICENCE_TYPE.Text = "AMCA"
+        ChildWin.CB_LICENCE_TYPE.SelectedIndex = ChildWin.CB_LICENCE_TYPE.Items.IndexOf("KARSE")
         ChildWin.TB_LICENCE_NO.Text = "L-100"
         Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [LICENCE_TYPE], [LICENCE_NO], [UPLOAD] FROM [QA_LICENCE_T]")
         Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("KARSE", T.Rows(0)("LICENCE_TYPE"))
         Assert.Equal("L-100", T.Rows(0)("LICENCE_NO"))
     End Sub
 

@@ -117,27 +117,23 @@ Partial Public Class frm_QA_내부감사
 
         komm.Fill(Datatable1)
 
-        DataGridView감사년도.DataSource = Datatable1
-
 
         Dim i As Integer
 
-        ' RowCount includes the grid's new-row line when user row adding is on, so one or fewer
-        ' means no saved row for that year.
-        If DataGridView감사년도.RowCount <= 1 Then
+        ' With no saved row for that year, each team's row is filled and added to the table before
+        ' the grid is bound to it.
+        If Datatable1.Rows.Count = 0 Then
 
             For i = 0 To 부서명.GetUpperBound(0)
                 Datatable1.NewRow()
                 ROW = Datatable1.NewRow()
+                ROW("팀명") = 부서명(i)
 
                 Datatable1.Rows.Add(ROW)
-
-                ' Row i exists because each DataRow added to the bound table appears in the grid
-                ' at once, in order from row 0.
-                DataGridView감사년도.Item(DataGridView감사년도.Columns("팀명").Index, i).Value = 부서명(i)
-                DataGridView감사년도.Update()
             Next
         End If
+
+        DataGridView감사년도.DataSource = Datatable1
 
         ' Only the header text changes; the column names stay "_1월" to "_12월", so lookups by name
         ' still work.

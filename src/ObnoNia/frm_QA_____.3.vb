@@ -91,7 +91,7 @@ ERR_SECTION:
         '///
         Dim k As Integer
         Dim i As Integer
-        Dim str As Object
+        Dim str As String
         Dim 감사적용 As Integer
 
 

@@ -100,7 +100,7 @@ Public Class frm_SA_주문서검색
         작성자 = ROW.Cells("작성자").Value.ToString
         TB주문일련번호 = "" : 품명 = "" : 출하일 = ""
         If GRID_리스트.CurrentRow IsNot Nothing Then
-            TB주문일련번호 = Format(Val(GRID_리스트.CurrentRow.Cells("일련번호").Value.ToString), "00")
+            TB주문일련번호 = GRID_리스트.CurrentRow.Cells("NO").Value.ToString
             품명 = GRID_리스트.CurrentRow.Cells("품명").Value.ToString
             출하일 = GRID_리스트.CurrentRow.Cells("출하일자").Value.ToString
         End If
