@@ -11,20 +11,6 @@ Public Class CurveTests
         QA_FEG_CURVE_REC = Nothing
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
-        Return CType(F.Controls.Find(Name, True)(0), T)
-    End Function
-
-    ' Brings the tab pages that hold a control to the front, as a user does before using it.
-    Private Shared Sub Front(ByVal C As Control)
-        Dim P As Control = C.Parent
-        Do While P IsNot Nothing
-            If TypeOf P Is TabPage Then CType(P.Parent, TabControl).SelectedTab = CType(P, TabPage)
-            P = P.Parent
-        Loop
-        Application.DoEvents()
-    End Sub
-
     ' Types a row into the grid's new-row line, cell by cell, as a user enters it.
     Private Shared Sub TypeRow(ByVal Grid As DataGridView, ParamArray Values() As Object)
         Front(Grid)
@@ -36,12 +22,6 @@ Public Class CurveTests
             Grid.EndEdit()
         Next
         Grid.CurrentCell = Grid.Item(0, Grid.NewRowIndex)
-    End Sub
-
-    Private Shared Sub Click(ByVal B As Button)
-        Front(B)
-        B.PerformClick()
-        Application.DoEvents()
     End Sub
 
     ' A fan type "TEST FAN / 편흡입" (FanNo 7) with model No 1: 날개경 500, a test curve at 1000 RPM.
@@ -72,7 +52,7 @@ Public Class CurveTests
         F.CurveDataGrid.Item(1, 1).Value = 70.0
         F.TB_MODEL_NO.Text = "630"
         F.tbBOX14.Text = "100" : F.tbBOX15.Text = "300"
-        Click(F.BT_MODEL_ADD)
+        Press(F.BT_MODEL_ADD)
 
         Dim C = Rows(PROJECT_CNN(), "SELECT 풍량, 정압 FROM CURVE WHERE FANTYPE = 7 AND MODEL = 2 ORDER BY 풍량")
         Assert.Equal({80.0, 70.0, 30.0}, C.Rows.Cast(Of DataRow).Select(Function(R) CDbl(R(1))).ToArray)
@@ -92,8 +72,8 @@ Public Class CurveTests
         F.TB_STD_RPM_EDIT.Text = "2000"
         F.TB_STD_IMPELLER_EDIT.Text = "500"
         F.TB_STD_DENSITY.Text = "1.2"
-        Click(F.BT_STD_ADD)
-        Click(F.BT_CURVE_DISP)
+        Press(F.BT_STD_ADD)
+        Press(F.BT_CURVE_DISP)
 
         ' Twice the speed: airflow x2, pressure x4, power x8 (columns Pt Pv Ps Q H Nt Ns).
         Assert.Equal(3, F.DataCurve.Items.Count)
@@ -111,11 +91,11 @@ Public Class CurveTests
         F.TB_STD_RPM_EDIT.Text = "2000"
         F.TB_STD_IMPELLER_EDIT.Text = "500"
         F.TB_STD_DENSITY.Text = "1.2"
-        Click(F.BT_STD_ADD)
+        Press(F.BT_STD_ADD)
         Dim Book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel", "Book1")
         File.Delete(Book)
         ' Excel is shown before the sheet is filled; the stand-in writes what it holds once the program is idle.
-        Click(F.BT_EXCELL)
+        Press(F.BT_EXCELL)
         Application.RaiseIdle(EventArgs.Empty)
         Dim Sheet As String = File.ReadAllText(Book)
         Assert.Contains("C-NO,CURVE TYPE,INDEX,RPM,변환RPM", Sheet)
@@ -132,7 +112,7 @@ Public Class CurveTests
         Assert.Equal("1450", F.TB_RPM.Text)
         F.CB_CURVE_NAME.Text = "AF-500 2"
         F.TB_RPM.Text = "1750"
-        Click(F.BT_SAVE)
+        Press(F.BT_SAVE)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 2' ORDER BY 풍량")
         Assert.Equal(4, T.Rows.Count)
@@ -142,12 +122,12 @@ Public Class CurveTests
 
     <Fact> Public Sub FineAdjustmentPutsAPointAddedOnTheGraphIntoTheCurve()
         Dim F = Shown(New frm_Curve생성2)
-        Click(F.Button1)
+        Press(F.Button1)
         ' A click at pixel (300, 150) adds a point at X 30.56, Y 56.67 (calibration 80..800 = 0..100, 320..20 = 0..100).
         Dim Raise = Sub(Name As String, Button As MouseButtons) GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.pbGraph, {New MouseEventArgs(Button, 1, 300, 150, 0)})
         Raise("OnMouseMove", MouseButtons.None)
         Raise("OnMouseDown", MouseButtons.Left)
-        Click(F.BT_미세조정)
+        Press(F.BT_미세조정)
 
         Dim Points = F.DataGrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDbl(R.Cells(0).Value) & "/" & CDbl(R.Cells(1).Value)).ToArray
         Assert.Equal({"0/75", "20/50", "30.5556/56.6667", "50/30", "80/20"}, Points)
@@ -175,8 +155,8 @@ Public Class CurveTests
         F.DataGridViewAmca.CurrentCell = F.DataGridViewAmca.Rows(0).Cells(0)
         F.TB_AMCA_RPM_EDIT.Text = "1000"
         F.TB_AMCA_IMPELLER_EDIT.Text = "500"
-        Click(F.BT_AMCA_ADD)
-        Click(F.BT_CURVE_DISP)
+        Press(F.BT_AMCA_ADD)
+        Press(F.BT_CURVE_DISP)
 
         ' Columns Pt Pv Ps Q H ηt ηs: the fractions 0.72 and 0.68 on the same 0-100 axis as the other curves.
         Assert.Equal("72.0", F.DataCurve.Items(0).SubItems(5).Text)
@@ -195,7 +175,7 @@ Public Class CurveTests
         Grid.EditingControl.Text = "SIROCCO"
         Grid.EndEdit()
         Find(Of TextBox)(F, "NonName").Text = "FAN 수정"
-        Click(Find(Of Button)(F, "Button4"))
+        Press(F, "Button4")
 
         Dim T = Rows(PROJECT_CNN(), "SELECT FanType, Name FROM FAN")
         Assert.Equal(1, T.Rows.Count)
@@ -208,7 +188,7 @@ Public Class CurveTests
         F.TB_NO.Text = "3"
         F.TB_MODEL.Text = "630"
         F.TB_날개경.Text = "630"
-        Click(F.BT_ADD)
+        Press(F.BT_ADD)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT Model, 날개경, FanName FROM 정보목록 WHERE FanType = 7 AND No = 3")
         Assert.Equal(1, T.Rows.Count)
@@ -223,7 +203,7 @@ Public Class CurveTests
         Dim Spec = Find(Of DataGridView)(F, "DataGridViewGood")
         TypeRow(Spec, "풍량", "100 CMM")
         TypeRow(Spec, "정압", "80 mmAq")
-        Click(Find(Of Button)(F, "BT_SAVE"))
+        Press(F, "BT_SAVE")
 
         Dim T = Rows(MY_CON, "SELECT SEQ_NO, SPEC_TITLE, SPEC_DESC FROM FANInfo_Good_Deatil WHERE FanNo = 7 AND model = 500 ORDER BY SEQ_NO")
         Assert.Equal(2, T.Rows.Count)
@@ -235,7 +215,7 @@ Public Class CurveTests
         Find(Of Control)(F, "OPTION_NO").Text = "OPT-9"
         Find(Of Control)(F, "OPTION_NAME").Text = "SUS 사양"
         Find(Of Control)(F, "Material_Casing").Text = "SUS304"
-        Click(Find(Of Button)(F, "BT_ADD"))
+        Press(F, "BT_ADD")
 
         Dim T = Rows(CNN(), "SELECT OPTION_NAME, Material_Casing FROM FANOption WHERE OPTION_NO = 'OPT-9'")
         Assert.Equal(1, T.Rows.Count)
@@ -253,7 +233,7 @@ Public Class CurveTests
         Dim F = Shown(New frm_QA_암카_TEST_Data)
         Assert.Equal("2026010101", F.TBAMCA_NO.Text)
         F.TBMODEL.Text = "AF-500B"
-        Click(F.Button1)
+        Press(F.Button1)
 
         Assert.Equal("AF-500B", Rows(PROJECT_CNN(), "SELECT MODEL FROM AMCA_MASTER_T WHERE AMCA_NO = '2026010101'").Rows(0)(0))
         Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_성능_T WHERE AMCA_NO = '2026010101'").Rows.Count)
@@ -271,13 +251,13 @@ Public Class CurveTests
         F.TB_FANMODEL.Text = "AF-500"
         F.TB_LIST_CMM.Text = "100,200"
         F.TB_LIST_MMAQ.Text = "80,320"
-        Click(F.BT_SAVE_INSERT)
+        Press(F.BT_SAVE_INSERT)
         Assert.Equal("1", F.TB_CAT_NO.Text)
 
         F.TB_G_CMM_S.Text = "0" : F.TB_G_CMM_E.Text = "400" : F.TB_G_CMM_Q.Text = "4"
         F.TB_G_MMAQ_S.Text = "0" : F.TB_G_MMAQ_E.Text = "400"
         F.TB_G_DBA_START.Text = "60" : F.TB_G_DBA_END.Text = "110"
-        Click(F.BT_PERFORM)
+        Press(F.BT_PERFORM)
 
         ' (100 CMM, 80 mmAq) lies on the test curve at 1000 RPM; (200, 320) on the same system line at 2000 RPM.
         Dim T = Rows(PROJECT_CNN(), "SELECT CMM, MMAQ, RPM, MMAQ_REAL, BHP FROM AMCA_성능표_T WHERE CAT_NO = 1 AND ((CMM = 100 AND MMAQ = 80) OR (CMM = 200 AND MMAQ = 320)) ORDER BY CMM")
@@ -311,11 +291,11 @@ Public Class CurveTests
         Find(Of Control)(F, "PT_EFF").Text = "63"
         ' Answering No fills the grade from the two boxes only: at 650 mm FEG85 asks 65 %, FEG80 60 %.
         Reply = DialogResult.No
-        Click(Find(Of Button)(F, "BT_AUTOCAL"))
+        Press(F, "BT_AUTOCAL")
         Assert.Equal("FEG80", Find(Of Control)(F, "FEG").Text)
 
         Reply = DialogResult.Yes
-        Click(Find(Of Button)(F, "btADD"))
+        Press(F, "btADD")
         Dim T = Rows(PROJECT_CNN(), "SELECT CUSTOMER, FEG FROM QA_FEG_T")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("FEG80", T.Rows(0)("FEG"))

@@ -9,25 +9,6 @@ Public Class QaTests
         UseFreshDatabase("qa")
     End Sub
 
-    ' Brings up the tab pages a control sits on, as a user does before typing into it or clicking it.
-    Private Shared Sub Reveal(ByVal C As Control)
-        Do While C IsNot Nothing
-            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
-            C = C.Parent
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub Press(ByVal B As Button)
-        Reveal(B)
-        B.PerformClick()
-    End Sub
-
-    ' An input box of the live test form, by the name its designer gives it (FAN_08, 측정값_01, ...).
-    Private Shared Function Box(ByVal F As Form, ByVal Name As String) As TextBox
-        Return F.Controls.Find(Name, True)(0)
-    End Function
-
     <Fact> Public Sub PaidServiceIsSavedWithItsCostSums()
         Dim ChildWin As New frm_QA_고객불만관리
         ChildWin.NOW_유상 = True
@@ -82,7 +63,7 @@ Public Class QaTests
 
     <Fact> Public Sub AuditChecklistIsAddedWithoutAnAuditResult()
         Dim ChildWin = Shown(New frm_QA_내부감사)
-        Reveal(ChildWin.BT_추가등록_체크리스트)
+        Front(ChildWin.BT_추가등록_체크리스트)
         ChildWin.감사체크리스트_년도.Text = "2026"
         ChildWin.체크리스트_대상부서.Text = "생산팀"
         ChildWin.체크리스트_감사원.Text = "홍길동"
@@ -98,18 +79,13 @@ Public Class QaTests
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [방향]) VALUES ('2512001', '1', 'OLD', 'LH'), ('2601005', '1', 'SIROCCO #3', 'LH'), ('2601005', '2', 'SIROCCO #4', 'RH')")
         Dim ChildWin = Shown(New frm_QA_고객불만관리)
         ChildWin.TB거래처.Text = "가나공조"
-        ' The user picks the order's second line in the search dialog and chooses it (no other answer closes it).
-        Reply = DialogResult.None
-        Using Pick As New Timer With {.Interval = 20, .Enabled = True}
-            AddHandler Pick.Tick, Sub()
-                                      Dim Search = Application.OpenForms.OfType(Of frm_SA_주문서검색)().SingleOrDefault()
-                                      If Search Is Nothing OrElse Search.GRID_리스트.RowCount < 2 Then Exit Sub
-                                      Pick.Stop()
-                                      Search.GRID_리스트.CurrentCell = Search.GRID_리스트(0, 1)
-                                      Search.BT_OK.PerformClick()
-                                  End Sub
-            Press(ChildWin.TB주문서선택)
-        End Using
+        ' The user picks the order's second line in the search dialog and chooses it.
+        Dialog = Sub(D As Form)
+                     Dim Search As frm_SA_주문서검색 = D
+                     Search.GRID_리스트.CurrentCell = Search.GRID_리스트(0, 1)
+                     Search.BT_OK.PerformClick()
+                 End Sub
+        Press(ChildWin.TB주문서선택)
         Assert.Equal("2601005-2", ChildWin.TB주문번호.Text)
         Assert.Equal("SIROCCO#4방향(RH)", ChildWin.장비번호.Text)
     End Sub
@@ -178,7 +154,8 @@ Public Class QaTests
         Press(ChildWin.btADD)
         Dim T = Rows(PROJECT_CNN(), "SELECT [관리번호], [과제명] FROM [_QA_RND_T]")
         Assert.Equal(1, T.Rows.Count)
-        Assert.Equal(ChildWin.관리번호.Text, T.Rows(0)("관리번호"))
+        ' The day's first number: yyMMdd and 01.
+        Assert.Equal(Format(Today, "yyMMdd") & "01", T.Rows(0)("관리번호"))
     End Sub
 
     <Fact> Public Sub TestReportShipmentGetsTheMonthsFirstNumber()
@@ -199,7 +176,7 @@ Public Class QaTests
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("수리", T.Rows(0)("부적합발생_구분"))
 
-        Reveal(ChildWin.btADD_시정조치)
+        Front(ChildWin.btADD_시정조치)
         ChildWin.시정_부적합번호.Text = T.Rows(0)("부적합번호")
         ChildWin.제목.Text = "용접 불량"
         Press(ChildWin.btADD_시정조치)
@@ -222,16 +199,16 @@ Public Class QaTests
 
     <Fact> Public Sub LiveTestPointsAreCalculatedSavedAndOpened()
         Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
-        Box(ChildWin, "PROJECT_00").Text = "가나상사"
-        Box(ChildWin, "FAN_08").Text = "1.2"
-        Box(ChildWin, "FAN_11").Text = "0.5"
-        Box(ChildWin, "FAN_12").Text = "20"
-        Box(ChildWin, "FAN_20").Text = "20"
+        Find(Of TextBox)(ChildWin, "PROJECT_00").Text = "가나상사"
+        Find(Of TextBox)(ChildWin, "FAN_08").Text = "1.2"
+        Find(Of TextBox)(ChildWin, "FAN_11").Text = "0.5"
+        Find(Of TextBox)(ChildWin, "FAN_12").Text = "20"
+        Find(Of TextBox)(ChildWin, "FAN_20").Text = "20"
         ChildWin.EFF_TYPE.SelectedIndex = 3
         For Each P As String() In {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}}
-            Box(ChildWin, "측정값_01").Text = P(0)
-            Box(ChildWin, "측정값_04").Text = P(1)
-            Box(ChildWin, "측정값_07").Text = P(2)
+            Find(Of TextBox)(ChildWin, "측정값_01").Text = P(0)
+            Find(Of TextBox)(ChildWin, "측정값_04").Text = P(1)
+            Find(Of TextBox)(ChildWin, "측정값_07").Text = P(2)
             Press(ChildWin.BTN_추가)
         Next
         Assert.Equal(3, ChildWin.lvModel.Items.Count)
@@ -248,7 +225,7 @@ Public Class QaTests
         Dim Reopened = Shown(New frm_QA_시험성적서_실테스트)
         Reopened.TestNo.Text = No
         Reopened.PROJECT_OPEN_PROCESS()
-        Assert.Equal("가나상사", Box(Reopened, "PROJECT_00").Text)
+        Assert.Equal("가나상사", Find(Of TextBox)(Reopened, "PROJECT_00").Text)
         Assert.Equal(3, Reopened.EFF_TYPE.SelectedIndex)
         Assert.Equal("383.41", Reopened.lvModel.Items(0).SubItems(0).Text)
     End Sub

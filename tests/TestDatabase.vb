@@ -73,6 +73,42 @@ Public Module TestDatabase
         Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
     End Sub
 
+    ''' <summary>The standard drawing of the model of SeedSiroccoModel, named from ERPCODE as the drawing jobs name it (fan SRC,
+    ''' size 050; drive, make and material blank, exit direction 00) and read under App_Path: as the AutoCAD stand-in keeps it,
+    ''' a border and tags on layer DATA (B and C take the duty point, T the drawing's code).</summary>
+    Public Sub SeedStandardDrawing()
+        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
+        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
+        IO.File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
+            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=T"))
+    End Sub
+
+    ''' <summary>A control of form F by the name its designer gives it.</summary>
+    Public Function Find(Of T As Control)(ByVal F As Control, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True)(0), T)
+    End Function
+
+    ''' <summary>Brings up the tab pages a control sits on, as a user does before typing into it or clicking it.</summary>
+    Public Sub Front(ByVal C As Control)
+        Do While C IsNot Nothing
+            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
+            C = C.Parent
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks a button as a user does: its tab pages brought up first.</summary>
+    Public Sub Press(ByVal B As Button)
+        Front(B)
+        B.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Press(ByVal F As Control, ByVal Name As String)
+        Press(Find(Of Button)(F, Name))
+    End Sub
+
     ' SQL through the program's own connections (CNN, PROJECT_CNN), named by their base type: the test project sees
     ' System.Data's OleDb types beside the stand-in's.
     Public Function Command(ByVal Connection As Common.DbConnection, ByVal SQL As String, ByVal Values() As Object) As Common.DbCommand
@@ -99,9 +135,11 @@ Public Module TestDatabase
 End Module
 
 ''' <summary>
-''' What the form tests share: the forms a test shows through Shown are disposed after it, a modal box
-''' (MsgBox, a dialog) gets the answer in Reply (Yes, else OK) as a user gives it to go on, a file dialog
-''' the file in FileToChoose, and a folder dialog (Mono's DialogForm without a name box) OK on its path.
+''' What the form tests share: the forms a test shows through Shown, and every form still open, are disposed after it; a
+''' message box gets the answer in Reply (Yes, else OK) as a user gives it to go on, its text noted in Boxes; a file dialog
+''' gets the file in FileToChoose, a folder dialog OK on its path; another modal form is handed once to Dialog, to be
+''' filled as a user fills it (outside the answering timer, so that the boxes it brings up are answered too), or closed
+''' with Reply where no Dialog is set.
 ''' </summary>
 Public MustInherit Class FormTests
     Implements IDisposable
@@ -110,6 +148,9 @@ Public MustInherit Class FormTests
     Protected ReadOnly Opened As New List(Of Form)
     Protected Reply As DialogResult = DialogResult.Yes
     Protected FileToChoose As String
+    Protected ReadOnly Boxes As New List(Of String)
+    Protected Dialog As Action(Of Form)
+    Private ReadOnly Handed As New List(Of Form)
 
     Protected Sub New()
         Answerer.Start()
@@ -117,7 +158,7 @@ Public MustInherit Class FormTests
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         ' Disposing a grid clears its selection, and a form's handler may show a box then: still answered.
-        For Each F As Form In Opened
+        For Each F As Form In Opened.Concat(Application.OpenForms.Cast(Of Form)()).ToArray()
             F.Dispose()
         Next
         Answerer.Stop()
@@ -125,19 +166,22 @@ Public MustInherit Class FormTests
 
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown)
-            If F.Modal AndAlso FileName IsNot Nothing Then
-                ' A file dialog gets FileToChoose typed into its file name box and accepted.
+            If Not F.Modal OrElse Not F.Visible OrElse Handed.Contains(F) Then Continue For
+            Dim Text = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Text IsNot Nothing Then
+                Boxes.Add(CStr(Text.GetValue(F)))
+                Console.Error.WriteLine("MSGBOX: " & F.Text & " | " & Boxes.Last.Replace(vbCr, " ").Replace(vbLf, " "))
+                F.DialogResult = Reply
+            ElseIf F.GetType().Name = "DialogForm" Then
+                Dim FileName = F.Controls.OfType(Of ComboBox).FirstOrDefault(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown)
+                If FileName Is Nothing Then F.DialogResult = DialogResult.OK : Continue For
                 FileName.Text = FileToChoose
                 CType(F.AcceptButton, Button).PerformClick()
-            ElseIf F.Modal Then
-                ' The box's own text fields, written to the test log so that a failed step tells its message.
-                Dim T As String = F.Text
-                For Each FI In F.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                    If FI.FieldType Is GetType(String) Then T &= " | " & CStr(FI.GetValue(F))
-                Next
-                Console.Error.WriteLine("MSGBOX: " & T.Replace(vbCr, " ").Replace(vbLf, " "))
-                F.DialogResult = If(F.GetType().Name = "DialogForm", DialogResult.OK, Reply)
+            ElseIf Dialog IsNot Nothing Then
+                Handed.Add(F)
+                F.BeginInvoke(Dialog, F)
+            Else
+                F.DialogResult = Reply
             End If
         Next
     End Sub
