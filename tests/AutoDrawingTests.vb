@@ -13,12 +13,7 @@ Public Class AutoDrawingTests
 
     <Fact> Public Sub QuotationLineDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
         SeedSiroccoModel()
-        ' Its standard drawing.
-        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
-        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
-        IO.File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
-            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C"))
+        SeedStandardDrawing()
         ' The quotation's fan picked in the main window (150 CMM at 50 mmAq) and saved as its project.
         Dim Main = Shown(New _frm_Main_GS)
         Main.tbPressDish.Text = "50"
@@ -42,11 +37,10 @@ Public Class AutoDrawingTests
         ChildWin.현재도면만_재생성하기MenuItem.PerformClick()
         Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0))
 
-        ' The main window's timer runs the requests through AutoCAD (its stand-in here).
+        ' The main window's timer runs the requests through AutoCAD (its stand-in here): the line's drawing is made (its
+        ' content as MainTests reads it of the main window's drawing).
         Main.RUNAutoDWG()
-        Dim Saved() As String = IO.File.ReadAllLines(App_Path & "\DOC\DWG\2612\26120001.DWG")
-        Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
-        Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.True(IO.File.Exists(App_Path & "\DOC\DWG\2612\26120001.DWG"))
         Assert.Equal(0L, Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0))
     End Sub
 

@@ -24,13 +24,9 @@ Public Class DesignTests
         Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
         Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO")
         Execute(PROJECT_CNN(), 도면, 년월 & "0002", "다라상사", "TURBO")
+        ' Listed through the drawing search's GRID_DISP (its test, below), newest first.
         Dim ChildWin = Shown(New frm_DE_도면관리)
-        Assert.Equal(2, ChildWin.DataGridView.RowCount)
-
-        ChildWin.TB거래처_검색.Text = "가나"
-        ChildWin.bt검색.PerformClick()
-        Assert.Equal(1, ChildWin.DataGridView.RowCount)
-        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(1).Cells(0)
         Assert.Equal(년월 & "0001", ChildWin.TB도면번호.Text)
         Assert.Equal("SIROCCO", ChildWin.TB모델.Text)
         Assert.True(ChildWin.TB케이싱도면.Checked)
@@ -222,11 +218,7 @@ Public Class DesignTests
     <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
         SeedSiroccoModel()
         CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
-        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1) VALUES ('크기', '050', '#5', '500')")
-        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
-        Directory.CreateDirectory(Path.GetDirectoryName(표준도면))
-        File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
-            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C"))
+        SeedStandardDrawing()
         ' An order with one line (150 CMM at 50 mmAq), its drawing number given and its drawing made once.
         Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0)")
@@ -240,12 +232,11 @@ Public Class DesignTests
         ChildWin.전체도면_재생성하기MenuItem.PerformClick()
         Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
 
-        ' The main window's timer runs the requests through AutoCAD (its stand-in here).
+        ' The main window's timer runs the requests through AutoCAD (its stand-in here): the line's drawing is made (its
+        ' content as MainTests reads it of the main window's drawing).
         Dim Main = Shown(New _frm_Main_GS)
         Main.RUNAutoDWG_주문서()
-        Dim Saved() As String = File.ReadAllLines(App_Path & "\DOC\DWG\2612\26120001.DWG")
-        Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
-        Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.True(File.Exists(App_Path & "\DOC\DWG\2612\26120001.DWG"))
         Assert.Equal(2L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
     End Sub
 

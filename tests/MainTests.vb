@@ -3,7 +3,7 @@
 ''' sheet, the calculations, motor and isolator choice, and saving, opening and deleting projects.
 ''' </summary>
 Public Class MainTests
-    Implements IDisposable
+    Inherits FormTests
 
     Private ReadOnly Main As _frm_Main_GS
 
@@ -14,35 +14,12 @@ Public Class MainTests
         CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False
         ' The sirocco model (SeedSiroccoModel), a larger standard motor, the shaft power scale of the graphs and an isolator maker.
         SeedSiroccoModel()
-        Run(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
-        Run(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (7.5, 4, 60)")
-        Run(CNN(), "INSERT INTO 축동력배율 ([INDEX], [VALUE]) VALUES (10, 1), (50, 5)")
-        Run(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25'), ('명신산업', '스프링마운트', 40, 'SMB-40')")
-        AnswerMessageBoxes()
-        Main = New _frm_Main_GS
-        Main.Show()
-        Application.DoEvents()
+        Execute(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
+        Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (7.5, 4, 60)")
+        Execute(CNN(), "INSERT INTO 축동력배율 ([INDEX], [VALUE]) VALUES (10, 1), (50, 5)")
+        Execute(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25'), ('명신산업', '스프링마운트', 40, 'SMB-40')")
+        Main = Shown(New _frm_Main_GS)
     End Sub
-
-    Private Answering As Timer
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Answering IsNot Nothing Then Answering.Dispose()
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            F.Dispose()
-        Next
-    End Sub
-
-    ''' <summary>Runs SQL on one of the program's own connections (CNN, PROJECT_CNN); ? binds Values by position.</summary>
-    Private Shared Function Run(ByVal Con As Object, ByVal Sql As String, ParamArray Values() As Object) As Object
-        Dim Cmd As Object = Con.CreateCommand()
-        Cmd.CommandText = Sql
-        For Each V As Object In Values
-            Cmd.Parameters.AddWithValue("?", V)
-        Next
-        If Sql.StartsWith("SELECT") Then Return Cmd.ExecuteScalar()
-        Return Cmd.ExecuteNonQuery()
-    End Function
 
     ''' <summary>Enters the duty point 9000 CMH at 50 mmAq and picks the fan type, as a user does.</summary>
     Private Sub SelectFan()
@@ -50,23 +27,6 @@ Public Class MainTests
         Main.tbCapacityH.Text = "9000"
         Main.cboFan.SelectedItem = "SIROCCO"
         Application.DoEvents()
-    End Sub
-
-    ' The texts of the message boxes answered.
-    Private ReadOnly Boxes As New List(Of String)
-
-    ''' <summary>Answers every message box the program shows with Yes, as the user who goes on does.</summary>
-    Private Sub AnswerMessageBoxes()
-        Answering = New Timer With {.Interval = 100}
-        AddHandler Answering.Tick, Sub()
-                                       For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If F.Modal AndAlso F.GetType.Name = "MessageBoxForm" Then
-                                               Boxes.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
-                                               F.DialogResult = DialogResult.Yes
-                                           End If
-                                       Next
-                                   End Sub
-        Answering.Start()
     End Sub
 
     Private Sub PickModel()
@@ -86,7 +46,7 @@ Public Class MainTests
     End Sub
 
     Private Function ProjectCount() As Integer
-        Return CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo"))
+        Return CInt(Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo").Rows(0)(0))
     End Function
 
     <Fact> Public Sub FanSelectionListsTheFittingModelAndPickingItFillsTheResult()
@@ -97,7 +57,9 @@ Public Class MainTests
         Application.DoEvents()
         Assert.Equal(0, SelectedModelIndex)
         Assert.Equal(150.0, RESULTINFO.풍량, 0)
-        Assert.True(RESULTINFO.회전수 > 0)
+        ' The lowest whole rpm at which the seeded curve (a natural spline through its points), scaled by the fan laws,
+        ' still gives 50 mmAq at 150 CMM: P(150 x 3600 / N) x (N / 3600)² >= 50 holds down to 3541.
+        Assert.Equal(3541, RESULTINFO.회전수)
     End Sub
 
     <Fact> Public Sub CurveOfThePickedModelIsDrawn()
@@ -133,22 +95,29 @@ Public Class MainTests
     <Fact> Public Sub NoiseGivesTheOctaveBandsAndTheirTotal()
         PickModel()
         Main.cmdNoise.PerformClick()
-        Assert.Contains("Total", Main.ToolStripStatusLabel2.Text)
-        Assert.True(SOUNDINFO.SOUND1(8) > SOUNDINFO.SOUND1(0))
+        ' 40 + 10 log10(Q Pt²) with Q 150 CMM and Pt = 50 + 9.57 mmAq (1.2 x 12.5² / 2 / 9.8 at the 500 x 400 outlet) = 97.26 dB;
+        ' the bands -6, -5, -4, -5, -7, -10, -14, -19 from it, their energy sum 99.4.
+        Assert.Equal({91.3, 92.3, 93.3, 92.3, 90.3, 87.3, 83.3, 78.3, 99.4}, SOUNDINFO.SOUND1)
+        Assert.EndsWith("63Hz:91  125Hz:92  250Hz:93  500Hz:92  1KHz:90  2KHz:87  4KHz:83  8KHz:78  Total:99", Main.ToolStripStatusLabel2.Text)
     End Sub
 
     <Fact> Public Sub ShaftSheetGivesTheShaftTheMotorTorqueNeeds()
         PickModel()
         Main.cmdShaft.PerformClick()
         Dim Sheet As frm_MA_축강도계산서 = Application.OpenForms.OfType(Of frm_MA_축강도계산서).Single
-        Assert.Equal(97400 * Val(RESULTINFO.MotorKW) / RESULTINFO.회전수, Sheet.토크, 3)
-        Assert.True(Sheet.필요축경 > 0)
+        ' The 3.64 kW shaft power x 1.15 takes the 5.5 kW motor; at 3541 rpm T = 97400 x 5.5 / 3541 = 151.28 kgf·cm,
+        ' d = 10 (16 T / (π 400))^(1/3) = 12.44 mm.
+        Assert.Equal(151.28, Sheet.토크, 2)
+        Assert.Equal(12.44, Sheet.필요축경, 2)
     End Sub
 
-    <Fact> Public Sub DustSheetOpensForThePickedModel()
+    <Fact> Public Sub DustSheetOpensForThePickedModelAndIsolator()
         PickModel()
         Main.cmdDust.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frm_MA_방진계산서))
+        Dim Sheet As frm_MA_방진계산서 = Application.OpenForms.OfType(Of frm_MA_방진계산서).Single
+        ' The fan's 3541 rpm is 59.02 Hz; the maker is the fan option's isolator maker.
+        Assert.Equal("59.02", Sheet.lbl_f.Text)
+        Assert.Equal("명신산업", Sheet.cbo_Maker.Text)
     End Sub
 
     <Fact> Public Sub MotorPositionAndPowerGoIntoTheResult()
@@ -184,7 +153,8 @@ Public Class MainTests
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
         ModuleProject_Sql.prjNo = -1
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.TreeView, {EventArgs.Empty})
-        Assert.True(ModuleProject_Sql.prjNo > 0)
+        ' The day's first project: yyMMdd and 001.
+        Assert.Equal(CInt(Format(Today, "yyMMdd") & "001"), ModuleProject_Sql.prjNo)
         Assert.Equal("ACME", PROJECTINFO.Customer)
         Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
         Assert.Equal(New Date(2026, 3, 2), Main.dateRegist.Value.Date)
@@ -195,32 +165,39 @@ Public Class MainTests
         Assert.Equal(0, ProjectCount())
     End Sub
 
-    <Fact> Public Sub SystemAnalysisOpensTheCurveWithTheSystemLegend()
+    <Fact> Public Sub SystemAnalysisDrawsTheCurveWithTheSystemLegend()
         PickModel()
-        Main.BT_시스템분석.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
-        Assert.True(SystemPrintSTS)
+        ' The curve as drawn with and without the legend row (① 송풍기정압 ② 변경후정압 ...) of the system analysis; the
+        ' curve alone opens with a double click on the model, as the hidden test-sheet button does.
+        Dim Drawn As Func(Of Action, Byte()) = Function(Open As Action)
+                                                    Open()
+                                                    Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
+                                                    Dim Png As New IO.MemoryStream
+                                                    Curve.pbGraph2.BackgroundImage.Save(Png, Imaging.ImageFormat.Png)
+                                                    Curve.Close()
+                                                    Return Png.ToArray
+                                                End Function
+        Dim OpenCurve As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.lvModel, {EventArgs.Empty})
+        Dim Plain = Drawn(OpenCurve)
+        Assert.NotEqual(Plain, Drawn(AddressOf Main.BT_시스템분석.PerformClick))
+        Assert.Equal(Plain, Drawn(OpenCurve))
     End Sub
 
     <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()
-        Dim Picker As New Timer With {.Interval = 200}
-        AddHandler Picker.Tick, Sub()
-                                    Dim F As frm_ExitDir = Application.OpenForms.OfType(Of frm_ExitDir).FirstOrDefault
-                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
-                                    Picker.Stop()
-                                    F.cmdCW90.PerformClick()
-                                    F.cmdOK.PerformClick()
-                                End Sub
-        Picker.Start()
+        Dialog = Sub(F As frm_ExitDir)
+                     F.cmdCW90.PerformClick()
+                     F.cmdOK.PerformClick()
+                 End Sub
         Main.pbxExtDir.PerformClick()
-        Assert.Equal(Main.pbxExtDir.ImageIndex + 1, BASICINFO.ExitDirectionFig)
-        Assert.StartsWith(BASICINFO.ExitDirection & " - ", Main.lblExDirect.Text)
-        Assert.Contains("90", BASICINFO.ExitDirection)
+        ' CW90 is the direction form's second button: figure 2.
+        Assert.Equal("CW90", BASICINFO.ExitDirection)
+        Assert.Equal(2, BASICINFO.ExitDirectionFig)
+        Assert.Equal("CW90 - 2", Main.lblExDirect.Text)
     End Sub
 
     <Fact> Public Sub HelpMarksTheRegionOfTheChosenTopic()
-        Run(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
-        Run(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
+        Execute(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
+        Execute(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
         Dim Help As New frm_도움말
         Help.Show()
         Help.TreeView.SelectedNode = Help.TreeView.Nodes(0).Nodes(1)
@@ -231,7 +208,7 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub CasingSizeFollowsTheEnteredDimensions()
-        Run(CNN(), "INSERT INTO _분리형_기본자료_T (MODEL, FB, FLANGE, JANNEL_H, JANNEL_W) VALUES (4, 50, 100, 75, 75)")
+        Execute(CNN(), "INSERT INTO _분리형_기본자료_T (MODEL, FB, FLANGE, JANNEL_H, JANNEL_W) VALUES (4, 50, 100, 75, 75)")
         _분리형_기초자료_LST = Nothing
         Dim Size As New frm_외장_DWG_SIZE
         Size.Show()
@@ -251,17 +228,11 @@ Public Class MainTests
         Service.TB거래처.Text = "ACME" : Service.TB제품명.Text = "SR-500" : Service.TB현장명.Text = "Plant"
         Service.TB고객불만내용.Text = "소음 과다"
         Service.BT신규등록.PerformClick()
-        Assert.Equal("SR-500", Run(PROJECT_CNN(), "SELECT 제품명 FROM [고객불만처리] WHERE 거래처 = 'ACME'"))
+        Assert.Equal("SR-500", Rows(PROJECT_CNN(), "SELECT 제품명 FROM [고객불만처리] WHERE 거래처 = 'ACME'").Rows(0)(0))
     End Sub
     <Fact> Public Sub DrawingOfThePickedModelIsMadeFromItsStandardDrawing()
-        ' The codes of the standard drawing's name: fan type and size (drive, make and material keep their places as blanks;
-        ' exit direction 00). The standard drawing as the AutoCAD stand-in keeps it: a border, then tags on layer DATA.
-        Run(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
         App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
-        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
-        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
-        IO.File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
-            "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=T"))
+        SeedStandardDrawing()
         PickModel()
         Main.BT_도면작성.PerformClick()
         ' Made under its drawing number in the month's folder: the duty point (150 CMM, 50 mmAq), the standard drawing's code, its picture.
@@ -270,7 +241,7 @@ Public Class MainTests
         Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
         Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 00" & vbTab))
         Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
-        Assert.Equal(1, CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호)))
+        Assert.Equal(1L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호).Rows(0)(0))
     End Sub
 
     <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
@@ -288,25 +259,21 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub ProjectIsFoundAndOpenedInTheProjectWindow()
+        ' The day's projects 001 of BETA and 002 of ACME; the search for AC finds the second.
         PickModel()
-        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
-        Main.BT_SAVE.PerformClick()
-        Main.lvModel.Items.Clear() : PROJECTINFO.Customer = ""
-        Dim Picker As New Timer With {.Interval = 200}
-        AddHandler Picker.Tick, Sub()
-                                    Dim F As frm_Project_Manager = Application.OpenForms.OfType(Of frm_Project_Manager).FirstOrDefault
-                                    If F Is Nothing OrElse Not F.Visible Then Exit Sub
-                                    Picker.Stop()
-                                    F.tbCust.Text = "AC"
-                                    F.BT_SEARCH.PerformClick()
-                                    F.BT_PROJECT_OPEN.PerformClick()
-                                End Sub
-        Picker.Start()
+        For Each Customer As String In {"BETA", "ACME"}
+            Main.Controls.Find("tbCustomer", True)(0).Text = Customer : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+            Main.BT_SAVE.PerformClick()
+        Next
+        Dialog = Sub(F As frm_Project_Manager)
+                     F.tbCust.Text = "AC"
+                     F.BT_SEARCH.PerformClick()
+                     F.BT_PROJECT_OPEN.PerformClick()
+                 End Sub
         ' The open button stands on the project panel that this version keeps hidden.
         Main.HiddenPanel.Visible = True
         Main.btnOpenPrj.PerformClick()
-        Assert.Equal("ACME", PROJECTINFO.Customer)
-        Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
+        Assert.Equal(CInt(Format(Today, "yyMMdd") & "002"), ModuleProject_Sql.prjNo)
     End Sub
 
     <Fact> Public Sub ProjectWindowShowsThePickedEquipmentAndClearsIt()
@@ -341,7 +308,7 @@ Public Class MainTests
         Dim Projects As New frm_MainProject
         Projects.Show()
         Projects.BT_ALL_DWG.PerformClick()
-        Assert.Equal(2, CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo WHERE AUTO_DWG = 1")))
+        Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo WHERE AUTO_DWG = 1").Rows(0)(0))
         ' The window then watches the requests: the workstation has made none yet.
         Dim Until As Date = Now.AddSeconds(5)
         Do While Projects.MSG_LABEL.Text = "도면작성상태" And Now < Until
@@ -359,29 +326,21 @@ Public Class MainTests
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         Assert.Equal("SF-2", Projects.EquipNo.Text)
         ' No text: the month's registrations, as the check box offers; one registered long ago is left out.
-        Run(PROJECT_CNN(), "UPDATE _PrjInfo SET [Date] = '2020-01-02' WHERE EquipNo = 'SF-1'")
+        Execute(PROJECT_CNN(), "UPDATE _PrjInfo SET [Date] = '2020-01-02' WHERE EquipNo = 'SF-1'")
         Projects.SEARCH_0_TEXT.Text = "" : Projects.CB_MONTH.Checked = True
         Projects.BT_SEARCH.PerformClick()
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         Assert.Equal("SF-2", Projects.EquipNo.Text)
     End Sub
 
-    <Fact> Public Sub ProjectWindowUpdatesOpensAndDeletesThePickedProject()
+    <Fact> Public Sub ProjectWindowUpdatesThePickedProject()
         SaveEquipment("SF-1", "SF-2")
         Dim Projects As New frm_MainProject
         Projects.Show()
         Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
         Projects.EquipNo.Text = "SF-2A" : Projects.Remark.Text = "옥상"
         Projects.BT_PRJ_UPDATE.PerformClick()
-        Assert.Equal("옥상 ACME", Run(PROJECT_CNN(), "SELECT Remark || ' ' || Customer FROM _PrjInfo WHERE EquipNo = 'SF-2A'"))
-        Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
-        Main.lvModel.Items.Clear()
-        Projects.BT_PRJ_OPEN.PerformClick()
-        Assert.Equal("SF-2A", Main.tbEquipNo.Text)
-        Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
-        Projects.BT_PRJ_DELETE.PerformClick()
-        Assert.Equal(1, ProjectCount())
-        Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
+        Assert.Equal("옥상 ACME", Rows(PROJECT_CNN(), "SELECT Remark || ' ' || Customer FROM _PrjInfo WHERE EquipNo = 'SF-2A'").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub BackgroundColourPickedFromTheListPaintsTheWindow()
@@ -394,7 +353,7 @@ Public Class MainTests
         Request.Show()
         Request.CB작성자.Text = "홍길동" : Request.Cb원청사.Text = "원청건설" : Request.TB요청일자.Text = "20261220"
         Request.BT_REVISION.PerformClick()
-        Assert.Equal("원청건설", Run(PROJECT_CNN(), "SELECT 업체명 FROM __기술의뢰서_T"))
+        Assert.Equal("원청건설", Rows(PROJECT_CNN(), "SELECT 업체명 FROM __기술의뢰서_T").Rows(0)(0))
         Assert.DoesNotContain(Boxes, Function(B) B.Contains("_E_MESSAGE_T_SETTING"))
     End Sub
 

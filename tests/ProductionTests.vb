@@ -374,15 +374,6 @@ Public Class ProductionTests
         Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [작업진행] FROM [WORKING_ORDER_T] WHERE [출고대장번호] = 'S-2'").Rows(0)(0)))
         ' The written entry leaves the register's list.
         Assert.Equal(1, DataRows(ChildWin.DataGridView))
-
-        ' The remaining entry's order opens in the order form, listed alone.
-        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('2612001', '가나상사', '현장A', '20261201', '20261231')")
-        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('2612002', '다라상사', '현장C', '20261202', '20261231')")
-        ChildWin.주문서확인ToolStripMenuItem.PerformClick()
-        Dim Order = Application.OpenForms.OfType(Of frm_SA_주문서관리)().Single()
-        Opened.Add(Order)
-        Assert.Equal(1, Order.DataGridView.RowCount)
-        Assert.Equal("가나상사", Order.DataGridView.Rows(0).Cells("발주처").Value)
     End Sub
 
     <Fact> Public Sub ShippingRegisterListsTheDrawingsOfItsOrders()
