@@ -92,6 +92,10 @@ Public Class MainTests
         Assert.Equal(0, SelectedModelIndex)
         Assert.Equal(150.0, RESULTINFO.풍량, 0)
         Assert.True(RESULTINFO.회전수 > 0)
+        ' The speed and the critical speed in their boxes; the data sheet prints the speed (회전수수정).
+        Assert.Equal(CStr(RESULTINFO.회전수), Main.tbRPM.Text)
+        Assert.Equal(Format(RESULTINFO.한계회전수, "0"), Main.tbRPMLimit.Text)
+        Assert.Equal(RESULTINFO.회전수, RESULTINFO.회전수수정)
     End Sub
 
     <Fact> Public Sub CurveOfThePickedModelIsDrawn()
@@ -139,10 +143,16 @@ Public Class MainTests
         Assert.True(Sheet.필요축경 > 0)
     End Sub
 
-    <Fact> Public Sub DustSheetOpensForThePickedModel()
+    <Fact> Public Sub DustSheetWorksOutTheWindowsWeightsAndTheProjectKeepsIt()
         PickModel()
+        Main.tbFanWeight.Text = "180" : Main.tbDrvWeight.Text = "60"
         Main.cmdDust.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frm_MA_방진계산서))
+        Dim Sheet As frm_MA_방진계산서 = Application.OpenForms.OfType(Of frm_MA_방진계산서).Single
+        Assert.Equal("240.0", Sheet.lbl_BOWT.Text)
+        Sheet.txtBaseWeight.Text = "120" : Sheet.txtQty.Text = "6"
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.BT_SAVE.PerformClick()
+        Assert.Equal("6 120", Rows(PROJECT_CNN(), "SELECT Count || ' ' || Base FROM _IsoInfo").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub MotorPositionAndPowerGoIntoTheResult()
@@ -168,8 +178,13 @@ Public Class MainTests
         Main.dateRegist.Value = New Date(2026, 3, 2)
         PickModel()
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.cbFAN_TYPE2.Checked = True
+        Main.cboMotorkw.SelectedItem = Main.cboMotorkw.Items.Cast(Of Object).Last
         Main.BT_SAVE.PerformClick()
         Assert.Equal(1, ProjectCount())
+        ' The tree: customer, site, 장비용도 (FAN_TYPE 2), equipment.
+        Assert.Equal("Return", Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Text)
+        Main.cboMotorkw.SelectedIndex = 0
         Dim Projects As New frm_MainProject
         Projects.Show()
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
@@ -182,6 +197,7 @@ Public Class MainTests
         Assert.Equal("ACME", PROJECTINFO.Customer)
         Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
         Assert.Equal(New Date(2026, 3, 2), Main.dateRegist.Value.Date)
+        Assert.Equal("7.5", Main.cboMotorkw.Text)
         ' Deleted from the project tree, on the project panel that this version keeps hidden.
         Main.HiddenPanel.Visible = True
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
@@ -267,18 +283,27 @@ Public Class MainTests
         Assert.Equal(1, CInt(Run(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호)))
     End Sub
 
-    <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
+    <Fact> Public Sub BatchPrintSendsTheDataSheetCurveAndIsolatorSheetOfEachEquipmentOfTheSite()
         SaveEquipment("SF-1", "SF-2")
-        ' Each document is taken at the printer's door, noted with the equipment and model that the window holds, and
-        ' cancelled.
+        ' Each document is taken at the printer's door, noted (the data sheet with the equipment and model that the window
+        ' holds, the curve and isolator sheet opened for it by their form) and cancelled.
         Dim Printed As New List(Of String)
         AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
                                                         Printed.Add(PROJECTINFO.EquipNo & " " & RESULTINFO.ModelName)
                                                         E.Cancel = True
+                                                        Dim Sheets As New Dictionary(Of String, Drawing.Printing.PrintDocument) From {
+                                                            {"curve", Application.OpenForms.OfType(Of frm_Graph_GS).Single.PrintDocument1},
+                                                            {"isolator", Application.OpenForms.OfType(Of frm_MA_방진계산서).Single.PrintDocument1}}
+                                                        For Each D In Sheets
+                                                            AddHandler D.Value.BeginPrint, Sub(S2, E2)
+                                                                                               Printed.Add(D.Key)
+                                                                                               E2.Cancel = True
+                                                                                           End Sub
+                                                        Next
                                                     End Sub
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0)
         Main.BT_일괄출력.PerformClick()
-        Assert.Equal({"SF-1 SR-500", "SF-2 SR-500"}, Printed)
+        Assert.Equal({"SF-1 SR-500", "curve", "isolator", "SF-2 SR-500", "curve", "isolator"}, Printed)
     End Sub
 
     <Fact> Public Sub ProjectIsFoundAndOpenedInTheProjectWindow()

@@ -69,7 +69,7 @@ Partial Public Class _frm_Main_GS
             Dim CUST As String = R("Customer").ToString, SITE As String = R("PrjName").ToString, FAN As String = R("FAN_TYPE").ToString
             Dim N0 As TreeNode = CHILD_NODE(TreeView.Nodes, CUST, "0@" & CUST)
             Dim N1 As TreeNode = CHILD_NODE(N0.Nodes, SITE, "1@" & CUST & "|" & SITE)
-            Dim N2 As TreeNode = CHILD_NODE(N1.Nodes, FAN, "2@" & FAN)
+            Dim N2 As TreeNode = CHILD_NODE(N1.Nodes, If(Val(FAN) >= 1 And Val(FAN) <= 3, FAN_TYPES()(Val(FAN) - 1).Text, FAN), "2@" & FAN)
             N2.Nodes.Add(New TreeNode(R("EquipNo").ToString) With {.Tag = "3@" & R("PrjNo").ToString})
         Loop
         R.Close()
@@ -159,10 +159,14 @@ Partial Public Class _frm_Main_GS
         End If
     End Sub
 
-    ''' <summary>Supply or return fan: part of the document names.</summary>
-    Private Sub cbFAN_TYPE_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbFAN_TYPE1.CheckedChanged, cbFAN_TYPE2.CheckedChanged
-        If CType(sender, RadioButton).Checked Then PROJECTINFO.EquipName = CType(sender, RadioButton).Text
+    ''' <summary>장비용도 Supply, Return or Exhaust: the project's FAN_TYPE 1, 2 or 3, as the project window and the equipment list read it.</summary>
+    Private Sub cbFAN_TYPE_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbFAN_TYPE1.CheckedChanged, cbFAN_TYPE2.CheckedChanged, cbFAN_TYPE3.CheckedChanged
+        If CType(sender, RadioButton).Checked Then PROJECTINFO.FAN_TYPE = Array.IndexOf(FAN_TYPES(), sender) + 1
     End Sub
+
+    Function FAN_TYPES() As RadioButton()
+        Return New RadioButton() {cbFAN_TYPE1, cbFAN_TYPE2, cbFAN_TYPE3}
+    End Function
 #End Region
 
     ''' <summary>The exit direction, picked on the direction form (its button text and figure number).</summary>
@@ -185,6 +189,8 @@ Partial Public Class _frm_Main_GS
             If Val(KW) >= SearchData(SelectedModelIndex).모터KW Then cboMotorkw.SelectedItem = KW : Exit For
         Next
         SelectModel(SelectedModelIndex)
+        ' The model's result is built (RetriveSTS cleared): its speed, speed limit and bearings go into the boxes.
+        If Not RetriveSTS Then RetriveResultInfo()
         ' The command buttons (Tag "CMD": curve, data sheet, calculations, drawing, save) work on the picked model.
         For Each C As Control In pnlCommands.Controls
             If CStr(C.Tag) = "CMD" Then C.Enabled = True
@@ -305,13 +311,20 @@ Partial Public Class _frm_Main_GS
 
     Private Sub cmdDust_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdDust.Click
         If SelectedModelIndex < 0 Then MsgBox("모델을 선택하여 주십시요") : Exit Sub
+        방진계산서().Show()
+    End Sub
+
+    ''' <summary>The isolator sheet: it starts from the isolator chosen here, the fan and drive weights this window holds and
+    ''' the figures of the project's isolator part (ISOINFO) once a sheet was worked out.</summary>
+    Friend Function 방진계산서() As frm_MA_방진계산서
         Dim F As New frm_MA_방진계산서
-        ' The sheet starts from the isolator chosen here.
         F.EnterpriseName = cbo_Maker.Text
         F.Model = cbo_Model.Text
         F.변위량 = cbo_Delta1.Text
-        F.Show()
-    End Sub
+        F.Edit_Fan_Weight.Text = tbFanWeight.Text : F.Edit_Drive_Weight.Text = tbDrvWeight.Text
+        If ISOINFO.SAVE Then F.txtQty.Text = ISOINFO.Count : F.txtBaseWeight.Text = ISOINFO.Base : F.txtBktWeight.Text = ISOINFO.Bracket : F.txtConcWeight.Text = ISOINFO.Concrete : F.txtSize1.Text = ISOINFO.Size1 : F.txtSize2.Text = ISOINFO.Size2
+        Return F
+    End Function
 
     ''' <summary>Prints under another company's name (the text box's name), or under ours.</summary>
     Private Sub CB_COMPANY_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CB_COMPANY.CheckedChanged

@@ -390,17 +390,26 @@ Partial Public Class _frm_Main_GS
         DATA_LOAD = False
         LoadModelInfo()
         LoadResultInfo()
+        ' The saved motor (kW) in the motor combo, listed as a pick lists it.
+        LoadHPCombo() : cboMotorkw.Text = RESULTINFO.MotorKW
         LoadShaftInfo()
         LoadISOInfo()
         LoadSoundInfo()
         Loading_STS = False
     End Sub
 
-    ''' <summary>Prints the open project's data sheet.</summary>
+    ''' <summary>Prints the open project's data sheet, performance curve (the curve window's report) and isolator sheet.</summary>
     Sub BATCH_PRINT_PROCESS()
         If lvModel.Items.Count = 0 Or SelectedModelIndex < 0 Then Exit Sub
         PRINT_PRECIEW_ = False
-        PrintDocument1.Print()
+        Dim CURVE As frm_Graph_GS = CURVE_FORM(), ISO As frm_MA_방진계산서 = 방진계산서()
+        CURVE.Show() : ISO.Show()
+        For Each D As Drawing.Printing.PrintDocument In {PrintDocument1, CURVE.PrintDocument1, ISO.PrintDocument1}
+            ' To the printer, also after a preview of the document (Mono's preview leaves its own controller on it).
+            D.PrintController = New Drawing.Printing.StandardPrintController
+            D.Print()
+        Next
+        CURVE.Close() : ISO.Close()
         PRINT_PRECIEW_ = True
     End Sub
 

@@ -131,6 +131,16 @@ Partial Class frm_MA_방진계산서
         If 변위량 <> "" Then cbo_Delta1.Text = 변위량
         Result_Init = True
         CALCULATION()
+        PrintDocument1.DefaultPageSettings.Landscape = True
+    End Sub
+
+    ''' <summary>The sheet on a landscape page: its title, then each caption and figure where the sheet shows it, scaled to the page.</summary>
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim F As New Font(Font.FontFamily, 7), S As Single = e.MarginBounds.Width / (Edit_Drive_Weight.Right + 8)
+        e.Graphics.DrawString(Me.Text, New Font(Font.FontFamily, 14, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+        For Each C As Control In Controls
+            If Not TypeOf C Is Button Then e.Graphics.DrawString(C.Text, F, Brushes.Black, e.MarginBounds.Left + C.Left * S, e.MarginBounds.Top + 40 + C.Top * S)
+        Next
     End Sub
 
     Private Sub LIST_ISOLATION(ByVal COMBO As ComboBox, ByVal SQL As String, ByVal ParamArray 값() As String)
@@ -162,7 +172,8 @@ Partial Class frm_MA_방진계산서
         CALCULATION()
     End Sub
 
-    Private Sub txtWeight_TextChanged(sender As Object, e As EventArgs) Handles txtBaseWeight.TextChanged, txtBktWeight.TextChanged, txtConcWeight.TextChanged, txtQty.TextChanged, txtSize1.TextChanged, txtSize2.TextChanged
+    Private Sub txtWeight_TextChanged(sender As Object, e As EventArgs) Handles txtBaseWeight.TextChanged, txtBktWeight.TextChanged, txtConcWeight.TextChanged, txtQty.TextChanged, txtSize1.TextChanged, txtSize2.TextChanged,
+            Edit_Fan_Weight.TextChanged, Edit_Drive_Weight.TextChanged
         CALCULATION()
     End Sub
 
@@ -172,7 +183,7 @@ Partial Class frm_MA_방진계산서
     ''' gives the static deflection d = load / K and the natural frequency fn = 15.76 / √d Hz;
     ''' with the fan's forcing frequency f = rpm / 60, the transmissibility
     ''' TR = 1 / |(f / fn)² - 1| and the isolation efficiency E = (1 - TR) × 100 %. AntiVibLoadOK
-    ''' tells whether the load stays within the model's allowed load.
+    ''' tells whether the load stays within the model's allowed load. The isolator and the figures entered go into ISOINFO.
     ''' </summary>
     Sub CALCULATION()
         If Not Result_Init Then Exit Sub
@@ -206,6 +217,10 @@ Partial Class frm_MA_방진계산서
         lbl_f.Text = Format(RESULTINFO.회전수 / 60, "0.00")
         ResultModel = cbo_delta2.Text
         AntiVibLoadOK = 허용하중 > 0 And 하중 <= 허용하중
+        ' The result is the project's isolator part (ISOINFO), which the project save stores.
+        ISOINFO.EnterpriseName = cbo_Maker.Text : ISOINFO.Model = cbo_Model.Text : ISOINFO.변위량 = Val(cbo_Delta1.Text)
+        ISOINFO.Count = N : ISOINFO.Base = Val(txtBaseWeight.Text) : ISOINFO.Bracket = Val(txtBktWeight.Text) : ISOINFO.Concrete = Val(txtConcWeight.Text)
+        ISOINFO.Size1 = Val(txtSize1.Text) : ISOINFO.Size2 = Val(txtSize2.Text) : ISOINFO.ResultModel = ResultModel : ISOINFO.SAVE = True
         If K <= 0 Or 하중 <= 0 Then
             lbl_d.Text = "" : lbl_fn.Text = "" : lbl_fd.Text = "" : lbl_TR.Text = "" : lbl_E.Text = ""
             Exit Sub
