@@ -325,6 +325,7 @@ Partial Public Class _frm_Main_GS
         PROJECTINFO.Customer = tbCustomer.Text
         PROJECTINFO.PrjName = tbPrjName.Text
         PROJECTINFO.EquipNo = tbEquipNo.Text
+        PROJECTINFO.EquipName = tbEquipName.Text
         PROJECTINFO.WorkDate = dateRegist.Value.Date
         UpdateProject(MODEL_SEARCH_PROCESS)
     End Sub
