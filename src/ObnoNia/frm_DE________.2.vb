@@ -280,6 +280,53 @@ ERROR_PROCESS:
         If Err.Number <> 0 Then MsgBox("첨부화일 등록 오류")
     End Sub
 
+    ''' <summary>
+    ''' Registers the form's request as a new one, under a new number and revision 00, after the
+    ''' checks BT_REVISION makes.
+    ''' </summary>
+    Private Sub BT신규등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT신규등록.Click
+        If CB작성자.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            CB작성자.Focus()
+            Exit Sub
+        ElseIf Cb원청사.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            Cb원청사.Focus()
+            Exit Sub
+        ElseIf TB요청일자.Text = "" Then
+            MsgBox("요청일자를 등록하세요.")
+            TB요청일자.Focus()
+            Exit Sub
+        End If
+        TB_REVISION.Text = "00"
+        _추가등록()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the requests whose customer, quotation number, site, contact, author and person in
+    ''' charge hold what the search boxes hold, joined by AND or OR, newest first.
+    ''' </summary>
+    Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
+        Dim AND_OR As String = IIf(cbAND검색.Checked, " and ", " or ")
+        Dim WHERE_CDN As String = ""
+        Dim CMD As New OleDbCommand("", PROJECT_CNN())
+        Dim 조건() As Object = {Cb거래처_검색.Text, "[발주처]", TB견적서번호검색.Text, "[견적서번호]", TB현장명검색.Text, "[현장명]",
+            Cb고객명검색.Text, "[고객명]", Cb작성자검색.Text, "[작성자]", Cb담당자검색.Text, "[담당자]"}
+        For i As Integer = 0 To 조건.GetUpperBound(0) Step 2
+            If 조건(i) = "" Then Continue For
+            If WHERE_CDN <> "" Then WHERE_CDN = WHERE_CDN & AND_OR
+            WHERE_CDN = WHERE_CDN & 조건(i + 1) & " like ? "
+            CMD.Parameters.AddWithValue("?", "%" & 조건(i) & "%")
+        Next
+        If WHERE_CDN <> "" Then WHERE_CDN = " WHERE " & WHERE_CDN
+        CMD.CommandText = SELECT_STR & WHERE_CDN & " ORDER BY 접수번호 DESC, REVISION DESC"
+        정보목록_table = New DataTable
+        정보목록_table.Locale = System.Globalization.CultureInfo.InvariantCulture
+        Dim ADP As New OleDbDataAdapter(CMD)
+        ADP.Fill(정보목록_table)
+        DataGridView.DataSource = 정보목록_table
+    End Sub
+
     Private Sub LB_첨부화일_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LB_첨부화일.MouseDoubleClick
         If Me.LB_첨부화일.Items.Count <= 0 Then Exit Sub
         첨부화일_PATH = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & Me.TB_REVISION.Text & "\"
@@ -309,6 +356,9 @@ ERROR_PROCESS:
         LOAD_사내담당자(TB담당자, True, _담당자구분.기술담당)
         LOAD_거래처(Cb발주처, True, False)
         LOAD_거래처(Cb원청사, True, False)
+        LOAD_거래처(Cb거래처_검색, True, False)
+        LOAD_사내담당자(Cb작성자검색, True, _담당자구분.영업담당)
+        LOAD_사내담당자(Cb담당자검색, True, _담당자구분.기술담당)
         TB작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
         TB요청일자.Text = TB작성일자.Text
         My_UPLOAD_FILE = New MyUPLOAD_FILE_OCX(UploadPannel, "기술의뢰서", TB접수번호, Nothing, "")
@@ -354,14 +404,14 @@ ERROR_PROCESS:
 
     ''' <summary>
     ''' Asks for automatic drawing generation of the quotation's lines ([자동생성] = 1 in
-    ''' [견적서관리_자동검색_T]); a number "no-rev" names the revision.
+    ''' [견적서관리_자동검색_T]); a number "no-rev" names the revision, a bare number revision 0.
     ''' </summary>
     Private Sub BT_자동생성요청_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_자동생성요청.Click
         If TB견적서번호.Text = "" Then MsgBox("견적서번호를 등록하세요.") : Exit Sub
         Dim 번호() As String = TB견적서번호.Text.Split("-")
         Dim CMD As New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1 WHERE [견적서번호] = ? AND [Revision] = ?", CNN())
         CMD.Parameters.AddWithValue("@견적서번호", 번호(0))
-        CMD.Parameters.AddWithValue("@Revision", IIf(번호.Length > 1, 번호(번호.Length - 1), ""))
+        CMD.Parameters.AddWithValue("@Revision", IIf(번호.Length > 1, 번호(번호.Length - 1), "0"))
         If CMD.ExecuteNonQuery() = 0 Then
             MsgBox("자동검색이 저장된 견적서가 아닙니다.")
         Else

@@ -218,7 +218,7 @@ ERR_Renamed:
         tb = CType(sender, TextBox)
         If tb.Text <> "" Then tb.SelectAll()
     End Sub
-    Private Sub 화면정리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 화면정리_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 화면정리.Click
         TB접수번호.Text = ""
         Cb발주처.Text = ""
         TB접수자.Text = ""
