@@ -1735,7 +1735,7 @@ ERROR_:
             End If
             RETURN_OBJ = RT
         ElseIf UCase(RETURN_OBJ.GetType.Name.ToString).Contains("DOUBLE") Then
-            If TypeOf DataGridView.Item(Col, Row).Value Is DBNull Then
+            If TypeOf DataGridView.Item(Col, Row).Value Is DBNull OrElse CStr(DataGridView.Item(Col, Row).Value) = "" Then
                 RT = 0
             Else
                 RT = DataGridView.Item(Col, Row).Value
@@ -1749,7 +1749,7 @@ ERROR_:
             End If
             RETURN_OBJ = RT
         ElseIf UCase(RETURN_OBJ.GetType.Name.ToString).Contains("DOUBLE") Or UCase(RETURN_OBJ.GetType.Name.ToString).Contains("SINGLE") Or UCase(RETURN_OBJ.GetType.Name.ToString).Contains("INTEGER") Or UCase(RETURN_OBJ.GetType.Name.ToString).Contains("INT32") Or UCase(RETURN_OBJ.GetType.Name.ToString).Contains("LONG") Then
-            If TypeOf DataGridView.Item(Col, Row).Value Is DBNull Then
+            If TypeOf DataGridView.Item(Col, Row).Value Is DBNull OrElse CStr(DataGridView.Item(Col, Row).Value) = "" Then
                 RT = 0
             Else
                 RT = DataGridView.Item(Col, Row).Value

@@ -230,6 +230,7 @@ Partial Public Class frm_DE_NS_DESIGN
         LOAD_거래처(거래처, True, False)
         작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
         ING_CALCULATION = False
+        모터P_INIT()
         DATA_DISP()
     End Sub
 
