@@ -83,7 +83,7 @@ Public Class frm_DE_LOAD_LIST
         End If
 
         If Cb거래처_검색.Text <> "" Then
-            WHERE_CDN = "[업체명] like ? "
+            WHERE_CDN = "[발주처] like ? "
             SEARCH_VALUES.Add("%" & Cb거래처_검색.Text & "%")
             where_and = where_and + 1
         End If
