@@ -152,6 +152,62 @@ Public Class frm_DE_주간업무
         dataAdapter.Fill(table_도면작성_건수)
         DataGridView_DWG_SUM.DataSource = table_도면작성_건수
 
+        '기술의뢰서 리스트: 전주와 금주에 작성된 의뢰서
+        table_기술의뢰서_리스트 = New DataTable
+        dataAdapter = New OleDb.OleDbDataAdapter("SELECT [담당자], [구분], [접수번호], [작성일자] AS [일자], [업체명], [현장명], [업무구분] AS [처리구분] FROM [__기술의뢰서_T] WHERE [작성일자] BETWEEN ? AND ? ORDER BY [담당자], [작성일자], [접수번호]", PROJECT_CNN)
+        CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@S_DATE", S_DATE)
+        CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@EE_DATE", EE_DATE)
+        dataAdapter.Fill(table_기술의뢰서_리스트)
+        DELVELOPE_LIST.DataSource = table_기술의뢰서_리스트
+        ReDim 기술의뢰서_LIST_REC(table_기술의뢰서_리스트.Rows.Count - 1)
+        For ii As Integer = 0 To 기술의뢰서_LIST_REC.GetUpperBound(0)
+            With table_기술의뢰서_리스트.Rows(ii)
+                기술의뢰서_LIST_REC(ii).담당자 = .Item("담당자").ToString
+                기술의뢰서_LIST_REC(ii).구분 = .Item("구분").ToString
+                기술의뢰서_LIST_REC(ii).접수번호 = .Item("접수번호").ToString
+                기술의뢰서_LIST_REC(ii).일자 = .Item("일자").ToString
+                기술의뢰서_LIST_REC(ii).업체명 = .Item("업체명").ToString
+                기술의뢰서_LIST_REC(ii).현장명 = .Item("현장명").ToString
+                기술의뢰서_LIST_REC(ii).처리구분 = .Item("처리구분").ToString
+            End With
+        Next
+        ' ADD_기술의뢰서_통계 fills PRE_REC: this week's requests go in first and are kept as THIS_REC,
+        ' then last week's fill PRE_REC.
+        PRE_REC = Nothing
+        For ii As Integer = 0 To 기술의뢰서_LIST_REC.GetUpperBound(0)
+            If 기술의뢰서_LIST_REC(ii).일자 >= E_DATE_ Then ADD_기술의뢰서_통계(ii)
+        Next
+        THIS_REC = If(PRE_REC, New 기술의뢰서_통계() {})
+        PRE_REC = Nothing
+        For ii As Integer = 0 To 기술의뢰서_LIST_REC.GetUpperBound(0)
+            If 기술의뢰서_LIST_REC(ii).일자 <= E_DATE Then ADD_기술의뢰서_통계(ii)
+        Next
+        If PRE_REC Is Nothing Then PRE_REC = New 기술의뢰서_통계() {}
+
+        '기술의뢰서 통계: 영업담당자(작성자)별 전주 접수, 그중 처리완료, 금주 접수, 전주 미처리 건수
+        sSql = "SELECT [작성자] AS [영업담당자], SUM(CASE WHEN [작성일자] <= ? THEN 1 ELSE 0 END) AS [접수건수],"
+        sSql = sSql & " SUM(CASE WHEN [작성일자] <= ? AND ISNULL([처리완료일자], '') <> '' THEN 1 ELSE 0 END) AS [전주실천건수],"
+        sSql = sSql & " SUM(CASE WHEN [작성일자] >= ? THEN 1 ELSE 0 END) AS [금주처리요청건수],"
+        sSql = sSql & " SUM(CASE WHEN [작성일자] <= ? AND ISNULL([처리완료일자], '') = '' THEN 1 ELSE 0 END) AS [미실천건수]"
+        sSql = sSql & " FROM [__기술의뢰서_T] WHERE [작성일자] BETWEEN ? AND ? GROUP BY [작성자] ORDER BY [작성자]"
+        table_기술의뢰서_통계 = New DataTable
+        dataAdapter = New OleDb.OleDbDataAdapter(sSql, PROJECT_CNN)
+        For Each 날짜 As String In New String() {E_DATE, E_DATE, E_DATE_, E_DATE, S_DATE, EE_DATE}
+            CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("?", 날짜)
+        Next
+        dataAdapter.Fill(table_기술의뢰서_통계)
+        DELVELOPE_LIST_SUM.DataSource = table_기술의뢰서_통계
+        ReDim SUMAARY(table_기술의뢰서_통계.Rows.Count - 1)
+        For ii As Integer = 0 To SUMAARY.GetUpperBound(0)
+            With table_기술의뢰서_통계.Rows(ii)
+                SUMAARY(ii).영업담당자 = .Item("영업담당자").ToString
+                SUMAARY(ii).접수건수 = Val(.Item("접수건수").ToString)
+                SUMAARY(ii).전주실천건수 = Val(.Item("전주실천건수").ToString)
+                SUMAARY(ii).금주처리요청건수 = Val(.Item("금주처리요청건수").ToString)
+                SUMAARY(ii).미실천건수 = Val(.Item("미실천건수").ToString)
+            End With
+        Next
+
     End Sub
 
     ''' <summary>
