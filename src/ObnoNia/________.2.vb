@@ -152,9 +152,9 @@ Public Class frm_DE_주간업무
         dataAdapter.Fill(table_도면작성_건수)
         DataGridView_DWG_SUM.DataSource = table_도면작성_건수
 
-        '기술의뢰서 리스트: 전주와 금주에 작성된 의뢰서
+        '기술의뢰서 리스트: the requests written last week and this week, dated yyMMdd as the summary cuts them
         table_기술의뢰서_리스트 = New DataTable
-        dataAdapter = New OleDb.OleDbDataAdapter("SELECT [담당자], [구분], [접수번호], [작성일자] AS [일자], [업체명], [현장명], [업무구분] AS [처리구분] FROM [__기술의뢰서_T] WHERE [작성일자] BETWEEN ? AND ? ORDER BY [담당자], [작성일자], [접수번호]", PROJECT_CNN)
+        dataAdapter = New OleDb.OleDbDataAdapter("SELECT [담당자], [구분], [접수번호], SUBSTRING([작성일자], 3, 6) AS [일자], [업체명], [현장명], [업무구분] AS [처리구분] FROM [__기술의뢰서_T] WHERE [작성일자] BETWEEN ? AND ? ORDER BY [담당자], [작성일자], [접수번호]", PROJECT_CNN)
         CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@S_DATE", S_DATE)
         CType(dataAdapter, OleDb.OleDbDataAdapter).SelectCommand.Parameters.AddWithValue("@EE_DATE", EE_DATE)
         dataAdapter.Fill(table_기술의뢰서_리스트)
@@ -175,16 +175,16 @@ Public Class frm_DE_주간업무
         ' then last week's fill PRE_REC.
         PRE_REC = Nothing
         For ii As Integer = 0 To 기술의뢰서_LIST_REC.GetUpperBound(0)
-            If 기술의뢰서_LIST_REC(ii).일자 >= E_DATE_ Then ADD_기술의뢰서_통계(ii)
+            If 기술의뢰서_LIST_REC(ii).일자 >= E_DATE_.Substring(2) Then ADD_기술의뢰서_통계(ii)
         Next
         THIS_REC = If(PRE_REC, New 기술의뢰서_통계() {})
         PRE_REC = Nothing
         For ii As Integer = 0 To 기술의뢰서_LIST_REC.GetUpperBound(0)
-            If 기술의뢰서_LIST_REC(ii).일자 <= E_DATE Then ADD_기술의뢰서_통계(ii)
+            If 기술의뢰서_LIST_REC(ii).일자 <= E_DATE.Substring(2) Then ADD_기술의뢰서_통계(ii)
         Next
         If PRE_REC Is Nothing Then PRE_REC = New 기술의뢰서_통계() {}
 
-        '기술의뢰서 통계: 영업담당자(작성자)별 전주 접수, 그중 처리완료, 금주 접수, 전주 미처리 건수
+        '기술의뢰서 통계: per salesperson (작성자), last week's requests, those done, this week's, those of last week not done
         sSql = "SELECT [작성자] AS [영업담당자], SUM(CASE WHEN [작성일자] <= ? THEN 1 ELSE 0 END) AS [접수건수],"
         sSql = sSql & " SUM(CASE WHEN [작성일자] <= ? AND ISNULL([처리완료일자], '') <> '' THEN 1 ELSE 0 END) AS [전주실천건수],"
         sSql = sSql & " SUM(CASE WHEN [작성일자] >= ? THEN 1 ELSE 0 END) AS [금주처리요청건수],"
