@@ -157,6 +157,38 @@ Public Class DesignTests
         Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
     End Sub
 
+    <Fact> Public Sub TechnicalRequestIsRegisteredUnderANewNumberAndFoundBySearch()
+        Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명]) VALUES ('26120101', '00', '다라상사', '현장B')")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.BT신규등록.PerformClick()
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [__기술의뢰서_T]").Rows.Count)
+        ' A request shown before (its revision 03) is registered as a new one.
+        ChildWin.TB_REVISION.Text = "03"
+        ChildWin.CB작성자.Text = "김영업"
+        ChildWin.Cb발주처.Text = "가나상사"
+        ChildWin.Cb원청사.Text = "가나상사"
+        ChildWin.TB현장명.Text = "현장A"
+        ChildWin.BT신규등록.PerformClick()
+        Assert.StartsWith(Format(Today, "yyMMdd"), ChildWin.TB접수번호.Text)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [발주처] FROM [__기술의뢰서_T] WHERE [접수번호] = ?", ChildWin.TB접수번호.Text)
+        Assert.Equal(New Object() {"00", "가나상사"}, T.Rows(0).ItemArray)
+
+        ChildWin.Cb거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        Assert.Equal("가나상사", ChildWin.DataGridView.Rows(0).Cells("발주처").Value)
+        ChildWin.TB현장명검색.Text = "현장B"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, ChildWin.DataGridView.RowCount)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(0, ChildWin.DataGridView.RowCount)
+
+        ChildWin.화면정리.PerformClick()
+        Assert.Equal("", ChildWin.TB접수번호.Text)
+        Assert.Equal("", ChildWin.TB현장명.Text)
+    End Sub
+
     <Fact> Public Sub TechnicalRequestAttachmentsAreAddedSavedAndDeleted()
         Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명]) VALUES ('26120101', '00', '가나상사', '현장A')")
         Dim Attached As String = Path.Combine(Folder, "사양서.txt")
@@ -217,6 +249,29 @@ Public Class DesignTests
         Assert.Equal(3, ChildWin.DataGridView_DWG.RowCount)
         Dim 건수 = ChildWin.DataGridView_DWG_SUM.Rows.Cast(Of DataGridViewRow)().Select(Function(R) R.Cells("담당자").Value & "=" & R.Cells("건수").Value)
         Assert.Equal(New String() {"김설계=2", "이설계=1"}, 건수.ToArray())
+    End Sub
+
+    <Fact> Public Sub WeeklyReportExportsTheTechnicalRequestsOfLastAndThisWeek()
+        Dim ChildWin = Shown(New frm_DE_주간업무)
+        ChildWin.GIJUN_DATE.Value = New Date(2026, 11, 30)
+        Const 의뢰 As String = "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [작성자], [담당자], [작성일자], [업체명], [현장명], [구분], [처리완료일자]) VALUES (?, '00', ?, ?, ?, ?, ?, '승인도', ?)"
+        Execute(PROJECT_CNN(), 의뢰, "26113001", "김영업", "이설계", "20261130", "가나상사", "현장A", "20261201")
+        Execute(PROJECT_CNN(), 의뢰, "26120201", "김영업", "이설계", "20261202", "다라상사", "현장B", "")
+        Execute(PROJECT_CNN(), 의뢰, "26120801", "최영업", "박설계", "20261208", "마바상사", "현장C", "")
+        Execute(PROJECT_CNN(), 의뢰, "26121501", "최영업", "박설계", "20261215", "사아상사", "현장D", "")
+
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(3, ChildWin.DELVELOPE_LIST.RowCount)
+        ChildWin.BT_EXCELL.PerformClick()
+        Dim Book As Object = ChildWin.GetType.GetField("ExcelApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ChildWin).ActiveWorkbook
+        ' Last week's by person with kind and date, this week's by person.
+        Assert.Equal({"이설계", "[승인도] [11/30] 가나상사[현장A]", "[승인도] [12/02] 다라상사[현장B]"}, {Book.Sheets("요약").Cells(3, 2).Value, Book.Sheets("요약").Cells(4, 3).Value, Book.Sheets("요약").Cells(5, 3).Value})
+        Assert.Equal({"박설계", "마바상사[현장C]"}, {Book.Sheets("요약").Cells(11, 2).Value, Book.Sheets("요약").Cells(12, 3).Value})
+        Assert.Equal("261208", Book.Sheets("전주-금주 리스트").Cells(3, 4).Value)
+        ' By salesperson: last week's requests, those done, this week's, last week's not done.
+        Dim 현황 As Object = Book.Sheets("기술의뢰서 현황")
+        Assert.Equal({"김영업", "2", "1", "0", "1"}, Enumerable.Range(1, 5).Select(Function(C) 현황.Cells(5, C).Value.ToString))
+        Assert.Equal({"최영업", "0", "0", "1", "0"}, Enumerable.Range(1, 5).Select(Function(C) 현황.Cells(6, C).Value.ToString))
     End Sub
 
     <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
@@ -280,6 +335,7 @@ Public Class DesignTests
     <Fact> Public Sub NsDesignTakesTheCurveOfItsSpecificSpeedAndIsRegistered()
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-LOW', 0, 50, 0.9, 0.6, 1.1)")
         Execute(CNN(), "INSERT INTO [NS_CURVE_T] (NS_CURVE_TYPE, NS_MIN, NS_MAX, PSI, EFF, 안전율) VALUES ('NS-HIGH', 50, 100000, 1.0, 0.7, 1.15)")
+        Execute(CNN(), "INSERT INTO [모터HP] (DATA, MODEL, KW) VALUES (15, 11, 11)")
         Dim ChildWin = Shown(New frm_DE_NS_DESIGN)
         ChildWin.거래처.Text = "가나상사"
         ChildWin.현장명.Text = "현장A"
@@ -301,6 +357,8 @@ Public Class DesignTests
         Assert.Equal("NS-HIGH", ChildWin.NS_CURVE_TYPE.Text)
         Assert.Equal(0.7, _DESIGN_FAN_REC.I36)
         Assert.Equal(1.15, _DESIGN_FAN_REC.안전율)
+        ' Shaft power 300 x 100 / 6120 / 0.7 x 1.15 = 8.05 kW: the first motor rating above it.
+        Assert.Equal(11.0, _DESIGN_FAN_REC.KW)
 
         ChildWin.BT신규등록.PerformClick()
         Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [NS_CURVE_TYPE], [NS_CURVE_TYPE_LIST] FROM [_NS_DESIGN_T]")
@@ -309,9 +367,24 @@ Public Class DesignTests
         Assert.Equal("NS-HIGH", T.Rows(0)("NS_CURVE_TYPE"))
     End Sub
 
+    <Fact> Public Sub NsDesignSheetWithEmptyBoxesIsListedAndFoundAgain()
+        Dim ChildWin = Shown(New frm_DE_NS_DESIGN)
+        ChildWin.거래처.Text = "가나상사"
+        ChildWin.현장명.Text = "현장A"
+        ChildWin.풍량.Text = ""
+        ChildWin.BT신규등록.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        ChildWin.화면정리.PerformClick()
+        ChildWin.Cb거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        Assert.Equal("현장A", ChildWin.현장명.Text)
+        Assert.Equal("0", ChildWin.풍량.Text)
+    End Sub
+
     <Fact> Public Sub TechnicalRequestIsFinishedAndAsksForItsDrawings()
         Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [REVISION], [발주처], [현장명], [견적서번호]) VALUES ('26120101', '00', '가나상사', '현장A', '2612')")
-        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [자동생성]) VALUES ('2612', '', 1, 0)")
+        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [자동생성]) VALUES ('2612', '0', 1, 0)")
         Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
         Assert.Equal(1, ChildWin.DataGridView.RowCount)
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
@@ -325,7 +398,7 @@ Public Class DesignTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [처리완료일자], [발주처] FROM [__기술의뢰서_T] WHERE [접수번호] = '26120101'")
         Assert.Equal(Format(Today, "yyyyMMdd"), T.Rows(0)("처리완료일자"))
 
-        ' "2612-01" is revision 01 of quotation 2612, which has no searched lines: nothing is asked.
+        ' "2612-01" is revision 01 of quotation 2612, which has no searched lines: nothing is asked; "2612" is its revision 0.
         ChildWin.TB견적서번호.Text = "2612-01"
         ChildWin.BT_자동생성요청.PerformClick()
         Assert.Equal(0L, CLng(Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0)))
@@ -334,7 +407,7 @@ Public Class DesignTests
         Assert.Equal(1L, CLng(Rows(CNN(), "SELECT [자동생성] FROM [견적서관리_자동검색_T]").Rows(0)(0)))
     End Sub
 
-    <Fact> Public Sub LoadListIsRegisteredWithItsSheetColumns()
+    <Fact> Public Sub LoadListIsRegisteredWithItsSheetColumnsAndFoundByItsCustomer()
         Dim ChildWin = Shown(New frm_DE_LOAD_LIST)
         ChildWin.Cb발주처.Text = "가나상사"
         ChildWin.CB현장명.Text = "현장A"
@@ -343,6 +416,9 @@ Public Class DesignTests
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("가나상사", T.Rows(0)("발주처"))
         Assert.Equal("EQUIPNO,A,Model,B,ModelName,C,풍량,D,정압,E", T.Rows(0)("EXCELL_PROPERTY"))
+        ChildWin.Cb거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
     End Sub
 
 End Class
