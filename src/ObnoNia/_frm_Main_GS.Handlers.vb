@@ -116,6 +116,11 @@ Partial Public Class _frm_Main_GS
         CAPACITY_CHANGE_CMH()
     End Sub
 
+    ''' <summary>A capacity written in CMM (as the automatic run of orders writes each line's) is the search's capacity.</summary>
+    Private Sub tbCapacityM_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles tbCapacityM.TextChanged
+        CAPACITY_CHANGE_CMM()
+    End Sub
+
     ''' <summary>The pressures in the unit chosen, as mmAq for the search (BASICINFO.PressureDish/Suct), then a new search.</summary>
     Private Sub tbPress_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles tbPressDish.TextChanged, tbPressSuct.TextChanged, cbommAq.SelectedIndexChanged
         If DATA_LOAD Then Exit Sub
@@ -173,6 +178,14 @@ Partial Public Class _frm_Main_GS
         lblExDirect.Text = F.FAN_Direct & " - " & F.FAN_Direct_No : lblExDirect.Tag = F.FAN_Direct
         pbxExtDir.Tag = F.FAN_Direct_No
         pbxExtDir.ImageIndex = F.FAN_Direct_No - 1
+    End Sub
+
+    ''' <summary>The automatic drawing run, as its menu entry starts it: the requests queued since are drawn.</summary>
+    Private Sub TimerAutoDWG_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerAutoDWG.Tick
+        TimerAutoDWG.Enabled = 0
+        RUNAutoDWG()
+        RUNAutoDWG_주문서()
+        TimerAutoDWG.Enabled = 1
     End Sub
 
 #Region "모델선택"

@@ -172,8 +172,11 @@ Partial Public Class _frm_Main_GS
     End Sub
 #End Region
 
-    ''' <summary>Order automation: selects the model that the order names (its size code).</summary>
+    ''' <summary>Order automation: selects the listed model of the size that the order names ("560" for SR-560); the first model when none is.</summary>
     Sub SELECT_MODEL_AUTO_주문서(ByVal MODEL_NAME As String)
+        For I As Integer = 0 To lvModel.Items.Count - 1
+            If SearchData(I).Model = Val(MODEL_NAME) Then MODEL_NAME = lvModel.Items(I).SubItems(1).Text : Exit For
+        Next
         If Not List_Select(MODEL_NAME) And lvModel.Items.Count > 0 Then List_Select(lvModel.Items(0).SubItems(1).Text)
     End Sub
 
@@ -355,45 +358,51 @@ Partial Public Class _frm_Main_GS
     ''' <summary>Reads project prjNo back into the window: its customer, site, equipment and registration date (_PrjInfo), the duty point and fan type
     ''' (_BasicInfo), then the saved model list, result, shaft, isolator and sound parts, with no new search.</summary>
     Public Sub LoadProject()
+        ' The flags are left as they were found, also when a step fails.
+        Dim 이전_Loading_STS As Boolean = Loading_STS, 이전_DATA_LOAD As Boolean = DATA_LOAD
         Loading_STS = True : DATA_LOAD = True
-        Dim R As OleDbDataReader = New OleDbCommand("SELECT * FROM _PrjInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
-        If R.Read Then
-            PROJECTINFO.PrjNo = prjNo
-            DATA_READ_DB(R, "Customer", PROJECTINFO.Customer) : DATA_READ_DB(R, "PrjName", PROJECTINFO.PrjName)
-            DATA_READ_DB(R, "EquipNo", PROJECTINFO.EquipNo) : DATA_READ_DB(R, "Location", PROJECTINFO.Location)
-            DATA_READ_DB(R, "FAN_TYPE", PROJECTINFO.FAN_TYPE)
-            If IsDate(R("Date")) Then dateRegist.Value = CDate(R("Date"))
-        End If
-        R.Close()
-        tbCustomer.Text = PROJECTINFO.Customer : tbPrjName.Text = PROJECTINFO.PrjName
-        tbEquipNo.Text = PROJECTINFO.EquipNo : tbLocal.Text = PROJECTINFO.Location
-        R = New OleDbCommand("SELECT * FROM _BasicInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
-        If R.Read Then
-            DATA_READ_DB(R, "FanType", BASICINFO.FanType) : DATA_READ_DB(R, "FanTypeDetail", BASICINFO.FanTypeDetail)
-            DATA_READ_DB(R, "FanTypeImage", BASICINFO.FanTypeImage) : DATA_READ_DB(R, "Capacity", BASICINFO.Capacity)
-            DATA_READ_DB(R, "tbCapacityH", BASICINFO.tbCapacityH) : DATA_READ_DB(R, "tbCapacityM", BASICINFO.tbCapacityM)
-            DATA_READ_DB(R, "cboCMH", BASICINFO.cboCMH) : DATA_READ_DB(R, "cbommAq", BASICINFO.cbommAq)
-            DATA_READ_DB(R, "tbPressDish", BASICINFO.tbPressDish) : DATA_READ_DB(R, "PressureDish", BASICINFO.PressureDish)
-            DATA_READ_DB(R, "PressureSuct", BASICINFO.PressureSuct)
-        End If
-        R.Close()
-        cboCMH.Text = BASICINFO.cboCMH : cbommAq.Text = BASICINFO.cbommAq
-        tbCapacityH.Text = BASICINFO.tbCapacityH : tbCapacityM.Text = BASICINFO.tbCapacityM
-        tbPressDish.Text = BASICINFO.tbPressDish
-        TempData.풍량지정 = BASICINFO.Capacity
-        cboFan.SelectedItem = BASICINFO.FanType
-        cboFanDetail.SelectedItem = BASICINFO.FanTypeDetail
-        CurFanInfo.ImageName = BASICINFO.FanTypeImage
-        For Each RB As RadioButton In RADIO
-            If RB.Text = BASICINFO.FanTypeImage Then RB.Checked = True
-        Next
-        DATA_LOAD = False
-        LoadModelInfo()
-        LoadResultInfo()
-        LoadShaftInfo()
-        LoadISOInfo()
-        LoadSoundInfo()
-        Loading_STS = False
+        Try
+            Dim R As OleDbDataReader = New OleDbCommand("SELECT * FROM _PrjInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
+            If R.Read Then
+                PROJECTINFO.PrjNo = prjNo
+                DATA_READ_DB(R, "Customer", PROJECTINFO.Customer) : DATA_READ_DB(R, "PrjName", PROJECTINFO.PrjName)
+                DATA_READ_DB(R, "EquipNo", PROJECTINFO.EquipNo) : DATA_READ_DB(R, "Location", PROJECTINFO.Location)
+                DATA_READ_DB(R, "FAN_TYPE", PROJECTINFO.FAN_TYPE)
+                If IsDate(R("Date")) Then dateRegist.Value = CDate(R("Date"))
+            End If
+            R.Close()
+            tbCustomer.Text = PROJECTINFO.Customer : tbPrjName.Text = PROJECTINFO.PrjName
+            tbEquipNo.Text = PROJECTINFO.EquipNo : tbLocal.Text = PROJECTINFO.Location
+            R = New OleDbCommand("SELECT * FROM _BasicInfo WHERE PrjNo = " & prjNo & WHERE_ADD_USER_ID(), PROJECT_CNN()).ExecuteReader
+            If R.Read Then
+                DATA_READ_DB(R, "FanType", BASICINFO.FanType) : DATA_READ_DB(R, "FanTypeDetail", BASICINFO.FanTypeDetail)
+                DATA_READ_DB(R, "FanTypeImage", BASICINFO.FanTypeImage) : DATA_READ_DB(R, "Capacity", BASICINFO.Capacity)
+                DATA_READ_DB(R, "tbCapacityH", BASICINFO.tbCapacityH) : DATA_READ_DB(R, "tbCapacityM", BASICINFO.tbCapacityM)
+                DATA_READ_DB(R, "cboCMH", BASICINFO.cboCMH) : DATA_READ_DB(R, "cbommAq", BASICINFO.cbommAq)
+                DATA_READ_DB(R, "tbPressDish", BASICINFO.tbPressDish) : DATA_READ_DB(R, "PressureDish", BASICINFO.PressureDish)
+                DATA_READ_DB(R, "PressureSuct", BASICINFO.PressureSuct)
+            End If
+            R.Close()
+            cboCMH.Text = BASICINFO.cboCMH : cbommAq.Text = BASICINFO.cbommAq
+            tbCapacityH.Text = BASICINFO.tbCapacityH : tbCapacityM.Text = BASICINFO.tbCapacityM
+            tbPressDish.Text = BASICINFO.tbPressDish
+            TempData.풍량지정 = BASICINFO.Capacity
+            ' The arrangement is known before the fan is picked: picking it runs the arrangement's handler, which reads it.
+            CurFanInfo.ImageName = BASICINFO.FanTypeImage
+            cboFan.SelectedItem = BASICINFO.FanType
+            cboFanDetail.SelectedItem = BASICINFO.FanTypeDetail
+            For Each RB As RadioButton In RADIO
+                If RB.Text = BASICINFO.FanTypeImage Then RB.Checked = True
+            Next
+            DATA_LOAD = False
+            LoadModelInfo()
+            LoadResultInfo()
+            LoadShaftInfo()
+            LoadISOInfo()
+            LoadSoundInfo()
+        Finally
+            Loading_STS = 이전_Loading_STS : DATA_LOAD = 이전_DATA_LOAD
+        End Try
     End Sub
 
     ''' <summary>Prints the open project's data sheet.</summary>

@@ -244,6 +244,81 @@ ERR_ROW:
         DataGridViewList_DISP()
     End Sub
 
+    ''' <summary>The quotations whose lines were searched automatically ([견적서관리_자동검색_T]), of the customer typed.</summary>
+    Private Sub bt검색_Click(sender As Object, e As EventArgs) Handles bt검색.Click
+        Dim 어댑터 As New OleDb.OleDbDataAdapter("SELECT DISTINCT A.[견적서번호], A.[Revision], B.[거래처], B.[현장명], B.[견적일] FROM [견적서관리_자동검색_T] AS A, [견적서관리] AS B" &
+            " WHERE A.[견적서번호] = B.[견적서번호] AND A.[Revision] = B.[Revision] AND B.[거래처] LIKE ? ORDER BY A.[견적서번호] DESC, A.[Revision] DESC", CNN())
+        어댑터.SelectCommand.Parameters.AddWithValue("@거래처", "%" & TB_업체명검색.Text & "%")
+        MASTER_TABLE = New DataTable
+        MASTER_TABLE.Locale = System.Globalization.CultureInfo.InvariantCulture
+        어댑터.Fill(MASTER_TABLE)
+        DataGridView.DataSource = MASTER_TABLE
+    End Sub
+
+    ''' <summary>The quotation picked in the list: its number, revision, customer and site, and its lines.</summary>
+    Private Sub DataGridView_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView.SelectionChanged
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
+        TB견적서번호.Text = GRID_DATA_STR(DataGridView, "견적서번호")
+        TBRevision.Text = GRID_DATA_STR(DataGridView, "Revision")
+        TB_업체명.Text = GRID_DATA_STR(DataGridView, "거래처")
+        TB_현장명.Text = GRID_DATA_STR(DataGridView, "현장명")
+        TB견적일 = GRID_DATA_STR(DataGridView, "견적일")
+        DataGridViewList_DISP()
+    End Sub
+
+    ''' <summary>Opens the quotation management on the picked quotation, as the technical request opens its quotation.</summary>
+    Private Sub BT_견적서열기_Click(sender As Object, e As EventArgs) Handles BT_견적서열기.Click
+        If TB견적서번호.Text = "" Then Exit Sub
+        Dim F As New frm_SA_견적서관리
+        F.CONNECT = 1
+        F.CONNECT_번호검색 = TB견적서번호.Text
+        F.Show()
+    End Sub
+
+    ''' <summary>Asks for the drawings of every line of the picked quotation (자동생성요청), then shows the lines with their drawing numbers.</summary>
+    Private Sub BT_자동생성요청_Click(sender As Object, e As EventArgs) Handles BT_자동생성요청.Click
+        If TB견적서번호.Text = "" Then MsgBox("견적서를 선택하세요.") : Exit Sub
+        If Not 자동생성요청(TB견적서번호.Text, TBRevision.Text) Then MsgBox("자동검색이 저장된 견적서가 아닙니다.") : Exit Sub
+        TB_자동생성.SelectedIndex = 1
+        DataGridViewList_DISP()
+        MsgBox("도면 자동생성을 요청하였습니다.")
+    End Sub
+
+    ''' <summary>
+    ''' Asks the main window's automatic run for the drawings of a quotation's searched lines and leaves what the run reads:
+    ''' the lines flagged, a line without a drawing number given the next one (entered in [제작도면] as 등록 does), and the
+    ''' quotation's request in [_AUTO_APPROVAL_DWG_T] at 자동생성요청 (1) with its drawings (DWG). False when no line was searched.
+    ''' </summary>
+    Friend Shared Function 자동생성요청(ByVal 견적서번호 As String, ByVal Revision As String) As Boolean
+        Dim CMD As New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1 WHERE [견적서번호] = ? AND [Revision] = ?", CNN())
+        CMD.Parameters.AddWithValue("@견적서번호", 견적서번호)
+        CMD.Parameters.AddWithValue("@Revision", Revision)
+        If CMD.ExecuteNonQuery() = 0 Then Return False
+        CMD = New OleDbCommand("SELECT [LINE_NO] FROM [견적서관리_자동검색_T] WHERE [견적서번호] = ? AND [Revision] = ? AND ([도면번호] IS NULL OR [도면번호] = '')", CNN())
+        CMD.Parameters.AddWithValue("@견적서번호", 견적서번호)
+        CMD.Parameters.AddWithValue("@Revision", Revision)
+        For Each 라인번호 As String In 첫열(CMD)
+            Dim 도면번호 As String = GET_도면번호("")
+            CMD = New OleDbCommand("INSERT INTO [제작도면] ( [도면번호],[작성자] ) VALUES ( ?, '견적서자동생성' )", PROJECT_CNN())
+            CMD.Parameters.AddWithValue("@도면번호", 도면번호)
+            CMD.ExecuteNonQuery()
+            CMD = New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [도면번호] = ? WHERE [견적서번호] = ? AND [Revision] = ? AND [LINE_NO] = ?", CNN())
+            CMD.Parameters.AddWithValue("@도면번호", 도면번호)
+            CMD.Parameters.AddWithValue("@견적서번호", 견적서번호)
+            CMD.Parameters.AddWithValue("@Revision", Revision)
+            CMD.Parameters.AddWithValue("@LINE_NO", Val(라인번호))
+            CMD.ExecuteNonQuery()
+        Next
+        For Each SQL As String In {"UPDATE [_AUTO_APPROVAL_DWG_T] SET [자동생성] = 1, [DWG] = 1 WHERE [견적서번호] = ? AND [Revision] = ?",
+                                   "INSERT INTO [_AUTO_APPROVAL_DWG_T] ([견적서번호], [Revision], [자동생성], [DWG]) VALUES (?, ?, 1, 1)"}
+            CMD = New OleDbCommand(SQL, CNN())
+            CMD.Parameters.AddWithValue("@견적서번호", 견적서번호)
+            CMD.Parameters.AddWithValue("@Revision", Revision)
+            If CMD.ExecuteNonQuery() > 0 Then Exit For
+        Next
+        Return True
+    End Function
+
     ''' <summary>
     ''' Lists the lines of the quotation in TB견적서번호 and TBRevision from [견적서관리_자동검색_T], in
     ''' line order, each with its standard drawing check.

@@ -301,8 +301,8 @@ ERROR_PROCESS:
     End Sub
 
     ''' <summary>
-    ''' Fills the lists and the register; opened from a quotation (CONNECT 2) it starts a new
-    ''' request with that quotation's number, customer, contact, author and site.
+    ''' Fills the lists and the register; opened from a quotation (CONNECT 2) or an order (CONNECT 1) it starts a new
+    ''' request with that quotation's or order's number, customer, contact, author and site.
     ''' </summary>
     Private Sub frm_DE_기술의뢰서관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LOAD_사내담당자(CB작성자, True, _담당자구분.영업담당)
@@ -312,8 +312,8 @@ ERROR_PROCESS:
         TB작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
         TB요청일자.Text = TB작성일자.Text
         My_UPLOAD_FILE = New MyUPLOAD_FILE_OCX(UploadPannel, "기술의뢰서", TB접수번호, Nothing, "")
-        If CONNECT = 2 Then
-            TB견적서번호.Text = CONNECT_번호검색
+        If CONNECT = 1 Or CONNECT = 2 Then
+            If CONNECT = 2 Then TB견적서번호.Text = CONNECT_번호검색 Else TB_주문서번호.Text = CONNECT_주문서번호검색
             Cb발주처.Text = CONNECT_거래처
             Cb원청사.Text = CONNECT_거래처
             CB고객명.Text = CONNECT_고객담당자
@@ -353,16 +353,20 @@ ERROR_PROCESS:
     End Sub
 
     ''' <summary>
-    ''' Asks for automatic drawing generation of the quotation's lines ([자동생성] = 1 in
-    ''' [견적서관리_자동검색_T]); a number "no-rev" names the revision.
+    ''' Asks the automatic run for the drawings of the quotation's searched lines (frm_DE_도면자동생성.자동생성요청); a number
+    ''' "no-rev" names the revision. A request of an order alone asks for the order's drawings as 도면자동생성(주문서) registered them.
     ''' </summary>
     Private Sub BT_자동생성요청_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_자동생성요청.Click
+        If TB견적서번호.Text = "" And TB_주문서번호.Text <> "" Then
+            Dim 주문 As New OleDbCommand("UPDATE [_AUTO_주문서_DWG_MASTER_T] SET [자동생성] = 1 WHERE [주문서번호] = ?", CNN())
+            주문.Parameters.AddWithValue("@주문서번호", TB_주문서번호.Text)
+            If 주문.ExecuteNonQuery() = 0 Then MsgBox("도면자동생성(주문서)에 등록된 주문서가 아닙니다.") : Exit Sub
+            자동생성여부.Text = "자동생성요청"
+            MsgBox("도면 자동생성을 요청하였습니다.") : Exit Sub
+        End If
         If TB견적서번호.Text = "" Then MsgBox("견적서번호를 등록하세요.") : Exit Sub
         Dim 번호() As String = TB견적서번호.Text.Split("-")
-        Dim CMD As New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1 WHERE [견적서번호] = ? AND [Revision] = ?", CNN())
-        CMD.Parameters.AddWithValue("@견적서번호", 번호(0))
-        CMD.Parameters.AddWithValue("@Revision", IIf(번호.Length > 1, 번호(번호.Length - 1), ""))
-        If CMD.ExecuteNonQuery() = 0 Then
+        If Not frm_DE_도면자동생성.자동생성요청(번호(0), IIf(번호.Length > 1, 번호(번호.Length - 1), "")) Then
             MsgBox("자동검색이 저장된 견적서가 아닙니다.")
         Else
             자동생성여부.Text = "자동생성요청"

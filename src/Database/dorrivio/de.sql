@@ -6,8 +6,8 @@ CREATE TABLE IF NOT EXISTS [견적서관리_자동검색_T] ([견적서번호] T
 -- Automatic drawing requests as the main window reads them
 CREATE TABLE IF NOT EXISTS [_AUTO_APPROVAL_DWG_T] ([IDX] INTEGER DEFAULT 0, [견적서번호] TEXT, [Revision] TEXT, [자동생성] INTEGER DEFAULT 0, [SHEET] INTEGER DEFAULT 0, [DWG] INTEGER DEFAULT 0, [도면수량] INTEGER DEFAULT 0, [도면자동등록] INTEGER DEFAULT 0, [작성자] TEXT, [작성일] TEXT);
 -- Automatic drawings of orders (frm_DE_도면자동생성_주문서)
-CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_MASTER_T] ([주문서번호] TEXT, [설계담당자] TEXT, [작성일] TEXT, [PAINT1] TEXT, [PAINT2] TEXT, [도면수량] INTEGER DEFAULT 0, [자동생성] INTEGER DEFAULT 0, [시트생성] INTEGER DEFAULT 0, [FAN_NO] INTEGER DEFAULT 0, [발주처] TEXT, [현장명] TEXT, [작성자] TEXT);
-CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([주문서번호] TEXT, [LINE_NO] INTEGER DEFAULT 0, [NO] TEXT, [품명] TEXT, [장비번호] TEXT, [도면번호] TEXT, [표준도면] TEXT, [적용도면] TEXT, [결과] TEXT, [방진코드] TEXT, [출구방향] TEXT, [모터방향] TEXT, [자동생성] INTEGER DEFAULT 0, [비고] TEXT, [FanName] TEXT, [FanDName] TEXT, [FanAsmName] TEXT, [FAN_NO] INTEGER DEFAULT 0, [작성자] TEXT);
+CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_MASTER_T] ([주문서번호] TEXT, [설계담당자] TEXT, [작성일] TEXT, [PAINT1] TEXT, [PAINT2] TEXT, [도면수량] INTEGER DEFAULT 0, [자동생성] INTEGER DEFAULT 0, [시트생성] INTEGER DEFAULT 0, [FAN_NO] INTEGER DEFAULT 0);
+CREATE TABLE IF NOT EXISTS [_AUTO_주문서_DWG_LIST_T] ([주문서번호] TEXT, [NO] TEXT, [도면번호] TEXT, [장비번호] TEXT, [방진코드] TEXT, [출구방향] TEXT, [모터방향] TEXT, [표준도면] TEXT, [적용도면] TEXT, [자동생성] INTEGER DEFAULT 0, [비고] TEXT, [FanName] TEXT, [FanDName] TEXT, [FanAsmName] TEXT, [FAN_NO] INTEGER DEFAULT 0, [결과] TEXT);
 -- NS design curves: specific speed range, pressure coefficient, efficiency, safety factor (frm_DE_NS_DESIGN)
 CREATE TABLE IF NOT EXISTS [NS_CURVE_T] ([NS_CURVE_TYPE] TEXT, [NS_MIN] REAL, [NS_MAX] REAL, [PSI] REAL, [EFF] REAL, [안전율] REAL);
 -- Standard drawings (frm_DE_표준도면등록, 표준도면관리)
