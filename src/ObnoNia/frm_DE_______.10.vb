@@ -39,7 +39,7 @@ Partial Public Class frm_DE_표준도면등록
                     STD_DWG_NAME_ZIP_UP = UPLOAD_FTP & STD_DWG_NAME.Replace(".DWG", ".ZIP")
                     FILE_DATE = SRC_FILE.LastWriteTime.ToString("yyyyMMddhhmmss")
                     If Not _FAN_DWG_LIST_T_DB_SAVE() Then Continue For
-                    ftpsvr.Upload(STD_DWG_NAME_FULL, STD_DWG_NAME_ZIP_UP)
+                    ftpsvr.Upload(ZIP_STD_DWG(), STD_DWG_NAME_ZIP_UP)
                     ' The library path is <library>\<chars 0-2>\<chars 5-7>\<name>, the fan type
                     ' and size folders. The name is at least 8 characters here because shorter
                     ' names make the save return False.
@@ -149,6 +149,31 @@ ERROR_EXIT:
         End If
         Return True
     End Function
+
+    ''' <summary>
+    ''' Packs the drawing STD_DWG_NAME_FULL, as STD_DWG_NAME, into the ZIP STD_DWG_NAME_ZIP in the
+    ''' temporary folder, the file the server keeps; returns its path.
+    ''' </summary>
+    Function ZIP_STD_DWG() As String
+        ZIP_STD_DWG = Path.Combine(Path.GetTempPath(), STD_DWG_NAME_ZIP)
+        Using ZIP As ICSharpCode.SharpZipLib.Zip.ZipFile = ICSharpCode.SharpZipLib.Zip.ZipFile.Create(ZIP_STD_DWG)
+            ZIP.BeginUpdate()
+            ZIP.Add(STD_DWG_NAME_FULL, STD_DWG_NAME)
+            ZIP.CommitUpdate()
+        End Using
+    End Function
+
+    ''' <summary>Unpacks the downloaded ZIP FOLDER\ZIP_NAME of a standard drawing into FOLDER and removes the ZIP.</summary>
+    Sub UNZIP_STD_DWG(ByVal FOLDER As String, ByVal ZIP_NAME As String)
+        Using ZIP As New ICSharpCode.SharpZipLib.Zip.ZipFile(FOLDER & "\" & ZIP_NAME)
+            For Each ENTRY As ICSharpCode.SharpZipLib.Zip.ZipEntry In ZIP
+                Using SOURCE As Stream = ZIP.GetInputStream(ENTRY), TARGET As FileStream = File.Create(FOLDER & "\" & ENTRY.Name)
+                    SOURCE.CopyTo(TARGET)
+                End Using
+            Next
+        End Using
+        File.Delete(FOLDER & "\" & ZIP_NAME)
+    End Sub
 
     Private Sub ADD_STD_DWG_INSERT_PARAMS(ByVal CMD As OleDbCommand)
         CMD.Parameters.AddWithValue("@STD_DWG_NAME", STD_DWG_NAME)

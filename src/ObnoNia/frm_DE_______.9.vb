@@ -305,7 +305,7 @@ L0:
                 ' Replace is case-sensitive, so only a name ending in upper-case ".DWG" gets the
                 ' ".ZIP" remote name.
                 STD_DWG_NAME_ZIP_UP = UPLOAD_FTP + STD_DWG_NAME.Replace(".DWG", ".ZIP")
-                clsFtp.Download(STD_DWG_NAME_ZIP_UP, STD_DWG_NAME_FULL, True)
+                If clsFtp.Download(STD_DWG_NAME_ZIP_UP, DWGFILECOM + "\" + STD_DWG_NAME_ZIP, True) Then UNZIP_STD_DWG(DWGFILECOM, STD_DWG_NAME_ZIP)
             Next CTN
         Else
             For CTN = 0 To Me.GRID_DATA_T.RowCount - 1
@@ -313,7 +313,7 @@ L0:
                 Grid_Data(STD_DWG_NAME_ZIP, GRID_DATA_T, "STD_DWG_NAME_ZIP", CTN)
                 STD_DWG_NAME_FULL = DWGFILECOM + "\" + STD_DWG_NAME
                 STD_DWG_NAME_ZIP_UP = UPLOAD_FTP + STD_DWG_NAME.Replace(".DWG", ".ZIP")
-                clsFtp.Download(STD_DWG_NAME_ZIP_UP, STD_DWG_NAME_FULL, True)
+                If clsFtp.Download(STD_DWG_NAME_ZIP_UP, DWGFILECOM + "\" + STD_DWG_NAME_ZIP, True) Then UNZIP_STD_DWG(DWGFILECOM, STD_DWG_NAME_ZIP)
             Next CTN
         End If
         Cursor.Current = Cursors.Default
@@ -369,7 +369,7 @@ L0:
             ' The FTP upload and library copy happen only after the database row is saved.
             If _FAN_DWG_LIST_T_DB_SAVE() = True Then
                 '//FTP 업로드
-                clsFtp.Upload(STD_DWG_NAME_FULL, STD_DWG_NAME_ZIP_UP)
+                clsFtp.Upload(ZIP_STD_DWG(), STD_DWG_NAME_ZIP_UP)
                 ' The library path uses the first three characters and the three characters from
                 ' index 5 as folders. For example, "ABC-X123.DWG" goes to ABC\123\. A name shorter
                 ' than eight characters raises an error here, which jumps to L0 and ends the loop.
@@ -442,7 +442,9 @@ L0:
         Dim SUB_DIR() As System.IO.DirectoryInfo
         Dim FILE_SIZE As Double
 
-        For Each FI In FLD.GetFiles(FileExt)
+        For Each FI In FLD.GetFiles()
+            ' FileExt in either case, as Windows matches it ("X.DWG" for "*.dwg").
+            If Not UCase(FI.Name) Like UCase(FileExt) Then Continue For
             STR_FILE = FI.FullName
             Application.DoEvents()
             ADD_UPLOAD_FILE_LIST(STR_FILE)

@@ -288,7 +288,8 @@ Public Class frm_DE_도면내용복사
                 '제작번호 증가 후 주문번호 증가 sql 실행
                 Call S_SQL_EXE(MAKE_NEW_NUM_SQL("2", "1", "P"))
                 Call MAKE_COPY_SQL(SQL, V)
-                Call S_SQL_EXE("INSERT INTO 제작도면 SET " & SQL)
+                ' The copy is a new drawing: the register's next number, revision 0.
+                Call S_SQL_EXE("INSERT INTO 제작도면 SET 도면번호 = '" & Module_COMMON.GET_도면번호("") & "', REVISION = 0, " & SQL)
                 Call MAKE_COPY_SQL(SQL, V)
             End If
         Next

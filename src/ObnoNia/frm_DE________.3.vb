@@ -95,7 +95,9 @@ SUB_ERR:
                 ' lying directly in the type folder are skipped.
                 For j = 0 To TypeFlds.GetUpperBound(0)
                     SubFld = TypeFlds(j).Name
-                    For Each File In TypeFlds(j).GetFiles(FileExt)
+                    For Each File In TypeFlds(j).GetFiles()
+                        ' FileExt in either case, as Windows matches it: the register files its drawings as "X.DWG".
+                        If Not UCase(File.Name) Like UCase(FileExt) Then Continue For
                         FPath = UCase(fan_type_fld & "\" & SubFld & "\" & File.Name)
                         LabelFile.Text = "2. 압축중인 화일명 : " & FPath
                         Application.DoEvents()
