@@ -79,7 +79,8 @@ Public Class DesignTests
     <Fact> Public Sub StandardDrawingsGoUpAsOneZipAndComeBackUnpacked()
         ' STD_DWG\<fan type>\<size>\*.dwg, the tree the automatic drawings read.
         Directory.CreateDirectory(App_Path & "\STD_DWG\AFD\030")
-        File.WriteAllText(App_Path & "\STD_DWG\AFD\030\afds030s.dwg", "AutoCAD stand-in drawing")
+        ' Named in upper case, as the standard drawing register files them.
+        File.WriteAllText(App_Path & "\STD_DWG\AFD\030\AFDS030S.DWG", "AutoCAD stand-in drawing")
         Dim Served As String = Nothing
         Using StartFtpServer("upload_user", "<FTP_PASSWORD>", Served)
             Dim Upload = Shown(New frm_DE_표준도면업로드)
@@ -113,14 +114,15 @@ Public Class DesignTests
         ' frame F100, outlet 03, motor side L, isolator 1.
         _GS_DATA_Define.Application_Dir = Folder & "\picked"
         Directory.CreateDirectory(Application_Dir & "\SRC")
-        File.WriteAllText(Application_Dir & "\SRC\srcds020sf10003l1.dwg", "AutoCAD stand-in drawing")
+        File.WriteAllText(Application_Dir & "\SRC\srcds020sf10003l1.DWG", "AutoCAD stand-in drawing")
         Dim Served As String = Nothing
         Using StartFtpServer("drawing_user", "<FTP_PASSWORD>", Served)
             Dim ChildWin = Shown(New frm_DE_표준도면등록)
             ChildWin.App_Path_STD_DWG = Folder & "\library"
             ChildWin.FAN_TYPE_SEARCH.Text = "SRC"
             ChildWin.BT_STD_DWG_UPLOAD_FOLDER.PerformClick()
-            Assert.True(File.Exists(Path.Combine(Served, "DORRIVIO", "STD_DWG", "SRCDS020SF10003L1.ZIP")))
+            ' A real ZIP of the drawing (its local file header).
+            Assert.Equal("PK", File.ReadAllText(Path.Combine(Served, "DORRIVIO", "STD_DWG", "SRCDS020SF10003L1.ZIP")).Substring(0, 2))
             Assert.True(File.Exists(Folder & "\library\SRC\020\SRCDS020SF10003L1.DWG"))
             Dim T = Rows(CNN_IDC(), "SELECT [송풍기], [크기], [출구방향], [방진재종류] FROM [FAN_STD_DWG_T] WHERE [STD_DWG_NAME] = 'SRCDS020SF10003L1.DWG'")
             Assert.Equal(New Object() {"SRC", "020", "03", "1"}, T.Rows(0).ItemArray)
@@ -141,7 +143,8 @@ Public Class DesignTests
         Execute(PROJECT_CNN(), 도면, 년월 & "0002", "가나상사", "TURBO", "#5")
         Execute(PROJECT_CNN(), "INSERT INTO [번호관리] ([구분], [접두], [번호]) VALUES ('2', 'P', 5)")
         ' Opened from the drawing register's button.
-        Shown(New frm_DE_도면관리).BT_DWG_COPY.PerformClick()
+        Dim Register = Shown(New frm_DE_도면관리)
+        Register.BT_DWG_COPY.PerformClick()
         Dim ChildWin = Application.OpenForms.OfType(Of frm_DE_도면내용복사)().Single()
         Opened.Add(ChildWin)
         ChildWin.TB거래처_검색.Text = "가나"
@@ -152,9 +155,12 @@ Public Class DesignTests
 
         ChildWin.BT_COPY_DWG.PerformClick()
         Assert.Equal(3, ChildWin.DataGridViewOrg.RowCount)
-        Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] IS NULL")
+        ' A new drawing: the register's next number, revision 0, listed by the register.
+        Dim T = Rows(PROJECT_CNN(), "SELECT [거래처], [모델], [규격], [풍량], [방진] FROM [제작도면] WHERE [도면번호] = ? AND [REVISION] = 0", 년월 & "0003")
         Assert.Equal(New Object() {"가나상사", "SIROCCO", "#3", "300", 1L}, T.Rows(0).ItemArray)
         Assert.Equal(6.0, Rows(PROJECT_CNN(), "SELECT [번호] FROM [번호관리]").Rows(0)(0))
+        Register.bt검색.PerformClick()
+        Assert.Equal(3, Register.DataGridView.RowCount)
     End Sub
 
     <Fact> Public Sub TechnicalRequestAttachmentsAreAddedSavedAndDeleted()
