@@ -60,6 +60,9 @@ Public Class MainTests
         ' The lowest whole rpm at which the seeded curve (a natural spline through its points), scaled by the fan laws,
         ' still gives 50 mmAq at 150 CMM: P(150 x 3600 / N) x (N / 3600)² >= 50 holds down to 3541.
         Assert.Equal(3541, RESULTINFO.회전수)
+        ' The speed and the critical speed (1.25 x 3541 = 4426.25) in their boxes; the data sheet prints the speed (회전수수정).
+        Assert.Equal({"3541", "4426"}, {Main.tbRPM.Text, Main.tbRPMLimit.Text})
+        Assert.Equal(3541, RESULTINFO.회전수수정)
     End Sub
 
     <Fact> Public Sub CurveOfThePickedModelIsDrawn()
@@ -111,13 +114,16 @@ Public Class MainTests
         Assert.Equal(12.44, Sheet.필요축경, 2)
     End Sub
 
-    <Fact> Public Sub DustSheetOpensForThePickedModelAndIsolator()
+    <Fact> Public Sub DustSheetWorksOutTheWindowsWeightsAndTheProjectKeepsIt()
         PickModel()
+        Main.tbFanWeight.Text = "180" : Main.tbDrvWeight.Text = "60"
         Main.cmdDust.PerformClick()
         Dim Sheet As frm_MA_방진계산서 = Application.OpenForms.OfType(Of frm_MA_방진계산서).Single
-        ' The fan's 3541 rpm is 59.02 Hz; the maker is the fan option's isolator maker.
-        Assert.Equal("59.02", Sheet.lbl_f.Text)
-        Assert.Equal("명신산업", Sheet.cbo_Maker.Text)
+        Assert.Equal("240.0", Sheet.lbl_BOWT.Text)
+        Sheet.txtBaseWeight.Text = "120" : Sheet.txtQty.Text = "6"
+        Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.BT_SAVE.PerformClick()
+        Assert.Equal("6 120", Rows(PROJECT_CNN(), "SELECT Count || ' ' || Base FROM _IsoInfo").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub MotorPositionAndPowerGoIntoTheResult()
@@ -143,8 +149,13 @@ Public Class MainTests
         Main.dateRegist.Value = New Date(2026, 3, 2)
         PickModel()
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
+        Main.cbFAN_TYPE2.Checked = True
+        Main.cboMotorkw.SelectedItem = Main.cboMotorkw.Items.Cast(Of Object).Last
         Main.BT_SAVE.PerformClick()
         Assert.Equal(1, ProjectCount())
+        ' The tree: customer, site, 장비용도 (FAN_TYPE 2), equipment.
+        Assert.Equal("Return", Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Text)
+        Main.cboMotorkw.SelectedIndex = 0
         Dim Projects As New frm_MainProject
         Projects.Show()
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
@@ -158,6 +169,7 @@ Public Class MainTests
         Assert.Equal("ACME", PROJECTINFO.Customer)
         Assert.Equal("SR-500", Main.lvModel.Items(0).SubItems(1).Text)
         Assert.Equal(New Date(2026, 3, 2), Main.dateRegist.Value.Date)
+        Assert.Equal("7.5", Main.cboMotorkw.Text)
         ' Deleted from the project tree, on the project panel that this version keeps hidden.
         Main.HiddenPanel.Visible = True
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
@@ -244,18 +256,27 @@ Public Class MainTests
         Assert.Equal(1L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호).Rows(0)(0))
     End Sub
 
-    <Fact> Public Sub BatchPrintSendsTheDataSheetOfEachEquipmentOfTheSite()
+    <Fact> Public Sub BatchPrintSendsTheDataSheetCurveAndIsolatorSheetOfEachEquipmentOfTheSite()
         SaveEquipment("SF-1", "SF-2")
-        ' Each document is taken at the printer's door, noted with the equipment and model that the window holds, and
-        ' cancelled.
+        ' Each document is taken at the printer's door, noted (the data sheet with the equipment and model that the window
+        ' holds, the curve and isolator sheet opened for it by their form) and cancelled.
         Dim Printed As New List(Of String)
         AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
                                                         Printed.Add(PROJECTINFO.EquipNo & " " & RESULTINFO.ModelName)
                                                         E.Cancel = True
+                                                        Dim Sheets As New Dictionary(Of String, Drawing.Printing.PrintDocument) From {
+                                                            {"curve", Application.OpenForms.OfType(Of frm_Graph_GS).Single.PrintDocument1},
+                                                            {"isolator", Application.OpenForms.OfType(Of frm_MA_방진계산서).Single.PrintDocument1}}
+                                                        For Each D In Sheets
+                                                            AddHandler D.Value.BeginPrint, Sub(S2, E2)
+                                                                                               Printed.Add(D.Key)
+                                                                                               E2.Cancel = True
+                                                                                           End Sub
+                                                        Next
                                                     End Sub
         Main.TreeView.SelectedNode = Main.TreeView.Nodes(0).Nodes(0)
         Main.BT_일괄출력.PerformClick()
-        Assert.Equal({"SF-1 SR-500", "SF-2 SR-500"}, Printed)
+        Assert.Equal({"SF-1 SR-500", "curve", "isolator", "SF-2 SR-500", "curve", "isolator"}, Printed)
     End Sub
 
     <Fact> Public Sub ProjectIsFoundAndOpenedInTheProjectWindow()

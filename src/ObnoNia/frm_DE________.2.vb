@@ -280,6 +280,53 @@ ERROR_PROCESS:
         If Err.Number <> 0 Then MsgBox("첨부화일 등록 오류")
     End Sub
 
+    ''' <summary>
+    ''' Registers the form's request as a new one, under a new number and revision 00, after the
+    ''' checks BT_REVISION makes.
+    ''' </summary>
+    Private Sub BT신규등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT신규등록.Click
+        If CB작성자.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            CB작성자.Focus()
+            Exit Sub
+        ElseIf Cb원청사.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            Cb원청사.Focus()
+            Exit Sub
+        ElseIf TB요청일자.Text = "" Then
+            MsgBox("요청일자를 등록하세요.")
+            TB요청일자.Focus()
+            Exit Sub
+        End If
+        TB_REVISION.Text = "00"
+        _추가등록()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the requests whose customer, quotation number, site, contact, author and person in
+    ''' charge hold what the search boxes hold, joined by AND or OR, newest first.
+    ''' </summary>
+    Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click
+        Dim AND_OR As String = IIf(cbAND검색.Checked, " and ", " or ")
+        Dim WHERE_CDN As String = ""
+        Dim CMD As New OleDbCommand("", PROJECT_CNN())
+        Dim 조건() As Object = {Cb거래처_검색.Text, "[발주처]", TB견적서번호검색.Text, "[견적서번호]", TB현장명검색.Text, "[현장명]",
+            Cb고객명검색.Text, "[고객명]", Cb작성자검색.Text, "[작성자]", Cb담당자검색.Text, "[담당자]"}
+        For i As Integer = 0 To 조건.GetUpperBound(0) Step 2
+            If 조건(i) = "" Then Continue For
+            If WHERE_CDN <> "" Then WHERE_CDN = WHERE_CDN & AND_OR
+            WHERE_CDN = WHERE_CDN & 조건(i + 1) & " like ? "
+            CMD.Parameters.AddWithValue("?", "%" & 조건(i) & "%")
+        Next
+        If WHERE_CDN <> "" Then WHERE_CDN = " WHERE " & WHERE_CDN
+        CMD.CommandText = SELECT_STR & WHERE_CDN & " ORDER BY 접수번호 DESC, REVISION DESC"
+        정보목록_table = New DataTable
+        정보목록_table.Locale = System.Globalization.CultureInfo.InvariantCulture
+        Dim ADP As New OleDbDataAdapter(CMD)
+        ADP.Fill(정보목록_table)
+        DataGridView.DataSource = 정보목록_table
+    End Sub
+
     Private Sub LB_첨부화일_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LB_첨부화일.MouseDoubleClick
         If Me.LB_첨부화일.Items.Count <= 0 Then Exit Sub
         첨부화일_PATH = App_Path & "\DOC\기술의뢰서\" & TB접수번호.Text.Substring(0, 4) & "\" & TB접수번호.Text & "_" & Me.TB_REVISION.Text & "\"
@@ -301,19 +348,22 @@ ERROR_PROCESS:
     End Sub
 
     ''' <summary>
-    ''' Fills the lists and the register; opened from a quotation (CONNECT 2) it starts a new
-    ''' request with that quotation's number, customer, contact, author and site.
+    ''' Fills the lists and the register; opened from a quotation (CONNECT 2) or an order (CONNECT 1) it starts a new
+    ''' request with that quotation's or order's number, customer, contact, author and site.
     ''' </summary>
     Private Sub frm_DE_기술의뢰서관리_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LOAD_사내담당자(CB작성자, True, _담당자구분.영업담당)
         LOAD_사내담당자(TB담당자, True, _담당자구분.기술담당)
         LOAD_거래처(Cb발주처, True, False)
         LOAD_거래처(Cb원청사, True, False)
+        LOAD_거래처(Cb거래처_검색, True, False)
+        LOAD_사내담당자(Cb작성자검색, True, _담당자구분.영업담당)
+        LOAD_사내담당자(Cb담당자검색, True, _담당자구분.기술담당)
         TB작성일자.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
         TB요청일자.Text = TB작성일자.Text
         My_UPLOAD_FILE = New MyUPLOAD_FILE_OCX(UploadPannel, "기술의뢰서", TB접수번호, Nothing, "")
-        If CONNECT = 2 Then
-            TB견적서번호.Text = CONNECT_번호검색
+        If CONNECT = 1 Or CONNECT = 2 Then
+            If CONNECT = 2 Then TB견적서번호.Text = CONNECT_번호검색 Else TB_주문서번호.Text = CONNECT_주문서번호검색
             Cb발주처.Text = CONNECT_거래처
             Cb원청사.Text = CONNECT_거래처
             CB고객명.Text = CONNECT_고객담당자
@@ -353,16 +403,20 @@ ERROR_PROCESS:
     End Sub
 
     ''' <summary>
-    ''' Asks for automatic drawing generation of the quotation's lines ([자동생성] = 1 in
-    ''' [견적서관리_자동검색_T]); a number "no-rev" names the revision.
+    ''' Asks the automatic run for the drawings of the quotation's searched lines (frm_DE_도면자동생성.자동생성요청); a number
+    ''' "no-rev" names the revision, a bare number revision 0. A request of an order alone asks for the order's drawings as 도면자동생성(주문서) registered them.
     ''' </summary>
     Private Sub BT_자동생성요청_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_자동생성요청.Click
+        If TB견적서번호.Text = "" And TB_주문서번호.Text <> "" Then
+            Dim 주문 As New OleDbCommand("UPDATE [_AUTO_주문서_DWG_MASTER_T] SET [자동생성] = 1 WHERE [주문서번호] = ?", CNN())
+            주문.Parameters.AddWithValue("@주문서번호", TB_주문서번호.Text)
+            If 주문.ExecuteNonQuery() = 0 Then MsgBox("도면자동생성(주문서)에 등록된 주문서가 아닙니다.") : Exit Sub
+            자동생성여부.Text = "자동생성요청"
+            MsgBox("도면 자동생성을 요청하였습니다.") : Exit Sub
+        End If
         If TB견적서번호.Text = "" Then MsgBox("견적서번호를 등록하세요.") : Exit Sub
         Dim 번호() As String = TB견적서번호.Text.Split("-")
-        Dim CMD As New OleDbCommand("UPDATE [견적서관리_자동검색_T] SET [자동생성] = 1 WHERE [견적서번호] = ? AND [Revision] = ?", CNN())
-        CMD.Parameters.AddWithValue("@견적서번호", 번호(0))
-        CMD.Parameters.AddWithValue("@Revision", IIf(번호.Length > 1, 번호(번호.Length - 1), ""))
-        If CMD.ExecuteNonQuery() = 0 Then
+        If Not frm_DE_도면자동생성.자동생성요청(번호(0), IIf(번호.Length > 1, 번호(번호.Length - 1), "0")) Then
             MsgBox("자동검색이 저장된 견적서가 아닙니다.")
         Else
             자동생성여부.Text = "자동생성요청"
