@@ -153,6 +153,64 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub OrderLinesPutInThroughLineInsertShowAgainWhenTheOrderIsReopened()
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB발주처.Text = "줄상사"
+        ' The empty list's new row clicked, 줄삽입, and two lines typed in.
+        Dim G As DataGridView = F.DataGridViewList
+        G.CurrentCell = G(0, 0)
+        F.줄삽입ToolStripMenuItem.PerformClick()
+        G("NO", 0).Value = "1" : G("품명", 0).Value = "SRF-0450" : G("수량", 0).Value = 2.0
+        G("NO", 1).Value = "2" : G("품명", 1).Value = "AXF-0500" : G("수량", 1).Value = 1.0
+        Answering(Sub() Click(F, "BT신규등록"))
+        Dim NO As String = F.TB주문서번호.Text
+        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+
+        ' Found and opened again in the same session: both lines, and a change keeps them.
+        F.TB주문서번호검색.Text = NO
+        Click(F, "bt검색")
+        Assert.Equal({"SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
+        Answering(Sub() Click(F, "BT수정등록"))
+        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub OrderForACustomerWithoutErpCodeOpensTheErpCheckOnIt()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
+        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명]) VALUES ('10200', '(주)확인상사')")
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB발주처.Text = "확인상사"
+        Dim SEARCHED As String = ""
+        Answering(Sub() Click(F, "BT신규등록"), DIALOG:=Sub(D As Form)
+                                                            Dim CHECK = TryCast(D, frm_SA_ERP_거래처확인)
+                                                            If CHECK IsNot Nothing AndAlso CHECK.DataGridView.RowCount > 0 Then SEARCHED = CHECK.거래처입력.Text & " " & CHECK.DataGridView("CUST_CODE", 0).Value.ToString
+                                                            D.Close()
+                                                        End Sub)
+        Assert.Equal("확인상사 10200", SEARCHED)
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub DeliverySheetNamesEveryLineByItsProductGroup()
+        Exec("INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('납품표상사', '10300')")
+        Exec("INSERT INTO [_BOM_제품CODE_T] ([그룹번호], [SEQ_NO], [코드명칭], [CODE], [참고1]) VALUES (1, 1, '시로코팬', 'SRF', ''), (1, 2, '축류팬', 'AXF', ''), (4, 1, '#4.5', '450', '45')")
+        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [접수일], [요청납기], [주문취소]) VALUES ('2401005', '납품표상사', '20240105', '20240220', 0)")
+        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [주문취소]) VALUES ('2401005', '1', 'SRF-0450', 2, '120', '50', 0), ('2401005', '2', 'AXF-0500', 1, '300', '30', 0)")
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
+        Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
+        File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\거래명세표.xls", "")
+        Dim F As New frm_SA_주문서관리
+        Answering(AddressOf F.Show)
+        F.TB주문서번호검색.Text = "2401005"
+        Click(F, "bt검색")
+        F.CB_납품표선택.SelectedIndex = 0
+        Answering(Sub() Click(F, "BT_납품표"))
+        Dim SHEET1 As Object = Sheet(F, "거래명세서(공급받는자)")
+        Assert.Equal({"시로코팬", "#4.5 - 120 CMM * 50 mmAq", "축류팬"}, {SHEET1.Cells(9, 2).Value, SHEET1.Cells(9, 3).Value, SHEET1.Cells(10, 2).Value})
+        F.Close()
+    End Sub
+
     <Fact> Public Sub CustomerContactsConsultationAndWorkDiary()
         Dim F As New frm_SA_고객관리
         Answering(AddressOf F.Show)
@@ -206,6 +264,34 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    <Fact> Public Sub OrderWrittenFromTheCustomerFormKeepsTheChosenContact()
+        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('담당상사')")
+        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [퇴사]) VALUES ('담당상사', '정민수', '과장', 0), ('담당상사', '최지훈', '대리', 0)")
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        F.CB거래처_검색.Text = "담당상사"
+        F.거래처_검색_DISP()
+        F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 1)
+        Answering(AddressOf F.ToolStrip주문서작성.PerformClick)
+        Dim ORDER As frm_SA_주문서관리 = Application.OpenForms.OfType(Of frm_SA_주문서관리).Last
+        Assert.Equal({"담당상사", "최지훈"}, {ORDER.TB발주처.Text, ORDER.TB고객담당자.Text})
+        ORDER.Close()
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub DoubleClickedCalendarDayOpensTheCustomerOfItsFollowUp()
+        Dim DAY As New Date(Today.Year, Today.Month, 20)
+        Exec("INSERT INTO [상담일지] ([거래처], [상담내용], [일정체크], [차후일정]) VALUES ('앞상사', '견적', 1, ?), ('뒤상사', '납기', 1, ?)", Format(DAY.AddDays(-5), "yyyy-MM-dd"), Format(DAY, "yyyy-MM-dd"))
+        Dim F As New frm_SA_고객관리
+        Answering(AddressOf F.Show)
+        Dim CALENDAR As SkyCalendar_NS.SkyCalendar = F.GetType.GetField("영업일지_Calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+        Dim CELL As Control = CALENDAR.Controls.OfType(Of FlowLayoutPanel)()(CALENDAR.GetDateCellNo(Format(DAY, "yyyyMMdd")))
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CELL, {EventArgs.Empty})
+        Assert.Equal("뒤상사", F.CB거래처_검색.Text)
+        Assert.Same(F.상담일지, F.TabMain.SelectedTab)
+        F.Close()
+    End Sub
+
     <Fact> Public Sub ZipCodeLookupFillsTheCustomerAddress()
         Exec("INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
         Dim F As New frm_SA_고객관리
@@ -226,6 +312,7 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('옛상사')")
         Exec("INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
         Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
+        Exec("INSERT INTO [고객불만_T] ([접수번호], [거래처]) VALUES ('2401001', '옛상사')")
         Dim F As New frm_SA_고객관리
         Answering(AddressOf F.Show)
         F.CB거래처_검색.Text = "옛상사"
@@ -238,6 +325,7 @@ Public Class SalesTests
         Assert.Equal(1, Rows("SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
         Assert.Equal("새상사", Rows("SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
         Assert.Equal("새상사", Rows("SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", Rows("SELECT [거래처] FROM [고객불만_T] WHERE [접수번호] = '2401001'").Rows(0)(0))
         Assert.Equal("새상사", F.CB거래처_검색.Text)
         F.Close()
     End Sub
@@ -495,6 +583,7 @@ Public Class SalesTests
         Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
         Dim F As New frm_SA_년매출종합보고서
         Answering(AddressOf F.Show)
+        Assert.Equal(CStr(Now.Year), F.YEAR_COMBO.Text)
         F.YEAR_COMBO.SelectedItem = "2013"
         F.MM_S.SelectedItem = "01"
         F.MM_E.SelectedItem = "01"
@@ -542,7 +631,7 @@ Public Class SalesTests
     <Fact> Public Sub CustomerCodeRegistrationGivesTheCustomerItsErpCode()
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('코드상사')")
         Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C100', '코드상사', '최대표')")
-        ' As an order sheet for a customer without an ERP code opens it.
+        ' The older copy of the ERP check (the order form opens frm_SA_ERP_거래처확인), made directly.
         Dim F As New _ObnoNia.frm_SA_거래처코드등록
         F.거래처_명 = "(주)코드상사"
         Answering(AddressOf F.Show)

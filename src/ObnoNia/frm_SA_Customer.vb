@@ -159,7 +159,10 @@ Partial Public Class frm_SA_고객관리
     Private Sub Day_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         일정체크_DISP(영업일지_Calendar.SELECT_CLICK_DAY)
     End Sub
+    '두 번 누른 날의 일정을 보이고 그 첫 일정의 거래처를 연다 (일정체크 줄을 두 번 누른 것과 같다)
     Private Sub Day_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        일정체크_DISP(영업일지_Calendar.SELECT_CLICK_DAY)
+        If 일정체크Grid.RowCount > 0 Then 최근상담일지Grid_CellDoubleClick(일정체크Grid, New DataGridViewCellEventArgs(0, 0))
     End Sub
     Private Sub MonthYearClick(ByVal sender As Object, ByVal e As System.EventArgs)
         일정체크_DISP()

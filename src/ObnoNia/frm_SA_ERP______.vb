@@ -10,6 +10,25 @@ Public Class frm_SA_ERP_거래처확인
     Public SAVE_OK As Boolean = False
     Private 검색 As Boolean = False
 
+    ''' <summary>
+    ''' The customer the caller names (an order's customer without an ERP code) is looked up at once,
+    ''' here and in the ERP, its name cleaned as a double-click cleans it.
+    ''' </summary>
+    Private Sub frm_SA_ERP_거래처확인_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        거래처명_SAVE = 거래처_명
+        If 거래처_명 = "" Then Exit Sub
+        For i As Integer = 0 To REPLACE_STR.GetUpperBound(0)
+            거래처_명 = 거래처_명.Replace(REPLACE_STR(i), "")
+        Next i
+        For i As Integer = 0 To DELETE_STR.GetUpperBound(0)
+            거래처_명 = 거래처_명.Replace(DELETE_STR(i), "")
+        Next i
+        거래처입력.Text = 거래처_명
+        ERP_거래처.Text = 거래처_명
+        DISP_DATA()
+        DISP_DATA_ERP()
+    End Sub
+
     Private Sub BT_취소_Click(sender As System.Object, e As System.EventArgs) Handles BT_취소.Click
         Me.Close()
     End Sub

@@ -8,12 +8,15 @@ Partial Public Class frm_SA_주문서관리
         LOAD_사내담당자(CB작성자, False, _담당자구분.영업담당)
         LOAD_거래처(Cb발주처_검색, False, False)
         LOAD_거래처(TB발주처, False, False)
+        ' The product groups the delivery sheet (납품표) names the items by.
+        _제품그룹코드_READ()
         화면정리_()
         If CONNECT = 1 Then
             TB주문서번호검색.Text = CONNECT_번호검색
             주문서검색()
         ElseIf CONNECT_거래처 <> "" Then
             TB발주처.Text = CONNECT_거래처
+            LOAD_거래처담당자(CONNECT_거래처, TB고객담당자, 0)
             TB고객담당자.Text = CONNECT_고객담당자
         ElseIf Not PreSelectOrder Then
             주문서검색()

@@ -112,6 +112,9 @@ Partial Public Class frm_SA_주문서관리
         LIST_table = New DataTable
         LIST_table.Locale = Globalization.CultureInfo.InvariantCulture
         d_Adapter.Fill(LIST_table)
+        ' A line still pending in the old table (a new row, as after LINE_INSERT) is dropped first:
+        ' Mono's grid otherwise binds the next table one line short.
+        If DataGridViewList.DataSource IsNot Nothing Then CType(BindingContext(DataGridViewList.DataSource), CurrencyManager).CancelCurrentEdit()
         DataGridViewList.DataSource = LIST_table
         DataGridViewList.Columns("수량").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         DataGridViewList.Columns("단가").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -212,7 +215,7 @@ ERROR_PROC:
         ' The customer-code dialog opens when the ERP has no code for this customer. Registration
         ' goes on whatever the dialog result is.
         If NON_EXIST_ERP_CUST_CODE(TB발주처.Text) Then
-            Dim FORM As New frm_SA_거래처코드등록
+            Dim FORM As New frm_SA_ERP_거래처확인
             FORM.거래처_명 = Me.TB발주처.Text
             FORM.ShowDialog()
         End If

@@ -46,7 +46,7 @@ Partial Public Class frm_SA_주문서관리
 
         ' The code registration dialog is modal, and the save continues after it closes.
         If NON_EXIST_ERP_CUST_CODE(TB발주처.Text) Then
-            Dim 거래처코드등록폼 As New frm_SA_거래처코드등록
+            Dim 거래처코드등록폼 As New frm_SA_ERP_거래처확인
             거래처코드등록폼.거래처_명 = TB발주처.Text
             거래처코드등록폼.ShowDialog()
         End If

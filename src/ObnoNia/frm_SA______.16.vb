@@ -18,7 +18,7 @@ Partial Public Class frm_SA_주문서관리
         ' Shown before the CUST_T lookup, so anything the dialog saves is read by the queries
         ' below.
         If NON_EXIST_ERP_CUST_CODE(Me.TB발주처.Text) = True Then
-            Dim fSA거래처등록 As New frm_SA_거래처코드등록
+            Dim fSA거래처등록 As New frm_SA_ERP_거래처확인
             fSA거래처등록.거래처_명 = Me.TB발주처.Text
             fSA거래처등록.ShowDialog()
         End If

@@ -182,6 +182,10 @@ ERROR_RTN:
             .AutoCompleteMode = AutoCompleteMode.Suggest
             .AutoCompleteSource = AutoCompleteSource.ListItems
         End With
+        ' The fixed list ends with an early year: the years after it, up to this one, are added.
+        For 년도 As Integer = CInt(YEAR_COMBO.Items(YEAR_COMBO.Items.Count - 1)) + 1 To Now.Year
+            YEAR_COMBO.Items.Add(CStr(년도))
+        Next
         YEAR_COMBO.Text = Now.Year
         ' Format with "00" matches the two-digit month items, e.g. May becomes "05".
         MM_S.Text = Format(Now.Month, "00")
