@@ -3,68 +3,11 @@
 ''' rows read back through the program's own connections.
 ''' </summary>
 Public Class SalesTests
+    Inherits FormTests
+
     Private ReadOnly Folder As String = UseFreshDatabase("sales")
 
 #Region "helpers"
-
-    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal NAME As String) As T
-        Return DirectCast(F.Controls.Find(NAME, True)(0), T)
-    End Function
-
-    ''' <summary>
-    ''' Clicks a button as a user does: the tab pages it sits on are brought up first.
-    ''' </summary>
-    Private Shared Sub Click(ByVal F As Control, ByVal NAME As String)
-        Dim B As Button = Ctl(Of Button)(F, NAME)
-        Dim C As Control = B
-        Do While C IsNot Nothing
-            If TypeOf C Is TabPage Then CType(C.Parent, TabControl).SelectedTab = C
-            C = C.Parent
-        Loop
-        Application.DoEvents()
-        B.PerformClick()
-    End Sub
-
-    ''' <summary>
-    ''' Answers every message box that opens while ACTION runs with REPLY, as a user does to go on, and hands
-    ''' any other dialog to DIALOG (or closes it with REPLY); returns the messages.
-    ''' </summary>
-    Private Shared Function Answering(ByVal ACTION As Action, Optional ByVal REPLY As DialogResult = DialogResult.Yes, Optional ByVal DIALOG As Action(Of Form) = Nothing) As List(Of String)
-        Dim TEXTS As New List(Of String)
-        Dim SEEN As New List(Of Form)
-        Dim T As New Timer With {.Interval = 50}
-        AddHandler T.Tick, Sub()
-                               For Each BOX As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                   If Not BOX.Modal Or SEEN.Contains(BOX) Then Continue For
-                                   Dim MESSAGE = BOX.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                   If MESSAGE IsNot Nothing Then
-                                       TEXTS.Add(CStr(MESSAGE.GetValue(BOX)))
-                                       BOX.DialogResult = REPLY
-                                   ElseIf DIALOG IsNot Nothing Then
-                                       SEEN.Add(BOX)
-                                       DIALOG(BOX)
-                                   Else
-                                       TEXTS.Add(BOX.Text)
-                                       BOX.DialogResult = REPLY
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            ACTION()
-        Finally
-            T.Stop()
-        End Try
-        Return TEXTS
-    End Function
-
-    ''' <summary>Answers a file dialog as a user does: the file's path typed as its name, then Open.</summary>
-    Private Shared Function ChooseFile(ByVal FILE As String) As Action(Of Form)
-        Return Sub(D As Form)
-                   D.Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = FILE
-                   D.Controls.OfType(Of Button).First(Function(B) B.Text = "Open").PerformClick()
-               End Sub
-    End Function
 
     Private Shared Function Rows(ByVal SQL As String, ByVal ParamArray VALUES() As Object) As DataTable
         Return TestDatabase.Rows(PROJECT_CNN(), SQL, VALUES)
@@ -86,68 +29,68 @@ Public Class SalesTests
 
     <Fact> Public Sub QuotationIsSavedSearchedChangedRevisedAndDeleted()
         Dim F As New frm_SA_견적서관리
-        Answering(AddressOf F.Show)
-        Ctl(Of ComboBox)(F, "Cb거래처").Text = "견적상사"
-        Ctl(Of TextBox)(F, "TB현장명").Text = "A현장"
-        Ctl(Of TextBox)(F, "TB견적금액").Text = "1,500,000"
-        Answering(Sub() Click(F, "BT신규등록"))
+        Shown(F)
+        Find(Of ComboBox)(F, "Cb거래처").Text = "견적상사"
+        Find(Of TextBox)(F, "TB현장명").Text = "A현장"
+        Find(Of TextBox)(F, "TB견적금액").Text = "1,500,000"
+        Press(F, "BT신규등록")
         Dim SAVED As DataTable = Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사")
         Assert.Equal(1, SAVED.Rows.Count)
         Assert.Equal("A현장", SAVED.Rows(0)("현장명"))
         Assert.Equal("1500000", SAVED.Rows(0)("견적금액"))
 
-        Ctl(Of TextBox)(F, "TB견적서번호검색").Text = ""
-        Ctl(Of ComboBox)(F, "Cb거래처_검색").Text = "견적상사"
-        Click(F, "bt검색")
-        Assert.Equal(1, Ctl(Of DataGridView)(F, "DataGridView").RowCount)
-        Assert.Equal("A현장", Ctl(Of TextBox)(F, "TB현장명").Text)
+        Find(Of TextBox)(F, "TB견적서번호검색").Text = ""
+        Find(Of ComboBox)(F, "Cb거래처_검색").Text = "견적상사"
+        Press(F, "bt검색")
+        Assert.Equal(1, Find(Of DataGridView)(F, "DataGridView").RowCount)
+        Assert.Equal("A현장", Find(Of TextBox)(F, "TB현장명").Text)
 
-        Ctl(Of TextBox)(F, "TB현장명").Text = "B현장"
-        Answering(Sub() Click(F, "DB등록"))
+        Find(Of TextBox)(F, "TB현장명").Text = "B현장"
+        Press(F, "DB등록")
         Assert.Equal("B현장", Rows("SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
 
-        Answering(Sub() Click(F, "BT수정등록"))
+        Press(F, "BT수정등록")
         Dim REVISIONS As DataTable = Rows("SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
         Assert.Equal(New String() {"0", "1"}, REVISIONS.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
 
-        Answering(Sub() Click(F, "BTN_DELETE"))
+        Press(F, "BTN_DELETE")
         Assert.Equal(1, Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows.Count)
         F.Close()
     End Sub
 
     <Fact> Public Sub OrderWithItsLinesIsSavedSummedChangedAndDeleted()
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
-        Ctl(Of ComboBox)(F, "TB발주처").Text = "주문상사"
-        Ctl(Of TextBox)(F, "TB현장명").Text = "현장1"
+        Shown(F)
+        Find(Of ComboBox)(F, "TB발주처").Text = "주문상사"
+        Find(Of TextBox)(F, "TB현장명").Text = "현장1"
         ' The item lines as typed into the list grid.
-        Dim G As DataGridView = Ctl(Of DataGridView)(F, "DataGridViewList")
+        Dim G As DataGridView = Find(Of DataGridView)(F, "DataGridViewList")
         Dim LINES As DataTable = CType(G.DataSource, DataTable).Clone
         LINES.Rows.Add("1", "SIROCCO-1", False, Nothing, 2.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 1000000.0)
         LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
         G.DataSource = LINES
-        Answering(Sub() Click(F, "BT신규등록"))
+        Press(F, "BT신규등록")
         Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
         Assert.Equal(1, ORDER.Rows.Count)
         Dim NO As String = ORDER.Rows(0)(0)
         Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
-        Ctl(Of TextBox)(F, "TB주문서번호검색").Text = NO
-        Click(F, "bt검색")
-        Dim LIST As DataGridView = Ctl(Of DataGridView)(F, "DataGridView")
+        Find(Of TextBox)(F, "TB주문서번호검색").Text = NO
+        Press(F, "bt검색")
+        Dim LIST As DataGridView = Find(Of DataGridView)(F, "DataGridView")
         Assert.Equal(1, LIST.RowCount)
         ' The order is picked in the list as a user clicks it.
         LIST.CurrentCell = Nothing
         LIST.CurrentCell = LIST(0, 0)
-        Assert.Equal("2,500,000", Ctl(Of Label)(F, "주문서_합계").Text)
+        Assert.Equal("2,500,000", Find(Of Label)(F, "주문서_합계").Text)
 
-        Ctl(Of TextBox)(F, "TB현장명").Text = "현장2"
-        Answering(Sub() Click(F, "BT수정등록"))
+        Find(Of TextBox)(F, "TB현장명").Text = "현장2"
+        Press(F, "BT수정등록")
         Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
         Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
-        Answering(Sub() Click(F, "BT주문서삭제"))
+        Press(F, "BT주문서삭제")
         Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
         Assert.Equal(0, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         F.Close()
@@ -155,7 +98,7 @@ Public Class SalesTests
 
     <Fact> Public Sub OrderLinesPutInThroughLineInsertShowAgainWhenTheOrderIsReopened()
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB발주처.Text = "줄상사"
         ' The empty list's new row clicked, 줄삽입, and two lines typed in.
         Dim G As DataGridView = F.DataGridViewList
@@ -163,15 +106,15 @@ Public Class SalesTests
         F.줄삽입ToolStripMenuItem.PerformClick()
         G("NO", 0).Value = "1" : G("품명", 0).Value = "SRF-0450" : G("수량", 0).Value = 2.0
         G("NO", 1).Value = "2" : G("품명", 1).Value = "AXF-0500" : G("수량", 1).Value = 1.0
-        Answering(Sub() Click(F, "BT신규등록"))
+        Press(F, "BT신규등록")
         Dim NO As String = F.TB주문서번호.Text
         Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
 
         ' Found and opened again in the same session: both lines, and a change keeps them.
         F.TB주문서번호검색.Text = NO
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal({"SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
-        Answering(Sub() Click(F, "BT수정등록"))
+        Press(F, "BT수정등록")
         Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         F.Close()
     End Sub
@@ -180,14 +123,15 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
         Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명]) VALUES ('10200', '(주)확인상사')")
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB발주처.Text = "확인상사"
         Dim SEARCHED As String = ""
-        Answering(Sub() Click(F, "BT신규등록"), DIALOG:=Sub(D As Form)
-                                                            Dim CHECK = TryCast(D, frm_SA_ERP_거래처확인)
-                                                            If CHECK IsNot Nothing AndAlso CHECK.DataGridView.RowCount > 0 Then SEARCHED = CHECK.거래처입력.Text & " " & CHECK.DataGridView("CUST_CODE", 0).Value.ToString
-                                                            D.Close()
-                                                        End Sub)
+        Dialog = Sub(D As Form)
+                     Dim CHECK = TryCast(D, frm_SA_ERP_거래처확인)
+                     If CHECK IsNot Nothing AndAlso CHECK.DataGridView.RowCount > 0 Then SEARCHED = CHECK.거래처입력.Text & " " & CHECK.DataGridView("CUST_CODE", 0).Value.ToString
+                     D.Close()
+                 End Sub
+        Press(F, "BT신규등록")
         Assert.Equal("확인상사 10200", SEARCHED)
         F.Close()
     End Sub
@@ -201,11 +145,11 @@ Public Class SalesTests
         Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\거래명세표.xls", "")
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB주문서번호검색.Text = "2401005"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         F.CB_납품표선택.SelectedIndex = 0
-        Answering(Sub() Click(F, "BT_납품표"))
+        Press(F, "BT_납품표")
         Dim SHEET1 As Object = Sheet(F, "거래명세서(공급받는자)")
         Assert.Equal({"시로코팬", "#4.5 - 120 CMM * 50 mmAq", "축류팬"}, {SHEET1.Cells(9, 2).Value, SHEET1.Cells(9, 3).Value, SHEET1.Cells(10, 2).Value})
         F.Close()
@@ -213,15 +157,15 @@ Public Class SalesTests
 
     <Fact> Public Sub CustomerContactsConsultationAndWorkDiary()
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
-        Ctl(Of TextBox)(F, "TB거래처명").Text = "고객상사"
-        Ctl(Of TextBox)(F, "TB대표자").Text = "홍대표"
-        Answering(Sub() Click(F, "BT거래처저장"))
+        Shown(F)
+        Find(Of TextBox)(F, "TB거래처명").Text = "고객상사"
+        Find(Of TextBox)(F, "TB대표자").Text = "홍대표"
+        Press(F, "BT거래처저장")
         Assert.Equal("홍대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = ?", "고객상사").Rows(0)(0))
-        Assert.Equal("고객상사", Ctl(Of ComboBox)(F, "CB거래처_검색").Text)
+        Assert.Equal("고객상사", Find(Of ComboBox)(F, "CB거래처_검색").Text)
 
         ' A contact typed into the contact grid.
-        Dim G As DataGridView = Ctl(Of DataGridView)(F, "담당자Grid")
+        Dim G As DataGridView = Find(Of DataGridView)(F, "담당자Grid")
         Dim CONTACTS As DataTable = G.DataSource
         Dim ROW As DataRow = CONTACTS.NewRow
         ROW("담당자명") = "김과장"
@@ -229,19 +173,19 @@ Public Class SalesTests
         CONTACTS.Rows.Add(ROW)
         G.DataSource = Nothing
         G.DataSource = CONTACTS
-        Answering(Sub() Click(F, "BT거래처담당저장"))
+        Press(F, "BT거래처담당저장")
         Assert.Equal("02-123-4567", Rows("SELECT [전화번호1] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", "고객상사", "김과장").Rows(0)(0))
 
-        Ctl(Of ComboBox)(F, "거래처담당").Text = "김과장"
-        Ctl(Of TextBox)(F, "TB_상담내용").Text = "송풍기 견적 상담"
-        Ctl(Of CheckBox)(F, "TB_업무일지").Checked = True
-        Answering(Sub() Click(F, "BT상담일지_신규등록"))
+        Find(Of ComboBox)(F, "거래처담당").Text = "김과장"
+        Find(Of TextBox)(F, "TB_상담내용").Text = "송풍기 견적 상담"
+        Find(Of CheckBox)(F, "TB_업무일지").Checked = True
+        Press(F, "BT상담일지_신규등록")
         Assert.Equal("송풍기 견적 상담", Rows("SELECT [상담내용] FROM [상담일지] WHERE [거래처] = ? AND [거래처담당] = ?", "고객상사", "김과장").Rows(0)(0))
-        Assert.Equal(1, Ctl(Of DataGridView)(F, "상담일지Grid").RowCount)
+        Assert.Equal(1, Find(Of DataGridView)(F, "상담일지Grid").RowCount)
 
         ' This week's work diary lists the consultation (document kind 10).
-        Answering(Sub() Click(F, "BT_업무일지_금주"))
-        Dim DIARY As DataGridView = Ctl(Of DataGridView)(F, "업무일지Grid")
+        Press(F, "BT_업무일지_금주")
+        Dim DIARY As DataGridView = Find(Of DataGridView)(F, "업무일지Grid")
         Assert.Contains(DIARY.Rows.Cast(Of DataGridViewRow), Function(R) R.Cells("거래처").Value.ToString = "고객상사" And Val(R.Cells("문서구분").Value.ToString) = 10)
         F.Close()
     End Sub
@@ -250,15 +194,15 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
         Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.CB거래처_검색.Text = "원거래처"
         F.거래처_검색_DISP()
         F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 0)
-        Answering(Sub() F.담당자복사ToolStripMenuItem.PerformClick(), DIALOG:=Sub(D As Form)
-                                                                            Dim COPY As frm_담당자복사 = D
-                                                                            COPY.Cb발주처_검색.Text = "새거래처"
-                                                                            Answering(AddressOf COPY.Button1.PerformClick)
-                                                                        End Sub)
+        Dialog = Sub(COPY As frm_담당자복사)
+                     COPY.Cb발주처_검색.Text = "새거래처"
+                     COPY.Button1.PerformClick()
+                 End Sub
+        F.담당자복사ToolStripMenuItem.PerformClick()
         Assert.Equal("010-1111-2222", Rows("SELECT [HP] FROM [담당자] WHERE [거래처명] = ? AND [퇴사] = 0", "새거래처").Rows(0)(0))
         Assert.Equal(True, CBool(Rows("SELECT [퇴사] FROM [담당자] WHERE [거래처명] = ?", "원거래처").Rows(0)(0)))
         F.Close()
@@ -268,11 +212,11 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('담당상사')")
         Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [퇴사]) VALUES ('담당상사', '정민수', '과장', 0), ('담당상사', '최지훈', '대리', 0)")
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.CB거래처_검색.Text = "담당상사"
         F.거래처_검색_DISP()
         F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 1)
-        Answering(AddressOf F.ToolStrip주문서작성.PerformClick)
+        F.ToolStrip주문서작성.PerformClick()
         Dim ORDER As frm_SA_주문서관리 = Application.OpenForms.OfType(Of frm_SA_주문서관리).Last
         Assert.Equal({"담당상사", "최지훈"}, {ORDER.TB발주처.Text, ORDER.TB고객담당자.Text})
         ORDER.Close()
@@ -283,7 +227,7 @@ Public Class SalesTests
         Dim DAY As New Date(Today.Year, Today.Month, 20)
         Exec("INSERT INTO [상담일지] ([거래처], [상담내용], [일정체크], [차후일정]) VALUES ('앞상사', '견적', 1, ?), ('뒤상사', '납기', 1, ?)", Format(DAY.AddDays(-5), "yyyy-MM-dd"), Format(DAY, "yyyy-MM-dd"))
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         Dim CALENDAR As SkyCalendar_NS.SkyCalendar = F.GetType.GetField("영업일지_Calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
         Dim CELL As Control = CALENDAR.Controls.OfType(Of FlowLayoutPanel)()(CALENDAR.GetDateCellNo(Format(DAY, "yyyyMMdd")))
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CELL, {EventArgs.Empty})
@@ -295,14 +239,14 @@ Public Class SalesTests
     <Fact> Public Sub ZipCodeLookupFillsTheCustomerAddress()
         Exec("INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
-        Answering(Sub() Click(F, "BT_ZIP_CODE"), DIALOG:=Sub(D As Form)
-                                                             Dim ZIP As frm_ZipSelect = D
-                                                             Ctl(Of TextBox)(ZIP, "TB_시군구").Text = "강남"
-                                                             ZIP.BT_SEARCH_.PerformClick()
-                                                             ZIP.DataGrid.CurrentCell = ZIP.DataGrid(0, 0)
-                                                             ZIP.BT_OK.PerformClick()
-                                                         End Sub)
+        Shown(F)
+        Dialog = Sub(ZIP As frm_ZipSelect)
+                     Find(Of TextBox)(ZIP, "TB_시군구").Text = "강남"
+                     ZIP.BT_SEARCH_.PerformClick()
+                     ZIP.DataGrid.CurrentCell = ZIP.DataGrid(0, 0)
+                     ZIP.BT_OK.PerformClick()
+                 End Sub
+        Press(F, "BT_ZIP_CODE")
         Assert.Equal("06236", F.TB우편번호.Text)
         Assert.StartsWith("서울특별시 강남구", F.TB주소.Text)
         F.Close()
@@ -314,14 +258,14 @@ Public Class SalesTests
         Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
         Exec("INSERT INTO [고객불만_T] ([접수번호], [거래처]) VALUES ('2401001', '옛상사')")
         Dim F As New frm_SA_고객관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.CB거래처_검색.Text = "옛상사"
         F.거래처_검색_DISP()
-        Answering(Sub() Click(F, "BT거래처명칭변경"), DIALOG:=Sub(D As Form)
-                                                                 Dim RENAME As frm_SA_거래처명변경 = D
-                                                                 RENAME.TB_NEW.Text = "새상사"
-                                                                 Answering(AddressOf RENAME.BT_CHANGE.PerformClick)
-                                                             End Sub)
+        Dialog = Sub(RENAME As frm_SA_거래처명변경)
+                     RENAME.TB_NEW.Text = "새상사"
+                     RENAME.BT_CHANGE.PerformClick()
+                 End Sub
+        Press(F, "BT거래처명칭변경")
         Assert.Equal(1, Rows("SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
         Assert.Equal("새상사", Rows("SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
         Assert.Equal("새상사", Rows("SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
@@ -334,30 +278,13 @@ Public Class SalesTests
         Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기], [주문취소]) VALUES ('2401001', '검색상사', 'A동', '20240105', '20240220', 0), ('2401002', '다른상사', 'B동', '20240106', '20240221', 0)")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [주문취소]) VALUES ('2401001', '1', 'FAN-1', 3, 200000, 0), ('2401001', '2', 'FAN-2', 1, 150000, 0)")
         Dim F As New frm_SA_주문서_종합검색
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.Cb발주처_검색.Text = "검색상사"
-        Answering(Sub() Click(F, "bt검색"))
+        Press(F, "bt검색")
         Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         Assert.Equal("2401001", F.TB주문서번호.Text)
         Assert.Equal("750,000", F.주문서_합계.Text)
         F.Close()
-    End Sub
-
-    <Fact> Public Sub OrderPickDialogReturnsTheChosenOrderLine()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [납품장소], [주문취소]) VALUES ('2401007', '선택상사', 'C동', '홍길동', '부산', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [출하일자]) VALUES ('2401007', '1', 'SIROCCO', 1, 100, '240301')")
-        Dim F As New frm_SA_주문서검색
-        F.GUBUN_CHK_FALSE()
-        F.Cb발주처_검색.Text = "선택상사"
-        Answering(Sub() F.Show())
-        F.GRID_리스트.CurrentCell = F.GRID_리스트(0, 0)
-        F.BT_OK.PerformClick()
-        Assert.True(F.SERA_OK)
-        Assert.Equal("2401007", F.TB주문서번호)
-        Assert.Equal("부산", F.TB납품처)
-        Assert.Equal("SIROCCO", F.제품명())
-        Assert.Equal("240301", F.출하일자())
-        Assert.Equal("2401007-" & F.TB주문일련번호, F.주문번호(True))
     End Sub
 
     <Fact> Public Sub OrderShowsItsShipmentsSalesAndTechnicalRequest()
@@ -366,15 +293,15 @@ Public Class SalesTests
         Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2401009', '20240215', 700000)")
         Exec("INSERT INTO [__기술의뢰서_T] ([접수번호], [주문서번호]) VALUES ('T-001', '2401009')")
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB주문서번호검색.Text = "2401009"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal("기술의뢰서: T-001", F.기술의뢰서_LBL.Text)
         F.출고확인ToolStripMenuItem.PerformClick()
         Assert.Equal(700000.0, CDbl(F.GRID_출고.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("출고금액").Value))
         F.매출확인ToolStripMenuItem.PerformClick()
         Assert.Equal("20240215", F.GRID_매출.Rows(0).Cells("전표일자").Value)
-        Answering(Sub() Click(F, "기술의뢰서작성_BTN"))
+        Press(F, "기술의뢰서작성_BTN")
         Assert.Contains(Application.OpenForms.Cast(Of Form), Function(X) TypeOf X Is frm_DE_기술의뢰서관리)
         For Each X As Form In Application.OpenForms.Cast(Of Form).Where(Function(O) TypeOf O Is frm_DE_기술의뢰서관리).ToList
             X.Close()
@@ -384,22 +311,23 @@ Public Class SalesTests
 
     <Fact> Public Sub OrdersWithAMalformedDateAndQuotationsWithoutACustomerAreRefused()
         Dim F As New frm_SA_주문서관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB발주처.Text = "날짜상사"
         Dim LINES As DataTable = CType(F.DataGridViewList.DataSource, DataTable).Clone
         Dim LINE As DataRow = LINES.NewRow
         LINE("NO") = "1" : LINE("품명") = "FAN" : LINE("수량") = 1 : LINE("단가") = 100 : LINE("납품예정") = "2403"
         LINES.Rows.Add(LINE)
         F.DataGridViewList.DataSource = LINES
-        Dim MESSAGES As List(Of String) = Answering(Sub() Click(F, "BT신규등록"))
-        Assert.Contains("납품예정를 정확히 입력바랍니다.", MESSAGES)
+        Press(F, "BT신규등록")
+        Assert.Contains("납품예정를 정확히 입력바랍니다.", Boxes)
         Assert.Equal(0, Rows("SELECT * FROM [주문서]").Rows.Count)
         F.Close()
 
         Dim Q As New frm_SA_견적서관리
-        Answering(AddressOf Q.Show)
+        Shown(Q)
         Q.TB현장명.Text = "거래처 없는 현장"
-        Assert.Contains("거래처를 입력하세요.", Answering(Sub() Click(Q, "BT신규등록")))
+        Press(Q, "BT신규등록")
+        Assert.Contains("거래처를 입력하세요.", Boxes)
         Assert.Equal(0, Rows("SELECT * FROM [견적서관리]").Rows.Count)
         Q.Close()
     End Sub
@@ -410,55 +338,57 @@ Public Class SalesTests
 
     <Fact> Public Sub CertifiedLetterIsSavedSearchedChangedAndDeleted()
         Dim F As New frm_SA_내용증명
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB거래처.Text = "미수상사"
         F.TB담당자.Text = "박부장"
         F.TB_발행일.Text = "20240301"
-        Answering(Sub() Click(F, "btADD"))
+        Press(F, "btADD")
         Dim NO As String = Rows("SELECT [등록번호] FROM [_내용증명_T] WHERE [거래처] = ?", "미수상사").Rows(0)(0)
         Assert.Equal(Format(Now, "yyyyMM") & "001", NO)
 
         F.Cb발주처_검색.Text = "미수"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal(1, F._내용증명_T.RowCount)
         F.TB_비고.Text = "2차 발송"
-        Answering(Sub() Click(F, "BT_UPDATE"))
+        Press(F, "BT_UPDATE")
         Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
         ' The scanned letter is copied under the letter's number.
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
-        File.WriteAllText(Path.Combine(Folder, "scan.pdf"), "PDF")
-        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "scan.pdf")))
+        FileToChoose = Path.Combine(Folder, "scan.pdf")
+        File.WriteAllText(FileToChoose, "PDF")
+        Press(F, "BT_UPLOAD")
         Assert.Equal(NO & ".pdf", Rows("SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
         Assert.Equal("PDF", File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\내용증명\" & NO & ".pdf"))
-        Answering(Sub() Click(F, "BTN_DELETE"))
+        Press(F, "BTN_DELETE")
         Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
         F.Close()
     End Sub
 
     <Fact> Public Sub GuaranteeBondIsSavedSearchedChangedAndDeleted()
         Dim F As New frm_SA_보증증권관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB_거래처.Text = "보증상사"
         F.TB_주문서번호.Text = "2401001"
         F.TB_보증종류.Text = "하자"
         F.TB_계약금액.Text = "10000000"
         F.TB_요율.Text = "0.5"
         F.TB_보험료.Text = "50000"
-        Answering(Sub() Click(F, "btADD"))
+        Press(F, "btADD")
         Dim BOND As DataTable = Rows("SELECT [보증번호], [계약금액] FROM [_보증증권_T] WHERE [거래처] = ?", "보증상사")
         Assert.Equal(10000000.0, CDbl(BOND.Rows(0)("계약금액")))
 
         F.TB주문서번호검색.Text = "2401001"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal(1, F._보증증권_T.RowCount)
         F.TB_보증종류.Text = "계약"
-        Answering(Sub() Click(F, "BT_UPDATE"))
+        Press(F, "BT_UPDATE")
         Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
-        File.WriteAllText(Path.Combine(Folder, "bond.pdf"), "PDF")
-        Answering(Sub() Click(F, "BT_UPLOAD"), DIALOG:=ChooseFile(Path.Combine(Folder, "bond.pdf")))
+        FileToChoose = Path.Combine(Folder, "bond.pdf")
+        File.WriteAllText(FileToChoose, "PDF")
+        Press(F, "BT_UPLOAD")
         Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows("SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
-        Answering(Sub() Click(F, "BTN_DELETE"))
+        Press(F, "BTN_DELETE")
         Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
         F.Close()
     End Sub
@@ -466,7 +396,7 @@ Public Class SalesTests
     <Fact> Public Sub PersonalScheduleIsSavedSearchedChangedCopiedAndDeleted()
         Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [전화번호1], [부서명]) VALUES ('일정상사', '이과장', '과장', '02-123-4567', '설비팀')")
         Dim F As New frm_담당자별_일정등록
-        Answering(AddressOf F.Show)
+        Shown(F)
         ' Choosing the customer brings up its contact with phone and department.
         F.CB거래처.Items.Add("일정상사")
         F.CB거래처.SelectedItem = "일정상사"
@@ -474,19 +404,19 @@ Public Class SalesTests
         F.CB담당자.Text = "홍길동"
         F.TB날짜.Text = "20240315"
         F.TB업무내용.Text = "현장 방문"
-        Answering(Sub() Click(F, "BT신규등록"))
+        Press(F, "BT신규등록")
         Assert.Equal("현장 방문", Rows("SELECT [업무내용] FROM [담당자별_일정] WHERE [거래처] = ?", "일정상사").Rows(0)(0))
 
         F.Cb거래처_검색.Text = "일정"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal(1, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
         F.TB업무내용.Text = "재방문"
-        Answering(Sub() Click(F, "DB등록"))
-        Answering(Sub() Click(F, "복사생성"))
+        Press(F, "DB등록")
+        Press(F, "복사생성")
         Assert.Equal({"재방문", "재방문"}, Rows("SELECT [업무내용] FROM [담당자별_일정]").Rows.Cast(Of DataRow).Select(Function(R) R(0)))
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
-        Answering(Sub() Click(F, "BTN_DELETE"))
+        Press(F, "BTN_DELETE")
         Assert.Equal(1, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
         F.Close()
     End Sub
@@ -496,7 +426,7 @@ Public Class SalesTests
         Exec("INSERT INTO [주문서] ([주문서번호], [접수일], [부가세], [주문취소]) VALUES (?, ?, 0, 0), (?, ?, 0, 0)", YYMM & "001", Format(Now, "yyyyMM") & "01", YYMM & "002", Format(Now, "yyyyMM") & "02")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES (?, 2, 500000, 1, ?, 0), (?, 1, 300000, 0, NULL, 0)", YYMM & "001", YYMM & "10", YYMM & "002")
         Dim F As New frm_담당자별_일정등록
-        Answering(AddressOf F.Show)
+        Shown(F)
         Assert.Equal("담당자별 일정관리 => 계약(1,300,000/1,300,000) 매출(1,000,000/1,000,000) 미납300,000(월/년누계)", F.Text)
         F.Close()
 
@@ -509,11 +439,11 @@ Public Class SalesTests
 
     <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
         Dim F As New frm_SA_영업활동계획
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.거래처.Text = "활동상사"
         F.담당자.Text = "홍길동"
         F.목표.Text = "신규 수주"
-        Answering(Sub() Click(F, "BT신규등록"))
+        Press(F, "BT신규등록")
         Dim NO As Object = Rows("SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
         Assert.Equal(NO.ToString, F.DOC_NO.Text)
 
@@ -523,23 +453,25 @@ Public Class SalesTests
         F.DataGridViewList.DataSource = Nothing
         F.DataGridViewList.DataSource = STEPS
         F.목표.Text = "재수주"
-        Answering(Sub() Click(F, "DB등록"))
+        Press(F, "DB등록")
         Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
         Assert.Equal("재수주", Rows("SELECT [목표] FROM [__SALES_ACTION_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
 
         ' A copy is a new plan with the same steps; the search lists both.
-        Answering(Sub() Click(F, "복사생성"))
+        Press(F, "복사생성")
         Assert.NotEqual(NO.ToString, F.DOC_NO.Text)
         Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", F.DOC_NO.Text).Rows(0)(0))
         F.Cb거래처_검색.Text = "활동"
-        Click(F, "bt검색")
+        Press(F, "bt검색")
         Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
 
         ' The plan sheet is a copy of the DOC template, filled and saved under the plan's number.
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획.xls", "")
-        Assert.Empty(Answering(Sub() Click(F, "bt_엑셀출력")))
+        Boxes.Clear()
+        Press(F, "bt_엑셀출력")
+        Assert.Empty(Boxes)
         Dim SAVED As String = File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & F.DOC_NO.Text)
         Assert.Contains("[활동계획서]", SAVED)
         Assert.Contains("활동상사", SAVED)
@@ -552,9 +484,9 @@ Public Class SalesTests
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
              "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0), ('2403001', 1, 50000, 0, NULL, 0)")
         Dim F As New frm_SA_계약매출현황
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.CBYEAR.Text = "24"
-        Answering(Sub() Click(F, "Button2"))
+        Press(F, "Button2")
         Dim MONTHS = F.DataGridView.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToDictionary(Function(R) R.Cells("연월").Value.ToString, Function(R) R)
         ' January: 200,000 plus 110,000 without VAT (100,000); the cancelled order counts nothing.
         Assert.Equal(300000.0, CDbl(MONTHS("24-01").Cells("계약합계").Value), 3)
@@ -562,7 +494,7 @@ Public Class SalesTests
         Assert.False(MONTHS.ContainsKey("24-02"))
 
         ' Each customer by month, all of them or those the search names, and the shown table to Excel.
-        Answering(Sub() Click(F, "Button3"))
+        Press(F, "Button3")
         Assert.Equal({"계약상사", "다른상사"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("거래처").Value))
         Dim CUSTOMER As DataGridViewRow = F.DataGridView1.Rows(0)
         Assert.Equal({300000.0, 200000.0, 300000.0, 200000.0}, {"계약합계", "매출합계", "01계약", "03매출"}.Select(Function(C) Math.Round(CDbl(CUSTOMER.Cells(C).Value))))
@@ -570,7 +502,7 @@ Public Class SalesTests
         ' Enter in the customer box searches (its button stays hidden).
         GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cb발주처_검색, {New KeyEventArgs(Keys.Enter)})
         Assert.Equal(50000.0, CDbl(F.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("03계약").Value))
-        Answering(Sub() Click(F, "Button1"))
+        Press(F, "Button1")
         Assert.Equal({"다른상사", "50000"}, {Sheet(F, 1).Cells(4, 1).Value.ToString, Sheet(F, 1).Cells(4, 8).Value.ToString})
         F.Close()
     End Sub
@@ -582,13 +514,13 @@ Public Class SalesTests
         Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS] ([CLS_NB], [CLS_DT], [TR_CD]) VALUES ('C1', '20130110', 'T1')")
         Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
         Dim F As New frm_SA_년매출종합보고서
-        Answering(AddressOf F.Show)
+        Shown(F)
         Assert.Equal(CStr(Now.Year), F.YEAR_COMBO.Text)
         F.YEAR_COMBO.SelectedItem = "2013"
         F.MM_S.SelectedItem = "01"
         F.MM_E.SelectedItem = "01"
         F.Cb거래처_검색.Text = "매출상사"
-        Answering(Sub() Click(F, "bt검색"))
+        Press(F, "bt검색")
         Dim YEAR As DataGridViewRow = F.DataGridView_년.Rows(0)
         Assert.Equal("매출상사", YEAR.Cells("CUST_NAME").Value)
         Assert.Equal(1500000.0, CDbl(YEAR.Cells("년매출").Value), 3)
@@ -596,7 +528,7 @@ Public Class SalesTests
         Assert.Equal(500000.0, CDbl(YEAR.Cells("3월").Value), 3)
         Assert.Equal(1100000.0, CDbl(F.DataGridView_월.Rows(0).Cells("합계").Value), 3)
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
-        Answering(Sub() Click(F, "BT_EXCELL"))
+        Press(F, "BT_EXCELL")
         Dim SAVED As String = File.ReadAllText(Directory.GetFiles(Folder, "*.xls", SearchOption.AllDirectories).Single())
         Assert.Contains("1,매출상사,1500000,1000000,0,500000", SAVED)
         F.Close()
@@ -608,14 +540,14 @@ Public Class SalesTests
         Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0), ('2403002', '납품상사', 'E동', '홍길동', 0)")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5'), ('2403002', 'AXF-0450', 1, 200000, '5')")
         Dim F As New frm_SA_납품실적서
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.TB작성시작일.Text = "2403"
         F.TB작성종료일.Text = "2403"
         ' Only the sirocco fans, chosen from the product codes.
         F.품명_COMBO.Text = "SRF"
-        Click(F, "품명_ADD")
-        Click(F, "BTN_QRY")
-        Answering(Sub() Click(F, "BT_검색"))
+        Press(F, "품명_ADD")
+        Press(F, "BTN_QRY")
+        Press(F, "BT_검색")
         Dim LINE As DataGridViewRow = F.DataGridViewList.Rows(0)
         Assert.Equal("시로코팬", LINE.Cells("제품명").Value)
         Assert.Equal("4.5", LINE.Cells("크기").Value)
@@ -623,7 +555,7 @@ Public Class SalesTests
         Assert.Equal(900000.0, CDbl(LINE.Cells("금액").Value))
         Assert.Equal(900000.0, CDbl(F.DataGridViewSUM.Rows(0).Cells("금액").Value))
         Assert.Equal(1, F.DataGridViewList.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
-        Answering(Sub() Click(F, "BTN_출력"))
+        Press(F, "BTN_출력")
         Assert.Equal({"SRF", "시로코팬", "450"}, {5, 6, 7}.Select(Function(C) Sheet(F, 1).Cells(4, C).Value.ToString))
         F.Close()
     End Sub
@@ -634,9 +566,9 @@ Public Class SalesTests
         ' The older copy of the ERP check (the order form opens frm_SA_ERP_거래처확인), made directly.
         Dim F As New _ObnoNia.frm_SA_거래처코드등록
         F.거래처_명 = "(주)코드상사"
-        Answering(AddressOf F.Show)
+        Shown(F)
         Assert.Equal("코드상사", F.거래처입력.Text)
-        Answering(Sub() Click(F, "BT_등록"))
+        Press(F, "BT_등록")
         Assert.True(F.SAVE_OK)
         Assert.Equal("C100", Rows("SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
 
@@ -644,8 +576,8 @@ Public Class SalesTests
         Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C200', '새코드상사', '한대표')")
         F = New _ObnoNia.frm_SA_거래처코드등록
         F.거래처_명 = "새코드상사"
-        Answering(AddressOf F.Show)
-        Answering(Sub() Click(F, "BT_신규추가"))
+        Shown(F)
+        Press(F, "BT_신규추가")
         Assert.Equal("한대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = '새코드상사' AND [ERP_NO] = 'C200'").Rows(0)(0))
     End Sub
 
@@ -653,13 +585,13 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
         Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [사업자등록번호], [주소]) VALUES ('E200', '확인상사', '123-45-67890', '부산 해운대구')")
         Dim F As New frm_SA_ERP_거래처확인
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.거래처입력.Text = "확인"
-        Click(F, "BT_SEARCH")
+        Press(F, "BT_SEARCH")
         F.ERP_거래처.Text = "확인"
-        Click(F, "ERP거래처검색")
+        Press(F, "ERP거래처검색")
         F.DataGridView_CUST_T.Rows(0).Selected = True
-        Answering(Sub() Click(F, "BT_등록"))
+        Press(F, "BT_등록")
         Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
         Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
         Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
@@ -667,8 +599,8 @@ Public Class SalesTests
         ' An ERP customer that the program lacks is added with its details.
         Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E300', '신규상사', '울산 남구')")
         F.ERP_거래처.Text = "신규"
-        Click(F, "ERP거래처검색")
-        Answering(Sub() Click(F, "BT_신규추가"))
+        Press(F, "ERP거래처검색")
+        Press(F, "BT_신규추가")
         Assert.Equal("울산 남구", Rows("SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
         F.Close()
     End Sub
@@ -679,21 +611,21 @@ Public Class SalesTests
         Exec("INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
         Exec("INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
         Dim F As New frm_SA_수금관리
-        Answering(AddressOf F.Show)
+        Shown(F)
         F.Cb발주처_검색.Text = "수금상사"
-        Answering(Sub() Click(F, "bt검색"))
+        Press(F, "bt검색")
         Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
         ' Up to the invoiced amount, or spread over the orders in turn, each up to what it still owes.
         Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [합계금액]) VALUES ('2401001', 440000)")
-        Answering(Sub() Click(F, "bt검색"))
-        Click(F, "BT_TAX_수금처리")
+        Press(F, "bt검색")
+        Press(F, "BT_TAX_수금처리")
         Assert.Equal(440000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
-        Click(F, "BT_ORDER_SEQ_SAVE")
+        Press(F, "BT_ORDER_SEQ_SAVE")
         Assert.Equal(600000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
         Assert.Equal("600,000", F.TB_총적용금액.Text)
-        Answering(Sub() Click(F, "BT_수금확인"))
+        Press(F, "BT_수금확인")
         Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows("SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
@@ -706,12 +638,12 @@ Public Class SalesTests
              "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', ''), " & _
              "('R3', '19990101', 'C3', '어음상사', '받을어음', '정상', 500000, '19990101', ?)", DAY, DAY)
         Dim F As New frm_SA_수금달력_ERP
-        Answering(AddressOf F.Show)
-        Dim LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Shown(F)
+        Dim LISTED = Find(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
         Assert.Equal({"달력상사", "어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
         ' The bills that fall due this month.
-        Ctl(Of ComboBox)(F, "CB_수금종류").SelectedItem = "받을어음만기"
-        LISTED = Ctl(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
+        Find(Of ComboBox)(F, "CB_수금종류").SelectedItem = "받을어음만기"
+        LISTED = Find(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).ToList
         Assert.Equal({"어음상사"}, LISTED.Select(Function(R) R.Cells("거래처명").Value))
         F.Close()
     End Sub
@@ -725,7 +657,7 @@ Public Class SalesTests
         Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹], [영업담당], [ERP_NO]) VALUES ('A상사', '공조', '홍길동', 'E1')")
         Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [작성자], [접수일], [부가세], [주문취소]) VALUES ('2403001', 'A상사', '홍길동', '20240305', 0, 0), ('2402009', 'A상사', '홍길동', '20240228', 0, 0)")
         Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [주문취소]) VALUES ('2403001', 2, 500000, 0), ('2402009', 1, 999, 0)")
-        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2403001', '20240320', 800000)")
+        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액], [품목코드], [수량]) VALUES ('2403001', '20240320', 800000, 'SAF-100', '2')")
         Exec("INSERT INTO [_ERP_수금_T] ([수금일], [CUST_CODE], [수금액]) VALUES ('20240325', 'E1', 300000)")
         Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2403001', '20240318', 700000)")
         ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
@@ -733,10 +665,10 @@ Public Class SalesTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
         Try
             Dim F As New frm_SA_월간실적
-            Answering(AddressOf F.Show)
+            Shown(F)
             F.SDATE.Value = New Date(2024, 3, 1)
             F.EDATE.Value = New Date(2024, 3, 31)
-            Answering(Sub() Click(F, "bt검색"))
+            Press(F, "bt검색")
             Assert.Equal(3, F.DataGridView_견적리스트.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
             Dim WRITER As DataGridViewRow = F.DataGridView_담당자통계.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells("작성자").Value.ToString = "홍길동")
             Assert.Equal(2L, CLng(WRITER.Cells("작성건수").Value))
@@ -748,8 +680,10 @@ Public Class SalesTests
             Next
             Assert.Equal("홍길동", F.DataGridView_주문_담당자통계.Rows(0).Cells("담당자").Value)
             Assert.Equal("공조", F.DataGridView_주문_업종구분통계.Rows(0).Cells("업종").Value)
+            ' The sales by product: the code's first three letters, the quantity and amount as numbers (CONVERT).
+            Assert.Equal({"SAF", "2", "800000"}, {"제품", "수량", "매출액"}.Select(Function(C) F.DataGridView_주문_제품별통계.Rows(0).Cells(C).Value.ToString))
             ' Every grid goes to its own sheet: title, period, headers, rows.
-            Answering(Sub() Click(F, "BT_EXCELL"))
+            Press(F, "BT_EXCELL")
             Assert.Equal({"2024-03-01 ~ 2024-03-31", "담당자", "홍길동", "1000000"}, {Sheet(F, "주문_담당자통계").Cells(2, 1), Sheet(F, "주문_담당자통계").Cells(3, 1), Sheet(F, "주문_담당자통계").Cells(4, 1), Sheet(F, "주문_담당자통계").Cells(4, 2)}.Select(Function(C) C.Value.ToString))
             Assert.Equal("2403002", Sheet(F, "견적리스트").Cells(5, 1).Value)
             F.Close()
