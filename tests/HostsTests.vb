@@ -4,6 +4,8 @@
 ''' stubs/AutoCAD) leave files that hold what the program computed.
 ''' </summary>
 Public Class HostsTests
+    Inherits FormTests
+
     Private ReadOnly Folder As String = UseFreshDatabase("hosts")
 
     Public Sub New()
@@ -20,7 +22,7 @@ Public Class HostsTests
         grid.Rows.Add("GS-450", "x", 3)
         grid.Rows.Add("GS-560", "y", DBNull.Value)
 
-        AnswerMessageBoxes(Sub() 엑셀출력("팬목록", grid))
+        엑셀출력("팬목록", grid)
 
         Dim saved() As String = File.ReadAllLines(Directory.GetFiles(Folder, "*_팬목록.xls", SearchOption.AllDirectories).Single())
         Assert.Equal(New String() {"팬목록,,", ",,", "No.,모델,수량", "1,GS-450,3", "2,GS-560,"}, saved.Skip(2).Take(5).ToArray())
@@ -46,16 +48,4 @@ Public Class HostsTests
         Assert.Contains(saved, Function(l) l.Contains("TextString=* 수량 : 2 EA" & vbTab) AndAlso l.Contains("InsertionPoint=10,50,0" & vbTab))
     End Sub
 
-    ' Closes each message box the job shows, as its OK button would.
-    Private Shared Sub AnswerMessageBoxes(ByVal job As Action)
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                                           box.Close()
-                                       Next
-                                   End Sub
-            timer.Start()
-            job()
-        End Using
-    End Sub
 End Class

@@ -3,41 +3,15 @@
 ''' the user table [__USER_T].
 ''' </summary>
 Public Class MenuTests
-    Implements IDisposable
-
-    Private WithEvents Answerer As New Timer With {.Interval = 50}
-    Private ReadOnly ErrorBoxes As New List(Of String)
-    Private Current As String = ""
-    Private ModalSeen As Boolean
+    Inherits FormTests
 
     Public Sub New()
         UseFreshDatabase("menu")
         USER_INFO = Nothing
-        Answerer.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Answerer.Stop()
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            F.Dispose()
-        Next
-    End Sub
-
-    ' A modal window is closed as a user closes it; a message box that reports an error is noted first.
-    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
-        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Not F.Modal Then Continue For
-            ModalSeen = True
-            Dim Text = F.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If Text IsNot Nothing AndAlso CStr(Text.GetValue(F)).Contains("에러") Then ErrorBoxes.Add(Current & ": " & CStr(Text.GetValue(F)))
-            F.DialogResult = DialogResult.Cancel
-        Next
     End Sub
 
     Private Shared Sub AddUser(ByVal ID As String, ByVal PW As String, ByVal Name As String)
-        Dim CMD As Common.DbCommand = CNN().CreateCommand()
-        CMD.CommandText = "INSERT INTO __USER_T (USER_ID, PASSWORD, USER_NAME, DEPT_NAME, USE_FLAG) VALUES ('" & ID & "', '" & PW & "', '" & Name & "', '기술부', 0)"
-        CMD.ExecuteNonQuery()
+        Execute(CNN(), "INSERT INTO __USER_T (USER_ID, PASSWORD, USER_NAME, DEPT_NAME, USE_FLAG) VALUES (?, ?, ?, '기술부', 0)", ID, PW, Name)
     End Sub
 
     Private Shared Function Leaves(ByVal Items As ToolStripItemCollection) As IEnumerable(Of ToolStripMenuItem)
@@ -50,29 +24,32 @@ Public Class MenuTests
 
     <Fact> Public Sub EveryMenuEntryOpensItsWindow()
         ' The stock board opens on the third material group, so the groups are there as a user's data has them.
-        Dim CMD As Common.DbCommand = CNN().CreateCommand()
-        CMD.CommandText = "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('철물', 1), ('모터', 1), ('도장', 1)"
-        CMD.ExecuteNonQuery()
-        Dim Main As New _frm_Main_GS
-        Main.Show()
-        Application.DoEvents()
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO]) VALUES ('철물', 1), ('모터', 1), ('도장', 1)")
+        Dim Main = Shown(New _frm_Main_GS)
         Dim Outside() As String = {"도움말", "표준도면다운받기", "단위환산프로그램", "프린터설정", "자료실 다운받기"}
         ' Branches that open no window: empty ones and the batch drawing runs.
         Dim Silent() As String = {"고객 DB 업그레이드", "통계(구매자재)", "도면자동생성실행(개발)", "도면자동생성실행(개발)주문서"}
-        Dim NoWindow As New List(Of String)
+        ' A modal window the entry opens is noted and closed as a user closes it. A message box is noted with its entry: none
+        ' shows one when it works, but for the ID manager's question while nobody is logged in (Yes: register an ID).
+        Dim Modal As New List(Of Form)
+        Dialog = Sub(F As Form)
+                     Modal.Add(F)
+                     F.DialogResult = DialogResult.Cancel
+                 End Sub
+        Dim NoWindow As New List(Of String), Errors As New List(Of String)
         For Each Item In Leaves(Main.MenuStrip1.Items)
             If Outside.Contains(Item.Text) Then Continue For
             Dim Before = Application.OpenForms.Count
-            Current = Item.Text
-            ModalSeen = False
+            Modal.Clear() : Boxes.Clear()
             Item.PerformClick()
             Application.DoEvents()
-            If Application.OpenForms.Count = Before And Not ModalSeen And Not Silent.Contains(Item.Text) Then NoWindow.Add(Item.Text)
+            If Application.OpenForms.Count = Before And Modal.Count = 0 And Not Silent.Contains(Item.Text) Then NoWindow.Add(Item.Text)
+            Errors.AddRange(Boxes.Skip(If(Item.Text = "아이디관리", 1, 0)).Select(Function(B) Item.Text & ": " & B))
             For Each F As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                 If F IsNot Main Then F.Dispose()
             Next
         Next
-        Assert.True(ErrorBoxes.Count = 0, String.Join(vbLf, ErrorBoxes))
+        Assert.True(Errors.Count = 0, String.Join(vbLf, Errors))
         Assert.True(NoWindow.Count = 0, "No window: " & String.Join(", ", NoWindow))
     End Sub
 

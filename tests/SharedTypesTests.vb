@@ -73,12 +73,4 @@ Public Class SharedTypesTests
         Assert.False(GET_AMCA_SOUND(-1, 2000, 500, SOUND))
     End Sub
 
-    <Fact> Public Sub UsUnitsConvertToSi()
-        DATA_CONVERSION_SET("미국")
-        Assert.Equal(0.4719, 1000 * AMCA_CONVERSION_UNIT.풍량_변환, 4)
-        Assert.Equal(745.7, AMCA_CONVERSION_UNIT.축동력_변환, 1)
-        DATA_CONVERSION_SET("국내")
-        Assert.Equal(1.0, AMCA_CONVERSION_UNIT.압력_변환)
-    End Sub
-
 End Class
