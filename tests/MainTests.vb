@@ -280,9 +280,9 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub ProjectIsFoundAndOpenedInTheProjectWindow()
-        ' The day's projects 001 of BETA and 002 of ACME; the search for AC finds the second.
+        ' The day's projects 001 of AAA and 002 of ACME (listed first with no search); the search for AC finds the second.
         PickModel()
-        For Each Customer As String In {"BETA", "ACME"}
+        For Each Customer As String In {"AAA", "ACME"}
             Main.Controls.Find("tbCustomer", True)(0).Text = Customer : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
             Main.BT_SAVE.PerformClick()
         Next
