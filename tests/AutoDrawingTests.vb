@@ -13,7 +13,8 @@ Public Class AutoDrawingTests
 
     <Fact> Public Sub QuotationLineDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
         SeedSiroccoModel()
-        ' Its standard drawing.
+        ' Its standard drawing, named by the only codes the company has.
+        Execute(CNN(), "DELETE FROM ERPCODE")
         Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
         Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))

@@ -249,7 +249,8 @@ Public Class MainTests
     End Sub
     <Fact> Public Sub DrawingOfThePickedModelIsMadeFromItsStandardDrawing()
         ' The codes of the standard drawing's name: fan type and size (drive, make and material keep their places as blanks;
-        ' exit direction 00). The standard drawing as the AutoCAD stand-in keeps it: a border, then tags on layer DATA.
+        ' exit direction 00), the only codes the company has. The standard drawing as the AutoCAD stand-in keeps it: a border, then tags on layer DATA.
+        Execute(CNN(), "DELETE FROM ERPCODE")
         Run(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
         App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
         Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"

@@ -181,8 +181,13 @@ Public Class ProductionTests
 
         ChildWin.BT_발주서취소.PerformClick()
         Dim T = Rows(PROJECT_CNN(), "SELECT [발주번호], [발주취소] FROM [__구매_발주_MASTER_T] ORDER BY 1")
-        Assert.Equal(1L, CLng(T.Rows(0)("발주취소")))
-        Assert.Equal(0L, CLng(T.Rows(1)("발주취소")))
+        Assert.Equal(True, T.Rows(0)("발주취소"))
+        Assert.Equal(False, T.Rows(1)("발주취소"))
+        ' The cancelled order, found again, is refused a revision.
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        ChildWin.BT_REVISION_등록.PerformClick()
+        Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [__구매_발주_MASTER_T]").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()

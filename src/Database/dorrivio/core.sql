@@ -1,32 +1,26 @@
--- Catalog DORRIVIO (CNN, CNN_IN, CNN_IDC): the tables that CORE's modules read and write.
--- Another part that needs more columns of a table here adds them with ALTER TABLE ... ADD COLUMN.
-CREATE TABLE IF NOT EXISTS [AMCA_CURVE_T] (
-    [AMCA_NO] TEXT, [동압] REAL, [전압] REAL, [정압] REAL, [축동력] REAL, [풍량] REAL, [ETAS] REAL,
-    [ETAT] REAL, [KP] REAL, [X] REAL, [Z] REAL
-);
+-- Catalog DORRIVIO (CNN, CNN_IN, CNN_IDC): the tables that CORE's modules read and write. Each table stands
+-- once, in one catalog (a connection finds a table that its own catalog lacks in another: the curve and AMCA
+-- forms reach FANInfo, 정보목록, CURVE, SEARCH and AMCA_* here through PROJECT_CNN); a part that needs more
+-- columns of a table adds them to its one definition.
+CREATE TABLE IF NOT EXISTS [AMCA_CURVE_T] ([AMCA_NO] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL, [전압] REAL, [동압] REAL, [KP] REAL, [ETAT] REAL, [ETAS] REAL, [X] REAL, [Z] REAL);
 
 CREATE TABLE IF NOT EXISTS [AMCA_MASTER_T] (
-    [AMCA_NO] TEXT, [검사담당] TEXT, [검사업체] TEXT, [검사일] TEXT, [설치형식_소음] TEXT, [시작풍량] TEXT,
-    [시험규격_성능] TEXT, [시험규격_소음] TEXT, [시험형식_성능] TEXT, [암카단위기준] TEXT, [정압눈금갯수] TEXT, [정압단위] TEXT,
-    [최대풍량] TEXT, [축동력눈금갯수] TEXT, [축동력단위] TEXT, [풍량눈금갯수] TEXT, [풍량단위] TEXT, [효율선갯수] TEXT,
-    [blade] TEXT, [FAN모델] TEXT, [InletArea_dia_inch] TEXT, [InletArea_dia_mm] TEXT, [MODEL] TEXT,
-    [Pb] TEXT, [rho] TEXT, [RPM] TEXT, [RPM_SOUND] TEXT, [SHR] TEXT, [TESTNO_성능] TEXT,
-    [TESTNO_소음] TEXT, [효율표시포인트] TEXT, [효율표시_PT] TEXT
+    [AMCA_NO] TEXT, [MODEL] TEXT, [검사업체] TEXT, [검사일] TEXT, [FAN모델] TEXT, [시험규격_성능] TEXT, [시험형식_성능] TEXT,
+    [TESTNO_성능] TEXT, [시험규격_소음] TEXT, [설치형식_소음] TEXT, [TESTNO_소음] TEXT, [검사담당] TEXT,
+    [InletArea_dia_inch] TEXT, [InletArea_dia_mm] TEXT, [rho] TEXT, [Pb] TEXT, [RPM] TEXT, [SHR] TEXT, [blade] TEXT,
+    [RPM_SOUND] TEXT, [시작풍량] TEXT, [최대풍량] TEXT, [효율선갯수] TEXT, [풍량단위] TEXT, [정압단위] TEXT, [축동력단위] TEXT,
+    [풍량눈금갯수] TEXT, [정압눈금갯수] TEXT, [축동력눈금갯수] TEXT, [풍량사용구간시작] REAL, [풍량사용구간종료] REAL,
+    [풍량시작_CMS] REAL, [풍량종료_CMS] REAL, [풍량시작_PT] INTEGER, [풍량종료_PT] INTEGER, [효율표시포인트] TEXT,
+    [효율표시_PT] TEXT, [암카단위기준] TEXT
 );
 
-CREATE TABLE IF NOT EXISTS [AMCA_SEARCH_T] (
-    [AMCA_NO] TEXT, [동압] REAL, [전압] REAL, [정압] REAL, [축동력] REAL, [풍량] REAL, [ETAS] REAL,
-    [ETAT] REAL, [KP] REAL, [X] REAL, [Z] REAL
-);
+CREATE TABLE IF NOT EXISTS [AMCA_SEARCH_T] ([AMCA_NO] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL, [전압] REAL, [동압] REAL, [KP] REAL, [ETAT] REAL, [ETAS] REAL, [X] REAL, [Z] REAL);
 
-CREATE TABLE IF NOT EXISTS [AMCA_성능_T] (
-    [AMCA_NO] TEXT, [etas] REAL, [etat] REAL, [H] REAL, [Kp] REAL, [NO] INTEGER, [Ps] REAL,
-    [Pt] REAL, [Pv] REAL, [Q] REAL
-);
+CREATE TABLE IF NOT EXISTS [AMCA_성능_T] ([AMCA_NO] TEXT, [NO] INTEGER, [Pt] REAL, [Pv] REAL, [Ps] REAL, [Q] REAL, [H] REAL, [Kp] REAL, [etat] REAL, [etas] REAL);
 
 CREATE TABLE IF NOT EXISTS [AMCA_소음_T] (
-    [AMCA_NO] TEXT, [정압] REAL, [풍량] REAL, [lwa] REAL, [NO] INTEGER, [125] REAL, [1K] REAL, [250] REAL,
-    [2K] REAL, [4K] REAL, [500] REAL, [63] REAL, [8K] REAL
+    [AMCA_NO] TEXT, [NO] INTEGER, [63] REAL, [125] REAL, [250] REAL, [500] REAL, [1K] REAL, [2K] REAL, [4K] REAL, [8K] REAL,
+    [풍량] REAL, [정압] REAL, [lwa] REAL
 );
 
 CREATE TABLE IF NOT EXISTS [CODE_T] (
@@ -44,15 +38,6 @@ CREATE TABLE IF NOT EXISTS [CURVE_NON] (
     [FanType] INTEGER, [MODEL] REAL, [Non_Name] TEXT, [MODEL_SIZE] REAL, [풍량] REAL, [정압] REAL, [축동력] REAL
 );
 
-CREATE TABLE IF NOT EXISTS [CUST_T] (
-    [IDX] INTEGER PRIMARY KEY AUTOINCREMENT, [거래처명] TEXT, [제품그룹] TEXT, [ERP_NO] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [ERPCODE] (
-    [코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT, [참고4] TEXT,
-    [참고5] TEXT, [참고6] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [FANInfo] (
     [USE_OK] INTEGER, [DISP_SEQ] INTEGER, [FanID] INTEGER, [FanNo] INTEGER, [FanInitial] TEXT,
     [FanName] TEXT, [FanDNo] INTEGER, [FanImageNo] INTEGER, [FanImageNo_Direct] INTEGER,
@@ -67,7 +52,7 @@ CREATE TABLE IF NOT EXISTS [FANInfo_ETC] (
     [USE_OK] INTEGER, [FanNo] INTEGER, [Seq_No] INTEGER, [Model_Name] TEXT, [CMM] REAL,
     [Description] TEXT, [DATA_SHEET] TEXT, [구입가격] REAL, [판매가격] REAL, [옵션구입가격] REAL, [옵션판매가격] REAL,
     [MODEL_DFT] TEXT, [MMAQ] REAL, [DB] REAL, [RPM] REAL, [VOLT] REAL, [HZ] INTEGER, [POLE] INTEGER,
-    [WATT] REAL
+    [WATT] REAL, [Model] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [FANOption] (
@@ -82,10 +67,6 @@ CREATE TABLE IF NOT EXISTS [FANOption] (
 
 CREATE TABLE IF NOT EXISTS [FAN_AIR_SELECT_T] (
     [정압] REAL, [출구_MIN] REAL, [출구_MAX] REAL
-);
-
-CREATE TABLE IF NOT EXISTS [FAN_STD_DWG_T] (
-    [송풍기] TEXT, [크기] TEXT, [프레임] TEXT, [STD_DWG_NAME] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [GRAPH_GRID_LINE_DEFINE_T] (
@@ -105,18 +86,6 @@ CREATE TABLE IF NOT EXISTS [Noise_Data_Mat_t] (
     [MATERIAL] TEXT
 );
 
-CREATE TABLE IF NOT EXISTS [QA_FEG_CURVE_T] (
-    [FEG] TEXT, [DIA] REAL, [EFF] REAL
-);
-
-CREATE TABLE IF NOT EXISTS [QA_LICENCE_T] (
-    [FanName] TEXT, [FanDName] TEXT, [SIZE] TEXT, [LICENCE_DATE] TEXT, [LICENCE_END_DATE] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [WORK_ITEM_CODE_T] (
-    [CODE_NAME] TEXT, [SEQ_NO] INTEGER, [SEQ_TYPE] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [_BOM_제품CODE_T] (
     [그룹번호] INTEGER, [SEQ_NO] INTEGER, [코드그룹] TEXT, [코드명칭] TEXT, [CODE] TEXT, [참고1] TEXT, [참고2] TEXT,
     [참고3] TEXT, [참고4] TEXT, [참고5] TEXT, [참고6] TEXT, [참고7] TEXT, [참고8] TEXT, [참고9] TEXT, [참고10] TEXT
@@ -131,14 +100,6 @@ CREATE TABLE IF NOT EXISTS [_J_ETC_FAN_T] (
     [실행단가] REAL, [MATERIAL] TEXT, [MMAQ] REAL, [DB] REAL, [RPM] REAL, [VOLT] REAL, [HZ] INTEGER,
     [POLE] INTEGER, [WEIGHT] REAL, [WATT] REAL, [AMPHERE] REAL, [DIA] REAL, [WIDTH] REAL,
     [HEIGHT] REAL
-);
-
-CREATE TABLE IF NOT EXISTS [_J_QA_ERROR_T] (
-    [ERROR_NO] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [_NS_DESIGN_T] (
-    [설계서번호] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [__J_COST_MOTOR_T] (
@@ -156,20 +117,8 @@ CREATE TABLE IF NOT EXISTS [__J_COST_T] (
     [실행가] REAL
 );
 
-CREATE TABLE IF NOT EXISTS [__LOAD_LIST_MASTER_T] (
-    [접수번호] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] (
-    [발주번호] TEXT, [REVISION] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [__구매_풀리_T] (
     [길이] REAL, [풀리] TEXT
-);
-
-CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] (
-    [담당자] TEXT, [접수번호] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [_분리형_기본자료_T] (
@@ -177,7 +126,8 @@ CREATE TABLE IF NOT EXISTS [_분리형_기본자료_T] (
 );
 
 CREATE TABLE IF NOT EXISTS [_송풍기_회전_T] (
-    [출구방향] TEXT, [모터방향] TEXT
+    [출구방향] TEXT, [모터방향] TEXT, [출구0] TEXT, [모터0] TEXT, [REM0] TEXT, [출구1] TEXT, [모터1] TEXT, [REM1] TEXT,
+    [출구2] TEXT, [모터2] TEXT, [REM2] TEXT, [출구3] TEXT, [모터3] TEXT, [REM3] TEXT, [출구4] TEXT, [모터4] TEXT, [REM4] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [shaft] (
@@ -185,21 +135,12 @@ CREATE TABLE IF NOT EXISTS [shaft] (
     [C] REAL, [평균직경] REAL, [풀리측직경] REAL
 );
 
-CREATE TABLE IF NOT EXISTS [견적서관리] (
-    [고객담당자] TEXT, [거래처] TEXT, [견적서번호] TEXT, [담당자] TEXT, [Revision] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [공용문서관리] (
     [문서번호] TEXT, [문서종류] TEXT, [부서명] TEXT, [REV] TEXT
 );
 
-CREATE TABLE IF NOT EXISTS [담당자] (
-    [직급] TEXT, [거래처명] TEXT, [담당자명] TEXT, [전화번호1] TEXT, [HP] TEXT, [FAX] TEXT, [메일주소] TEXT,
-    [부서명] TEXT, [지사명] TEXT
-);
-
 CREATE TABLE IF NOT EXISTS [모터HP] (
-    [DATA] REAL, [MODEL] REAL, [KW] REAL
+    [DATA] REAL, [MODEL] REAL, [KW] REAL, [커플링] REAL
 );
 
 CREATE TABLE IF NOT EXISTS [모터P] (
@@ -209,9 +150,11 @@ CREATE TABLE IF NOT EXISTS [모터P] (
 );
 
 CREATE TABLE IF NOT EXISTS [정보목록] (
-    [No] INTEGER, [FanType] INTEGER, [Model] REAL, [SEARCHCOUNT] REAL, [SEARCHRPM] REAL, [X] REAL,
-    [Y] REAL, [RPMMin] REAL, [날개각도] REAL, [dia] REAL, [날개경] REAL, [사용유무] INTEGER, [MODEL_NAME] TEXT,
-    [AMCA_NO_성능] TEXT
+    [NO] INTEGER, [FanType] INTEGER, [Model] REAL, [SEARCHCOUNT] REAL, [SEARCHRPM] REAL, [X] REAL,
+    [Y] REAL, [RPMMin] REAL, [날개각도] REAL, [DIA] REAL, [날개경] REAL, [사용유무] INTEGER, [MODEL_NAME] TEXT,
+    [AMCA_NO_성능] TEXT, [AMCA_NO_소음] TEXT, [POLE_HZ_KW_RPM] TEXT, [날개깃수] INTEGER, [안전율] REAL, [날개중량] REAL,
+    [팬중량] REAL, [출구유속] REAL, [TEST_TUBE] REAL, [GD2] REAL, [방진갯수] INTEGER, [검색시작풍량] REAL, [검색종료풍량] REAL,
+    [FanName] TEXT
 );
 
 CREATE TABLE IF NOT EXISTS [정압보정] (
@@ -230,24 +173,11 @@ CREATE TABLE IF NOT EXISTS [SEARCH_NON] (
     [FanType] INTEGER, [MODEL] REAL, [MODEL_SIZE] REAL, [Non_Name] TEXT, [풍량] REAL, [정압] REAL, [축동력] REAL
 );
 
-CREATE TABLE IF NOT EXISTS [풍량배율] ([INDEX] REAL, [VALUE] REAL);
-CREATE TABLE IF NOT EXISTS [정압배율] ([INDEX] REAL, [VALUE] REAL);
+CREATE TABLE IF NOT EXISTS [풍량배율] ([INDEX] REAL, [VALUE] REAL, [IDX] INTEGER);
+CREATE TABLE IF NOT EXISTS [정압배율] ([INDEX] REAL, [VALUE] REAL, [IDX] INTEGER);
 
 CREATE TABLE IF NOT EXISTS [_E_MESSAGE_USER_T] ([USER_ID] TEXT, [USER_NAME] TEXT);
 
 CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_USER_T] ([LOCAL_FILE] TEXT, [DATE] TEXT);
 
-CREATE TABLE IF NOT EXISTS [_PrjInfo] ([PrjNo] INTEGER, [USER_ID] TEXT, [Customer] TEXT, [PrjName] TEXT);
-
 CREATE TABLE IF NOT EXISTS [불만유형] ([불만유형] TEXT);
-
--- Orders, as Module_영업관리 reads them; 주문서합계금액 is each order's sum of its lines.
-CREATE TABLE IF NOT EXISTS [주문서] (
-    [주문서번호] TEXT, [발주처] TEXT, [고객담당자] TEXT, [인수자] TEXT, [작성자] TEXT, [부가세] INTEGER,
-    [예상금액] TEXT, [주문취소] BIT
-);
-CREATE TABLE IF NOT EXISTS [주문서리스트] (
-    [일련번호] INTEGER PRIMARY KEY AUTOINCREMENT, [주문서번호] TEXT, [수량] REAL, [단가] REAL, [납기완료] BIT, [계산서일자] TEXT, [주문취소] BIT
-);
-CREATE VIEW IF NOT EXISTS [주문서합계금액] AS
-    SELECT [주문서번호], SUM([수량] * [단가]) AS [금액] FROM [주문서리스트] GROUP BY [주문서번호];

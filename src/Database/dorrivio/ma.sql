@@ -33,8 +33,8 @@ CREATE TABLE IF NOT EXISTS [ISOLATION] ([업체명] TEXT, [방진형식] TEXT, [
 CREATE TABLE IF NOT EXISTS [___SYSTEM_MSG_T] ([MSG_NO] TEXT, [DATE_START] TEXT, [DATE_END] TEXT, [MSG_TITLE] TEXT, [BT_GSIN] INTEGER DEFAULT 0, [BT_GSOUT] INTEGER DEFAULT 0, [MSG_IMAGE] TEXT, [MSG_IMAGE_SERVER] TEXT, [MSG_FILE] TEXT, [MSG_FILE_SERVER] TEXT, [MSG_CONTENTS] TEXT);
 -- Messages a user has seen
 CREATE TABLE IF NOT EXISTS [___SYSTEM_MSG_USER_T] ([MSG_NO] TEXT, [USER_ID] TEXT);
--- Program files and their update dates (frm_SE_SYSTEM_업데이트_New)
-CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([IDX] INTEGER DEFAULT 0, [FILE_DIR] TEXT, [LOCAL_FILE] TEXT, [FILE_NAME] TEXT, [DATE] TEXT, [UPDATE_] TEXT);
+-- Program files and their update dates (frm_SE_SYSTEM_업데이트_New, the main window's update check through CNN_IN)
+CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_T] ([IDX] INTEGER DEFAULT 0, [FILE_DIR] TEXT, [LOCAL_FILE] TEXT, [FILE_NAME] TEXT, [DATE] TEXT, [UPDATE_] TEXT, [REMARK] TEXT, [FULL_NAME] TEXT);
 -- Update log, newest by IDX
 CREATE TABLE IF NOT EXISTS [___SYSTEM_UPDATE_LOG_T] ([IDX] INTEGER PRIMARY KEY, [FILE_NAME] TEXT, [업데이트] TEXT, [DATE] TEXT);
 -- Suppliers as frm_MA_발주거래처관리 writes them (it reads them through PROJECT_CNN)
@@ -43,7 +43,7 @@ CREATE TABLE IF NOT EXISTS [__구매_거래처_T] ([거래처] TEXT, [발주품�
 CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([거래처] TEXT, [담당자] TEXT, [담당업무] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT, [문자여부] INTEGER DEFAULT 0, [비고] TEXT);
 -- Purchase order lines as 발주서관리 inserts them and the work orders read them (CNN); columns in the order its revision copy (INSERT ... SELECT) takes them
 CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT, [품목코드] TEXT, [단가] REAL);
--- Purchase orders (frm_MA_발주서관리, 발주서_입고관리; the revision number is read through CNN, the rest through PROJECT_CNN; columns in the order its revision copy takes them)
-CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] ([발주번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [발주일자] TEXT, [납기일자] TEXT, [거래처] TEXT, [발주품목] TEXT, [특기사항] TEXT, [주문서번호] TEXT, [납기일수] TEXT, [담당자] TEXT, [발주취소] INTEGER DEFAULT 0);
+-- Purchase orders (frm_MA_발주서관리, 발주서_입고관리; the revision number is read through CNN, the rest through PROJECT_CNN; columns in the order its revision copy takes them; 발주취소 a bit, read back as a Boolean as the revision's guard tests it)
+CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] ([발주번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [발주일자] TEXT, [납기일자] TEXT, [거래처] TEXT, [발주품목] TEXT, [특기사항] TEXT, [주문서번호] TEXT, [납기일수] TEXT, [담당자] TEXT, [발주취소] BIT DEFAULT 0);
 -- Home-page library (frm_US_홈페이지자료다운받기)
 CREATE TABLE IF NOT EXISTS [HOME_PDS] ([NO] TEXT, [자료그룹] TEXT, [자료명] TEXT, [자료설명] TEXT, [화일명] TEXT, [등록담당자] TEXT, [등록일] TEXT, [다운로드] INTEGER DEFAULT 0);

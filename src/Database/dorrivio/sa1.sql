@@ -12,6 +12,9 @@ CREATE TABLE IF NOT EXISTS [견적서관리] ([견적서번호] TEXT, [Revision]
 CREATE TABLE IF NOT EXISTS [주문서] ([주문서번호] TEXT PRIMARY KEY, [발주처] TEXT, [현장명] TEXT, [작성자] TEXT, [접수일] TEXT, [요청납기] TEXT, [출하일자] TEXT, [결재조건] TEXT, [결재조건1] TEXT, [고객관리번호] TEXT, [납품장소] TEXT, [용도] TEXT, [특이사항] TEXT, [고객담당자] TEXT, [인수자] TEXT, [인수전화번호] TEXT, [주문취소] BIT DEFAULT 0, [모터구매] TEXT, [사급모터] TEXT, [부가세] INTEGER DEFAULT 0, [주문변경사항] TEXT, [예상금액] TEXT, [운송] TEXT, [증권] TEXT, [계산서담당자] TEXT, [입회검사유무] BIT DEFAULT 0, [ITP] BIT DEFAULT 0, [검사일] TEXT, [검사업체] TEXT, [검사이메일] TEXT, [검사담당자] TEXT, [검사연락처] TEXT, [팬색상] TEXT, [커버색상] TEXT, [포장방법] TEXT, [방진업체] TEXT, [하도] TEXT, [중도] TEXT, [상도] TEXT, [모터대리점] TEXT, [모터대리점TEL] TEXT, [공정사진요청] BIT DEFAULT 0, [완성사진요청] BIT DEFAULT 0, [공정사진저장] BIT DEFAULT 0, [완성사진저장] BIT DEFAULT 0, [사진발송] BIT DEFAULT 0, [검사완료] BIT DEFAULT 0, [성적서발송] BIT DEFAULT 0, [모터사급] BIT DEFAULT 0, [고객요청사항] TEXT, [검수결과] TEXT, [검사예정일] TEXT);
 
 CREATE TABLE IF NOT EXISTS [주문서리스트] ([일련번호] INTEGER PRIMARY KEY AUTOINCREMENT, [주문서번호] TEXT, [NO] TEXT, [품명] TEXT, [비표준] BIT DEFAULT 0, [옥내외] TEXT, [수량] REAL, [방향] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT, [HP] TEXT, [P] TEXT, [V] TEXT, [HZ] TEXT, [사양] TEXT, [케이싱] TEXT, [임펠라] TEXT, [축] TEXT, [단가] REAL, [납품예정] TEXT, [입고일자] TEXT, [출하일자] TEXT, [납기완료] BIT DEFAULT 0, [계산서일자] TEXT, [장비번호] TEXT, [비고] TEXT, [주문취소] BIT DEFAULT 0);
+-- Each order's sum of its lines, as Module_영업관리 reads it.
+CREATE VIEW IF NOT EXISTS [주문서합계금액] AS
+    SELECT [주문서번호], SUM([수량] * [단가]) AS [금액] FROM [주문서리스트] GROUP BY [주문서번호];
 
 CREATE TABLE IF NOT EXISTS [주문서리스트_SUM] ([주문서번호] TEXT, [담당자] TEXT, [수량] REAL, [단가] REAL, [NO] TEXT, [품명] TEXT,
   [HP] TEXT, [P] TEXT, [V] TEXT, [HZ] TEXT, [계약일] TEXT, [납품예정] TEXT, [출하일자] TEXT, [입고일자] TEXT, [납기완료] TEXT,
@@ -23,14 +26,13 @@ CREATE TABLE IF NOT EXISTS [상담일지] ([IDX] INTEGER PRIMARY KEY AUTOINCREME
   [차후일정] TEXT, [업무일지] BIT DEFAULT 0);
 CREATE TABLE IF NOT EXISTS [업무일지_T] ([IDX] TEXT, [담당자] TEXT, [날짜] TEXT, [거래처] TEXT, [진행] TEXT, [처리] TEXT,
   [업무내용] TEXT, [업무결과] TEXT, [문서구분] INTEGER, [문서번호] TEXT, [주간보고] BIT DEFAULT 0);
--- Complaints as the work diary reads them.
+-- Complaints as the work diary reads them and the AS form writes them.
 CREATE TABLE IF NOT EXISTS [고객불만처리] ([접수번호] TEXT, [거래처] TEXT, [사내담당자] TEXT, [접수일자] TEXT, [처리일] TEXT,
   [현장명] TEXT, [제품명] TEXT, [출하일자] TEXT, [불량유형] TEXT, [유상수리] BIT DEFAULT 0, [무상수리] BIT DEFAULT 0,
-  [부품교환] BIT DEFAULT 0, [전체교환] BIT DEFAULT 0);
-CREATE TABLE IF NOT EXISTS [고객불만_T] ([접수번호] TEXT, [거래처] TEXT, [작성일] TEXT, [현장명] TEXT);
+  [부품교환] BIT DEFAULT 0, [전체교환] BIT DEFAULT 0, [거래처담당자] TEXT, [주문번호] TEXT, [현장담당자] TEXT, [현장담당전화] TEXT,
+  [처리예정일자] TEXT, [불만수량] TEXT, [고객불만내용] TEXT, [처리방안] TEXT, [처리내용] TEXT, [문제점발생요인] TEXT, [재발방지대책] TEXT);
 
--- Code lists (CODE_NAME / SUB_NAME / comma-separated TITLE).
-CREATE TABLE IF NOT EXISTS [CODE_T] ([CODE_NAME] TEXT, [SUB_NAME] TEXT, [TITLE] TEXT);
+-- Code lists (CODE_T of core.sql: CODE_NAME / SUB_NAME / comma-separated TITLE).
 -- The customer screen's lists (frm_SA_고객관리.LOAD_ETC): 제품그룹 and 관리등급 it needs to open; the others as
 -- the forms' own fixed lists and the work diary's states and places give them.
 INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '제품그룹', '공조,산업' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '제품그룹');
@@ -40,4 +42,3 @@ INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '결
 INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '계산서마감', '납품전,25일마감,월말마감,납품건별마감' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '계산서마감');
 INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '진행상태', '진행,완료,보류,임시저장' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '진행상태');
 INSERT INTO [CODE_T] ([CODE_NAME], [SUB_NAME], [TITLE]) SELECT '거래처', '상담장소', '업체방문,사무실,전화' WHERE NOT EXISTS (SELECT 1 FROM [CODE_T] WHERE [CODE_NAME] = '거래처' AND [SUB_NAME] = '상담장소');
-CREATE TABLE IF NOT EXISTS [__기술의뢰서_T] ([접수번호] TEXT, [견적서번호] TEXT, [주문서번호] TEXT);

@@ -17,7 +17,7 @@ CREATE TABLE IF NOT EXISTS [계매수거래처] ([거래처] TEXT, [계약합계
   [09계약] REAL, [09매출] REAL, [10계약] REAL, [10매출] REAL, [11계약] REAL, [11매출] REAL, [12계약] REAL, [12매출] REAL);
 
 -- Collections: what each order is owed and has received, and how ERP receipts were applied.
-CREATE TABLE IF NOT EXISTS [_수금_T] ([주문서번호] TEXT PRIMARY KEY, [계약금액] REAL DEFAULT 0, [수금금액] REAL DEFAULT 0);
+CREATE TABLE IF NOT EXISTS [_수금_T] ([주문서번호] TEXT PRIMARY KEY, [계약금액] REAL DEFAULT 0, [수금금액] REAL DEFAULT 0, [계산서금액] REAL DEFAULT 0);
 CREATE TABLE IF NOT EXISTS [_수금_H_T] ([주문서번호] TEXT, [수금번호] TEXT, [수금일] TEXT, [금액] REAL);
 CREATE TABLE IF NOT EXISTS [_수금_ERP_T] ([ERP_수금번호] TEXT, [CUST_CODE] TEXT, [수금액] REAL, [적용금액] REAL DEFAULT 0);
 CREATE TABLE IF NOT EXISTS [_수금_미수_T] ([ERP_NO] TEXT, [미수잔액] REAL DEFAULT 0, [처리금액] REAL DEFAULT 0);
@@ -33,9 +33,6 @@ CREATE TABLE IF NOT EXISTS [_ERP_수금_CALANDER_T] ([수금번호] TEXT, [수�
   [구분] TEXT, [정상수금] REAL, [어음발행일] TEXT, [어음만기일] TEXT);
 CREATE TABLE IF NOT EXISTS [_CUST_T_E] ([CUST_CODE] TEXT PRIMARY KEY, [거래처명] TEXT, [사업자등록번호] TEXT, [대표자] TEXT, [주소] TEXT,
   [전화] TEXT, [팩스] TEXT, [EMAIL] TEXT, [홈페이지] TEXT, [업태] TEXT, [종목] TEXT, [우편번호] TEXT);
-CREATE TABLE IF NOT EXISTS [ERPCODE] ([코드그룹] TEXT, [CODE] TEXT, [코드명칭] TEXT, [참고1] TEXT, [참고2] TEXT, [참고3] TEXT,
-  [참고4] TEXT, [참고5] TEXT);
-CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT);
 -- The server's table function _GET_DOC_NO(n): the number the next sales activity plan gets.
 CREATE VIEW IF NOT EXISTS [_GET_DOC_NO] AS SELECT IFNULL(MAX([DOC_NO]), 0) + 1 AS [DOC_NO] FROM [__SALES_ACTION_T];
 -- Each contract (an order as received, its lines without VAT), sale, collection and delivery by its date (yyyyMMdd),

@@ -109,20 +109,13 @@ CREATE TABLE IF NOT EXISTS [_NoiseResult] (
 
 -- Licence keys (Alvavan_User_WaterMark): empty, so an unlicensed run prints with the watermark.
 CREATE TABLE IF NOT EXISTS [SYSTEM_T] ([VER] TEXT);
-CREATE TABLE IF NOT EXISTS [권한코드발급] ([업체명] TEXT);
+CREATE TABLE IF NOT EXISTS [권한코드발급] ([업체명] TEXT, [권한코드] TEXT);
 
 -- Drawings (Module_DWG).
 CREATE TABLE IF NOT EXISTS [자동생성도면] (
     [도면번호] TEXT, [PrjNo] INTEGER, [송풍기] TEXT, [구동방식] TEXT, [제작방식] TEXT, [크기] TEXT, [재질] TEXT,
     [전동기용량] TEXT, [극수] TEXT, [POLE] TEXT, [프레임] TEXT, [출구방향] TEXT, [전동기위치] TEXT, [베어링종류] TEXT,
     [방진재종류] TEXT, [표준도면] TEXT, [표준도면폴더] TEXT, [저장폴더] TEXT, [표준도면명] TEXT, [작성자] TEXT
-);
-CREATE TABLE IF NOT EXISTS [제작도면] (
-    [도면번호] TEXT, [PRJNO] INTEGER, [거래처] TEXT, [모델] TEXT, [규격] TEXT, [풍량] TEXT, [정압] TEXT, [온도] TEXT,
-    [HP] TEXT, [p] TEXT, [Hz] TEXT, [Volt] TEXT, [RPM] TEXT, [F_BEARING] TEXT, [M_BEARING] TEXT,
-    [EQUIP_NO] TEXT, [PROJECT] TEXT, [DRIVER] TEXT, [댐퍼] TEXT, [조인트] TEXT, [소음기] TEXT, [방진종류] TEXT,
-    [IP등급] TEXT, [비고1] TEXT, [비고2] TEXT, [비고3] TEXT, [방향] TEXT, [작성일] TEXT, [작성자] TEXT,
-    [REVISION] TEXT, [자동도면] INTEGER, [MOTOR_DIR] TEXT, [주문서번호] TEXT, [주문일련번호] TEXT
 );
 CREATE TABLE IF NOT EXISTS [FAN_STD_DWG_DEMAND_T] (
     [STD_DWG_NAME] TEXT, [CREATE_DATE] TEXT, [DEMAND_CNT] INTEGER, [USER_ID] TEXT, [USER_NAME] TEXT

@@ -4,7 +4,9 @@ CREATE TABLE IF NOT EXISTS [_QA_내부감사_MASTER_T] ([년도] TEXT, [작성�
   [_1월] INTEGER, [_2월] INTEGER, [_3월] INTEGER, [_4월] INTEGER, [_5월] INTEGER, [_6월] INTEGER, [_7월] INTEGER, [_8월] INTEGER, [_9월] INTEGER, [_10월] INTEGER, [_11월] INTEGER, [_12월] INTEGER, [감사적용] TEXT);
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_체크리스트_MASTER_T] ([년도] TEXT, [페이지] INTEGER, [작성일자] TEXT, [작성부서] TEXT, [대상부서] TEXT, [감사일자] TEXT, [감사원] TEXT);
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_체크리스트_LIST_T] ([년도] TEXT, [페이지] INTEGER, [SEQ_NO] INTEGER, [감사항목] TEXT, [결과] INTEGER, [수행상태] TEXT, [부적합번호] TEXT);
-CREATE TABLE IF NOT EXISTS [_QA_내부감사_결과_MASTER_T] ([년도] TEXT, [감사결과번호] INTEGER, [감사일자] TEXT, [감사범위] TEXT, [감사목적] TEXT, [피감사팀] TEXT, [감사소견] TEXT, [감사종류] TEXT, [감사원] TEXT);
+-- An audit result is found again by its number under the name 페이지 (수정등록), as a checklist by its page.
+CREATE TABLE IF NOT EXISTS [_QA_내부감사_결과_MASTER_T] ([년도] TEXT, [감사결과번호] INTEGER, [감사일자] TEXT, [감사범위] TEXT, [감사목적] TEXT, [피감사팀] TEXT, [감사소견] TEXT, [감사종류] TEXT, [감사원] TEXT,
+  [페이지] INTEGER GENERATED ALWAYS AS ([감사결과번호]) VIRTUAL);
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_결과LIST_T] ([년도] TEXT, [감사결과번호] INTEGER, [SEQ_NO] INTEGER, [감사권고사항] TEXT, [완료예정일] TEXT, [완료일자] TEXT, [확인] INTEGER, [만족] INTEGER);
 CREATE TABLE IF NOT EXISTS [_QA_내부감사_종합_T] ([감사번호] INTEGER, [년도] TEXT, [감사대상팀] TEXT, [감사일자] TEXT, [감사범위] TEXT, [감사팀] TEXT, [감사종류] TEXT, [감사결과] TEXT, [감사유효성] TEXT, [유효] TEXT,
   [배포처] TEXT, [작성자] TEXT, [작성일] TEXT, [검토자] TEXT, [검토일] TEXT, [승인자] TEXT, [승인일] TEXT);
@@ -38,6 +40,3 @@ CREATE TABLE IF NOT EXISTS [Test_Project] ([Project_No] TEXT, [Project_00] TEXT,
 CREATE TABLE IF NOT EXISTS [Test_Fan_Data] ([Project_No] TEXT, [Seq_No] INTEGER,
   [Pressure_00] TEXT, [Pressure_01] TEXT, [Pressure_02] TEXT, [Pressure_03] TEXT, [Pressure_04] TEXT, [Pressure_05] TEXT, [Pressure_06] TEXT, [Pressure_07] TEXT, [Pressure_08] TEXT, [Pressure_09] TEXT, [Pressure_10] TEXT, [Pressure_11] TEXT, [Pressure_12] TEXT, [Pressure_13] TEXT, [Pressure_14] TEXT, [Pressure_15] TEXT, [Pressure_16] TEXT, [Pressure_17] TEXT, [Pressure_18] TEXT, [Pressure_19] TEXT, [Pressure_20] TEXT, [Pressure_21] TEXT, [Pressure_22] TEXT, [Pressure_23] TEXT, [Pressure_24] TEXT, [Pressure_25] TEXT, [Pressure_26] TEXT, [Pressure_27] TEXT, [Pressure_28] TEXT, [Pressure_29] TEXT, [Pressure_30] TEXT, [Pressure_31] TEXT, [Pressure_32] TEXT, [Pressure_33] TEXT, [Pressure_34] TEXT, [Pressure_35] TEXT, [Pressure_36] TEXT, [Pressure_37] TEXT, [Pressure_38] TEXT, [Pressure_39] TEXT, [Pressure_40] TEXT, [Pressure_41] TEXT, [Pressure_42] TEXT, [Pressure_43] TEXT, [Pressure_44] TEXT, [Pressure_45] TEXT, [Pressure_46] TEXT, [Pressure_47] TEXT, [Pressure_48] TEXT, [Pressure_49] TEXT, [Pressure_50] TEXT, [Pressure_51] TEXT, [Pressure_52] TEXT, [Pressure_53] TEXT, [Pressure_54] TEXT, [Pressure_55] TEXT);
 CREATE TABLE IF NOT EXISTS [Test_CURVE] ([Project_No] TEXT, [풍량] REAL, [정압] REAL, [전압] REAL, [축동력] REAL);
--- read by the QA forms through PROJECT_CNN; other parts add their columns
-CREATE TABLE IF NOT EXISTS [tbl_member] ([mem_id] TEXT PRIMARY KEY, [mem_name] TEXT, [mem_part] TEXT);
-CREATE TABLE IF NOT EXISTS [정보목록] ([Test_Tube] REAL);
