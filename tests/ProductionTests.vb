@@ -184,10 +184,16 @@ Public Class ProductionTests
         Assert.Equal(True, T.Rows(0)("발주취소"))
         Assert.Equal(False, T.Rows(1)("발주취소"))
         ' The cancelled order, found again, is refused a revision.
-        ChildWin.bt검색.PerformClick()
-        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
-        ChildWin.BT_REVISION_등록.PerformClick()
-        Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [__구매_발주_MASTER_T]").Rows(0)(0))
+        Dim Template As String = App_Path & "\DOC\발주서.xls"
+        IO.File.WriteAllText(Template, "")
+        Try
+            ChildWin.bt검색.PerformClick()
+            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+            ChildWin.BT_REVISION_등록.PerformClick()
+            Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [__구매_발주_MASTER_T]").Rows(0)(0))
+        Finally
+            IO.File.Delete(Template)
+        End Try
     End Sub
 
     <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()

@@ -516,8 +516,8 @@ READ_ERR:
             MsgBox("리비젼등록은 리비젼 번호가 없는 내용을 선택후 진행하세요")
             Exit Sub
         End If
-        ' 발주취소 is read as text, so a cancelled row shows "TRUE" here whatever case the grid gives.
-        If UCase(GRID_DATA_STR(DataGridView발주마스터, "발주취소", -1)) = "TRUE" Then
+        ' 발주취소 is a bit, which GRID_DATA_STR gives as 1 or 0.
+        If GRID_DATA_STR(DataGridView발주마스터, "발주취소", -1) = "1" Then
             MsgBox("발주취소된 내용은 리비젼등록을 할수 없습니다.")
             Exit Sub
         End If
