@@ -77,6 +77,8 @@ Public Module TestDatabase
     ''' size 050; drive, make and material blank, exit direction 00) and read under App_Path: as the AutoCAD stand-in keeps it,
     ''' a border and tags on layer DATA (B and C take the duty point, T the drawing's code).</summary>
     Public Sub SeedStandardDrawing()
+        ' The only codes the company has: the seeded ERPCODE rows would name the drawing otherwise.
+        Execute(CNN(), "DELETE FROM ERPCODE")
         Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
         Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
