@@ -64,7 +64,8 @@ Public Class CurveTests
         Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
-    <Fact> Public Sub ComparedCurveFollowsTheFanLaws()
+    ''' <summary>The curve manager with the standard model's curve added at 2000 rpm (impeller 500, density 1.2).</summary>
+    Private Function StandardCurveAt2000() As frm_CurveManager
         SeedStandardModel()
         Dim F = Shown(New frm_CurveManager)
         Front(F.DataGridViewStd)
@@ -73,6 +74,11 @@ Public Class CurveTests
         F.TB_STD_IMPELLER_EDIT.Text = "500"
         F.TB_STD_DENSITY.Text = "1.2"
         Press(F.BT_STD_ADD)
+        Return F
+    End Function
+
+    <Fact> Public Sub ComparedCurveFollowsTheFanLaws()
+        Dim F = StandardCurveAt2000()
         Press(F.BT_CURVE_DISP)
 
         ' Twice the speed: airflow x2, pressure x4, power x8 (columns Pt Pv Ps Q H Nt Ns).
@@ -84,14 +90,7 @@ Public Class CurveTests
     End Sub
 
     <Fact> Public Sub ComparedCurvesAreShownInExcel()
-        SeedStandardModel()
-        Dim F = Shown(New frm_CurveManager)
-        Front(F.DataGridViewStd)
-        F.DataGridViewStd.CurrentCell = F.DataGridViewStd.Rows(0).Cells("NO")
-        F.TB_STD_RPM_EDIT.Text = "2000"
-        F.TB_STD_IMPELLER_EDIT.Text = "500"
-        F.TB_STD_DENSITY.Text = "1.2"
-        Press(F.BT_STD_ADD)
+        Dim F = StandardCurveAt2000()
         Dim Book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Excel", "Book1")
         File.Delete(Book)
         ' Excel is shown before the sheet is filled; the stand-in writes what it holds once the program is idle.

@@ -205,17 +205,7 @@ ERROR_PROCESS:
 
     Private Sub BT_REVISION_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_REVISION.Click
         On Error GoTo ERROR_PROCESS
-        If CB작성자.Text = "" Then
-            MsgBox("자료를 입력하신후 등록하세요")
-            CB작성자.Focus()
-            Exit Sub
-        ElseIf Cb원청사.Text = "" Then
-            MsgBox("자료를 입력하신후 등록하세요")
-            Cb원청사.Focus()
-            Exit Sub
-        ElseIf TB요청일자.Text = "" Then
-            MsgBox("요청일자를 등록하세요.")
-            TB요청일자.Focus()
+        If Not 입력확인() Then
             Exit Sub
         ElseIf TB접수번호.Text <> "" Then
             If MsgBox("REVISION으로 등록하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -285,22 +275,29 @@ ERROR_PROCESS:
     ''' checks BT_REVISION makes.
     ''' </summary>
     Private Sub BT신규등록_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT신규등록.Click
-        If CB작성자.Text = "" Then
-            MsgBox("자료를 입력하신후 등록하세요")
-            CB작성자.Focus()
-            Exit Sub
-        ElseIf Cb원청사.Text = "" Then
-            MsgBox("자료를 입력하신후 등록하세요")
-            Cb원청사.Focus()
-            Exit Sub
-        ElseIf TB요청일자.Text = "" Then
-            MsgBox("요청일자를 등록하세요.")
-            TB요청일자.Focus()
-            Exit Sub
-        End If
+        If Not 입력확인() Then Exit Sub
         TB_REVISION.Text = "00"
         _추가등록()
     End Sub
+
+    ''' <summary>The fields a request is registered with (author, main contractor, request date): False, after the box
+    ''' and with the empty field in focus, where one is missing.</summary>
+    Private Function 입력확인() As Boolean
+        If CB작성자.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            CB작성자.Focus()
+            Return False
+        ElseIf Cb원청사.Text = "" Then
+            MsgBox("자료를 입력하신후 등록하세요")
+            Cb원청사.Focus()
+            Return False
+        ElseIf TB요청일자.Text = "" Then
+            MsgBox("요청일자를 등록하세요.")
+            TB요청일자.Focus()
+            Return False
+        End If
+        Return True
+    End Function
 
     ''' <summary>
     ''' Lists the requests whose customer, quotation number, site, contact, author and person in
