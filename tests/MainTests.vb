@@ -130,11 +130,52 @@ Public Class MainTests
         Assert.Single(Pages.GetPreviewPageInfo())
     End Sub
 
-    <Fact> Public Sub NoiseGivesTheOctaveBandsAndTheirTotal()
+    ''' <summary>The pixels of Img in colour C (a page of a print is drawn onto a plain bitmap first).</summary>
+    Private Shared Function Pixels(ByVal Img As Image, ByVal C As Color) As List(Of Point)
+        Dim B As New Bitmap(Img.Width, Img.Height)
+        Using G As Graphics = Graphics.FromImage(B)
+            G.Clear(Color.White)
+            G.DrawImage(Img, 0, 0, Img.Width, Img.Height)
+        End Using
+        Dim Found As New List(Of Point)
+        For Y As Integer = 0 To B.Height - 1
+            For X As Integer = 0 To B.Width - 1
+                If B.GetPixel(X, Y).ToArgb = C.ToArgb Then Found.Add(New Point(X, Y))
+            Next
+        Next
+        Return Found
+    End Function
+
+    ''' <summary>The first page Document prints, as an image.</summary>
+    Private Shared Function FirstPage(ByVal Document As Drawing.Printing.PrintDocument) As Image
+        Dim Pages As New Drawing.Printing.PreviewPrintController
+        Document.PrintController = Pages
+        Document.Print()
+        Return Pages.GetPreviewPageInfo()(0).Image
+    End Function
+
+    <Fact> Public Sub NoiseGivesTheOctaveBandsOfTheModelsAmcaSoundTest()
+        ' The sound test at 3600 rpm on a 500 mm wheel, the same at each flow: the bands follow the model's speed (+50 log n2/n1).
+        Run(CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, RPM_SOUND, InletArea_dia_mm) VALUES ('S-500', '3600', '500')")
+        For Each Q As Double In {1, 5}
+            Run(CNN(), "INSERT INTO AMCA_소음_T (AMCA_NO, 풍량, [63], [125], [250], [500], [1K], [2K], [4K], [8K], lwa) VALUES ('S-500', ?, 80, 82, 84, 83, 81, 78, 74, 69, 86)", Q)
+        Next
+        Run(CNN(), "UPDATE 정보목록 SET AMCA_NO_소음 = 'S-500'")
         PickModel()
         Main.cmdNoise.PerformClick()
-        Assert.Contains("Total", Main.ToolStripStatusLabel2.Text)
-        Assert.True(SOUNDINFO.SOUND1(8) > SOUNDINFO.SOUND1(0))
+        Dim 보정 As Double = 50 * Math.Log10(SearchData(0).회전수 / 3600)
+        Assert.Equal(80 + 보정, SOUNDINFO.SOUND1(0), 3)
+        Assert.Equal(69 + 보정, SOUNDINFO.SOUND1(7), 3)
+        Assert.Equal(86 + 보정, SOUNDINFO.SOUND1(8), 3)
+        Assert.Contains("8KHz:" & Format(69 + 보정, "0"), Main.ToolStripStatusLabel2.Text)
+    End Sub
+
+    <Fact> Public Sub NoiseWithoutASoundTestGivesOnlyTheListedLevel()
+        PickModel()
+        Main.cmdNoise.PerformClick()
+        Assert.Equal(SearchData(0).소음, SOUNDINFO.SOUND1(8))
+        Assert.Equal(0.0, SOUNDINFO.SOUND1(0))
+        Assert.Contains("63Hz:  125Hz:", Main.ToolStripStatusLabel2.Text)
     End Sub
 
     <Fact> Public Sub ShaftSheetGivesTheShaftTheMotorTorqueNeeds()
@@ -200,6 +241,60 @@ Public Class MainTests
         Main.BT_시스템분석.PerformClick()
         Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
         Assert.True(SystemPrintSTS)
+    End Sub
+
+    <Fact> Public Sub OrderLinesApprovalDocumentsGoToTheOrdersFolderUnderItsEquipmentNumber()
+        App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
+        Run(CNN(), "INSERT INTO _AUTO_주문서_DWG_LIST_T (주문서번호, [NO], 장비번호) VALUES ('ORD-1', '1', 'SF-1'), ('ORD-1', '2', 'SF-7')")
+        PickModel()
+        Dim Printed As New List(Of String)
+        AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
+                                                        Printed.Add(Main.PrintDocument1.DocumentName)
+                                                        E.Cancel = True
+                                                    End Sub
+        Main.APPROVAL_DOC_주문서("ORD-1", "2")
+        Assert.Equal({"SF-7_DATA_SHEET.PDF"}, Printed)
+        Assert.True(IO.Directory.Exists(App_Path & "\doc\승인서류\ORD-1"))
+    End Sub
+
+    <Fact> Public Sub DrawingOfAQuotationLineTakesItsMotorPositionAndTheQuotationsProtection()
+        Run(CNN(), "INSERT INTO 견적서관리 (견적서번호, Revision, 보호방식1, 보호방식3) VALUES ('Q-1', '0', 'IP44', 'IP55')")
+        Run(CNN(), "INSERT INTO 견적서관리_자동검색_T (견적서번호, Revision, LINE_NO, 도면번호, 모터) VALUES ('Q-1', '0', 1, '26010001', 'Y'), ('Q-1', '0', 2, '26010002', 'Z')")
+        PickModel()
+        Main.cboMotorPhase.Text = "3"
+        자동생성도면.도면번호 = "26010002"
+        Main.MOTOR_DWG_SETTING("Q-1", "0", 자동생성도면)
+        Assert.Equal({"Z", "IP55", "IP55"}, {자동생성도면.MOTOR_DIR, 자동생성도면.IP등급, 자동생성도면.보호방식})
+        Assert.Equal({"Z", "IP55"}, {CStr(Main.pbxMotor.Tag), Main.cboMotorType2.Text})
+    End Sub
+
+    <Fact> Public Sub DirectDrivePolesFollowTheWindowsCycle()
+        For Each Case_ As Object() In {New Object() {"60", 1400, "4"}, New Object() {"50", 1400, "4"}, New Object() {"50", 1600, "2"}, New Object() {"60", 1600, "4"}, New Object() {"50", 700, "8"}}
+            Main.cboMotorCycle.Text = Case_(0)
+            Main.DIRECT_FAN_RPM_MOTOR_POLE(Case_(1))
+            Assert.Equal(Case_(2), Main.cboMotorP.Text)
+        Next
+    End Sub
+
+    <Fact> Public Sub FanTypesOfTheChosenArrangementFillTheTypeBox()
+        Run(CNN(), "UPDATE FANInfo SET Fan_DType = 'B, D, B1'")
+        _FAN_INFO_REC_INIT()
+        SelectFan()
+        Assert.Equal("B", Main.tbFan_DType.Text)
+        Assert.Equal("B", RESULTINFO.Fan_DType)
+        Assert.Equal({"B", "D", "B1"}, Main.tbFan_DType.AutoCompleteCustomSource.Cast(Of String).ToArray)
+    End Sub
+
+    <Fact> Public Sub CatalogueFanListsEachModelWithItsOwnData()
+        Run(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")
+        Run(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, DB, RPM, HZ, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 48, 1650, 60, 4, 90), (1, 1001, 2, 'WF-30', '30', 20, 8, 52, 1700, 60, 4, 180)")
+        Dim Window As New _frm_Main_GS
+        Window.Show()
+        Window.cboFan.SelectedItem = "WALL FAN"
+        Window.tbCapacityH.Text = "900"
+        Application.DoEvents()
+        ' Name, flow, pressure, motor, speed and sound (columns 1, 5, 6, 9, 10, 12).
+        Assert.Equal({"WF-30", "20.0", "8.0", "0.18", "1700", "52"}, (From C In {1, 5, 6, 9, 10, 12} Select Window.lvModel.Items(1).SubItems(C).Text).ToArray)
     End Sub
 
     <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()

@@ -293,7 +293,7 @@ Partial Public Class _frm_Main_GS
         Dim BAND() As String = {"63Hz", "125Hz", "250Hz", "500Hz", "1KHz", "2KHz", "4KHz", "8KHz", "Total"}
         Dim T As String = "AHU외부소음 [dB]"
         For I As Integer = 0 To 8
-            T &= "  " & BAND(I) & ":" & Format(SOUNDINFO.SOUND1(I), "0")
+            T &= "  " & BAND(I) & ":" & IIf(SOUNDINFO.SOUND1(I) = 0, "", Format(SOUNDINFO.SOUND1(I), "0"))
         Next
         ToolStripStatusLabel2.Text = T
     End Sub

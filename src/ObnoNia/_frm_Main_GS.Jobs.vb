@@ -96,7 +96,8 @@ Partial Public Class _frm_Main_GS
         Return False
     End Function
 
-    ''' <summary>Catalogue fans (FanNo 1000 and up): every model of the type from FANInfo_ETC, with its own data.</summary>
+    ''' <summary>Catalogue fans (FanNo 1000 and up): every model of the type from FANInfo_ETC, with its own data in the list's columns:
+    ''' flow (CMM), static pressure (MMAQ), speed (RPM), sound (DB) and motor (WATT, POLE); what the catalogue does not give stays 0.</summary>
     Function ModelSearch_GOODS() As Boolean
         Dim CMD As New OleDbCommand("SELECT * FROM FANInfo_ETC WHERE FanNo = ? ORDER BY Model_Name", CNN())
         CMD.Parameters.AddWithValue("?", CurFanInfo.FanNo)
@@ -106,7 +107,15 @@ Partial Public Class _frm_Main_GS
         Do While R.Read And RecCount <= 100
             DATA_READ_DB(R, "Model_Name", SearchData(RecCount).MODEL_NAME)
             DATA_READ_DB(R, "Model", SearchData(RecCount).Model)
-            SearchData(RecCount).풍량 = TempData.풍량지정
+            SearchData(RecCount).FanType = CurFanInfo.FanNo
+            DATA_READ_DB(R, "CMM", SearchData(RecCount).풍량)
+            DATA_READ_DB(R, "MMAQ", SearchData(RecCount).정압)
+            SearchData(RecCount).정압입력 = SearchData(RecCount).정압
+            DATA_READ_DB(R, "RPM", SearchData(RecCount).회전수)
+            DATA_READ_DB(R, "DB", SearchData(RecCount).소음)
+            DATA_READ_DB(R, "WATT", SearchData(RecCount).모터KW)
+            SearchData(RecCount).모터KW /= 1000
+            DATA_READ_DB(R, "POLE", SearchData(RecCount).MotorP)
             RecCount += 1
         Loop
         R.Close()
@@ -137,18 +146,14 @@ Partial Public Class _frm_Main_GS
         FAN_DIRECTION_MOTOR_REC = L.ToArray
     End Sub
 
-    ''' <summary>Direct drive: the pole count follows the speed (60 Hz synchronous speeds 3600/1800/1200/900).</summary>
+    ''' <summary>Direct drive: the pole count follows the speed, against the synchronous speeds 120 x f / poles of the window's cycle
+    ''' (cboMotorCycle: 3600/1800/1200/900 at 60 Hz, 3000/1500/1000/750 at 50 Hz): the most poles whose speed still covers it.</summary>
     Sub DIRECT_FAN_RPM_MOTOR_POLE(ByVal RPM As Double)
-        Dim POLE As Integer
-        If RPM > 1800 Then
-            POLE = 2
-        ElseIf RPM > 1200 Then
-            POLE = 4
-        ElseIf RPM > 900 Then
-            POLE = 6
-        Else
-            POLE = 8
-        End If
+        Dim HZ As Double = IIf(Val(cboMotorCycle.Text) > 0, Val(cboMotorCycle.Text), 60)
+        Dim POLE As Integer = 8
+        For Each P As Integer In New Integer() {6, 4, 2}
+            If RPM > 120 * HZ / (P + 2) Then POLE = P
+        Next
         cboMotorP.Text = POLE
         RESULTINFO.MotorP = POLE
     End Sub
@@ -213,9 +218,35 @@ Partial Public Class _frm_Main_GS
         If 도면작성_ AndAlso Not 도면작성_AUTO_DWG(REC.FAN_SIZE, True) Then TMP_20 = ""
     End Sub
 
-    ''' <summary>Order automation: the approval documents of an order line (data sheet and curve).</summary>
+    ''' <summary>Order automation: the approval documents (data sheet and curve) of line 주문일련번호 of order 주문서번호, printed as
+    ''' APPROVAL_DOC prints a quotation's, named by the line's equipment number (its line number when it has none) and kept in the
+    ''' order's folder doc\승인서류\(주문서번호), which the order's drawing list gathers.</summary>
     Sub APPROVAL_DOC_주문서(ByVal 주문서번호 As String, ByVal 주문일련번호 As String)
-        APPROVAL_DOC()
+        On Error GoTo ErrorMessage
+        Dim CMD As New OleDbCommand("SELECT 장비번호 FROM [_AUTO_주문서_DWG_LIST_T] WHERE 주문서번호 = ? AND [NO] = ?", CNN())
+        CMD.Parameters.AddWithValue("?", 주문서번호)
+        CMD.Parameters.AddWithValue("?", 주문일련번호)
+        Dim 장비번호 As String = CMD.ExecuteScalar() & ""
+        If 장비번호 = "" Then 장비번호 = 주문일련번호
+        Dim NEW_DIR_NAME As String = App_Path & "\doc\승인서류\" & 주문서번호
+        FileIO.FileSystem.CreateDirectory(NEW_DIR_NAME)
+        PrintDocument1.PrinterSettings = PRT_result
+        PrintDocument1.DocumentName = 장비번호 & "_DATA_SHEET.PDF"
+        PrintDocument1.Print()
+        If CurFanInfo.FanNo < 1000 Then
+            Dim FormPrint As New frm_MA_성능곡선
+            FormPrint.BaseRPM = SearchData(SelectedModelIndex).SEARCHRPM
+            FormPrint.SettingRPM = RESULTINFO.회전수수정
+            FormPrint.Text = 장비번호 & "_DATA_CURVE.PDF"
+            FormPrint.PrintDocument1.DocumentName = FormPrint.Text
+            FormPrint.PrintDocument1.Print()
+        End If
+        Threading.Thread.Sleep(1000)
+        ' The printer writes into DOC\승인서류; the files move into the order's folder.
+        For Each FILE_NAME As String In New String() {장비번호 & "_DATA_SHEET.PDF", 장비번호 & "_DATA_CURVE.PDF"}
+            If FileIO.FileSystem.FileExists(App_Path & "\DOC\승인서류\" & FILE_NAME) Then FileIO.FileSystem.MoveFile(App_Path & "\DOC\승인서류\" & FILE_NAME, NEW_DIR_NAME & "\" & FILE_NAME, True)
+        Next
+ErrorMessage:
     End Sub
 
 #Region "데이터시트"
@@ -303,19 +334,21 @@ Partial Public Class _frm_Main_GS
         If OVER_HUNG Then cboBearing1.Text = "None"
     End Sub
 
-    ''' <summary>The sound of the chosen model into SOUNDINFO.SOUND1: octave bands 63 Hz to 8 kHz in 0..7 (a typical fan
-    ''' spectrum around its listed level), their energy sum in 8.</summary>
+    ''' <summary>The sound of the chosen model into SOUNDINFO.SOUND1: octave bands 63 Hz to 8 kHz in 0..7 and the total (PWL) in 8,
+    ''' from the model's AMCA sound test (its number AMCA_소음, opened as the search opens it, read by GET_AMCA_SOUND at the model's
+    ''' speed and size). A model without one has only the level the search gave it from the Noise table (its listed level and the
+    ''' table's correction) as the total; the bands, which no data gives, stay empty (0).</summary>
     Sub SoundSet()
-        If SOUNDINFO.SOUND1 Is Nothing OrElse SOUNDINFO.SOUND1.Length < 9 Then ReDim SOUNDINFO.SOUND1(8)
+        ReDim SOUNDINFO.SOUND1(8)
         If SelectedModelIndex < 0 Then Exit Sub
-        Dim 소음 As Double = SearchData(SelectedModelIndex).소음 + SearchData(SelectedModelIndex).소음보정
-        Dim 보정() As Double = {-6, -5, -4, -5, -7, -10, -14, -19}
-        Dim 합 As Double = 0
-        For I As Integer = 0 To 7
-            SOUNDINFO.SOUND1(I) = Math.Round(소음 + 보정(I), 1)
-            합 += 10 ^ (SOUNDINFO.SOUND1(I) / 10)
-        Next
-        SOUNDINFO.SOUND1(8) = Math.Round(10 * Math.Log10(합), 1)
+        Dim D As 검색정보 = SearchData(SelectedModelIndex)
+        AMCA_소음_M = Nothing : AMCA_소음_D = Nothing
+        If D.AMCA_소음 <> "" Then
+            AMCA_MASTER_OPEN(D.AMCA_소음)
+            If AMCA_마스터 IsNot Nothing Then AMCA_소음_M = AMCA_마스터(0) : AMCA_소음_OPEN(D.AMCA_소음)
+        End If
+        If GET_AMCA_SOUND(SelectedModelIndex, -1, -1, SOUNDINFO.SOUND1) Then Exit Sub
+        SOUNDINFO.SOUND1(8) = D.소음 + D.소음보정
     End Sub
 #End Region
 
@@ -429,10 +462,16 @@ Partial Public Class _frm_Main_GS
         Me.Text = T
     End Sub
 
-    ''' <summary>Fills the voltage-type combo of the current fan type; INDEX picks the entry.</summary>
+    ''' <summary>The types (Fan_DType) the chosen fan record lists, one or several separated by commas (a direct drive's B, D, B1, B5,
+    ''' B7), fill the type box's list; entry INDEX is the type the box shows and the data sheet prints after the model name.</summary>
     Sub ReadFan_DType(ByVal INDEX As Integer)
-        tbFan_DType.Text = CurFanInfo.Fan_DType
-        RESULTINFO.Fan_DType = CurFanInfo.Fan_DType
+        Dim TYPES() As String = (CurFanInfo.Fan_DType & "").Split(","c).Select(Function(T) T.Trim).ToArray
+        tbFan_DType.AutoCompleteCustomSource.Clear()
+        tbFan_DType.AutoCompleteCustomSource.AddRange(TYPES)
+        tbFan_DType.AutoCompleteSource = AutoCompleteSource.CustomSource
+        tbFan_DType.AutoCompleteMode = AutoCompleteMode.SuggestAppend
+        If INDEX >= 0 And INDEX < TYPES.Length Then tbFan_DType.Text = TYPES(INDEX)
+        RESULTINFO.Fan_DType = tbFan_DType.Text
     End Sub
 
     ''' <summary>Shows or hides the parts of the window that only a logged-in designer uses.</summary>
@@ -462,11 +501,21 @@ Partial Public Class _frm_Main_GS
         Return False
     End Function
 
-    ''' <summary>Sets the motor direction, IP grade and isolator of the quotation line on the drawing record.</summary>
+    ''' <summary>The motor of the quotation's line being drawn (the line of 견적서번호 and Revision with 도면's drawing number): its motor
+    ''' position ([모터]) and the quotation's motor protection (보호방식1 for a single-phase motor, else 보호방식3, as the quotation's
+    ''' MOTOR_SETTING chooses) go on the drawing record and on the window's boxes, which the drawing reads.</summary>
     Friend Sub MOTOR_DWG_SETTING(ByVal 견적서번호 As String, ByVal Revision As String, ByRef 도면 As _자동생성도면)
-        If 도면.MOTOR_DIR = "" Then 도면.MOTOR_DIR = pbxMotor.Tag
-        If 도면.IP등급 = "" Then 도면.IP등급 = cboMotorType2.Text
-        If 도면.방진종류 = "" Then 도면.방진종류 = cboPartISO1.Text
+        Dim CMD As New OleDbCommand("SELECT L.[모터], Q.[보호방식1], Q.[보호방식3] FROM [견적서관리_자동검색_T] AS L LEFT JOIN [견적서관리] AS Q ON Q.[견적서번호] = L.[견적서번호] AND Q.[Revision] = L.[Revision] WHERE L.[견적서번호] = ? AND L.[Revision] = ? AND L.[도면번호] = ?", CNN())
+        CMD.Parameters.AddWithValue("?", 견적서번호)
+        CMD.Parameters.AddWithValue("?", Revision)
+        CMD.Parameters.AddWithValue("?", 도면.도면번호 & "")
+        Dim R As OleDbDataReader = CMD.ExecuteReader
+        If R.Read Then
+            Dim 모터 As String = R(0) & "", 보호방식 As String = IIf(Val(cboMotorPhase.Text) < 3, R(1) & "", R(2) & "")
+            If 모터 <> "" Then Motor_POS_Image(모터) : 도면.MOTOR_DIR = 모터
+            If 보호방식 <> "" Then cboMotorType2.Text = 보호방식 : 도면.IP등급 = 보호방식 : 도면.보호방식 = 보호방식
+        End If
+        R.Close()
     End Sub
 #End Region
 
