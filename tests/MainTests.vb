@@ -115,6 +115,11 @@ Public Class MainTests
             Curve.PrintDocument1.Print()
             Assert.Equal(If(HZ, 3, 2), Pages.GetPreviewPageInfo().Length)
         Next
+        ' Page 1's curves (blue) stand in the grid below the page's head, which fills its first third.
+        Dim Page As Image = FirstPage(Curve.PrintDocument1)
+        Dim Blue As List(Of Point) = Pixels(Page, Color.Blue)
+        Assert.NotEmpty(Blue)
+        Assert.True(Blue.Min(Function(P) P.Y) > Page.Height / 3)
     End Sub
 
     <Fact> Public Sub DataSheetOfThePickedModelIsPreviewed()
@@ -236,11 +241,49 @@ Public Class MainTests
         Assert.Equal(0, ProjectCount())
     End Sub
 
-    <Fact> Public Sub SystemAnalysisOpensTheCurveWithTheSystemLegend()
+    <Fact> Public Sub SystemAnalysisDrawsTheSystemCurveThroughTheDutyPoint()
         PickModel()
         Main.BT_시스템분석.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frm_Graph_GS))
+        Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
         Assert.True(SystemPrintSTS)
+        ' The system resistance (dark violet), P = 50 mmAq x (Q / 150 CMM)², drawn as far as the fan's curve reaches.
+        Assert.True(Pixels(Curve.pbGraph2.BackgroundImage, Color.DarkViolet).Count > 100)
+    End Sub
+
+    <Fact> Public Sub FullCurveListsTheModelsItReachesAndMarksTheSearchRange()
+        ' A second model whose search range (its SEARCH rows) stops short of the duty point, which its full curve (CURVE) reaches.
+        Run(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 2, 560, 'SR-560', 1, 560, 40, 560, 450, 1.15, 3600, 25, 560, 0, 1000, 500)")
+        Dim Q() As Double = {0, 60, 120, 180, 240, 300, 360}, P() As Double = {75, 74, 71, 65, 55, 40, 20}
+        For I As Integer = 0 To Q.Length - 1
+            Run(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 2, 560, ?, ?, ?)", Q(I), P(I), 2.8 + I * 0.6)
+            If Q(I) >= 240 Then Run(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 2, 560, ?, ?, ?)", Q(I), P(I), 2.8 + I * 0.6)
+        Next
+        Run(CNN(), "INSERT INTO FAN_AIR_SELECT_T (정압, 출구_MIN, 출구_MAX) VALUES (1000, 5, 20)")
+        FAN_AIR_SELECT_REC_INIT()
+        Run(CNN(), "UPDATE 정보목록 SET 검색시작풍량 = 50, 검색종료풍량 = 250")
+        SelectFan()
+        Assert.Equal(1, Main.lvModel.Items.Count)
+        Main.AllCurve.Checked = True
+        Assert.Equal({"SR-500", "SR-560"}, Main.lvModel.Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(1).Text).ToArray)
+        ' Its limit points (dark cyan) on the curve, only when LIMIT is ticked.
+        For Each LIMIT As Boolean In {False, True}
+            Main.LIMIT_DISPLAY.Checked = LIMIT
+            Main.lvModel.Items(0).Selected = True
+            Application.DoEvents()
+            Dim Curve As frm_Graph_GS = Main.CURVE_FORM()
+            Curve.Show()
+            Assert.Equal(LIMIT, Pixels(Curve.pbGraph2.BackgroundImage, Color.DarkCyan).Count > 20)
+            Curve.Close()
+        Next
+    End Sub
+
+    <Fact> Public Sub ApprovalCurveSheetDrawsPressurePowerAndEfficiencyOnTheirScales()
+        PickModel()
+        Dim Sheet As New frm_MA_성능곡선 With {.BaseRPM = 3600, .SettingRPM = SearchData(0).회전수, .Text = "SF-1_DATA_CURVE.PDF"}
+        Dim Page As Image = FirstPage(Sheet.PrintDocument1)
+        For Each C As Color In {Color.Blue, Color.Red, Color.Green}
+            Assert.NotEmpty(Pixels(Page, C))
+        Next
     End Sub
 
     <Fact> Public Sub OrderLinesApprovalDocumentsGoToTheOrdersFolderUnderItsEquipmentNumber()

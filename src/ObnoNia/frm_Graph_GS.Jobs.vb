@@ -70,35 +70,63 @@ Partial Public Class frm_Graph_GS
         End If
     End Sub
 
-    ''' <summary>Draws VGraphData into the named picture box (or the print surface): the grid with the first curve (No = 0),
-    ''' then pressure, shaft power and, unless EFF_ONLY, efficiency as lines of COLOR_NO; CurveName labels the curve.</summary>
+    ''' <summary>Draws VGraphData into the named picture box (or the print surface): the grid with the first curve (No = 0), then
+    ''' the curves the report's legend numbers, each in COLOR_NO through DrawCurve, which moves them with the grid by X_SHIFT /
+    ''' Y_SHIFT (set by the report's page): ① total and ② static pressure, ③ total and ④ static efficiency, ⑤ shaft power, and with
+    ''' the first curve ⑥ the system curve through the duty point (P ~ Q², ptTSystem); only the efficiencies with EFF_ONLY. The
+    ''' system analysis (SystemPrintSTS) draws what its legend names instead: the fan's static pressure (design, then changed), the
+    ''' power on its scale one step lower, the efficiency and the design system resistance. When the full curve's limit points
+    ''' are asked for (RESULTINFO.LIMIT_DISPLAY) the first curve marks the model's search range. CurveName labels the curve.</summary>
     Public Sub DrawGraph(ByVal pBox_Name As String, ByVal PrintMode As Boolean, ByVal COLOR_NO As Color, ByVal LineType As Integer,
                          Optional ByVal No As Integer = 0, Optional ByVal EFF_ONLY As Boolean = False, Optional ByVal HZ_PRINT As Boolean = False, Optional ByVal CurveName As String = "")
         Dim pbGR As PictureBox = IIf(pBox_Name = "pbGraph", pbGraph, pbGraph2)
+        Dim ORG As Double = IIf(pBox_Name = "pbGraph", OrgX, 0)
         GX = 120
         GY = pbGR.Height - 40
         If PrintMode Then GY = 510
         If graphic Is Nothing Or PT_MAX < 2 Then Exit Sub
-        If No = 0 Then DrawCurveGrid(graphic, PrintMode, pbGR.Height, pbGR.Width, GVar, ScaleX, ScaleY, IIf(pBox_Name = "pbGraph", OrgX, 0), GX, GY)
-        Dim pen As New Pen(COLOR_NO, 2)
-        pen.DashStyle = CType(LineType Mod 5, Drawing2D.DashStyle)
-        Dim 정압(PT_MAX - 1), 축동력(PT_MAX - 1), 효율(PT_MAX - 1) As PointF
-        For pt As Integer = 0 To PT_MAX - 1
-            Dim X As Single = GX + (VGraphData(pt).풍량 - IIf(pBox_Name = "pbGraph", OrgX, 0)) * ScaleX
-            정압(pt) = New PointF(X, GY - VGraphData(pt).정압 / GVar.정압표시 * 20 * ScaleY)
-            축동력(pt) = New PointF(X, GY - VGraphData(pt).축동력 / IIf(GVar.축동력표시 = 0, 1, GVar.축동력표시) * 20 * ScaleY)
-            효율(pt) = New PointF(X, GY - VGraphData(pt).전압효율 / 10 * 20 * ScaleY)
+        If No = 0 Then DrawCurveGrid(graphic, PrintMode, pbGR.Height, pbGR.Width, GVar, ScaleX, ScaleY, ORG, GX, GY)
+        Dim pts(4)() As PointF
+        For k As Integer = 0 To 4
+            ReDim pts(k)(PT_MAX - 1)
         Next
-        If Not EFF_ONLY Then
-            graphic.DrawLines(pen, 정압)
-            graphic.DrawLines(pen, 축동력)
+        For pt As Integer = 0 To PT_MAX - 1
+            Dim D As 베지어스플라인정보 = VGraphData(pt), X As Single = D.풍량 * ScaleX
+            pts(0)(pt) = New PointF(X, D.전압 * ScaleY * GVar.정압배율)
+            pts(1)(pt) = New PointF(X, D.정압 * ScaleY * GVar.정압배율)
+            pts(2)(pt) = New PointF(X, D.전압효율 * ScaleY)
+            pts(3)(pt) = New PointF(X, D.정압효율 * ScaleY)
+            pts(4)(pt) = New PointF(X, D.축동력 * ScaleY * GVar.축동력배율 - IIf(SystemPrintSTS, 10 * ScaleY, 0))
+        Next
+        Dim CurveType() As Integer = {0, 1, 2, 3, 4}
+        If SystemPrintSTS Then CurveType = New Integer() {-1, IIf(No = 0, 10, 11), 13, -1, 12}
+        For k As Integer = IIf(EFF_ONLY, 2, 0) To IIf(EFF_ONLY, 3, 4)
+            If CurveType(k) >= 0 Then DrawCurve(pts(k), New Pen(COLOR_NO, 2), graphic, PrintMode, GX, GY, ORG, CurveType(k), LineType)
+        Next
+        If No = 0 And RESULTINFO.풍량 > 0 Then
+            ReDim ptTSystem(20)
+            For pt As Integer = 0 To 20
+                Dim Q As Double = VGraphData(PT_MAX - 1).풍량 * pt / 20
+                ptTSystem(pt) = New PointF(Q * ScaleX, RESULTINFO.정압 * (Q / RESULTINFO.풍량) ^ 2 * ScaleY * GVar.정압배율)
+            Next
+            DrawCurve(ptTSystem, New Pen(Color.DarkViolet, 2), graphic, PrintMode, GX, GY, ORG, IIf(SystemPrintSTS, 14, 5), 4)
         End If
-        graphic.DrawLines(pen, 효율)
-        If CurveName <> "" Then graphic.DrawString(CurveName, Me.Font, New SolidBrush(COLOR_NO), 정압(0).X, 정압(0).Y - 14)
+        If RESULTINFO.LIMIT_DISPLAY = 1 And No = 0 And LIMIT풍량 IsNot Nothing Then
+            For Each Q As Double In LIMIT풍량
+                If Q < VGraphData(0).풍량 Or Q > VGraphData(PT_MAX - 1).풍량 Then Continue For
+                DrawCurve_OLD({New PointF(Q * ScaleX, 0), New PointF(Q * ScaleX, getCurvePt(Q, VGraphData, PT_MAX, True) * ScaleY * GVar.정압배율)},
+                              New Pen(Color.DarkCyan, 2), graphic, PrintMode, GX, GY, ORG, 89, 4)
+            Next
+        End If
+        If CurveName <> "" Then graphic.DrawString(CurveName, Me.Font, New SolidBrush(COLOR_NO), GX + pts(1)(0).X - ORG + X_SHIFT, GY - pts(1)(0).Y - 14 + Y_SHIFT)
     End Sub
 
-    ''' <summary>Takes the selected model's curve, brought from BaseRPM (the search speed) to SettingRPM수정 by the fan laws,
-    ''' as the design data T_VGraphData(4), loads the project's test sheet and draws.</summary>
+    ''' <summary>The picked model's search range (its LIMIT_PT flows) at the curve's speed, which the full curve marks.</summary>
+    Private LIMIT풍량() As Double
+
+    ''' <summary>Takes the selected model's curve, which the search found at the model's speed (회전수), brought to SettingRPM수정 by
+    ''' the fan laws, as the design data T_VGraphData(4), with the model's search range (LIMIT_PT) at the same speed; loads the
+    ''' project's test sheet and draws.</summary>
     Private Sub frm_Graph_GS_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim COLORS() As Color = {Color.Blue, Color.Red, Color.Green, Color.Magenta, Color.Orange, Color.Brown, Color.Purple, Color.Teal, Color.Olive, Color.Navy, Color.Gray}
         For I As Integer = 0 To penCuves.GetUpperBound(0)
@@ -108,7 +136,9 @@ Partial Public Class frm_Graph_GS
         PT_MAX = 0
         If SelectedModelIndex >= 0 AndAlso SelectedModelIndex <= SearchData.GetUpperBound(0) AndAlso SearchData(SelectedModelIndex).VSplineData IsNot Nothing Then
             Dim V() As 베지어스플라인정보 = SearchData(SelectedModelIndex).VSplineData
-            Dim N As Double = IIf(BaseRPM > 0 And SettingRPM수정 > 0, SettingRPM수정 / BaseRPM, 1)
+            Dim 회전수 As Double = SearchData(SelectedModelIndex).회전수
+            Dim N As Double = IIf(회전수 > 0 And SettingRPM수정 > 0, SettingRPM수정 / 회전수, 1)
+            If SearchData(SelectedModelIndex).LIMIT_PT IsNot Nothing Then LIMIT풍량 = {SearchData(SelectedModelIndex).LIMIT_PT(0, 0) * N, SearchData(SelectedModelIndex).LIMIT_PT(1, 0) * N}
             PT_MAX = Math.Min(V.Length, T_VGraphData.GetUpperBound(1) + 1)
             For pt As Integer = 0 To PT_MAX - 1
                 T_VGraphData(4, pt) = V(pt)
