@@ -9,9 +9,9 @@ Public Class MainTests
 
     Public Sub New()
         UseFreshDatabase("main")
-        ' No fan type or exit direction is chosen yet, and the user is an outside one, as this build starts: another class
+        ' No fan type, exit direction or test sheet is chosen yet, and the user is an outside one, as this build starts: another class
         ' may have left these behind in the shared module state.
-        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False : TestSheet = Nothing
         ' The sirocco model (SeedSiroccoModel), a larger standard motor, the shaft power scale of the graphs and an isolator maker.
         SeedSiroccoModel()
         Run(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
@@ -334,7 +334,7 @@ Public Class MainTests
         Dim Window As New _frm_Main_GS
         Window.Show()
         Window.cboFan.SelectedItem = "WALL FAN"
-        Window.tbCapacityH.Text = "900"
+        Window.tbCapacityH.Text = "9000"
         Application.DoEvents()
         ' Name, flow, pressure, motor, speed and sound (columns 1, 5, 6, 9, 10, 12).
         Assert.Equal({"WF-30", "20.0", "8.0", "0.18", "1700", "52"}, (From C In {1, 5, 6, 9, 10, 12} Select Window.lvModel.Items(1).SubItems(C).Text).ToArray)

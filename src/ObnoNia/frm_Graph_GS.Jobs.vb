@@ -86,6 +86,8 @@ Partial Public Class frm_Graph_GS
         If PrintMode Then GY = 510
         If graphic Is Nothing Or PT_MAX < 2 Then Exit Sub
         If No = 0 Then DrawCurveGrid(graphic, PrintMode, pbGR.Height, pbGR.Width, GVar, ScaleX, ScaleY, ORG, GX, GY)
+        ' No curve checked gives no flow scale: nothing to draw.
+        If Double.IsInfinity(ScaleX) Then Exit Sub
         Dim pts(4)() As PointF
         For k As Integer = 0 To 4
             ReDim pts(k)(PT_MAX - 1)

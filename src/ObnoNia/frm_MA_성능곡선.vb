@@ -1,10 +1,10 @@
-
 Namespace ObnoNia
 ''' <summary>
-''' The performance curve sheet that goes with a quotation's approval documents: the selected model's curve (its base points, read
-''' as the search reads them) brought from BaseRPM to SettingRPM by the fan laws (Q ~ n, P ~ n², kW ~ n³), drawn as the program
-''' draws its curves: the grid with its efficiency, shaft power, pressure and flow scales (ScalePreset, DrawCurveGrid), then the
-''' static pressure, shaft power and static efficiency (DrawCurve); printed through PrintDocument1.
+''' The performance curve sheet that goes with the approval documents (a quotation's, an order line's): the selected model's
+''' curve (its base points, read as the search reads them) brought from BaseRPM to SettingRPM by the fan laws (Q ~ n, P ~ n²,
+''' kW ~ n³), drawn as the program draws its curves: the grid with its efficiency, shaft power, pressure and flow scales
+''' (ScalePreset, DrawCurveGrid), then the static pressure, shaft power and static efficiency (DrawCurve); printed through
+''' PrintDocument1.
 ''' </summary>
 Public Class frm_MA_성능곡선
     Inherits System.Windows.Forms.Form
