@@ -9,9 +9,9 @@ Public Class MainTests
 
     Public Sub New()
         UseFreshDatabase("main")
-        ' No fan type or exit direction is chosen yet, and the user is an outside one, as this build starts: another class
+        ' No fan type, exit direction or test sheet is chosen yet, and the user is an outside one, as this build starts: another class
         ' may have left these behind in the shared module state.
-        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False
+        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : AlvaVanUser = False : TestSheet = Nothing
         ' The sirocco model (SeedSiroccoModel), a larger standard motor, the shaft power scale of the graphs and an isolator maker.
         SeedSiroccoModel()
         Execute(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
@@ -80,6 +80,11 @@ Public Class MainTests
             Curve.PrintDocument1.Print()
             Assert.Equal(If(HZ, 3, 2), Pages.GetPreviewPageInfo().Length)
         Next
+        ' Page 1's curves (blue) stand in the grid below the page's head, which fills its first third.
+        Dim Page As Image = FirstPage(Curve.PrintDocument1)
+        Dim Blue As List(Of Point) = Pixels(Page, Color.Blue)
+        Assert.NotEmpty(Blue)
+        Assert.True(Blue.Min(Function(P) P.Y) > Page.Height / 3)
     End Sub
 
     <Fact> Public Sub DataSheetOfThePickedModelIsPreviewed()
@@ -95,13 +100,53 @@ Public Class MainTests
         Assert.Single(Pages.GetPreviewPageInfo())
     End Sub
 
-    <Fact> Public Sub NoiseGivesTheOctaveBandsAndTheirTotal()
+    ''' <summary>The pixels of Img in colour C (a page of a print is drawn onto a plain bitmap first).</summary>
+    Private Shared Function Pixels(ByVal Img As Image, ByVal C As Color) As List(Of Point)
+        Dim B As New Bitmap(Img.Width, Img.Height)
+        Using G As Graphics = Graphics.FromImage(B)
+            G.Clear(Color.White)
+            G.DrawImage(Img, 0, 0, Img.Width, Img.Height)
+        End Using
+        Dim Found As New List(Of Point)
+        For Y As Integer = 0 To B.Height - 1
+            For X As Integer = 0 To B.Width - 1
+                If B.GetPixel(X, Y).ToArgb = C.ToArgb Then Found.Add(New Point(X, Y))
+            Next
+        Next
+        Return Found
+    End Function
+
+    ''' <summary>The first page Document prints, as an image.</summary>
+    Private Shared Function FirstPage(ByVal Document As Drawing.Printing.PrintDocument) As Image
+        Dim Pages As New Drawing.Printing.PreviewPrintController
+        Document.PrintController = Pages
+        Document.Print()
+        Return Pages.GetPreviewPageInfo()(0).Image
+    End Function
+
+    <Fact> Public Sub NoiseGivesTheOctaveBandsOfTheModelsAmcaSoundTest()
+        ' The sound test at 3600 rpm on a 500 mm wheel, the same at each flow: the bands follow the model's speed (+50 log n2/n1).
+        Execute(CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, RPM_SOUND, InletArea_dia_mm) VALUES ('S-500', '3600', '500')")
+        For Each Q As Double In {1, 5}
+            Execute(CNN(), "INSERT INTO AMCA_소음_T (AMCA_NO, 풍량, [63], [125], [250], [500], [1K], [2K], [4K], [8K], lwa) VALUES ('S-500', ?, 80, 82, 84, 83, 81, 78, 74, 69, 86)", Q)
+        Next
+        Execute(CNN(), "UPDATE 정보목록 SET AMCA_NO_소음 = 'S-500'")
         PickModel()
         Main.cmdNoise.PerformClick()
-        ' 40 + 10 log10(Q Pt²) with Q 150 CMM and Pt = 50 + 9.57 mmAq (1.2 x 12.5² / 2 / 9.8 at the 500 x 400 outlet) = 97.26 dB;
-        ' the bands -6, -5, -4, -5, -7, -10, -14, -19 from it, their energy sum 99.4.
-        Assert.Equal({91.3, 92.3, 93.3, 92.3, 90.3, 87.3, 83.3, 78.3, 99.4}, SOUNDINFO.SOUND1)
-        Assert.EndsWith("63Hz:91  125Hz:92  250Hz:93  500Hz:92  1KHz:90  2KHz:87  4KHz:83  8KHz:78  Total:99", Main.ToolStripStatusLabel2.Text)
+        ' At the picked speed, 3541 rpm: 50 log10(3541 / 3600) = -0.36 dB on each band and the total.
+        Assert.Equal(79.64, SOUNDINFO.SOUND1(0), 2)
+        Assert.Equal(68.64, SOUNDINFO.SOUND1(7), 2)
+        Assert.Equal(85.64, SOUNDINFO.SOUND1(8), 2)
+        Assert.Contains("8KHz:69", Main.ToolStripStatusLabel2.Text)
+    End Sub
+
+    <Fact> Public Sub NoiseWithoutASoundTestGivesOnlyTheListedLevel()
+        PickModel()
+        Main.cmdNoise.PerformClick()
+        ' The Noise table's level: 40 + 10 log10(Q Pt²), Q 150 CMM, Pt = 50 + 9.57 mmAq (1.2 x 12.5² / 2 / 9.8 at the 500 x 400 outlet).
+        Assert.Equal(97.26, SOUNDINFO.SOUND1(8), 2)
+        Assert.Equal(0.0, SOUNDINFO.SOUND1(0))
+        Assert.Contains("63Hz:  125Hz:", Main.ToolStripStatusLabel2.Text)
     End Sub
 
     <Fact> Public Sub ShaftSheetGivesTheShaftTheMotorTorqueNeeds()
@@ -177,22 +222,102 @@ Public Class MainTests
         Assert.Equal(0, ProjectCount())
     End Sub
 
-    <Fact> Public Sub SystemAnalysisDrawsTheCurveWithTheSystemLegend()
+    <Fact> Public Sub SystemAnalysisDrawsTheSystemCurveThroughTheDutyPoint()
         PickModel()
-        ' The curve as drawn with and without the legend row (① 송풍기정압 ② 변경후정압 ...) of the system analysis; the
-        ' curve alone opens with a double click on the model, as the hidden test-sheet button does.
-        Dim Drawn As Func(Of Action, Byte()) = Function(Open As Action)
-                                                    Open()
-                                                    Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
-                                                    Dim Png As New IO.MemoryStream
-                                                    Curve.pbGraph2.BackgroundImage.Save(Png, Imaging.ImageFormat.Png)
-                                                    Curve.Close()
-                                                    Return Png.ToArray
-                                                End Function
-        Dim OpenCurve As Action = Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.lvModel, {EventArgs.Empty})
-        Dim Plain = Drawn(OpenCurve)
-        Assert.NotEqual(Plain, Drawn(AddressOf Main.BT_시스템분석.PerformClick))
-        Assert.Equal(Plain, Drawn(OpenCurve))
+        Main.BT_시스템분석.PerformClick()
+        Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
+        ' The system resistance (dark violet), P = 50 mmAq x (Q / 150 CMM)², drawn as far as the fan's curve reaches.
+        Assert.True(Pixels(Curve.pbGraph2.BackgroundImage, Color.DarkViolet).Count > 100)
+    End Sub
+
+    <Fact> Public Sub FullCurveListsTheModelsItReachesAndMarksTheSearchRange()
+        ' A second model whose search range (its SEARCH rows) stops short of the duty point, which its full curve (CURVE) reaches.
+        Execute(CNN(), "INSERT INTO 정보목록 (FanType, NO, MODEL, MODEL_NAME, 사용유무, 날개경, 날개깃수, X, Y, 안전율, SearchRPM, 출구유속, Test_Tube, 검색시작풍량, 검색종료풍량, dia) VALUES (1, 2, 560, 'SR-560', 1, 560, 40, 560, 450, 1.15, 3600, 25, 560, 0, 1000, 500)")
+        Dim Q() As Double = {0, 60, 120, 180, 240, 300, 360}, P() As Double = {75, 74, 71, 65, 55, 40, 20}
+        For I As Integer = 0 To Q.Length - 1
+            Execute(CNN(), "INSERT INTO CURVE (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 2, 560, ?, ?, ?)", Q(I), P(I), 2.8 + I * 0.6)
+            If Q(I) >= 240 Then Execute(CNN(), "INSERT INTO SEARCH (FanType, MODEL, MODEL_SIZE, 풍량, 정압, 축동력) VALUES (1, 2, 560, ?, ?, ?)", Q(I), P(I), 2.8 + I * 0.6)
+        Next
+        Execute(CNN(), "INSERT INTO FAN_AIR_SELECT_T (정압, 출구_MIN, 출구_MAX) VALUES (1000, 5, 20)")
+        FAN_AIR_SELECT_REC_INIT()
+        Execute(CNN(), "UPDATE 정보목록 SET 검색시작풍량 = 50, 검색종료풍량 = 250")
+        SelectFan()
+        Assert.Equal(1, Main.lvModel.Items.Count)
+        Main.AllCurve.Checked = True
+        Assert.Equal({"SR-500", "SR-560"}, Main.lvModel.Items.Cast(Of ListViewItem).Select(Function(I) I.SubItems(1).Text).ToArray)
+        ' Its limit points (dark cyan) on the curve, only when LIMIT is ticked.
+        For Each LIMIT As Boolean In {False, True}
+            Main.LIMIT_DISPLAY.Checked = LIMIT
+            Main.lvModel.Items(0).Selected = True
+            Application.DoEvents()
+            Dim Curve As frm_Graph_GS = Main.CURVE_FORM()
+            Curve.Show()
+            Assert.Equal(LIMIT, Pixels(Curve.pbGraph2.BackgroundImage, Color.DarkCyan).Count > 20)
+            Curve.Close()
+        Next
+    End Sub
+
+    <Fact> Public Sub ApprovalCurveSheetDrawsPressurePowerAndEfficiencyOnTheirScales()
+        PickModel()
+        Dim Sheet As New frm_MA_성능곡선 With {.BaseRPM = 3600, .SettingRPM = SearchData(0).회전수, .Text = "SF-1_DATA_CURVE.PDF"}
+        Dim Page As Image = FirstPage(Sheet.PrintDocument1)
+        For Each C As Color In {Color.Blue, Color.Red, Color.Green}
+            Assert.NotEmpty(Pixels(Page, C))
+        Next
+    End Sub
+
+    <Fact> Public Sub OrderLinesApprovalDocumentsGoToTheOrdersFolderUnderItsEquipmentNumber()
+        App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
+        Execute(CNN(), "INSERT INTO _AUTO_주문서_DWG_LIST_T (주문서번호, [NO], 장비번호) VALUES ('ORD-1', '1', 'SF-1'), ('ORD-1', '2', 'SF-7')")
+        PickModel()
+        Dim Printed As New List(Of String)
+        AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
+                                                        Printed.Add(Main.PrintDocument1.DocumentName)
+                                                        E.Cancel = True
+                                                    End Sub
+        Main.APPROVAL_DOC_주문서("ORD-1", "2")
+        Assert.Equal({"SF-7_DATA_SHEET.PDF"}, Printed)
+        Assert.True(IO.Directory.Exists(App_Path & "\doc\승인서류\ORD-1"))
+    End Sub
+
+    <Fact> Public Sub DrawingOfAQuotationLineTakesItsMotorPositionAndTheQuotationsProtection()
+        Execute(CNN(), "INSERT INTO 견적서관리 (견적서번호, Revision, 보호방식1, 보호방식3) VALUES ('Q-1', '0', 'IP44', 'IP55')")
+        Execute(CNN(), "INSERT INTO 견적서관리_자동검색_T (견적서번호, Revision, LINE_NO, 도면번호, 모터) VALUES ('Q-1', '0', 1, '26010001', 'Y'), ('Q-1', '0', 2, '26010002', 'Z')")
+        PickModel()
+        Main.cboMotorPhase.Text = "3"
+        자동생성도면.도면번호 = "26010002"
+        Main.MOTOR_DWG_SETTING("Q-1", "0", 자동생성도면)
+        Assert.Equal({"Z", "IP55", "IP55"}, {자동생성도면.MOTOR_DIR, 자동생성도면.IP등급, 자동생성도면.보호방식})
+        Assert.Equal({"Z", "IP55"}, {CStr(Main.pbxMotor.Tag), Main.cboMotorType2.Text})
+    End Sub
+
+    <Fact> Public Sub DirectDrivePolesFollowTheWindowsCycle()
+        For Each Case_ As Object() In {New Object() {"60", 1400, "4"}, New Object() {"50", 1400, "4"}, New Object() {"50", 1600, "2"}, New Object() {"60", 1600, "4"}, New Object() {"50", 700, "8"}}
+            Main.cboMotorCycle.Text = Case_(0)
+            Main.DIRECT_FAN_RPM_MOTOR_POLE(Case_(1))
+            Assert.Equal(Case_(2), Main.cboMotorP.Text)
+        Next
+    End Sub
+
+    <Fact> Public Sub FanTypesOfTheChosenArrangementFillTheTypeBox()
+        Execute(CNN(), "UPDATE FANInfo SET Fan_DType = 'B, D, B1'")
+        _FAN_INFO_REC_INIT()
+        SelectFan()
+        Assert.Equal("B", Main.tbFan_DType.Text)
+        Assert.Equal("B", RESULTINFO.Fan_DType)
+        Assert.Equal({"B", "D", "B1"}, Main.tbFan_DType.AutoCompleteCustomSource.Cast(Of String).ToArray)
+    End Sub
+
+    <Fact> Public Sub CatalogueFanListsEachModelWithItsOwnData()
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")
+        Execute(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, DB, RPM, HZ, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 48, 1650, 60, 4, 90), (1, 1001, 2, 'WF-30', '30', 20, 8, 52, 1700, 60, 4, 180)")
+        Dim Window As New _frm_Main_GS
+        Window.Show()
+        Window.cboFan.SelectedItem = "WALL FAN"
+        Window.tbCapacityH.Text = "9000"
+        Application.DoEvents()
+        ' Name, flow, pressure, motor, speed and sound (columns 1, 5, 6, 9, 10, 12).
+        Assert.Equal({"WF-30", "20.0", "8.0", "0.18", "1700", "52"}, (From C In {1, 5, 6, 9, 10, 12} Select Window.lvModel.Items(1).SubItems(C).Text).ToArray)
     End Sub
 
     <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()
