@@ -311,8 +311,7 @@ Public Class MainTests
     <Fact> Public Sub CatalogueFanListsEachModelWithItsOwnData()
         Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")
         Execute(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, DB, RPM, HZ, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 48, 1650, 60, 4, 90), (1, 1001, 2, 'WF-30', '30', 20, 8, 52, 1700, 60, 4, 180)")
-        Dim Window As New _frm_Main_GS
-        Window.Show()
+        Dim Window = Shown(New _frm_Main_GS)
         Window.cboFan.SelectedItem = "WALL FAN"
         Window.tbCapacityH.Text = "9000"
         Application.DoEvents()

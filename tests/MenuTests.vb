@@ -71,8 +71,7 @@ Public Class MenuTests
     <Fact> Public Sub CancelledReloginRestoresTheUser()
         AddUser("lee", "pw2", "이영업")
         Call New frm_로그인().USER_COINFIRM("lee")
-        Dim Main As New _frm_Main_GS
-        Main.Show()
+        Dim Main = Shown(New _frm_Main_GS)
         Leaves(Main.MenuStrip1.Items).First(Function(I) I.Name = "ToolStrip재로그인").PerformClick()
         Assert.True(USER_INFO.LOGIN_YES)
         Assert.Equal("lee", USER_INFO.USER_ID)
