@@ -268,11 +268,7 @@ ERR_ROW:
 
     ''' <summary>Opens the quotation management on the picked quotation, as the technical request opens its quotation.</summary>
     Private Sub BT_견적서열기_Click(sender As Object, e As EventArgs) Handles BT_견적서열기.Click
-        If TB견적서번호.Text = "" Then Exit Sub
-        Dim F As New frm_SA_견적서관리
-        F.CONNECT = 1
-        F.CONNECT_번호검색 = TB견적서번호.Text
-        F.Show()
+        frm_DE_기술의뢰서관리.견적서열기(TB견적서번호.Text)
     End Sub
 
     ''' <summary>Asks for the drawings of every line of the picked quotation (자동생성요청), then shows the lines with their drawing numbers.</summary>

@@ -381,10 +381,15 @@ ERROR_PROCESS:
 
     ''' <summary>Opens the quotation management on the request's quotation number.</summary>
     Private Sub BT_견적서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_견적서열기.Click
-        If TB견적서번호.Text = "" Then Exit Sub
+        견적서열기(TB견적서번호.Text)
+    End Sub
+
+    ''' <summary>Opens the quotation management on quotation 견적서번호 (nothing when it is empty).</summary>
+    Friend Shared Sub 견적서열기(ByVal 견적서번호 As String)
+        If 견적서번호 = "" Then Exit Sub
         Dim F As New frm_SA_견적서관리
         F.CONNECT = 1
-        F.CONNECT_번호검색 = TB견적서번호.Text
+        F.CONNECT_번호검색 = 견적서번호
         F.Show()
     End Sub
 
