@@ -201,8 +201,7 @@ Public Class MainTests
         ' The tree: customer, site, 장비용도 (FAN_TYPE 2), equipment.
         Assert.Equal("Return", Main.TreeView.Nodes(0).Nodes(0).Nodes(0).Text)
         Main.cboMotorkw.SelectedIndex = 0
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
         ' Opened again from the project tree: a double click on the equipment.
         Main.lvModel.Items.Clear() : Main.dateRegist.Value = Today
@@ -334,8 +333,7 @@ Public Class MainTests
     <Fact> Public Sub HelpMarksTheRegionOfTheChosenTopic()
         Execute(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
         Execute(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
-        Dim Help As New frm_도움말
-        Help.Show()
+        Dim Help = Shown(New frm_도움말)
         Help.TreeView.SelectedNode = Help.TreeView.Nodes(0).Nodes(1)
         Application.DoEvents()
         Assert.Equal("정압입력", Help.SUBJECT.Text)
@@ -346,8 +344,7 @@ Public Class MainTests
     <Fact> Public Sub CasingSizeFollowsTheEnteredDimensions()
         Execute(CNN(), "INSERT INTO _분리형_기본자료_T (MODEL, FB, FLANGE, JANNEL_H, JANNEL_W) VALUES (4, 50, 100, 75, 75)")
         _분리형_기초자료_LST = Nothing
-        Dim Size As New frm_외장_DWG_SIZE
-        Size.Show()
+        Dim Size = Shown(New frm_외장_DWG_SIZE)
         Size.E_TEXT.Text = "100" : Size.D_TEXT.Text = "50" : Size.CNT_TEXT.Text = "2"
         Size.W_TEXT.Text = "1000"
         ' A = W / 2 + 30, B = A - FLANGE / 2 - 30 - E - D - JANNEL_W, C = FLANGE + B + 2 JANNEL_W, H = (C - 2 JANNEL_W) / CNT
@@ -359,8 +356,7 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub AfterSalesComplaintIsRegistered()
-        Dim Service As New frm_AS
-        Service.Show()
+        Dim Service = Shown(New frm_AS)
         Service.TB거래처.Text = "ACME" : Service.TB제품명.Text = "SR-500" : Service.TB현장명.Text = "Plant"
         Service.TB고객불만내용.Text = "소음 과다"
         Service.BT신규등록.PerformClick()
@@ -424,8 +420,7 @@ Public Class MainTests
     <Fact> Public Sub ProjectWindowShowsThePickedEquipmentAndClearsIt()
         Main.dateRegist.Value = New Date(2026, 3, 2)
         SaveEquipment("SF-1", "SF-2")
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
         Assert.Equal("SF-2", Projects.EquipNo.Text)
         Assert.Equal(New Date(2026, 3, 2), Projects.C_DATE.Value.Date)
@@ -438,8 +433,7 @@ Public Class MainTests
         ' The list's form (a real workbook; the Excel stand-in opens it as an empty one).
         App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
         IO.File.WriteAllText(App_Path & "\EqupmentFan.xls", "")
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Projects.BT_EQUIPMENT.PerformClick()
         ' From row 6: equipment number, units, ..., flow (CMM), static pressure, model.
         Dim Sheet As Object = COMMON_ExcelApp.ActiveSheet
@@ -450,8 +444,7 @@ Public Class MainTests
 
     <Fact> Public Sub DrawingsAreRequestedForEveryListedProject()
         SaveEquipment("SF-1", "SF-2")
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Projects.BT_ALL_DWG.PerformClick()
         Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo WHERE AUTO_DWG = 1").Rows(0)(0))
         ' The window then watches the requests: the workstation has made none yet.
@@ -464,8 +457,7 @@ Public Class MainTests
 
     <Fact> Public Sub ProjectWindowFindsProjectsByFieldOrByMonth()
         SaveEquipment("SF-1", "SF-2")
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Projects.SEARCH_0.SelectedItem = "장비번호" : Projects.SEARCH_0_TEXT.Text = "-2"
         Projects.BT_SEARCH.PerformClick()
         Assert.Equal(1, Projects.DataGridViewEQUIP.RowCount)
@@ -480,8 +472,7 @@ Public Class MainTests
 
     <Fact> Public Sub ProjectWindowUpdatesThePickedProject()
         SaveEquipment("SF-1", "SF-2")
-        Dim Projects As New frm_MainProject
-        Projects.Show()
+        Dim Projects = Shown(New frm_MainProject)
         Projects.DataGridViewEQUIP.CurrentCell = Projects.DataGridViewEQUIP.Rows(1).Cells("EquipNo")
         Projects.EquipNo.Text = "SF-2A" : Projects.Remark.Text = "옥상"
         Projects.BT_PRJ_UPDATE.PerformClick()
@@ -494,8 +485,7 @@ Public Class MainTests
     End Sub
 
     <Fact> Public Sub TechnicalRequestSavedAfterTheStartShowsNoErrorBox()
-        Dim Request As New frm_DE_기술의뢰서관리
-        Request.Show()
+        Dim Request = Shown(New frm_DE_기술의뢰서관리)
         Request.CB작성자.Text = "홍길동" : Request.Cb원청사.Text = "원청건설" : Request.TB요청일자.Text = "20261220"
         Request.BT_REVISION.PerformClick()
         Assert.Equal("원청건설", Rows(PROJECT_CNN(), "SELECT 업체명 FROM __기술의뢰서_T").Rows(0)(0))
