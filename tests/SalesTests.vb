@@ -230,6 +230,10 @@ Public Class SalesTests
         Shown(F)
         Dim CALENDAR As SkyCalendar_NS.SkyCalendar = F.GetType.GetField("영업일지_Calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
         Dim CELL As Control = CALENDAR.Controls.OfType(Of FlowLayoutPanel)()(CALENDAR.GetDateCellNo(Format(DAY, "yyyyMMdd")))
+        ' A double-click's first press is a click: the cell keeps its window, or Mono never sees the second press as a double-click.
+        Dim HANDLE As IntPtr = CELL.Handle
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CELL, {EventArgs.Empty})
+        Assert.Equal(HANDLE, CELL.Handle)
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(CELL, {EventArgs.Empty})
         Assert.Equal("뒤상사", F.CB거래처_검색.Text)
         Assert.Same(F.상담일지, F.TabMain.SelectedTab)

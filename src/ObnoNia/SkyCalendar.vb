@@ -137,7 +137,7 @@ Public Class SkyCalendar
         Dim N As Integer = CInt(CType(sender, Control).Tag)
         SELECT_CLICK_DAY = Date.ParseExact(Back_First_Date, "yyyyMMdd", Nothing).AddDays(N).ToString("yyyy-MM-dd")
         For i As Integer = 0 To 41
-            CELL(i).BorderStyle = If(i = N, BorderStyle.Fixed3D, BorderStyle.FixedSingle)
+            CELL_DAY(i).BackColor = If(i = N, Color.LightSkyBlue, Color.Empty)
         Next
     End Sub
 
