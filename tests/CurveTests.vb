@@ -242,6 +242,16 @@ Public Class CurveTests
         Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
+    <Fact> Public Sub AmcaRecordWithoutPointsIsSavedWithoutErrorBox()
+        Dim F = Shown(New frm_QA_암카_TEST_Data)
+        F.TBMODEL.Text = "AF-700"
+        F.TBRPM.Text = "1000"
+        Press(F.btADD)
+        ' Only the question; no error box once the master row is written.
+        Assert.Equal({"추가등록 하시겠습니까?"}, Boxes)
+        Assert.Equal("1000", Rows(PROJECT_CNN(), "SELECT RPM FROM AMCA_MASTER_T WHERE MODEL = 'AF-700'").Rows(0)(0))
+    End Sub
+
     <Fact> Public Sub CatalogueTableGivesTheSpeedThroughEachPoint()
         SeedAmcaRecord()
         Dim F = Shown(New frm_QA_암카카다로그생성)

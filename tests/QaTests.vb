@@ -230,4 +230,29 @@ Public Class QaTests
         Assert.Equal("383.41", Reopened.lvModel.Items(0).SubItems(0).Text)
     End Sub
 
+    <Fact> Public Sub TwoPointReportFillsItsDataSheet()
+        App_Path = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "qa_" & Guid.NewGuid.ToString("N"), "TEST")).Parent.FullName
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TEST", "TEST_REPORT.xls"), Path.Combine(App_Path, "TEST", "TEST_REPORT.xls"))
+        Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
+        Find(Of TextBox)(ChildWin, "PROJECT_00").Text = "가나상사"
+        Find(Of TextBox)(ChildWin, "FAN_08").Text = "1.2"
+        Find(Of TextBox)(ChildWin, "FAN_11").Text = "0.5"
+        Find(Of TextBox)(ChildWin, "FAN_12").Text = "20"
+        Find(Of TextBox)(ChildWin, "FAN_20").Text = "40"
+        For Each P As String() In {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}}
+            Find(Of TextBox)(ChildWin, "측정값_01").Text = P(0)
+            Find(Of TextBox)(ChildWin, "측정값_04").Text = P(1)
+            Find(Of TextBox)(ChildWin, "측정값_07").Text = P(2)
+            Press(ChildWin.BTN_추가)
+        Next
+        Press(ChildWin.BTN_검사서인쇄)
+
+        Assert.Empty(Boxes)
+        Dim Sheet() As String = File.ReadAllLines(Directory.GetFiles(Path.Combine(App_Path, "TEST"), "*-가나상사-*.xls").Single())
+        Dim DataSheet As Integer = Array.IndexOf(Sheet, "[Data_Sheet]")
+        ' Row 17 the static pressures as measured, row 30 at the 40 °C design temperature: 50 x 293 / 313 = 46.81, 40 x 293 / 313 = 37.44.
+        Assert.StartsWith(",,50,40,", Sheet(DataSheet + 17))
+        Assert.Equal({46.81, 37.44}, Sheet(DataSheet + 30).Split(","c).Skip(2).Take(2).Select(Function(V) Math.Round(CDbl(V), 2)))
+    End Sub
+
 End Class

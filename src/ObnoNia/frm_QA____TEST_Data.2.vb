@@ -634,7 +634,7 @@ ErrorHandle:
         Next
         MAX_PT = Q.Count : 소음MAX_PT = SQ.Count
         LBL_MAX_PT.Text = MAX_PT
-        If MAX_PT = 0 Then pbGraph.BackgroundImage = Nothing : DRAW_ON = False : Exit Sub
+        If MAX_PT = 0 Then pbGraph.BackgroundImage = Nothing : DRAW_ON = False : ptSEARCH = {} : pt_GUGAN_CMM = {} : Exit Sub
         MAX풍량 = Math.Max(Q.Max, IIf(SQ.Count > 0, SQ.DefaultIfEmpty.Max, 0)) * 1.1 : MIN풍량 = Q.Min
         MAX정압 = Math.Max(PT.Max, PS.Max) * 1.1 : MAX축동력 = H.Max * 1.1
         Dim 효율MAX As Double = Math.Max(1, Math.Max(ES.Max, ET.Max)) * 1.1

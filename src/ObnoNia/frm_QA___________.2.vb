@@ -47,36 +47,8 @@ Partial Public Class frm_QA_시험성적서_실테스트
         End If
         graphic.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
 
-        ' With fewer than three rows the freshly attached bitmap stays blank.
-        If TotRows < 3 Then Exit Sub
-
-        If 출력풍량.Text = "CMH" And 출력정압.Text = "mmAq" Then
-        Else
-            RESULTINFO.cbUnitPrint = 1
-            Select Case 출력풍량.Text
-                Case "CMH"
-                    BASICINFO.cboCMH = "CMH"
-                    BASICINFO.cboCMM = "CMM"
-                Case "NCMH"
-                    BASICINFO.cboCMH = "NCMM"
-                    BASICINFO.cboCMM = "NCMM"
-                Case "CFH"
-                    BASICINFO.cboCMH = "CFH"
-                    BASICINFO.cboCMM = "CFM"
-                Case "L/h"
-                    BASICINFO.cboCMH = "L/h"
-                    BASICINFO.cboCMM = "L/s"
-            End Select
-            BASICINFO.cbommAq = 출력정압.Text
-            풍량단위비율(0) = 1.0
-            풍량단위비율(1) = 1.0
-            정압단위비율 = 1.0
-        End If
-
         Test_Temp = Val(Fan(12).Text)
         Set_Temp = Val(Fan(20).Text)
-        ' CDbl throws on non-numeric text, whereas Val returns 0.
-        Duct_Area = CDbl(Fan(11).Text)
         ' Air density is 1.2 scaled by 293/(273+test temperature); at 40 °C it is 1.2 × 293/313 ≈
         ' 1.123.
         Air_Bijung = (293 / (273 + Test_Temp)) * 1.2
@@ -126,6 +98,34 @@ Partial Public Class frm_QA_시험성적서_실테스트
             P_VGraphData(i).공기동력정압 = ((273 + Test_Temp) / (273 + Set_Temp)) * T_VGraphData(i).공기동력정압
             P_VGraphData(i).공기동력전압 = ((273 + Test_Temp) / (273 + Set_Temp)) * T_VGraphData(i).공기동력전압
         Next
+        ' With fewer than three rows the freshly attached bitmap stays blank.
+        If TotRows < 3 Then Exit Sub
+
+        If 출력풍량.Text = "CMH" And 출력정압.Text = "mmAq" Then
+        Else
+            RESULTINFO.cbUnitPrint = 1
+            Select Case 출력풍량.Text
+                Case "CMH"
+                    BASICINFO.cboCMH = "CMH"
+                    BASICINFO.cboCMM = "CMM"
+                Case "NCMH"
+                    BASICINFO.cboCMH = "NCMM"
+                    BASICINFO.cboCMM = "NCMM"
+                Case "CFH"
+                    BASICINFO.cboCMH = "CFH"
+                    BASICINFO.cboCMM = "CFM"
+                Case "L/h"
+                    BASICINFO.cboCMH = "L/h"
+                    BASICINFO.cboCMM = "L/s"
+            End Select
+            BASICINFO.cbommAq = 출력정압.Text
+            풍량단위비율(0) = 1.0
+            풍량단위비율(1) = 1.0
+            정압단위비율 = 1.0
+        End If
+
+        ' CDbl throws on non-numeric text, whereas Val returns 0.
+        Duct_Area = CDbl(Fan(11).Text)
         graphic.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
 
         If CB_TEMP_SELECT.Checked = True Then
