@@ -172,8 +172,9 @@ Public Class DesignTests
         ChildWin.TB현장명.Text = "현장A"
         ChildWin.BT신규등록.PerformClick()
         Assert.StartsWith(Format(Today, "yyMMdd"), ChildWin.TB접수번호.Text)
-        Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [발주처] FROM [__기술의뢰서_T] WHERE [접수번호] = ?", ChildWin.TB접수번호.Text)
-        Assert.Equal(New Object() {"00", "가나상사"}, T.Rows(0).ItemArray)
+        ' No contact picked: the contact's phone and e-mail stay empty.
+        Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [발주처], [고객연락처], [고객이메일_원청] FROM [__기술의뢰서_T] WHERE [접수번호] = ?", ChildWin.TB접수번호.Text)
+        Assert.Equal(New Object() {"00", "가나상사", "", ""}, T.Rows(0).ItemArray)
 
         ChildWin.Cb거래처_검색.Text = "가나"
         ChildWin.bt검색.PerformClick()

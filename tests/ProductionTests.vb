@@ -170,6 +170,8 @@ Public Class ProductionTests
 
     <Fact> Public Sub PurchaseOrderIsFoundWithItsLinesAndCancelled()
         PurchaseOrders()
+        ' The order's supplier has no contact.
+        Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
         Dim ChildWin = Shown(New frm_MA_발주서관리)
         ChildWin.cbAND검색.Checked = True
         ChildWin.CB_거래처_검색.Text = "가나"

@@ -148,8 +148,11 @@ Public Class SalesTests
         Shown(F)
         F.TB주문서번호검색.Text = "2401005"
         Press(F, "bt검색")
+        Press(F, "BT수정등록")
         F.CB_납품표선택.SelectedIndex = 0
         Press(F, "BT_납품표")
+        ' Filed under the customer, today's number: DOC\납품장\납품표상사\yyMMdd1.XLS.
+        Assert.True(File.Exists(_GS_DATA_Define.App_Path & "\DOC\납품장\납품표상사\" & Format(Today, "yyMMdd") & "1.XLS"))
         Dim SHEET1 As Object = Sheet(F, "거래명세서(공급받는자)")
         Assert.Equal({"시로코팬", "#4.5 - 120 CMM * 50 mmAq", "축류팬"}, {SHEET1.Cells(9, 2).Value, SHEET1.Cells(9, 3).Value, SHEET1.Cells(10, 2).Value})
         F.Close()

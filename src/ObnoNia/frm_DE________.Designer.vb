@@ -404,12 +404,10 @@ Partial Class frm_DE_기술의뢰서관리
         Me.대기.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.대기)
         Me.TB고객부서_원청.Name = "TB고객부서_원청"
-        Me.TB고객부서_원청.Text = "고객부서 원청"
         Me.TB고객부서_원청.Location = New System.Drawing.Point(8, 148)
         Me.TB고객부서_원청.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객부서_원청)
         Me.TB고객연락처_원청.Name = "TB고객연락처_원청"
-        Me.TB고객연락처_원청.Text = "고객연락처 원청"
         Me.TB고객연락처_원청.Location = New System.Drawing.Point(118, 148)
         Me.TB고객연락처_원청.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객연락처_원청)
@@ -419,12 +417,10 @@ Partial Class frm_DE_기술의뢰서관리
         Me.TBFAX_원청.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TBFAX_원청)
         Me.TBHP_원청.Name = "TBHP_원청"
-        Me.TBHP_원청.Text = "HP 원청"
         Me.TBHP_원청.Location = New System.Drawing.Point(338, 148)
         Me.TBHP_원청.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TBHP_원청)
         Me.TB고객이메일_원청.Name = "TB고객이메일_원청"
-        Me.TB고객이메일_원청.Text = "고객이메일 원청"
         Me.TB고객이메일_원청.Location = New System.Drawing.Point(448, 148)
         Me.TB고객이메일_원청.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객이메일_원청)
@@ -594,12 +590,10 @@ Partial Class frm_DE_기술의뢰서관리
         Me.TB영업직급.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB영업직급)
         Me.TB고객이메일.Name = "TB고객이메일"
-        Me.TB고객이메일.Text = "고객이메일"
         Me.TB고객이메일.Location = New System.Drawing.Point(578, 260)
         Me.TB고객이메일.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객이메일)
         Me.TBHP.Name = "TBHP"
-        Me.TBHP.Text = "HP"
         Me.TBHP.Location = New System.Drawing.Point(688, 260)
         Me.TBHP.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TBHP)
@@ -609,12 +603,10 @@ Partial Class frm_DE_기술의뢰서관리
         Me.TBFAX.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TBFAX)
         Me.TB고객연락처.Name = "TB고객연락처"
-        Me.TB고객연락처.Text = "고객연락처"
         Me.TB고객연락처.Location = New System.Drawing.Point(908, 260)
         Me.TB고객연락처.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객연락처)
         Me.TB고객부서.Name = "TB고객부서"
-        Me.TB고객부서.Text = "고객부서"
         Me.TB고객부서.Location = New System.Drawing.Point(1018, 260)
         Me.TB고객부서.Size = New System.Drawing.Size(104, 23)
         Me.Controls.Add(Me.TB고객부서)

@@ -364,8 +364,7 @@ Public Class frm_MA_발주서관리
             CB_담당자.Items.Add(IIf(TypeOf myreader.Item("담당자") Is DBNull, "", myreader.Item("담당자")))
         End While
         myreader.Close()
-        ' This throws when the 거래처 has no 담당자 rows.
-        CB_담당자.SelectedIndex = 0
+        If CB_담당자.Items.Count > 0 Then CB_담당자.SelectedIndex = 0
     End Sub
 
     ''' <summary>

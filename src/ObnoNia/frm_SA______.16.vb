@@ -121,7 +121,7 @@ Partial Public Class frm_SA_주문서관리
         Do
             TB_납품장폴더 = Me.TB발주처.Text
             TB_납품장화일 = TB_납품장폴더 & "\" & V_RNO & ".XLS"
-            OPEN_납품장화일 = App_Path & "\DOC\납품장\" & TB_주문서화일 & TB_납품장화일
+            OPEN_납품장화일 = App_Path & "\DOC\납품장\" & TB_납품장화일
             If Not FileIO.FileSystem.GetFileInfo(OPEN_납품장화일).Exists Then Exit Do
             V_RNO = V_RNO + 1
         Loop
