@@ -20,7 +20,7 @@ Public Class AutoDrawingTests
         SeedStandardDrawing()
         Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('크기', '056', '#5.6', '560', '')")
         IO.Directory.CreateDirectory(App_Path & "\STD_DWG\SRC\056")
-        IO.File.Copy(App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG", App_Path & "\STD_DWG\SRC\056\SRC  056 00.DWG")
+        IO.File.Copy(App_Path & "\STD_DWG\SRC\050\SRC  050 000.DWG", App_Path & "\STD_DWG\SRC\056\SRC  056 000.DWG")
     End Sub
 
     ''' <summary>The module state a new start of the program has (no fan picked, no drawing made).</summary>
@@ -47,7 +47,7 @@ Public Class AutoDrawingTests
         Main.cboFan.SelectedIndex = -1 : FreshStart()
         ' The quotation and its automatically searched line, with no drawing number yet and nothing asked.
         Execute(CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [현장명]) VALUES ('Q2612001', '0', '가나상사', '현장A'), ('Q2612002', '0', '다라상사', '현장B')")
-        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [장비번호], [품명], [PrjNo], [토출], [모터], [표준도면코드], [자동생성]) VALUES ('Q2612001', '0', 1, 'EF-1', 'SIROCCO', ?, '1', 'L', 'SRC  050 00', 0), ('Q2612002', '0', 1, 'EF-9', 'SIROCCO', ?, '1', 'L', 'SRC  050 00', 0)", PrjNo, PrjNo)
+        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [장비번호], [품명], [PrjNo], [토출], [모터], [표준도면코드], [자동생성]) VALUES ('Q2612001', '0', 1, 'EF-1', 'SIROCCO', ?, '1', 'L', 'SRC  050 000', 0), ('Q2612002', '0', 1, 'EF-9', 'SIROCCO', ?, '1', 'L', 'SRC  050 000', 0)", PrjNo, PrjNo)
 
         Dim ChildWin = Shown(New frm_DE_도면자동생성)
         ChildWin.TB_업체명검색.Text = "가나"
@@ -72,7 +72,7 @@ Public Class AutoDrawingTests
         Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0), ('26120010', '2', 'SIROCCO', 1, '120', '40', '20', '3', '380', '60', 1000000, 0)")
         Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 2, 0, 0)")
-        For Each 라인 As String() In {New String() {"1", "26120001", "SRC  056 00"}, New String() {"2", "26120002", "SRC  050 00"}}
+        For Each 라인 As String() In {New String() {"1", "26120001", "SRC  056 000"}, New String() {"2", "26120002", "SRC  050 000"}}
             Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_LIST_T] ([주문서번호], [NO], [도면번호], [장비번호], [표준도면], [자동생성], [FanName], [FanDName], [FanAsmName], [FAN_NO]) VALUES ('26120010', ?, ?, 'EF-' || ?, ?, 0, 'SIROCCO', '편흡입', '전동기분리형', 0)", 라인(0), 라인(1), 라인(0), 라인(2))
         Next
         Dim Main = Shown(New _frm_Main_GS)

@@ -269,14 +269,16 @@ Public Class MainTests
         App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
         Execute(CNN(), "INSERT INTO _AUTO_주문서_DWG_LIST_T (주문서번호, [NO], 장비번호) VALUES ('ORD-1', '1', 'SF-1'), ('ORD-1', '2', 'SF-7')")
         PickModel()
+        ' The order run puts the line's customer, site and equipment into the boxes only; the data sheet reads PROJECTINFO.
+        Main.Controls.Find("tbCustomer", True)(0).Text = "라마상사" : Main.tbPrjName.Text = "현장C" : Main.tbEquipNo.Text = "SF-7"
         Dim Printed As New List(Of String)
         AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
-                                                        Printed.Add(Main.PrintDocument1.DocumentName)
+                                                        Printed.Add(Main.PrintDocument1.DocumentName & " " & PROJECTINFO.Customer & " " & PROJECTINFO.PrjName & " " & PROJECTINFO.EquipNo)
                                                         E.Cancel = True
                                                     End Sub
         Main.APPROVAL_DOC_주문서("ORD-1", "2")
-        Assert.Equal({"SF-7_DATA_SHEET.PDF"}, Printed)
-        Assert.True(IO.Directory.Exists(App_Path & "\doc\승인서류\ORD-1"))
+        Assert.Equal({"SF-7_DATA_SHEET.PDF 라마상사 현장C SF-7"}, Printed)
+        Assert.True(IO.Directory.Exists(App_Path & "\DOC\승인서류\ORD-1"))
     End Sub
 
     <Fact> Public Sub DrawingOfAQuotationLineTakesItsMotorPositionAndTheQuotationsProtection()
@@ -316,6 +318,20 @@ Public Class MainTests
         Application.DoEvents()
         ' Name, flow, pressure, motor, speed and sound (columns 1, 5, 6, 9, 10, 12).
         Assert.Equal({"WF-30", "20.0", "8.0", "0.18", "1700", "52"}, (From C In {1, 5, 6, 9, 10, 12} Select Window.lvModel.Items(1).SubItems(C).Text).ToArray)
+    End Sub
+
+    <Fact> Public Sub CatalogueMotorsSavedGetTheHorsepowerOfTheMotorTableTheWindowReadsAtItsStart()
+        Execute(CNN(), "INSERT INTO 모터HP (DATA, MODEL) VALUES (1, 0.75), (2, 1.5)")
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0)")
+        Execute(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, RPM, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 1650, 4, 750), (1, 1001, 2, 'WF-30', '30', 20, 8, 1700, 4, 1500)")
+        Dim Window = Shown(New _frm_Main_GS)
+        Window.cboFan.SelectedItem = "WALL FAN"
+        Window.tbCapacityH.Text = "9000"
+        Application.DoEvents()
+        Window.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Window.tbPrjName.Text = "Plant" : Window.tbEquipNo.Text = "WF-1"
+        Window.BT_SAVE.PerformClick()
+        ' The second line, which is not picked (a picked line takes the standard motor the window offers): 1.5 kW is 2 HP.
+        Assert.Equal(2.0, CDbl(Rows(PROJECT_CNN(), "SELECT 모터HP FROM _ModelInfo WHERE SNo = 2").Rows(0)(0)))
     End Sub
 
     <Fact> Public Sub ExitDirectionIsPickedOnTheDirectionForm()
@@ -371,7 +387,7 @@ Public Class MainTests
         Dim Saved() As String = IO.File.ReadAllLines(App_Path & "\DOC\DWG\" & Mid(자동생성도면.도면번호, 1, 4) & "\" & 자동생성도면.도면번호 & ".DWG")
         Assert.Contains(Saved, Function(L) L.Contains("TextString=150" & vbTab))
         Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
-        Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 00" & vbTab))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 000" & vbTab))
         Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
         Assert.Equal(1L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호).Rows(0)(0))
     End Sub

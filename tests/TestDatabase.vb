@@ -73,14 +73,12 @@ Public Module TestDatabase
         Execute(CNN(), "INSERT INTO Noise (FanType, Noise, NoiseRev) VALUES (1, 40, 0)")
     End Sub
 
-    ''' <summary>The standard drawing of the model of SeedSiroccoModel, named from ERPCODE as the drawing jobs name it (fan SRC,
-    ''' size 050; drive, make and material blank, exit direction 00) and read under App_Path: as the AutoCAD stand-in keeps it,
-    ''' a border and tags on layer DATA (B and C take the duty point, T the drawing's code).</summary>
+    ''' <summary>The standard drawing of the model of SeedSiroccoModel, named from the seeded ERPCODE rows and the company's size code
+    ''' as the drawing jobs name it (fan SRC, size 050; drive, make and material blank, exit direction 00, isolator 0) and read under
+    ''' App_Path: as the AutoCAD stand-in keeps it, a border and tags on layer DATA (B and C take the duty point, T the drawing's code).</summary>
     Public Sub SeedStandardDrawing()
-        ' The only codes the company has: the seeded ERPCODE rows would name the drawing otherwise.
-        Execute(CNN(), "DELETE FROM ERPCODE")
-        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('송풍기', 'SRC', '시로코', '', 'SIROCCO'), ('크기', '050', '#5', '500', '')")
-        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG"
+        Execute(CNN(), "INSERT INTO ERPCODE (코드그룹, CODE, 코드명칭, 참고1, 참고2) VALUES ('크기', '050', '#5', '500', '')")
+        Dim 표준도면 As String = App_Path & "\STD_DWG\SRC\050\SRC  050 000.DWG"
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(표준도면))
         IO.File.WriteAllText(표준도면, String.Join(vbLf, "AutoCAD stand-in drawing", "AcDbLine" & vbTab & "StartPoint=0,0,0" & vbTab & "EndPoint=400,0,0",
             "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=B", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=C", "AcDbText" & vbTab & "Layer=DATA" & vbTab & "TextString=T"))

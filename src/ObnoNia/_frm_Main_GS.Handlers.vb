@@ -34,6 +34,7 @@ Partial Public Class _frm_Main_GS
         FAN_FANInfo_ETC_REC_INIT()
         FAN_AIR_SELECT_REC_INIT()
         _E_MESSAGE_TYPE_REC_INIT()
+        모터P_INIT()
         축동력배율_READ()
         _WINDOWS_COLOR_T_INIT(CB_COLOR.ComboBox)
         ' The mark an unlicensed print carries: the picture of the window's mark box.

@@ -223,7 +223,7 @@ Partial Public Class _frm_Main_GS
 
     ''' <summary>Order automation: the approval documents (data sheet and curve) of line 주문일련번호 of order 주문서번호, printed as
     ''' APPROVAL_DOC prints a quotation's, named by the line's equipment number (its line number when it has none) and kept in the
-    ''' order's folder doc\승인서류\(주문서번호), which the order's drawing list gathers.</summary>
+    ''' order's folder DOC\승인서류\(주문서번호), which the order's drawing list gathers.</summary>
     Sub APPROVAL_DOC_주문서(ByVal 주문서번호 As String, ByVal 주문일련번호 As String)
         On Error GoTo ErrorMessage
         Dim CMD As New OleDbCommand("SELECT 장비번호 FROM [_AUTO_주문서_DWG_LIST_T] WHERE 주문서번호 = ? AND [NO] = ?", CNN())
@@ -231,8 +231,12 @@ Partial Public Class _frm_Main_GS
         CMD.Parameters.AddWithValue("?", 주문일련번호)
         Dim 장비번호 As String = CMD.ExecuteScalar() & ""
         If 장비번호 = "" Then 장비번호 = 주문일련번호
-        Dim NEW_DIR_NAME As String = App_Path & "\doc\승인서류\" & 주문서번호
+        Dim NEW_DIR_NAME As String = App_Path & "\DOC\승인서류\" & 주문서번호
         FileIO.FileSystem.CreateDirectory(NEW_DIR_NAME)
+        ' The data sheet reads PROJECTINFO; the order run filled only the boxes.
+        PROJECTINFO.Customer = tbCustomer.Text
+        PROJECTINFO.PrjName = tbPrjName.Text
+        PROJECTINFO.EquipNo = tbEquipNo.Text
         PrintDocument1.PrinterSettings = PRT_result
         PrintDocument1.DocumentName = 장비번호 & "_DATA_SHEET.PDF"
         PrintDocument1.Print()

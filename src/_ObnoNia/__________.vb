@@ -1177,7 +1177,7 @@ ERR_:
 
         Dim 폴더명 As String
 
-        폴더명 = App_Path & "\doc\승인서류\" & LA_주문서번호.Text
+        폴더명 = App_Path & "\DOC\승인서류\" & LA_주문서번호.Text
 
         Me.Cursor = Cursors.WaitCursor
         ' The approval folder is copied with overwrite into the chosen folder.

@@ -28,7 +28,6 @@ SELECT * FROM (SELECT '송풍기', 'SRC', '시로코', '', 'SIROCCO' UNION ALL S
  UNION ALL SELECT '크기', '035', '#3.5', '', '' UNION ALL SELECT '크기', '040', '#4', '', ''
  UNION ALL SELECT '재질', 'S', 'SS400', '일반강', '' UNION ALL SELECT '재질', 'T', 'STS304', '스테인리스', ''
  UNION ALL SELECT '재질', 'A', 'AL', '알루미늄', '' UNION ALL SELECT '재질', 'G', 'GI', '아연도', ''
- UNION ALL SELECT '프레임', 'F100', '프레임 100', '', ''
  UNION ALL SELECT '전동기위치', 'L', '좌측', '좌측', '' UNION ALL SELECT '전동기위치', 'R', '우측', '우측', ''
  UNION ALL SELECT '방진재종류', '0', '없음', '', '' UNION ALL SELECT '방진재종류', '1', '방진고무', '', ''
  UNION ALL SELECT '방진재종류', '2', '스프링', '', '' UNION ALL SELECT '방진재종류', '3', '행거', '', ''
