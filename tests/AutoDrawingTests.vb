@@ -45,9 +45,10 @@ Public Class AutoDrawingTests
         Main.BT_SAVE.PerformClick()
         Dim PrjNo As Object = Rows(PROJECT_CNN(), "SELECT MAX(PrjNo) FROM _PrjInfo").Rows(0)(0)
         Main.cboFan.SelectedIndex = -1 : FreshStart()
-        ' The quotation and its automatically searched line, with no drawing number yet and nothing asked.
-        Execute(CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [현장명]) VALUES ('Q2612001', '0', '가나상사', '현장A'), ('Q2612002', '0', '다라상사', '현장B')")
-        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [장비번호], [품명], [PrjNo], [토출], [모터], [표준도면코드], [자동생성]) VALUES ('Q2612001', '0', 1, 'EF-1', 'SIROCCO', ?, '1', 'L', 'SRC  050 00', 0), ('Q2612002', '0', 1, 'EF-9', 'SIROCCO', ?, '1', 'L', 'SRC  050 00', 0)", PrjNo, PrjNo)
+        ' The quotation (its motor protection single-phase IP44, three-phase IP55) and its automatically searched line (motor
+        ' position Z), with no drawing number yet and nothing asked.
+        Execute(CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [현장명], [보호방식1], [보호방식3]) VALUES ('Q2612001', '0', '가나상사', '현장A', 'IP44', 'IP55'), ('Q2612002', '0', '다라상사', '현장B', '', '')")
+        Execute(CNN(), "INSERT INTO [견적서관리_자동검색_T] ([견적서번호], [Revision], [LINE_NO], [장비번호], [품명], [PrjNo], [토출], [모터], [표준도면코드], [자동생성]) VALUES ('Q2612001', '0', 1, 'EF-1', 'SIROCCO', ?, '1', 'Z', 'SRC  050 00', 0), ('Q2612002', '0', 1, 'EF-9', 'SIROCCO', ?, '1', 'L', 'SRC  050 00', 0)", PrjNo, PrjNo)
 
         Dim ChildWin = Shown(New frm_DE_도면자동생성)
         ChildWin.TB_업체명검색.Text = "가나"
@@ -57,25 +58,36 @@ Public Class AutoDrawingTests
         Assert.Equal("Q2612001", ChildWin.TB견적서번호.Text)
         Assert.Equal(1, ChildWin.DataGridViewList.RowCount)
         ChildWin.BT_자동생성요청.PerformClick()
-        Dim 도면번호 As String = Rows(CNN(), "SELECT [도면번호] FROM [견적서관리_자동검색_T] WHERE [견적서번호] = 'Q2612001'").Rows(0)(0)
+        ' The month's first drawing number, on the line and in the list.
+        Dim 도면번호 As String = Format(Today, "yyMM") & "0001"
+        Assert.Equal(도면번호, Rows(CNN(), "SELECT [도면번호] FROM [견적서관리_자동검색_T] WHERE [견적서번호] = 'Q2612001'").Rows(0)(0))
         Assert.Equal(도면번호, ChildWin.DataGridViewList.Rows(0).Cells("도면번호").Value)
 
+        ' Drawn (its content as MainTests reads the main window's drawing) with the line's motor position and the quotation's
+        ' three-phase protection.
         Main.도면자동생성실행개발ToolStripMenuItem.PerformClick()
-        Assert.Contains(Drawn(도면번호), Function(L) L.Contains("TextString=150" & vbTab))
-        Assert.Contains(Drawn(도면번호), Function(L) L.Contains("TextString=50.0" & vbTab))
+        Assert.NotEmpty(Drawn(도면번호))
+        Assert.Equal("Z IP55", Rows(PROJECT_CNN(), "SELECT [MOTOR_DIR] || ' ' || [IP등급] FROM [제작도면] WHERE [도면번호] = ?", 도면번호).Rows(0)(0))
         Assert.Equal(3L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_APPROVAL_DWG_T] WHERE [견적서번호] = 'Q2612001'").Rows(0)(0))
         Main.TimerAutoDWG.Enabled = False
     End Sub
 
     <Fact> Public Sub OrderLinesAskedForFromTheTechnicalRequestAreDrawnByTheTimerWithTheirOwnFlowAndSize()
-        ' An order with two lines (150 CMM at 50 mmAq of size 560, which SR-500 also meets; 120 CMM at 40 mmAq of size 500), registered for its drawings.
+        ' An order with two lines (150 CMM at 50 mmAq of size 560, which SR-500 also meets; 120 CMM at 40 mmAq of size 500), registered for its drawings
+        ' and approval sheets.
         Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0), ('26120010', '2', 'SIROCCO', 1, '120', '40', '20', '3', '380', '60', 1000000, 0)")
-        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 2, 0, 0)")
+        Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 2, 0, 1)")
         For Each 라인 As String() In {New String() {"1", "26120001", "SRC  056 00"}, New String() {"2", "26120002", "SRC  050 00"}}
             Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_LIST_T] ([주문서번호], [NO], [도면번호], [장비번호], [표준도면], [자동생성], [FanName], [FanDName], [FanAsmName], [FAN_NO]) VALUES ('26120010', ?, ?, 'EF-' || ?, ?, 0, 'SIROCCO', '편흡입', '전동기분리형', 0)", 라인(0), 라인(1), 라인(0), 라인(2))
         Next
         Dim Main = Shown(New _frm_Main_GS)
+        ' The approval data sheets are taken at the printer's door, noted and cancelled.
+        Dim Printed As New List(Of String)
+        AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
+                                                        Printed.Add(Main.PrintDocument1.DocumentName)
+                                                        E.Cancel = True
+                                                    End Sub
         Main.TimerAutoDWG.Enabled = True
 
         ' The order's technical request, opened from the order, asks for the order's drawings.
@@ -98,6 +110,9 @@ Public Class AutoDrawingTests
         Assert.Contains(Drawn("26120002"), Function(L) L.Contains("TextString=40.0" & vbTab))
         Dim 모델 = Rows(PROJECT_CNN(), "SELECT [도면번호], [규격] FROM [제작도면] ORDER BY [도면번호]").Rows.Cast(Of DataRow)().Select(Function(R) R(0) & "=" & R(1))
         Assert.Equal(New String() {"26120001=SR-560", "26120002=SR-500"}, 모델.ToArray())
+        ' Each line's approval sheet under its equipment number, kept in the order's folder.
+        Assert.Equal({"EF-1_DATA_SHEET.PDF", "EF-2_DATA_SHEET.PDF"}, Printed)
+        Assert.True(IO.Directory.Exists(App_Path & "\doc\승인서류\26120010"))
     End Sub
 
 End Class

@@ -13,12 +13,6 @@ Public Class DesignTests
         _GS_DATA_Define.App_Path = Folder & "\app"
     End Sub
 
-    Public Overrides Sub Dispose()
-        ' The automatic run leaves its order's drawing in the module state the main window draws from.
-        _GS_DATA_Define.자동생성도면 = Nothing
-        MyBase.Dispose()
-    End Sub
-
     <Fact> Public Sub DrawingRegisterFindsChangesAndDeletesDrawings()
         ' As 신규등록 (ADD_DWG) writes them: every part drawing flag is set.
         Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
@@ -276,10 +270,7 @@ Public Class DesignTests
         Assert.Equal({"최영업", "0", "0", "1", "0"}, Enumerable.Range(1, 5).Select(Function(C) 현황.Cells(6, C).Value.ToString))
     End Sub
 
-    <Fact> Public Sub OrderDrawingIsAskedForAgainAndMadeByTheAutomaticRun()
-        SeedSiroccoModel()
-        CurFanInfo = Nothing : SelectedModelIndex = -1 : BASICINFO.ExitDirectionFig = 0 : DEFAULT_OPTION_REC = Nothing
-        SeedStandardDrawing()
+    <Fact> Public Sub OrderDrawingIsAskedForAgain()
         ' An order with one line (150 CMM at 50 mmAq), its drawing number given and its drawing made once.
         Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0)")
@@ -291,14 +282,8 @@ Public Class DesignTests
         ChildWin.BT_자동생성검색.PerformClick()
         Assert.Equal("26120010", ChildWin.LA_주문서번호.Text)
         ChildWin.전체도면_재생성하기MenuItem.PerformClick()
+        ' Asked for again: the main window's automatic run (AutoDrawingTests) takes it up.
         Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
-
-        ' The main window's timer runs the requests through AutoCAD (its stand-in here): the line's drawing is made (its
-        ' content as MainTests reads it of the main window's drawing).
-        Dim Main = Shown(New _frm_Main_GS)
-        Main.RUNAutoDWG_주문서()
-        Assert.True(File.Exists(App_Path & "\DOC\DWG\2612\26120001.DWG"))
-        Assert.Equal(2L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub StandardDrawingsAreMovedToTheOriginAndGetTheirLimitsOnce()

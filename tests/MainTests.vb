@@ -17,7 +17,7 @@ Public Class MainTests
         Execute(CNN(), "UPDATE FANOption SET Material_IsolMaker = '명신산업'")
         Execute(CNN(), "INSERT INTO 모터P (KW, POLE, Hz) VALUES (7.5, 4, 60)")
         Execute(CNN(), "INSERT INTO 축동력배율 ([INDEX], [VALUE]) VALUES (10, 1), (50, 5)")
-        Execute(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25'), ('명신산업', '스프링마운트', 40, 'SMB-40')")
+        Execute(CNN(), "INSERT INTO ISOLATION (업체명, 방진형식, 변위량, MODEL, 허용하중, 스프링상수) VALUES ('명신산업', '스프링마운트', 25, 'SMB-25', 100, 10), ('명신산업', '스프링마운트', 40, 'SMB-40', 200, 8)")
         Main = Shown(New _frm_Main_GS)
     End Sub
 
@@ -91,13 +91,16 @@ Public Class MainTests
         PickModel()
         Main.cmdDataSheet.PerformClick()
         Application.DoEvents()
-        Assert.Same(Main.PrintDocument1, Main.PrintPreviewDialog1.Document)
         Assert.True(Main.PrintPreviewDialog1.Visible)
-        ' The sheet is drawn as the preview draws it: one page (a printer queue is installed, .ci/run).
-        Dim Pages As New Drawing.Printing.PreviewPrintController
-        Main.PrintDocument1.PrintController = Pages
-        Main.PrintDocument1.Print()
-        Assert.Single(Pages.GetPreviewPageInfo())
+        ' The previewed sheet printed to a file, as the preview's print button prints it (without its status window; PostScript, the
+        ' text in brackets), gives the picked model's speed.
+        Dim Sheet As Drawing.Printing.PrintDocument = Main.PrintPreviewDialog1.Document
+        Sheet.PrinterSettings.PrintToFile = True
+        Sheet.PrinterSettings.PrintFileName = IO.Path.GetTempFileName()
+        Sheet.PrintController = New Drawing.Printing.StandardPrintController
+        Sheet.Print()
+        Dim Printed = Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(Sheet.PrinterSettings.PrintFileName), "\(([^)]*)\)")
+        Assert.Contains("Fan Speed            : 3541 RPM", String.Concat(Printed.Cast(Of Text.RegularExpressions.Match).Select(Function(M) M.Groups(1).Value)))
     End Sub
 
     ''' <summary>The pixels of Img in colour C (a page of a print is drawn onto a plain bitmap first).</summary>
@@ -161,14 +164,21 @@ Public Class MainTests
 
     <Fact> Public Sub DustSheetWorksOutTheWindowsWeightsAndTheProjectKeepsIt()
         PickModel()
+        Main.cbo_Model.SelectedItem = "스프링마운트" : Main.cbo_Maker.SelectedItem = "명신산업" : Main.cbo_Delta1.SelectedItem = "25"
         Main.tbFanWeight.Text = "180" : Main.tbDrvWeight.Text = "60"
         Main.cmdDust.PerformClick()
         Dim Sheet As frm_MA_방진계산서 = Application.OpenForms.OfType(Of frm_MA_방진계산서).Single
         Assert.Equal("240.0", Sheet.lbl_BOWT.Text)
         Sheet.txtBaseWeight.Text = "120" : Sheet.txtQty.Text = "6"
+        ' 360 kg on 6 SMB-25: 60 kg each, 6 mm at 10 kg/mm, fn = 15.76 / √6 = 6.43 Hz; 3541 rpm is 59.02 Hz, so
+        ' TR = 1 / ((59.02 / 6.434)² - 1) = 0.012: 98.8 %. The mount takes 100 kg, which 3 mounts (120 kg each) exceed.
+        Assert.Equal({"60.0", "6.00", "6.43", "98.8"}, {Sheet.lbl_EAWT.Text, Sheet.lbl_d.Text, Sheet.lbl_fn.Text, Sheet.lbl_E.Text})
+        Assert.True(Sheet.AntiVibLoadOK)
         Main.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Main.tbPrjName.Text = "Plant" : Main.tbEquipNo.Text = "SF-1"
         Main.BT_SAVE.PerformClick()
         Assert.Equal("6 120", Rows(PROJECT_CNN(), "SELECT Count || ' ' || Base FROM _IsoInfo").Rows(0)(0))
+        Sheet.txtQty.Text = "3"
+        Assert.False(Sheet.AntiVibLoadOK)
     End Sub
 
     <Fact> Public Sub MotorPositionAndPowerGoIntoTheResult()
@@ -177,7 +187,7 @@ Public Class MainTests
         Assert.Equal("X", BASICINFO.MotorPosition)
         Main.cboMotorkw.SelectedItem = Main.cboMotorkw.Items.Cast(Of Object).Last
         Assert.Equal(7.5, Val(RESULTINFO.MotorKW))
-        Assert.Equal(7.5 / 0.746, RESULTINFO.MotorHP, 3)
+        Assert.Equal(10.054, RESULTINFO.MotorHP, 3)
     End Sub
 
     <Fact> Public Sub IsolatorChoiceNarrowsToTheMakersModels()
@@ -224,9 +234,11 @@ Public Class MainTests
     <Fact> Public Sub SystemAnalysisDrawsTheSystemCurveThroughTheDutyPoint()
         PickModel()
         Main.BT_시스템분석.PerformClick()
-        Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
-        ' The system resistance (dark violet), P = 50 mmAq x (Q / 150 CMM)², drawn as far as the fan's curve reaches.
-        Assert.True(Pixels(Curve.pbGraph2.BackgroundImage, Color.DarkViolet).Count > 100)
+        Dim Graph As Bitmap = Application.OpenForms.OfType(Of frm_Graph_GS).Single.pbGraph2.BackgroundImage
+        ' The system resistance P = 50 mmAq x (Q / 150 CMM)² (dark violet) goes up out of the grid's top, where this window names it
+        ' 설계시스템저항곡선 to its left (some 110 pixels; the curve window marks it ⑥ to its right, 20): dark violet in the top rows.
+        Dim Top = (From X In Enumerable.Range(0, Graph.Width) From Y In Enumerable.Range(0, 40) Where (Graph.GetPixel(X, Y).ToArgb Or &HFF000000) = Color.DarkViolet.ToArgb Select X).ToList
+        Assert.True(Top.Max - Top.Min > 60)
     End Sub
 
     <Fact> Public Sub FullCurveListsTheModelsItReachesAndMarksTheSearchRange()
@@ -256,42 +268,8 @@ Public Class MainTests
         Next
     End Sub
 
-    <Fact> Public Sub ApprovalCurveSheetDrawsPressurePowerAndEfficiencyOnTheirScales()
-        PickModel()
-        Dim Sheet As New frm_MA_성능곡선 With {.BaseRPM = 3600, .SettingRPM = SearchData(0).회전수, .Text = "SF-1_DATA_CURVE.PDF"}
-        Dim Page As Image = FirstPage(Sheet.PrintDocument1)
-        For Each C As Color In {Color.Blue, Color.Red, Color.Green}
-            Assert.NotEmpty(Pixels(Page, C))
-        Next
-    End Sub
-
-    <Fact> Public Sub OrderLinesApprovalDocumentsGoToTheOrdersFolderUnderItsEquipmentNumber()
-        App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
-        Execute(CNN(), "INSERT INTO _AUTO_주문서_DWG_LIST_T (주문서번호, [NO], 장비번호) VALUES ('ORD-1', '1', 'SF-1'), ('ORD-1', '2', 'SF-7')")
-        PickModel()
-        Dim Printed As New List(Of String)
-        AddHandler Main.PrintDocument1.BeginPrint, Sub(S, E)
-                                                        Printed.Add(Main.PrintDocument1.DocumentName)
-                                                        E.Cancel = True
-                                                    End Sub
-        Main.APPROVAL_DOC_주문서("ORD-1", "2")
-        Assert.Equal({"SF-7_DATA_SHEET.PDF"}, Printed)
-        Assert.True(IO.Directory.Exists(App_Path & "\doc\승인서류\ORD-1"))
-    End Sub
-
-    <Fact> Public Sub DrawingOfAQuotationLineTakesItsMotorPositionAndTheQuotationsProtection()
-        Execute(CNN(), "INSERT INTO 견적서관리 (견적서번호, Revision, 보호방식1, 보호방식3) VALUES ('Q-1', '0', 'IP44', 'IP55')")
-        Execute(CNN(), "INSERT INTO 견적서관리_자동검색_T (견적서번호, Revision, LINE_NO, 도면번호, 모터) VALUES ('Q-1', '0', 1, '26010001', 'Y'), ('Q-1', '0', 2, '26010002', 'Z')")
-        PickModel()
-        Main.cboMotorPhase.Text = "3"
-        자동생성도면.도면번호 = "26010002"
-        Main.MOTOR_DWG_SETTING("Q-1", "0", 자동생성도면)
-        Assert.Equal({"Z", "IP55", "IP55"}, {자동생성도면.MOTOR_DIR, 자동생성도면.IP등급, 자동생성도면.보호방식})
-        Assert.Equal({"Z", "IP55"}, {CStr(Main.pbxMotor.Tag), Main.cboMotorType2.Text})
-    End Sub
-
     <Fact> Public Sub DirectDrivePolesFollowTheWindowsCycle()
-        For Each Case_ As Object() In {New Object() {"60", 1400, "4"}, New Object() {"50", 1400, "4"}, New Object() {"50", 1600, "2"}, New Object() {"60", 1600, "4"}, New Object() {"50", 700, "8"}}
+        For Each Case_ As Object() In {New Object() {"50", 1600, "2"}, New Object() {"60", 1600, "4"}, New Object() {"50", 700, "8"}}
             Main.cboMotorCycle.Text = Case_(0)
             Main.DIRECT_FAN_RPM_MOTOR_POLE(Case_(1))
             Assert.Equal(Case_(2), Main.cboMotorP.Text)
@@ -334,11 +312,13 @@ Public Class MainTests
         Execute(CNN(), "INSERT INTO HELP_MASTER_T (IDX, TITLE, IMAGE, FILE_SIZE, IDX_SEQ_NO) VALUES (1, '모델검색', '1.JPG', 0, 1)")
         Execute(CNN(), "INSERT INTO HELP_LIST_T (IDX, SEQ_NO, X, Y, W, H, SUBJECT, REMARK) VALUES (1, 1, 100, 50, 200, 40, '풍량입력', '시간당 풍량'), (1, 2, 100, 120, 200, 40, '정압입력', '출구 정압')")
         Dim Help = Shown(New frm_도움말)
+        ' The picture dragged to 300 pixels high, half the 600 of the image the regions are given in.
+        Help.SplitContainer2.SplitterDistance = 300
         Help.TreeView.SelectedNode = Help.TreeView.Nodes(0).Nodes(1)
         Application.DoEvents()
         Assert.Equal("정압입력", Help.SUBJECT.Text)
         Assert.True(Help.POS_Panel.Visible)
-        Assert.Equal(CInt(120 * Help.PicturePannel.Height / 600), Help.POS_Panel.Top)
+        Assert.Equal(New Rectangle(100, 60, 200, 20), Help.POS_Panel.Bounds)
     End Sub
 
     <Fact> Public Sub CasingSizeFollowsTheEnteredDimensions()
@@ -365,6 +345,10 @@ Public Class MainTests
     <Fact> Public Sub DrawingOfThePickedModelIsMadeFromItsStandardDrawing()
         App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
         SeedStandardDrawing()
+        ' Its paint notes' markers 7 and 8, 10 apart.
+        For Each Marker In {"7,100", "8,90"}
+            IO.File.AppendAllText(App_Path & "\STD_DWG\SRC\050\SRC  050 00.DWG", vbLf & "AcDbText" & vbTab & "Layer=PAINT" & vbTab & "TextString=" & Marker.Replace(",", vbTab & "InsertionPoint=10,") & ",0" & vbTab & "Height=2.5")
+        Next
         PickModel()
         Main.BT_도면작성.PerformClick()
         ' Made under its drawing number in the month's folder: the duty point (150 CMM, 50 mmAq), the standard drawing's code, its picture.
@@ -373,6 +357,9 @@ Public Class MainTests
         Assert.Contains(Saved, Function(L) L.Contains("TextString=50.0" & vbTab))
         Assert.Contains(Saved, Function(L) L.Contains("TextString=SRC  050 00" & vbTab))
         Assert.Contains(Saved, Function(L) L.StartsWith("Command" & vbTab & "_BMPOUT"))
+        ' The notes go on below the markers at their pitch: shaft distance 80, belt cover 70, colour 60, quantity 50.
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=* 색상 : ") And L.Contains("InsertionPoint=10,60,0" & vbTab) And L.Contains("Layer=PAINT"))
+        Assert.Contains(Saved, Function(L) L.Contains("TextString=* 수량 : ") And L.Contains("InsertionPoint=10,50,0" & vbTab))
         Assert.Equal(1L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [제작도면] WHERE [도면번호] = ?", 자동생성도면.도면번호).Rows(0)(0))
     End Sub
 

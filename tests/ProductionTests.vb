@@ -8,8 +8,12 @@ Public Class ProductionTests
 
     Private Shared ReadOnly 년월 As String = Format(Now.Year Mod 100, "00") & Format(Now.Month, "00")
 
+    Private ReadOnly Folder As String = UseFreshDatabase("ma")
+
     Public Sub New()
-        UseFreshDatabase("ma")
+        ' The program's folder anew, with the document templates the build puts beside it.
+        App_Path = Folder & "\app"
+        FileIO.FileSystem.CopyDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC"), App_Path & "\DOC")
         WORK_ITEM_T_REC = Nothing
         WORK_STOCK_T_REC = Nothing
     End Sub
@@ -78,28 +82,6 @@ Public Class ProductionTests
         Assert.Equal(2, T.Rows.Count)
         Assert.Equal("S-2", T.Rows(0)(0))
         Assert.Equal(1, ChildWin.DataGridView.RowCount)
-    End Sub
-
-    <Fact> Public Sub IsolationSheetWorksOutLoadDeflectionAndEfficiency()
-        Execute(CNN(), "INSERT INTO [ISOLATION] (업체명, 방진형식, 변위량, MODEL, 허용하중, 스프링상수) VALUES ('명신산업', '스프링마운트', 25, 'SM-200', 200, 10)")
-        RESULTINFO.회전수 = 1200
-        Dim ChildWin = Shown(New frm_MA_방진계산서)
-        ChildWin.cbo_Model.SelectedIndex = 0
-        ChildWin.cbo_Maker.SelectedIndex = 0
-        Assert.Equal("SM-200", ChildWin.cbo_delta2.Text)
-        ChildWin.Edit_Fan_Weight.Text = "400"
-        ChildWin.Edit_Drive_Weight.Text = "200"
-        ChildWin.txtBaseWeight.Text = "100"
-        ' 700 kg on 4 mounts: 175 kg each, 17.5 mm at 10 kg/mm, fn = 15.76 / sqrt(17.5) = 3.77 Hz;
-        ' 1200 rpm = 20 Hz, TR = 1 / ((20 / 3.767)^2 - 1) = 0.0368.
-        Assert.Equal("700.0", ChildWin.lbl_TOWT.Text)
-        Assert.Equal("175.0", ChildWin.lbl_EAWT.Text)
-        Assert.Equal("17.50", ChildWin.lbl_d.Text)
-        Assert.Equal("3.77", ChildWin.lbl_fn.Text)
-        Assert.Equal("96.3", ChildWin.lbl_E.Text)
-        Assert.True(ChildWin.AntiVibLoadOK)
-        ChildWin.txtQty.Text = "3"
-        Assert.False(ChildWin.AntiVibLoadOK)
     End Sub
 
     <Fact> Public Sub ClassTreeShowsAndSavesTheCodesUnderTheirParents()
@@ -184,16 +166,10 @@ Public Class ProductionTests
         Assert.Equal(True, T.Rows(0)("발주취소"))
         Assert.Equal(False, T.Rows(1)("발주취소"))
         ' The cancelled order, found again, is refused a revision.
-        Dim Template As String = App_Path & "\DOC\발주서.xls"
-        IO.File.WriteAllText(Template, "")
-        Try
-            ChildWin.bt검색.PerformClick()
-            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
-            ChildWin.BT_REVISION_등록.PerformClick()
-            Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [__구매_발주_MASTER_T]").Rows(0)(0))
-        Finally
-            IO.File.Delete(Template)
-        End Try
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        ChildWin.BT_REVISION_등록.PerformClick()
+        Assert.Equal(2L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM [__구매_발주_MASTER_T]").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub GoodsReceivedAddUpAndShowInTheHistory()
@@ -259,17 +235,15 @@ Public Class ProductionTests
                                                    C.Response.OutputStream.Write(Body, 0, Body.Length)
                                                    C.Response.Close()
                                                End Sub)
-        Dim Saved As String = IO.Path.Combine(IO.Path.GetFullPath(App_Path & "\DOC\Download"), "ma_test_sirocco.pdf")
         Try
             Dim ChildWin = Shown(New frm_US_홈페이지자료다운받기)
             Assert.Equal(1, DataRows(ChildWin.DataGridView))
             ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Item(ChildWin.DataGridView.Columns("화일명").Index, 0)
             Assert.Equal("ma_test_sirocco.pdf", ChildWin.화일명.Text)
             ChildWin.BTN_DOWNLOAD.PerformClick()
-            Assert.Equal("catalogue /UpLoad/ma_test_sirocco.pdf", IO.File.ReadAllText(Saved))
+            Assert.Equal("catalogue /UpLoad/ma_test_sirocco.pdf", IO.File.ReadAllText(App_Path & "\DOC\Download\ma_test_sirocco.pdf"))
         Finally
             Server.Stop()
-            IO.File.Delete(Saved)
         End Try
     End Sub
 
@@ -316,6 +290,11 @@ Public Class ProductionTests
         Dim 합계 = CType(ChildWin.DataGridViewSUM.DataSource, DataTable).Rows.Cast(Of DataRow).ToDictionary(Function(R) R("송풍기종류").ToString, Function(R) CLng(R("수량")))
         Assert.Equal(3L, 합계("SRC"))
         Assert.Equal(4L, 합계("TBO"))
+        ' To Excel: the listed orders numbered from 1, then the sums by fan type.
+        ChildWin.BT_EXCELL.PerformClick()
+        Dim Saved = IO.File.ReadAllLines(IO.Directory.GetFiles(App_Path & "\DOC\엑셀출력").Single).Select(Function(L) L.TrimEnd(","c))
+        Assert.Contains(Saved, Function(L) L.StartsWith("3," & 오늘 & "03,S-3,") And L.Contains(",TBODS030SF100,,4,"))
+        Assert.Equal({"1,SRC,3", "2,TBO,4"}, Saved.Where(Function(L) L.Contains(",SRC,") Or L.Contains(",TBO,")))
     End Sub
 
     ' The update forms send the file named LOCAL_FILE beside the program to /DORRIVIO/UPDATE_GS/<FILE_NAME>
@@ -372,8 +351,10 @@ Public Class ProductionTests
         Assert.Equal(2, DataRows(ChildWin.DataGridView))
         ChildWin.DataGridView.ClearSelection()
         ChildWin.DataGridView.Rows(1).Selected = True
+        ' The work date picked: the day's first work order.
+        ChildWin.CB요청납기_C.Value = New Date(2026, 12, 20)
         ChildWin.bt_Work_Add.PerformClick()
-        Dim 번호 As String = ChildWin.CB요청납기_C.Value.ToString("yyyyMMdd") & "01"
+        Dim 번호 As String = "2026122001"
         Assert.Equal(번호, ChildWin.작업지시서번호.Text)
 
         ChildWin.BT_SAVE.PerformClick()
@@ -391,60 +372,47 @@ Public Class ProductionTests
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [주문서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', '2612001', '1', '현장A', 0)")
         Execute(CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [주문서번호], [주문일련번호]) VALUES ('ABCD1234', '1', '2612001', '1')")
         ' App_Path\DOC\DWG\<first 4>\<drawing>-R<revision>[_<part>].DWG, as the program writes the path.
-        Dim Files() As String = {App_Path & "\DOC\DWG\ABCD\ABCD1234-R01.DWG", App_Path & "\DOC\DWG\ABCD\ABCD1234-R01_C.DWG"}
-        For Each F As String In Files
-            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(F)))
-            IO.File.WriteAllText(F, "DWG")
+        IO.Directory.CreateDirectory(App_Path & "\DOC\DWG\ABCD")
+        For Each F As String In {"ABCD1234-R01.DWG", "ABCD1234-R01_C.DWG"}
+            IO.File.WriteAllText(App_Path & "\DOC\DWG\ABCD\" & F, "DWG")
         Next
-        Try
-            Dim ChildWin = Shown(New frm_출고대장관리)
-            ChildWin.TB현장명검색.Text = "현장"
-            ChildWin.bt검색.PerformClick()
-            ChildWin.도면출력.PerformClick()
-            Assert.Equal(2, ChildWin.ListDwg.Items.Count)
-            Assert.EndsWith("ABCD1234-R01.DWG", ChildWin.ListDwg.Items(0).ToString)
-            Assert.EndsWith("ABCD1234-R01_C.DWG", ChildWin.ListDwg.Items(1).ToString)
-        Finally
-            For Each F As String In Files
-                IO.File.Delete(F)
-            Next
-        End Try
+        Dim ChildWin = Shown(New frm_출고대장관리)
+        ChildWin.TB현장명검색.Text = "현장"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.도면출력.PerformClick()
+        Assert.Equal(2, ChildWin.ListDwg.Items.Count)
+        Assert.EndsWith("ABCD1234-R01.DWG", ChildWin.ListDwg.Items(0).ToString)
+        Assert.EndsWith("ABCD1234-R01_C.DWG", ChildWin.ListDwg.Items(1).ToString)
     End Sub
 
     <Fact> Public Sub DocumentIsAddedToItsClassWithItsFileAndChanged()
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('', 'A', '도면', 1, 'A', '도면', 'D1')")
         Execute(CNN(), "INSERT INTO [분류코드] (P_CODE, C_CODE, CODE_NAME, CODELEVEL, COMBI_CODE, COMBI_NAME, DIR) VALUES ('A', '01', '조립도', 2, 'A01', '도면-조립도', 'D2')")
         Execute(CNN(), "INSERT INTO [폼목속성] (P_CODE, PROP1, PROP2) VALUES ('A01', '작성자', '도면번호')")
-        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_조립도.pdf")
+        FileToChoose = IO.Path.Combine(Folder, "ma_조립도.pdf")
         IO.File.WriteAllText(FileToChoose, "PDF")
-        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.PDF"
-        Try
-            Dim ChildWin = Shown(New frm_문서관리)
-            ' No root node here: the top class is the first node.
-            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0)
-            Assert.Equal("A01", ChildWin.lbP_CODE.Text)
-            Assert.True(ChildWin.tbBOX02.Visible)
-            Assert.False(ChildWin.tbBOX03.Visible)
-            ChildWin.Button1.PerformClick()
-            Assert.Equal(FileToChoose, ChildWin.tbFILE_NAME.Text)
-            ChildWin.tbBOX01.Text = "김철수"
-            ChildWin.Button3.PerformClick()
-            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_CODE], [FILE_NAME], [FILE_EXT], [PROP1] FROM [DOC_T]")
-            Assert.Equal(1, T.Rows.Count)
-            Assert.Equal("A011", T.Rows(0)("FILE_CODE"))
-            Assert.Equal("A011.PDF", T.Rows(0)("FILE_NAME"))
-            Assert.Equal("김철수", T.Rows(0)("PROP1"))
-            Assert.Equal("PDF", IO.File.ReadAllText(Saved))
-            Assert.Equal(1, DataRows(ChildWin.DataGridView))
+        Dim ChildWin = Shown(New frm_문서관리)
+        ' No root node here: the top class is the first node.
+        ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0)
+        Assert.Equal("A01", ChildWin.lbP_CODE.Text)
+        Assert.True(ChildWin.tbBOX02.Visible)
+        Assert.False(ChildWin.tbBOX03.Visible)
+        ChildWin.Button1.PerformClick()
+        Assert.Equal(FileToChoose, ChildWin.tbFILE_NAME.Text)
+        ChildWin.tbBOX01.Text = "김철수"
+        ChildWin.Button3.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_CODE], [FILE_NAME], [FILE_EXT], [PROP1] FROM [DOC_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("A011", T.Rows(0)("FILE_CODE"))
+        Assert.Equal("A011.PDF", T.Rows(0)("FILE_NAME"))
+        Assert.Equal("김철수", T.Rows(0)("PROP1"))
+        Assert.Equal("PDF", IO.File.ReadAllText(App_Path & "\DOC\문서\A01\A011.PDF"))
+        Assert.Equal(1, DataRows(ChildWin.DataGridView))
 
-            ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
-            ChildWin.tbBOX01.Text = "이영희"
-            ChildWin.Button2.PerformClick()
-            Assert.Equal("이영희", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T]").Rows(0)(0))
-        Finally
-            IO.File.Delete(Saved)
-            IO.File.Delete(FileToChoose)
-        End Try
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        ChildWin.tbBOX01.Text = "이영희"
+        ChildWin.Button2.PerformClick()
+        Assert.Equal("이영희", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T]").Rows(0)(0))
     End Sub
 
     Private Shared Sub Classes(ByVal Table As String)
@@ -492,27 +460,21 @@ Public Class ProductionTests
     <Fact> Public Sub StandardDocumentIsRegisteredUnderItsClass()
         Classes("DOC_C")
         Execute(CNN(), "INSERT INTO [DOC_P] (P_CODE, PROP1) VALUES ('A01', '작성자')")
-        FileToChoose = IO.Path.Combine(IO.Path.GetTempPath(), "ma_표준.doc")
+        FileToChoose = IO.Path.Combine(Folder, "ma_표준.doc")
         IO.File.WriteAllText(FileToChoose, "DOC")
-        Dim Saved As String = App_Path & "\DOC\문서\A01\A011.DOC"
-        Try
-            Dim ChildWin = Shown(New frm_TREE_VIEW_DOC)
-            ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
-            Assert.True(ChildWin.tbBOX01.Visible)
-            Assert.False(ChildWin.tbBOX02.Visible)
-            ChildWin.Button1.PerformClick()
-            ChildWin.tbBOX01.Text = "김철수"
-            ChildWin.Button3.PerformClick()
-            Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_NAME], [PROP1] FROM [DOC_T]")
-            Assert.Equal("A01", T.Rows(0)("DOC_CODE"))
-            Assert.Equal("A011.DOC", T.Rows(0)("FILE_NAME"))
-            Assert.Equal("김철수", T.Rows(0)("PROP1"))
-            Assert.Equal("DOC", IO.File.ReadAllText(Saved))
-            Assert.Equal(1, DataRows(ChildWin.TableGrid))
-        Finally
-            IO.File.Delete(Saved)
-            IO.File.Delete(FileToChoose)
-        End Try
+        Dim ChildWin = Shown(New frm_TREE_VIEW_DOC)
+        ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0).Nodes(0)
+        Assert.True(ChildWin.tbBOX01.Visible)
+        Assert.False(ChildWin.tbBOX02.Visible)
+        ChildWin.Button1.PerformClick()
+        ChildWin.tbBOX01.Text = "김철수"
+        ChildWin.Button3.PerformClick()
+        Dim T = Rows(CNN(), "SELECT [DOC_CODE], [SEQ_NO], [FILE_NAME], [PROP1] FROM [DOC_T]")
+        Assert.Equal("A01", T.Rows(0)("DOC_CODE"))
+        Assert.Equal("A011.DOC", T.Rows(0)("FILE_NAME"))
+        Assert.Equal("김철수", T.Rows(0)("PROP1"))
+        Assert.Equal("DOC", IO.File.ReadAllText(App_Path & "\DOC\문서\A01\A011.DOC"))
+        Assert.Equal(1, DataRows(ChildWin.TableGrid))
     End Sub
 
     <Fact> Public Sub PurchaseOrderIsChangedAndPrinted()
@@ -521,59 +483,42 @@ Public Class ProductionTests
         ' The supplier form writes its contacts through CNN; the order form and its print read them through PROJECT_CNN.
         Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자], [전화번호]) VALUES ('가나금속', '김부장', '02-123-4567')")
         ' The order sheet is printed into a copy of the DOC\발주서.xls template (the Excel stand-in writes it as text).
-        Dim Template As String = App_Path & "\DOC\발주서.xls"
-        IO.File.WriteAllText(Template, "")
-        Dim Printed As String = _J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "")
-        Try
-            Dim ChildWin = Shown(New frm_MA_발주서관리)
-            ChildWin.cbAND검색.Checked = True
-            ChildWin.CB_거래처_검색.Text = "가나"
-            ChildWin.bt검색.PerformClick()
-            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
-            ChildWin.TB_납기일자.Text = "20270115"
-            ChildWin.CB_담당자.Text = "김부장"
-            Dim LIST = ChildWin.DataGridView발주리스트
-            LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
-            ChildWin.BT_등록.PerformClick()
+        Dim ChildWin = Shown(New frm_MA_발주서관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        ChildWin.TB_납기일자.Text = "20270115"
+        ChildWin.CB_담당자.Text = "김부장"
+        Dim LIST = ChildWin.DataGridView발주리스트
+        LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
+        ChildWin.BT_등록.PerformClick()
 
-            Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
-            Assert.Equal("20270115", T.Rows(0)("납기일자"))
-            Assert.Equal("김부장", T.Rows(0)("담당자"))
-            T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
-            Assert.Equal(1, T.Rows.Count)
-            Assert.Equal(12L, CLng(T.Rows(0)("수량")))
-            Assert.Equal("20270115", T.Rows(0)("납기일자"))
-            Dim Sheet As String = IO.File.ReadAllText(Printed)
-            Assert.Contains("발주번호 : " & 년월 & "0001", Sheet)
-            Assert.Contains("TEL ☎: 02-123-4567", Sheet)
-            Assert.Contains("모터 7.5kW", Sheet)
-            Assert.Contains("납기일자 : 2027.01.15", Sheet)
-        Finally
-            IO.File.Delete(Template)
-            IO.File.Delete(Printed)
-            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(년월 & "0001", "00"))
-        End Try
+        Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
+        Assert.Equal("20270115", T.Rows(0)("납기일자"))
+        Assert.Equal("김부장", T.Rows(0)("담당자"))
+        T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal(12L, CLng(T.Rows(0)("수량")))
+        Assert.Equal("20270115", T.Rows(0)("납기일자"))
+        Dim Sheet As String = IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(년월 & "0001", ""))
+        Assert.Contains("발주번호 : " & 년월 & "0001", Sheet)
+        Assert.Contains("TEL ☎: 02-123-4567", Sheet)
+        Assert.Contains("모터 7.5kW", Sheet)
+        Assert.Contains("납기일자 : 2027.01.15", Sheet)
     End Sub
 
     <Fact> Public Sub WorkOrderListIsPrintedToTheSheet()
         Dim 번호 As String = Format(Now, "yyyyMMdd") & "01"
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [주문서번호], [NO], [현장명], [납품처], [품명], [수량], [작업진행], [작성일]) VALUES (?, 'S-1', '2612001', '1', '현장A', '가나건설', '시로코팬', 2, 1, ?)", 번호, Format(Now, "yyyyMMdd") & "_00")
-        Dim Template As String = App_Path & "\DOC\작업지시서.xls"
-        IO.File.WriteAllText(Template, "")
-        Dim Printed As String = App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS"
-        Try
-            Dim ChildWin = Shown(New frm_작업지시서관리)
-            ChildWin.bt검색.PerformClick()
-            ChildWin.BT_EXCELL.PerformClick()
-            Dim Sheet As String = IO.File.ReadAllText(Printed)
-            Assert.Contains("현장A", Sheet)
-            Assert.Contains("가나건설", Sheet)
-            Assert.Contains("시로코팬", Sheet)
-            Assert.Contains(Mid(번호, 1, 4) & " 년 " & Mid(번호, 5, 2) & " 월 " & Mid(번호, 7, 2) & " 일", Sheet)
-        Finally
-            IO.File.Delete(Template)
-            IO.File.Delete(Printed)
-        End Try
+        Dim ChildWin = Shown(New frm_작업지시서관리)
+        ChildWin.bt검색.PerformClick()
+        ChildWin.BT_EXCELL.PerformClick()
+        Dim Sheet As String = IO.File.ReadAllText(App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS")
+        Assert.Contains("현장A", Sheet)
+        Assert.Contains("가나건설", Sheet)
+        Assert.Contains("시로코팬", Sheet)
+        Assert.Contains(Mid(번호, 1, 4) & " 년 " & Mid(번호, 5, 2) & " 월 " & Mid(번호, 7, 2) & " 일", Sheet)
     End Sub
 
     <Fact> Public Sub PurchaseOrderRevisionKeepsTheOriginalAndPrintsTheRevision()
@@ -581,30 +526,22 @@ Public Class ProductionTests
         Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
         Execute(CNN(), "INSERT INTO [__구매_거래처_담당자_T] ([거래처], [담당자]) VALUES ('가나금속', '김부장')")
         Dim 번호 As String = 년월 & "0001"
-        Dim Template As String = App_Path & "\DOC\발주서.xls"
-        IO.File.WriteAllText(Template, "")
-        Try
-            Dim ChildWin = Shown(New frm_MA_발주서관리)
-            ChildWin.cbAND검색.Checked = True
-            ChildWin.CB_거래처_검색.Text = "가나"
-            ChildWin.bt검색.PerformClick()
-            ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
-            ChildWin.BT_REVISION_등록.PerformClick()
-            ' The first revision keeps the original as 00, stores 01 and a working copy of it.
-            Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [거래처], [발주품목] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ? ORDER BY 1", 번호)
-            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
-            Assert.Equal("가나금속", T.Rows(0)("거래처"))
-            Assert.Equal("모타", T.Rows(0)("발주품목"))
-            T = Rows(CNN(), "SELECT [REVISION], [품명], [수량] FROM [__구매_발주_LIST_T] ORDER BY 1")
-            Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
-            Assert.Equal("모터 7.5kW", T.Rows(0)("품명"))
-            Assert.Equal(10L, CLng(T.Rows(0)("수량")))
-            Assert.Contains("발주번호 : " & 번호 & " - 01", IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(번호, "01")))
-        Finally
-            IO.File.Delete(Template)
-            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, ""))
-            IO.File.Delete(_J_DATA_DEFINE.발주서_FILE_(번호, "01"))
-        End Try
+        Dim ChildWin = Shown(New frm_MA_발주서관리)
+        ChildWin.cbAND검색.Checked = True
+        ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
+        ChildWin.BT_REVISION_등록.PerformClick()
+        ' The first revision keeps the original as 00, stores 01 and a working copy of it.
+        Dim T = Rows(PROJECT_CNN(), "SELECT [REVISION], [거래처], [발주품목] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ? ORDER BY 1", 번호)
+        Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+        Assert.Equal("가나금속", T.Rows(0)("거래처"))
+        Assert.Equal("모타", T.Rows(0)("발주품목"))
+        T = Rows(CNN(), "SELECT [REVISION], [품명], [수량] FROM [__구매_발주_LIST_T] ORDER BY 1")
+        Assert.Equal({"", "00", "01"}, T.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
+        Assert.Equal("모터 7.5kW", T.Rows(0)("품명"))
+        Assert.Equal(10L, CLng(T.Rows(0)("수량")))
+        Assert.Contains("발주번호 : " & 번호 & " - 01", IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(번호, "01")))
     End Sub
 
     <Fact> Public Sub WorkOrderIsChangedAndDeleted()

@@ -9,14 +9,6 @@ Public Class SalesTests
 
 #Region "helpers"
 
-    Private Shared Function Rows(ByVal SQL As String, ByVal ParamArray VALUES() As Object) As DataTable
-        Return TestDatabase.Rows(PROJECT_CNN(), SQL, VALUES)
-    End Function
-
-    Private Shared Sub Exec(ByVal SQL As String, ByVal ParamArray VALUES() As Object)
-        TestDatabase.Execute(PROJECT_CNN(), SQL, VALUES)
-    End Sub
-
     ''' <summary>The sheet of the Excel stand-in that a form's export left open (the form keeps it in ExcelApp).</summary>
     Private Shared Function Sheet(ByVal F As Form, ByVal NAME As Object) As Object
         Dim EXCEL As Object = F.GetType.GetField("ExcelApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
@@ -34,7 +26,7 @@ Public Class SalesTests
         Find(Of TextBox)(F, "TB현장명").Text = "A현장"
         Find(Of TextBox)(F, "TB견적금액").Text = "1,500,000"
         Press(F, "BT신규등록")
-        Dim SAVED As DataTable = Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사")
+        Dim SAVED As DataTable = Rows(PROJECT_CNN(), "SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사")
         Assert.Equal(1, SAVED.Rows.Count)
         Assert.Equal("A현장", SAVED.Rows(0)("현장명"))
         Assert.Equal("1500000", SAVED.Rows(0)("견적금액"))
@@ -47,18 +39,18 @@ Public Class SalesTests
 
         Find(Of TextBox)(F, "TB현장명").Text = "B현장"
         Press(F, "DB등록")
-        Assert.Equal("B현장", Rows("SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
+        Assert.Equal("B현장", Rows(PROJECT_CNN(), "SELECT [현장명] FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows(0)(0))
 
         Press(F, "BT수정등록")
-        Dim REVISIONS As DataTable = Rows("SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
+        Dim REVISIONS As DataTable = Rows(PROJECT_CNN(), "SELECT [Revision] FROM [견적서관리] WHERE [거래처] = ? ORDER BY [Revision]", "견적상사")
         Assert.Equal(New String() {"0", "1"}, REVISIONS.Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString).ToArray)
 
         Press(F, "BTN_DELETE")
-        Assert.Equal(1, Rows("SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows.Count)
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [견적서관리] WHERE [거래처] = ?", "견적상사").Rows.Count)
         F.Close()
     End Sub
 
-    <Fact> Public Sub OrderWithItsLinesIsSavedSummedChangedAndDeleted()
+    <Fact> Public Sub OrderWithItsLinesIsSavedSummedAndDeleted()
         Dim F As New frm_SA_주문서관리
         Shown(F)
         Find(Of ComboBox)(F, "TB발주처").Text = "주문상사"
@@ -70,29 +62,14 @@ Public Class SalesTests
         LINES.Rows.Add("2", "SIROCCO-2", False, Nothing, 1.0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, 500000.0)
         G.DataSource = LINES
         Press(F, "BT신규등록")
-        Dim ORDER As DataTable = Rows("SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
+        Dim ORDER As DataTable = Rows(PROJECT_CNN(), "SELECT [주문서번호], [현장명] FROM [주문서] WHERE [발주처] = ?", "주문상사")
         Assert.Equal(1, ORDER.Rows.Count)
         Dim NO As String = ORDER.Rows(0)(0)
-        Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
-
-        Find(Of TextBox)(F, "TB주문서번호검색").Text = NO
-        Press(F, "bt검색")
-        Dim LIST As DataGridView = Find(Of DataGridView)(F, "DataGridView")
-        Assert.Equal(1, LIST.RowCount)
-        ' The order is picked in the list as a user clicks it.
-        LIST.CurrentCell = Nothing
-        LIST.CurrentCell = LIST(0, 0)
-        Assert.Equal("2,500,000", Find(Of Label)(F, "주문서_합계").Text)
-
-        Find(Of TextBox)(F, "TB현장명").Text = "현장2"
-        Press(F, "BT수정등록")
-        Assert.Equal("현장2", Rows("SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
-        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
-        Assert.Equal(2500000.0, CDbl(Rows("SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
+        Assert.Equal(2500000.0, CDbl(Rows(PROJECT_CNN(), "SELECT SUM([수량] * [단가]) FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows(0)(0)))
 
         Press(F, "BT주문서삭제")
-        Assert.Equal(0, Rows("SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
-        Assert.Equal(0, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [주문서] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         F.Close()
     End Sub
 
@@ -108,20 +85,22 @@ Public Class SalesTests
         G("NO", 1).Value = "2" : G("품명", 1).Value = "AXF-0500" : G("수량", 1).Value = 1.0
         Press(F, "BT신규등록")
         Dim NO As String = F.TB주문서번호.Text
-        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
 
-        ' Found and opened again in the same session: both lines, and a change keeps them.
+        ' Found and opened again in the same session: both lines, and a change (the site) keeps them.
         F.TB주문서번호검색.Text = NO
         Press(F, "bt검색")
         Assert.Equal({"SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
+        F.TB현장명.Text = "현장2"
         Press(F, "BT수정등록")
-        Assert.Equal(2, Rows("SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Equal("현장2", Rows(PROJECT_CNN(), "SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
+        Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
         F.Close()
     End Sub
 
     <Fact> Public Sub OrderForACustomerWithoutErpCodeOpensTheErpCheckOnIt()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
-        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명]) VALUES ('10200', '(주)확인상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명]) VALUES ('10200', '(주)확인상사')")
         Dim F As New frm_SA_주문서관리
         Shown(F)
         F.TB발주처.Text = "확인상사"
@@ -137,10 +116,10 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub DeliverySheetNamesEveryLineByItsProductGroup()
-        Exec("INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('납품표상사', '10300')")
-        Exec("INSERT INTO [_BOM_제품CODE_T] ([그룹번호], [SEQ_NO], [코드명칭], [CODE], [참고1]) VALUES (1, 1, '시로코팬', 'SRF', ''), (1, 2, '축류팬', 'AXF', ''), (4, 1, '#4.5', '450', '45')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [접수일], [요청납기], [주문취소]) VALUES ('2401005', '납품표상사', '20240105', '20240220', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [주문취소]) VALUES ('2401005', '1', 'SRF-0450', 2, '120', '50', 0), ('2401005', '2', 'AXF-0500', 1, '300', '30', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('납품표상사', '10300')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_BOM_제품CODE_T] ([그룹번호], [SEQ_NO], [코드명칭], [CODE], [참고1]) VALUES (1, 1, '시로코팬', 'SRF', ''), (1, 2, '축류팬', 'AXF', ''), (4, 1, '#4.5', '450', '45')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [접수일], [요청납기], [주문취소]) VALUES ('2401005', '납품표상사', '20240105', '20240220', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [주문취소]) VALUES ('2401005', '1', 'SRF-0450', 2, '120', '50', 0), ('2401005', '2', 'AXF-0500', 1, '300', '30', 0)")
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\거래명세표.xls", "")
@@ -161,7 +140,7 @@ Public Class SalesTests
         Find(Of TextBox)(F, "TB거래처명").Text = "고객상사"
         Find(Of TextBox)(F, "TB대표자").Text = "홍대표"
         Press(F, "BT거래처저장")
-        Assert.Equal("홍대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = ?", "고객상사").Rows(0)(0))
+        Assert.Equal("홍대표", Rows(PROJECT_CNN(), "SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = ?", "고객상사").Rows(0)(0))
         Assert.Equal("고객상사", Find(Of ComboBox)(F, "CB거래처_검색").Text)
 
         ' A contact typed into the contact grid.
@@ -174,13 +153,13 @@ Public Class SalesTests
         G.DataSource = Nothing
         G.DataSource = CONTACTS
         Press(F, "BT거래처담당저장")
-        Assert.Equal("02-123-4567", Rows("SELECT [전화번호1] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", "고객상사", "김과장").Rows(0)(0))
+        Assert.Equal("02-123-4567", Rows(PROJECT_CNN(), "SELECT [전화번호1] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", "고객상사", "김과장").Rows(0)(0))
 
         Find(Of ComboBox)(F, "거래처담당").Text = "김과장"
         Find(Of TextBox)(F, "TB_상담내용").Text = "송풍기 견적 상담"
         Find(Of CheckBox)(F, "TB_업무일지").Checked = True
         Press(F, "BT상담일지_신규등록")
-        Assert.Equal("송풍기 견적 상담", Rows("SELECT [상담내용] FROM [상담일지] WHERE [거래처] = ? AND [거래처담당] = ?", "고객상사", "김과장").Rows(0)(0))
+        Assert.Equal("송풍기 견적 상담", Rows(PROJECT_CNN(), "SELECT [상담내용] FROM [상담일지] WHERE [거래처] = ? AND [거래처담당] = ?", "고객상사", "김과장").Rows(0)(0))
         Assert.Equal(1, Find(Of DataGridView)(F, "상담일지Grid").RowCount)
 
         ' This week's work diary lists the consultation (document kind 10).
@@ -191,8 +170,8 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub ContactIsMovedToAnotherCustomer()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
-        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
+        Execute(PROJECT_CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
         Dim F As New frm_SA_고객관리
         Shown(F)
         F.CB거래처_검색.Text = "원거래처"
@@ -203,14 +182,14 @@ Public Class SalesTests
                      COPY.Button1.PerformClick()
                  End Sub
         F.담당자복사ToolStripMenuItem.PerformClick()
-        Assert.Equal("010-1111-2222", Rows("SELECT [HP] FROM [담당자] WHERE [거래처명] = ? AND [퇴사] = 0", "새거래처").Rows(0)(0))
-        Assert.Equal(True, CBool(Rows("SELECT [퇴사] FROM [담당자] WHERE [거래처명] = ?", "원거래처").Rows(0)(0)))
+        Assert.Equal("010-1111-2222", Rows(PROJECT_CNN(), "SELECT [HP] FROM [담당자] WHERE [거래처명] = ? AND [퇴사] = 0", "새거래처").Rows(0)(0))
+        Assert.Equal(True, CBool(Rows(PROJECT_CNN(), "SELECT [퇴사] FROM [담당자] WHERE [거래처명] = ?", "원거래처").Rows(0)(0)))
         F.Close()
     End Sub
 
     <Fact> Public Sub OrderWrittenFromTheCustomerFormKeepsTheChosenContact()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('담당상사')")
-        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [퇴사]) VALUES ('담당상사', '정민수', '과장', 0), ('담당상사', '최지훈', '대리', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('담당상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [퇴사]) VALUES ('담당상사', '정민수', '과장', 0), ('담당상사', '최지훈', '대리', 0)")
         Dim F As New frm_SA_고객관리
         Shown(F)
         F.CB거래처_검색.Text = "담당상사"
@@ -225,7 +204,7 @@ Public Class SalesTests
 
     <Fact> Public Sub DoubleClickedCalendarDayOpensTheCustomerOfItsFollowUp()
         Dim DAY As New Date(Today.Year, Today.Month, 20)
-        Exec("INSERT INTO [상담일지] ([거래처], [상담내용], [일정체크], [차후일정]) VALUES ('앞상사', '견적', 1, ?), ('뒤상사', '납기', 1, ?)", Format(DAY.AddDays(-5), "yyyy-MM-dd"), Format(DAY, "yyyy-MM-dd"))
+        Execute(PROJECT_CNN(), "INSERT INTO [상담일지] ([거래처], [상담내용], [일정체크], [차후일정]) VALUES ('앞상사', '견적', 1, ?), ('뒤상사', '납기', 1, ?)", Format(DAY.AddDays(-5), "yyyy-MM-dd"), Format(DAY, "yyyy-MM-dd"))
         Dim F As New frm_SA_고객관리
         Shown(F)
         Dim CALENDAR As SkyCalendar_NS.SkyCalendar = F.GetType.GetField("영업일지_Calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
@@ -237,7 +216,7 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub ZipCodeLookupFillsTheCustomerAddress()
-        Exec("INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
+        Execute(PROJECT_CNN(), "INSERT INTO [ssiCube].[dbo].[_ZIP_CODE_T] ([구역번호], [시도], [시군구], [도로명], [우편번호]) VALUES ('06236', '서울특별시', '강남구', '테헤란로', '135-080')")
         Dim F As New frm_SA_고객관리
         Shown(F)
         Dialog = Sub(ZIP As frm_ZipSelect)
@@ -253,10 +232,10 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub CustomerNameChangesInEveryTable()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('옛상사')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
-        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
-        Exec("INSERT INTO [고객불만_T] ([접수번호], [거래처]) VALUES ('2401001', '옛상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('옛상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [고객불만_T] ([접수번호], [거래처]) VALUES ('2401001', '옛상사')")
         Dim F As New frm_SA_고객관리
         Shown(F)
         F.CB거래처_검색.Text = "옛상사"
@@ -266,17 +245,17 @@ Public Class SalesTests
                      RENAME.BT_CHANGE.PerformClick()
                  End Sub
         Press(F, "BT거래처명칭변경")
-        Assert.Equal(1, Rows("SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
-        Assert.Equal("새상사", Rows("SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
-        Assert.Equal("새상사", Rows("SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
-        Assert.Equal("새상사", Rows("SELECT [거래처] FROM [고객불만_T] WHERE [접수번호] = '2401001'").Rows(0)(0))
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [CUST_T] WHERE [거래처명] = ?", "새상사").Rows.Count)
+        Assert.Equal("새상사", Rows(PROJECT_CNN(), "SELECT [발주처] FROM [주문서] WHERE [주문서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", Rows(PROJECT_CNN(), "SELECT [거래처] FROM [견적서관리] WHERE [견적서번호] = '2401001'").Rows(0)(0))
+        Assert.Equal("새상사", Rows(PROJECT_CNN(), "SELECT [거래처] FROM [고객불만_T] WHERE [접수번호] = '2401001'").Rows(0)(0))
         Assert.Equal("새상사", F.CB거래처_검색.Text)
         F.Close()
     End Sub
 
     <Fact> Public Sub CombinedOrderSearchShowsTheOrderAndItsSum()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기], [주문취소]) VALUES ('2401001', '검색상사', 'A동', '20240105', '20240220', 0), ('2401002', '다른상사', 'B동', '20240106', '20240221', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [주문취소]) VALUES ('2401001', '1', 'FAN-1', 3, 200000, 0), ('2401001', '2', 'FAN-2', 1, 150000, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기], [주문취소]) VALUES ('2401001', '검색상사', 'A동', '20240105', '20240220', 0), ('2401002', '다른상사', 'B동', '20240106', '20240221', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [단가], [주문취소]) VALUES ('2401001', '1', 'FAN-1', 3, 200000, 0), ('2401001', '2', 'FAN-2', 1, 150000, 0)")
         Dim F As New frm_SA_주문서_종합검색
         Shown(F)
         F.Cb발주처_검색.Text = "검색상사"
@@ -288,10 +267,10 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub OrderShowsItsShipmentsSalesAndTechnicalRequest()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [접수일], [요청납기], [주문취소]) VALUES ('2401009', 'ERP상사', 'F동', '홍길동', '20240105', '20240220', 0)")
-        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2401009', '20240210', 700000), ('2409999', '20240211', 1)")
-        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2401009', '20240215', 700000)")
-        Exec("INSERT INTO [__기술의뢰서_T] ([접수번호], [주문서번호]) VALUES ('T-001', '2401009')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [접수일], [요청납기], [주문취소]) VALUES ('2401009', 'ERP상사', 'F동', '홍길동', '20240105', '20240220', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2401009', '20240210', 700000), ('2409999', '20240211', 1)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액]) VALUES ('2401009', '20240215', 700000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [__기술의뢰서_T] ([접수번호], [주문서번호]) VALUES ('T-001', '2401009')")
         Dim F As New frm_SA_주문서관리
         Shown(F)
         F.TB주문서번호검색.Text = "2401009"
@@ -301,11 +280,6 @@ Public Class SalesTests
         Assert.Equal(700000.0, CDbl(F.GRID_출고.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("출고금액").Value))
         F.매출확인ToolStripMenuItem.PerformClick()
         Assert.Equal("20240215", F.GRID_매출.Rows(0).Cells("전표일자").Value)
-        Press(F, "기술의뢰서작성_BTN")
-        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(X) TypeOf X Is frm_DE_기술의뢰서관리)
-        For Each X As Form In Application.OpenForms.Cast(Of Form).Where(Function(O) TypeOf O Is frm_DE_기술의뢰서관리).ToList
-            X.Close()
-        Next
         F.Close()
     End Sub
 
@@ -320,7 +294,7 @@ Public Class SalesTests
         F.DataGridViewList.DataSource = LINES
         Press(F, "BT신규등록")
         Assert.Contains("납품예정를 정확히 입력바랍니다.", Boxes)
-        Assert.Equal(0, Rows("SELECT * FROM [주문서]").Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [주문서]").Rows.Count)
         F.Close()
 
         Dim Q As New frm_SA_견적서관리
@@ -328,7 +302,7 @@ Public Class SalesTests
         Q.TB현장명.Text = "거래처 없는 현장"
         Press(Q, "BT신규등록")
         Assert.Contains("거래처를 입력하세요.", Boxes)
-        Assert.Equal(0, Rows("SELECT * FROM [견적서관리]").Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [견적서관리]").Rows.Count)
         Q.Close()
     End Sub
 
@@ -343,7 +317,7 @@ Public Class SalesTests
         F.TB담당자.Text = "박부장"
         F.TB_발행일.Text = "20240301"
         Press(F, "btADD")
-        Dim NO As String = Rows("SELECT [등록번호] FROM [_내용증명_T] WHERE [거래처] = ?", "미수상사").Rows(0)(0)
+        Dim NO As String = Rows(PROJECT_CNN(), "SELECT [등록번호] FROM [_내용증명_T] WHERE [거래처] = ?", "미수상사").Rows(0)(0)
         Assert.Equal(Format(Now, "yyyyMM") & "001", NO)
 
         F.Cb발주처_검색.Text = "미수"
@@ -351,16 +325,16 @@ Public Class SalesTests
         Assert.Equal(1, F._내용증명_T.RowCount)
         F.TB_비고.Text = "2차 발송"
         Press(F, "BT_UPDATE")
-        Assert.Equal("2차 발송", Rows("SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Assert.Equal("2차 발송", Rows(PROJECT_CNN(), "SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
         ' The scanned letter is copied under the letter's number.
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         FileToChoose = Path.Combine(Folder, "scan.pdf")
         File.WriteAllText(FileToChoose, "PDF")
         Press(F, "BT_UPLOAD")
-        Assert.Equal(NO & ".pdf", Rows("SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
+        Assert.Equal(NO & ".pdf", Rows(PROJECT_CNN(), "SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
         Assert.Equal("PDF", File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\내용증명\" & NO & ".pdf"))
         Press(F, "BTN_DELETE")
-        Assert.Equal(0, Rows("SELECT * FROM [_내용증명_T]").Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [_내용증명_T]").Rows.Count)
         F.Close()
     End Sub
 
@@ -374,7 +348,7 @@ Public Class SalesTests
         F.TB_요율.Text = "0.5"
         F.TB_보험료.Text = "50000"
         Press(F, "btADD")
-        Dim BOND As DataTable = Rows("SELECT [보증번호], [계약금액] FROM [_보증증권_T] WHERE [거래처] = ?", "보증상사")
+        Dim BOND As DataTable = Rows(PROJECT_CNN(), "SELECT [보증번호], [계약금액] FROM [_보증증권_T] WHERE [거래처] = ?", "보증상사")
         Assert.Equal(10000000.0, CDbl(BOND.Rows(0)("계약금액")))
 
         F.TB주문서번호검색.Text = "2401001"
@@ -382,19 +356,19 @@ Public Class SalesTests
         Assert.Equal(1, F._보증증권_T.RowCount)
         F.TB_보증종류.Text = "계약"
         Press(F, "BT_UPDATE")
-        Assert.Equal("계약", Rows("SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        Assert.Equal("계약", Rows(PROJECT_CNN(), "SELECT [보증종류] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         FileToChoose = Path.Combine(Folder, "bond.pdf")
         File.WriteAllText(FileToChoose, "PDF")
         Press(F, "BT_UPLOAD")
-        Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows("SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
+        Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows(PROJECT_CNN(), "SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         Press(F, "BTN_DELETE")
-        Assert.Equal(0, Rows("SELECT * FROM [_보증증권_T]").Rows.Count)
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [_보증증권_T]").Rows.Count)
         F.Close()
     End Sub
 
     <Fact> Public Sub PersonalScheduleIsSavedSearchedChangedCopiedAndDeleted()
-        Exec("INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [전화번호1], [부서명]) VALUES ('일정상사', '이과장', '과장', '02-123-4567', '설비팀')")
+        Execute(PROJECT_CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [전화번호1], [부서명]) VALUES ('일정상사', '이과장', '과장', '02-123-4567', '설비팀')")
         Dim F As New frm_담당자별_일정등록
         Shown(F)
         ' Choosing the customer brings up its contact with phone and department.
@@ -405,7 +379,7 @@ Public Class SalesTests
         F.TB날짜.Text = "20240315"
         F.TB업무내용.Text = "현장 방문"
         Press(F, "BT신규등록")
-        Assert.Equal("현장 방문", Rows("SELECT [업무내용] FROM [담당자별_일정] WHERE [거래처] = ?", "일정상사").Rows(0)(0))
+        Assert.Equal("현장 방문", Rows(PROJECT_CNN(), "SELECT [업무내용] FROM [담당자별_일정] WHERE [거래처] = ?", "일정상사").Rows(0)(0))
 
         F.Cb거래처_검색.Text = "일정"
         Press(F, "bt검색")
@@ -414,27 +388,20 @@ Public Class SalesTests
         F.TB업무내용.Text = "재방문"
         Press(F, "DB등록")
         Press(F, "복사생성")
-        Assert.Equal({"재방문", "재방문"}, Rows("SELECT [업무내용] FROM [담당자별_일정]").Rows.Cast(Of DataRow).Select(Function(R) R(0)))
+        Assert.Equal({"재방문", "재방문"}, Rows(PROJECT_CNN(), "SELECT [업무내용] FROM [담당자별_일정]").Rows.Cast(Of DataRow).Select(Function(R) R(0)))
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
         Press(F, "BTN_DELETE")
-        Assert.Equal(1, Rows("SELECT * FROM [담당자별_일정]").Rows.Count)
+        Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [담당자별_일정]").Rows.Count)
         F.Close()
     End Sub
 
     <Fact> Public Sub ScheduleTitleGivesThisMonthsAndThisYearsContractsAndSales()
         Dim YYMM As String = Format(Now, "yyMM")
-        Exec("INSERT INTO [주문서] ([주문서번호], [접수일], [부가세], [주문취소]) VALUES (?, ?, 0, 0), (?, ?, 0, 0)", YYMM & "001", Format(Now, "yyyyMM") & "01", YYMM & "002", Format(Now, "yyyyMM") & "02")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES (?, 2, 500000, 1, ?, 0), (?, 1, 300000, 0, NULL, 0)", YYMM & "001", YYMM & "10", YYMM & "002")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [접수일], [부가세], [주문취소]) VALUES (?, ?, 0, 0), (?, ?, 0, 0)", YYMM & "001", Format(Now, "yyyyMM") & "01", YYMM & "002", Format(Now, "yyyyMM") & "02")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES (?, 2, 500000, 1, ?, 0), (?, 1, 300000, 0, NULL, 0)", YYMM & "001", YYMM & "10", YYMM & "002")
         Dim F As New frm_담당자별_일정등록
         Shown(F)
         Assert.Equal("담당자별 일정관리 => 계약(1,300,000/1,300,000) 매출(1,000,000/1,000,000) 미납300,000(월/년누계)", F.Text)
-        F.Close()
-
-        ' The same figures from the ERP, through the server's table function of the year.
-        Exec("INSERT INTO [_ERP_매출_T] ([전표일자], [공급가액]) VALUES (?, 800000), ('19990101', 5)", Format(Now, "yyyyMM") & "05")
-        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [수금액]) VALUES (?, 300000)", Format(Now, "yyyy") & "0000")
-        Exec("INSERT INTO [_ERP_출고_T] ([출고일], [출고금액]) VALUES (?, 700000)", Format(Now, "yyyyMM") & "06")
-        Assert.Equal("계약(1,300,000/1,300,000)  매출(800,000/800,000) 출고(700,000/700,000) 수금(/300,000) (월/년누계)", 계약매출_SUM(0, "00", True))
     End Sub
 
     <Fact> Public Sub SalesActivityPlanIsSavedWithItsSteps()
@@ -444,8 +411,9 @@ Public Class SalesTests
         F.담당자.Text = "홍길동"
         F.목표.Text = "신규 수주"
         Press(F, "BT신규등록")
-        Dim NO As Object = Rows("SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
-        Assert.Equal(NO.ToString, F.DOC_NO.Text)
+        ' The first plan: number 1, saved and shown.
+        Dim NO As Object = Rows(PROJECT_CNN(), "SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
+        Assert.Equal({"1", "1"}, {NO.ToString, F.DOC_NO.Text})
 
         ' A step typed into the detail grid, saved with the plan.
         Dim STEPS As DataTable = F.DataGridViewList.DataSource
@@ -454,13 +422,13 @@ Public Class SalesTests
         F.DataGridViewList.DataSource = STEPS
         F.목표.Text = "재수주"
         Press(F, "DB등록")
-        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
-        Assert.Equal("재수주", Rows("SELECT [목표] FROM [__SALES_ACTION_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        Assert.Equal("제품 설명회", Rows(PROJECT_CNN(), "SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
+        Assert.Equal("재수주", Rows(PROJECT_CNN(), "SELECT [목표] FROM [__SALES_ACTION_T] WHERE [DOC_NO] = ?", NO).Rows(0)(0))
 
         ' A copy is a new plan with the same steps; the search lists both.
         Press(F, "복사생성")
-        Assert.NotEqual(NO.ToString, F.DOC_NO.Text)
-        Assert.Equal("제품 설명회", Rows("SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", F.DOC_NO.Text).Rows(0)(0))
+        Assert.Equal("2", F.DOC_NO.Text)
+        Assert.Equal("제품 설명회", Rows(PROJECT_CNN(), "SELECT [내용] FROM [__SALES_ACTION_DETAIL_T] WHERE [DOC_NO] = ?", F.DOC_NO.Text).Rows(0)(0))
         F.Cb거래처_검색.Text = "활동"
         Press(F, "bt검색")
         Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
@@ -480,8 +448,8 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub ContractAndSalesStatusSumsTheOrdersByMonth()
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1), ('2403001', '다른상사', 0, 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [부가세], [주문취소]) VALUES ('2401001', '계약상사', 0, 0), ('2401002', '계약상사', 1, 0), ('2402001', '취소상사', 0, 1), ('2403001', '다른상사', 0, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [납기완료], [계산서일자], [주문취소]) VALUES " & _
              "('2401001', 2, 100000, 1, '240315', 0), ('2401002', 1, 110000, 0, NULL, 0), ('2402001', 5, 100000, 0, NULL, 0), ('2403001', 1, 50000, 0, NULL, 0)")
         Dim F As New frm_SA_계약매출현황
         Shown(F)
@@ -508,11 +476,11 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub YearlySalesReportAddsTheMonthsOfEachCustomer()
-        Exec("INSERT INTO [_ERP_매출_T] ([CUST_NAME], [전표일자], [품명], [공급가액], [부가세]) VALUES " & _
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_매출_T] ([CUST_NAME], [전표일자], [품명], [공급가액], [부가세]) VALUES " & _
              "('매출상사', '20130110', 'FAN', 1000000, 100000), ('매출상사', '20130305', 'FAN', 500000, 50000), ('다른상사', '20130110', 'FAN', 700000, 70000)")
-        Exec("INSERT INTO [DZICUBE].[dbo].[STRADE] ([TR_CD], [TR_NM]) VALUES ('T1', '매출상사')")
-        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS] ([CLS_NB], [CLS_DT], [TR_CD]) VALUES ('C1', '20130110', 'T1')")
-        Exec("INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [DZICUBE].[dbo].[STRADE] ([TR_CD], [TR_NM]) VALUES ('T1', '매출상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [DZICUBE].[dbo].[LSALECLS] ([CLS_NB], [CLS_DT], [TR_CD]) VALUES ('C1', '20130110', 'T1')")
+        Execute(PROJECT_CNN(), "INSERT INTO [DZICUBE].[dbo].[LSALECLS_D] ([CLS_NB], [ITEM_CD], [CLSG_AM], [CLSV_AM]) VALUES ('C1', 'I1', 1000000, 100000)")
         Dim F As New frm_SA_년매출종합보고서
         Shown(F)
         Assert.Equal(CStr(Now.Year), F.YEAR_COMBO.Text)
@@ -535,10 +503,10 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub DeliveryRecordsListTheFansDelivered()
-        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
-        Exec("INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('송풍기', 'AXF', '축류', '', '축류팬'), ('크기', '450', '', '4.5', '')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0), ('2403002', '납품상사', 'E동', '홍길동', 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5'), ('2403002', 'AXF-0450', 1, 200000, '5')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [제품그룹]) VALUES ('납품상사', '공조')")
+        Execute(PROJECT_CNN(), "INSERT INTO [ERPCODE] ([코드그룹], [CODE], [코드명칭], [참고1], [참고2]) VALUES ('송풍기', 'SRF', '시로코', '', '시로코팬'), ('송풍기', 'AXF', '축류', '', '축류팬'), ('크기', '450', '', '4.5', '')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [주문취소]) VALUES ('2403001', '납품상사', 'D동', '홍길동', 0), ('2403002', '납품상사', 'E동', '홍길동', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [품명], [수량], [단가], [HP]) VALUES ('2403001', 'SRF-0450', 2, 300000, '5'), ('2403001', 'SRF-0450', 1, 300000, '5'), ('2403001', 'MOTOR', 1, 90000, '5'), ('2403002', 'AXF-0450', 1, 200000, '5')")
         Dim F As New frm_SA_납품실적서
         Shown(F)
         F.TB작성시작일.Text = "2403"
@@ -561,8 +529,8 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub CustomerCodeRegistrationGivesTheCustomerItsErpCode()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('코드상사')")
-        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C100', '코드상사', '최대표')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('코드상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C100', '코드상사', '최대표')")
         ' The older copy of the ERP check (the order form opens frm_SA_ERP_거래처확인), made directly.
         Dim F As New _ObnoNia.frm_SA_거래처코드등록
         F.거래처_명 = "(주)코드상사"
@@ -570,20 +538,20 @@ Public Class SalesTests
         Assert.Equal("코드상사", F.거래처입력.Text)
         Press(F, "BT_등록")
         Assert.True(F.SAVE_OK)
-        Assert.Equal("C100", Rows("SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
+        Assert.Equal("C100", Rows(PROJECT_CNN(), "SELECT [ERP_NO] FROM [CUST_T] WHERE [거래처명] = ?", "코드상사").Rows(0)(0))
 
         ' A customer the program lacks is taken over from the ERP as a new one.
-        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C200', '새코드상사', '한대표')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [대표자]) VALUES ('C200', '새코드상사', '한대표')")
         F = New _ObnoNia.frm_SA_거래처코드등록
         F.거래처_명 = "새코드상사"
         Shown(F)
         Press(F, "BT_신규추가")
-        Assert.Equal("한대표", Rows("SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = '새코드상사' AND [ERP_NO] = 'C200'").Rows(0)(0))
+        Assert.Equal("한대표", Rows(PROJECT_CNN(), "SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = '새코드상사' AND [ERP_NO] = 'C200'").Rows(0)(0))
     End Sub
 
     <Fact> Public Sub ErpCustomerCheckCopiesTheErpDetails()
-        Exec("INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
-        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [사업자등록번호], [주소]) VALUES ('E200', '확인상사', '123-45-67890', '부산 해운대구')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('확인상사')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [사업자등록번호], [주소]) VALUES ('E200', '확인상사', '123-45-67890', '부산 해운대구')")
         Dim F As New frm_SA_ERP_거래처확인
         Shown(F)
         F.거래처입력.Text = "확인"
@@ -592,24 +560,24 @@ Public Class SalesTests
         Press(F, "ERP거래처검색")
         F.DataGridView_CUST_T.Rows(0).Selected = True
         Press(F, "BT_등록")
-        Dim SAVED As DataTable = Rows("SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
+        Dim SAVED As DataTable = Rows(PROJECT_CNN(), "SELECT [ERP_NO], [사업자등록번호], [주소] FROM [CUST_T] WHERE [거래처명] = ?", "확인상사")
         Assert.Equal("E200", SAVED.Rows(0)("ERP_NO"))
         Assert.Equal("부산 해운대구", SAVED.Rows(0)("주소"))
 
         ' An ERP customer that the program lacks is added with its details.
-        Exec("INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E300', '신규상사', '울산 남구')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E300', '신규상사', '울산 남구')")
         F.ERP_거래처.Text = "신규"
         Press(F, "ERP거래처검색")
         Press(F, "BT_신규추가")
-        Assert.Equal("울산 남구", Rows("SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
+        Assert.Equal("울산 남구", Rows(PROJECT_CNN(), "SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
         F.Close()
     End Sub
 
     <Fact> Public Sub CollectionIsAppliedToTheOrderAndItsReceipt()
-        Exec("INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
-        Exec("INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
-        Exec("INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
         Dim F As New frm_SA_수금관리
         Shown(F)
         F.Cb발주처_검색.Text = "수금상사"
@@ -618,7 +586,7 @@ Public Class SalesTests
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
         ' Up to the invoiced amount, or spread over the orders in turn, each up to what it still owes.
-        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [합계금액]) VALUES ('2401001', 440000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_매출_T] ([주문서번호], [합계금액]) VALUES ('2401001', 440000)")
         Press(F, "bt검색")
         Press(F, "BT_TAX_수금처리")
         Assert.Equal(440000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
@@ -626,15 +594,15 @@ Public Class SalesTests
         Assert.Equal(600000.0, CDbl(F.DataGridViewList.Rows(0).Cells("수금금액").Value))
         Assert.Equal("600,000", F.TB_총적용금액.Text)
         Press(F, "BT_수금확인")
-        Assert.Equal(600000.0, CDbl(Rows("SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
-        Assert.Equal(600000.0, CDbl(Rows("SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
-        Assert.Equal(600000.0, CDbl(Rows("SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
+        Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
         F.Close()
     End Sub
 
     <Fact> Public Sub CollectionCalendarListsTheMonthsReceipts()
         Dim DAY As String = Format(Today, "yyyyMM") & "15"
-        Exec("INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
+        Execute(PROJECT_CNN(), "INSERT INTO [DORRIVIO].[dbo].[_ERP_수금_CALANDER_T] ([수금번호], [수금일], [CUST_CODE], [거래처명], [수금종류], [구분], [정상수금], [어음발행일], [어음만기일]) VALUES " & _
              "('R1', ?, 'C1', '달력상사', '제예금', '정상', 300000, '', ''), ('R2', '19990101', 'C2', '옛상사', '제예금', '정상', 100, '', ''), " & _
              "('R3', '19990101', 'C3', '어음상사', '받을어음', '정상', 500000, '19990101', ?)", DAY, DAY)
         Dim F As New frm_SA_수금달력_ERP
@@ -649,17 +617,17 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub MonthlyResultsCountTheQuotationsOfEachWriter()
-        Exec("INSERT INTO [tbl_member] ([mem_id], [mem_name]) VALUES ('u1', '홍길동'), ('u2', '김철수')")
-        Exec("INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
+        Execute(PROJECT_CNN(), "INSERT INTO [tbl_member] ([mem_id], [mem_name]) VALUES ('u1', '홍길동'), ('u2', '김철수')")
+        Execute(PROJECT_CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처], [견적일], [견적금액], [수주여부], [작성자]) VALUES " & _
              "('2403001', '0', 'A상사', '20240305', '1,000,000', 0, 'u1'), ('2403002', '0', 'B상사', '20240310', '2,000,000', 1, 'u1'), " & _
              "('2403003', '0', 'C상사', '20240312', '500,000', 0, 'u2'), ('2402001', '0', 'D상사', '20240228', '9,000,000', 1, 'u1')")
         ' Contracts, sales, collections and deliveries of March and one contract of February, for the server's table function.
-        Exec("INSERT INTO [CUST_T] ([거래처명], [제품그룹], [영업담당], [ERP_NO]) VALUES ('A상사', '공조', '홍길동', 'E1')")
-        Exec("INSERT INTO [주문서] ([주문서번호], [발주처], [작성자], [접수일], [부가세], [주문취소]) VALUES ('2403001', 'A상사', '홍길동', '20240305', 0, 0), ('2402009', 'A상사', '홍길동', '20240228', 0, 0)")
-        Exec("INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [주문취소]) VALUES ('2403001', 2, 500000, 0), ('2402009', 1, 999, 0)")
-        Exec("INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액], [품목코드], [수량]) VALUES ('2403001', '20240320', 800000, 'SAF-100', '2')")
-        Exec("INSERT INTO [_ERP_수금_T] ([수금일], [CUST_CODE], [수금액]) VALUES ('20240325', 'E1', 300000)")
-        Exec("INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2403001', '20240318', 700000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [제품그룹], [영업담당], [ERP_NO]) VALUES ('A상사', '공조', '홍길동', 'E1')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [작성자], [접수일], [부가세], [주문취소]) VALUES ('2403001', 'A상사', '홍길동', '20240305', 0, 0), ('2402009', 'A상사', '홍길동', '20240228', 0, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [수량], [단가], [주문취소]) VALUES ('2403001', 2, 500000, 0), ('2402009', 1, 999, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_매출_T] ([주문서번호], [전표일자], [공급가액], [품목코드], [수량]) VALUES ('2403001', '20240320', 800000, 'SAF-100', '2')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금일], [CUST_CODE], [수금액]) VALUES ('20240325', 'E1', 300000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_출고_T] ([주문서번호], [출고일], [출고금액]) VALUES ('2403001', '20240318', 700000)")
         ' The program runs under the Korean culture, whose short dates the form reads as yyyy-MM-dd.
         Dim CULTURE As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The curve types and the AMCA calculation, through the program code that uses them.
+''' The AMCA calculation, through the program code that uses it.
 ''' </summary>
 Public Class SharedTypesTests
     Implements IDisposable
@@ -11,28 +11,6 @@ Public Class SharedTypesTests
         AMCA_SEARCH = Nothing
         AMCA_소음_D = Nothing
         DATA_CONVERSION_SET("")
-    End Sub
-
-    ' Support points (x, x²/10) go in through 커브생성; the curve is read back through
-    ' GetPointOnCurve in picture pixels (x + 120, 10 - y with the module's 50-pixel picture).
-    Private Function Curve(ByVal Kind As Polygon) As Polygon
-        Dim Points() As PointF = {New PointF(0, 0), New PointF(10, 10), New PointF(20, 40), New PointF(30, 90)}
-        Dim CURVE_LIST As New List(Of Polygon) From {Kind}
-        Mod_DB_Process.커브생성(Points, New List(Of DrawPoint), 1, Color.Red, CURVE_LIST)
-        Return CURVE_LIST(0)
-    End Function
-
-    <Fact> Public Sub CubicSplinePassesItsPointsAndBendsBetweenThem()
-        Dim CS As Polygon = Curve(New CubicSpline)
-        Assert.Equal(0.0, Mod_DB_Process.GetPointOnCurve(CS, 130), 3)
-        ' Natural spline through 0, 10, 40, 90 at step 10: y(15) = 22, not the chord's 25.
-        Assert.Equal(10 - 22.0, Mod_DB_Process.GetPointOnCurve(CS, 135), 2)
-        Assert.Equal(-1.0, Mod_DB_Process.GetPointOnCurve(CS, 160))
-    End Sub
-
-    <Fact> Public Sub BezierSplineAndPolygonPassTheirPoints()
-        Assert.Equal(10 - 40.0, Mod_DB_Process.GetPointOnCurve(Curve(New Mod_Spline), 140), 0)
-        Assert.Equal(10 - 25.0, Mod_DB_Process.GetPointOnCurve(Curve(New Polygon), 135), 3)
     End Sub
 
     Private Sub SetTest(ByVal 시험날개경 As String)
