@@ -57,6 +57,8 @@ Public Class AutoDrawingTests
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         Assert.Equal("Q2612001", ChildWin.TB견적서번호.Text)
         Assert.Equal(1, ChildWin.DataGridViewList.RowCount)
+        ' A drawing of the main window, which an outside user's build numbers by the time, counts no register number.
+        Execute(PROJECT_CNN(), "INSERT INTO [제작도면] ([도면번호]) VALUES (?)", Format(Today, "yyMMdd") & "235959")
         ChildWin.BT_자동생성요청.PerformClick()
         ' The month's first drawing number, on the line and in the list.
         Dim 도면번호 As String = Format(Today, "yyMM") & "0001"

@@ -25,7 +25,7 @@ Module Module_COMMON
             Return CStr(REVISION + 1)
         End If
 
-        CMD = New OleDb.OleDbCommand("SELECT [도면번호] FROM [제작도면] WHERE [도면번호] > ? ORDER BY [도면번호] DESC", PROJECT_CNN)
+        CMD = New OleDb.OleDbCommand("SELECT [도면번호] FROM [제작도면] WHERE [도면번호] > ? AND LEN([도면번호]) = 8 ORDER BY [도면번호] DESC", PROJECT_CNN)
         CMD.Parameters.AddWithValue("@도면번호", 년월)
         RS = CMD.ExecuteReader
         GET_도면번호 = 년월 & "0001"
