@@ -433,7 +433,7 @@ Public Class MainTests
         SaveEquipment("SF-1", "SF-2")
         ' The list's form (a real workbook; the Excel stand-in opens it as an empty one).
         App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
-        IO.File.WriteAllText(App_Path & "\EqupmentFan.xls", "")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EqupmentFan.xls"), App_Path & "\EqupmentFan.xls")
         Dim Projects = Shown(New frm_MainProject)
         Projects.BT_EQUIPMENT.PerformClick()
         ' From row 6: equipment number, units, ..., flow (CMM), static pressure, model.

@@ -11,9 +11,7 @@ Public Class ProductionTests
     Private ReadOnly Folder As String = UseFreshDatabase("ma")
 
     Public Sub New()
-        ' The program's folder anew, with the document templates the build puts beside it.
-        App_Path = Folder & "\app"
-        FileIO.FileSystem.CopyDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DOC"), App_Path & "\DOC")
+        UseFreshProgramFolder(Folder)
         WORK_ITEM_T_REC = Nothing
         WORK_STOCK_T_REC = Nothing
     End Sub

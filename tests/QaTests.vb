@@ -6,7 +6,7 @@ Public Class QaTests
     Inherits FormTests
 
     Public Sub New()
-        UseFreshDatabase("qa")
+        UseFreshProgramFolder(UseFreshDatabase("qa"))
     End Sub
 
     <Fact> Public Sub PaidServiceIsSavedWithItsCostSums()
@@ -105,11 +105,7 @@ Public Class QaTests
 
     <Fact> Public Sub AuditPlanIsPrintedWithItsTeamsAndNotes()
         Execute(PROJECT_CNN(), "INSERT INTO [_QA_내부감사_MASTER_T] ([년도], [팀명], [_3월], [감사적용]) VALUES ('2025', '영업팀', 1, '정기감사'), ('2025', '품질팀', 0, '')")
-        ' The empty template that the build puts beside App.exe, where the program looks for it.
-        IO.Directory.CreateDirectory(App_Path & "\DOC")
-        If Not IO.File.Exists(App_Path & "\DOC\감사절차서.xls") Then IO.File.WriteAllText(App_Path & "\DOC\감사절차서.xls", "")
         Dim 문서 As String = App_Path & "\DOC\감사절차서\2025.xls"
-        IO.File.Delete(문서)
         Dim ChildWin = Shown(New frm_QA_내부감사)
         ChildWin.감사계획서_년도.SelectedIndex = ChildWin.감사계획서_년도.Items.IndexOf("2025")
         Press(ChildWin.BT_감사계획출력)
@@ -231,8 +227,6 @@ Public Class QaTests
     End Sub
 
     <Fact> Public Sub TwoPointReportFillsItsDataSheet()
-        App_Path = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "qa_" & Guid.NewGuid.ToString("N"), "TEST")).Parent.FullName
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TEST", "TEST_REPORT.xls"), Path.Combine(App_Path, "TEST", "TEST_REPORT.xls"))
         Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
         Find(Of TextBox)(ChildWin, "PROJECT_00").Text = "가나상사"
         Find(Of TextBox)(ChildWin, "FAN_08").Text = "1.2"

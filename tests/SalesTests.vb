@@ -172,13 +172,18 @@ Public Class SalesTests
         F.Close()
     End Sub
 
+    ''' <summary>The customer form (고객관리) with customer 거래처 searched, as its search box does.</summary>
+    Private Function CustomerForm(ByVal 거래처 As String) As frm_SA_고객관리
+        Dim F = Shown(New frm_SA_고객관리)
+        F.CB거래처_검색.Text = 거래처
+        F.거래처_검색_DISP()
+        Return F
+    End Function
+
     <Fact> Public Sub ContactIsMovedToAnotherCustomer()
         Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('원거래처'), ('새거래처')")
         Execute(PROJECT_CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [HP], [퇴사]) VALUES ('원거래처', '이대리', '010-1111-2222', 0)")
-        Dim F As New frm_SA_고객관리
-        Shown(F)
-        F.CB거래처_검색.Text = "원거래처"
-        F.거래처_검색_DISP()
+        Dim F = CustomerForm("원거래처")
         F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 0)
         Dialog = Sub(COPY As frm_담당자복사)
                      COPY.Cb발주처_검색.Text = "새거래처"
@@ -193,10 +198,7 @@ Public Class SalesTests
     <Fact> Public Sub OrderWrittenFromTheCustomerFormKeepsTheChosenContact()
         Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명]) VALUES ('담당상사')")
         Execute(PROJECT_CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [퇴사]) VALUES ('담당상사', '정민수', '과장', 0), ('담당상사', '최지훈', '대리', 0)")
-        Dim F As New frm_SA_고객관리
-        Shown(F)
-        F.CB거래처_검색.Text = "담당상사"
-        F.거래처_검색_DISP()
+        Dim F = CustomerForm("담당상사")
         F.담당자Grid.CurrentCell = F.담당자Grid("담당자명", 1)
         F.ToolStrip주문서작성.PerformClick()
         Dim ORDER As frm_SA_주문서관리 = Application.OpenForms.OfType(Of frm_SA_주문서관리).Last
@@ -243,10 +245,7 @@ Public Class SalesTests
         Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('2401001', '옛상사')")
         Execute(PROJECT_CNN(), "INSERT INTO [견적서관리] ([견적서번호], [Revision], [거래처]) VALUES ('2401001', '0', '옛상사')")
         Execute(PROJECT_CNN(), "INSERT INTO [고객불만_T] ([접수번호], [거래처]) VALUES ('2401001', '옛상사')")
-        Dim F As New frm_SA_고객관리
-        Shown(F)
-        F.CB거래처_검색.Text = "옛상사"
-        F.거래처_검색_DISP()
+        Dim F = CustomerForm("옛상사")
         Dialog = Sub(RENAME As frm_SA_거래처명변경)
                      RENAME.TB_NEW.Text = "새상사"
                      RENAME.BT_CHANGE.PerformClick()

@@ -9,6 +9,14 @@
 ''' </summary>
 Public Module TestDatabase
 
+    ''' <summary>The program's folder anew under Folder, with the templates (DOC, TEST) the build puts beside App.exe.</summary>
+    Public Sub UseFreshProgramFolder(ByVal Folder As String)
+        App_Path = Folder & "\app"
+        For Each Templates As String In {"DOC", "TEST"}
+            FileIO.FileSystem.CopyDirectory(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Templates), App_Path & "\" & Templates)
+        Next
+    End Sub
+
     Public Function UseFreshDatabase(ByVal Name As String) As String
         Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), Name & "_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
