@@ -285,25 +285,26 @@ Public Class MainTests
         Assert.Equal({"B", "D", "B1"}, Main.tbFan_DType.AutoCompleteCustomSource.Cast(Of String).ToArray)
     End Sub
 
-    <Fact> Public Sub CatalogueFanListsEachModelWithItsOwnData()
+    ''' <summary>A new main window with the catalogue fan WALL FAN (its models put in by ModelsSql) picked for 9000 CMH.</summary>
+    Private Function CatalogueFanWindow(ByVal ModelsSql As String) As _frm_Main_GS
         Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")
-        Execute(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, DB, RPM, HZ, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 48, 1650, 60, 4, 90), (1, 1001, 2, 'WF-30', '30', 20, 8, 52, 1700, 60, 4, 180)")
+        Execute(CNN(), ModelsSql)
         Dim Window = Shown(New _frm_Main_GS)
         Window.cboFan.SelectedItem = "WALL FAN"
         Window.tbCapacityH.Text = "9000"
         Application.DoEvents()
+        Return Window
+    End Function
+
+    <Fact> Public Sub CatalogueFanListsEachModelWithItsOwnData()
+        Dim Window = CatalogueFanWindow("INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, DB, RPM, HZ, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 48, 1650, 60, 4, 90), (1, 1001, 2, 'WF-30', '30', 20, 8, 52, 1700, 60, 4, 180)")
         ' Name, flow, pressure, motor, speed and sound (columns 1, 5, 6, 9, 10, 12).
         Assert.Equal({"WF-30", "20.0", "8.0", "0.18", "1700", "52"}, (From C In {1, 5, 6, 9, 10, 12} Select Window.lvModel.Items(1).SubItems(C).Text).ToArray)
     End Sub
 
     <Fact> Public Sub CatalogueMotorsSavedGetTheHorsepowerOfTheMotorTableTheWindowReadsAtItsStart()
         Execute(CNN(), "INSERT INTO 모터HP (DATA, MODEL) VALUES (1, 0.75), (2, 1.5)")
-        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0)")
-        Execute(CNN(), "INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, RPM, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 1650, 4, 750), (1, 1001, 2, 'WF-30', '30', 20, 8, 1700, 4, 1500)")
-        Dim Window = Shown(New _frm_Main_GS)
-        Window.cboFan.SelectedItem = "WALL FAN"
-        Window.tbCapacityH.Text = "9000"
-        Application.DoEvents()
+        Dim Window = CatalogueFanWindow("INSERT INTO FANInfo_ETC (USE_OK, FanNo, Seq_No, Model_Name, Model, CMM, MMAQ, RPM, POLE, WATT) VALUES (1, 1001, 1, 'WF-25', '25', 12, 6, 1650, 4, 750), (1, 1001, 2, 'WF-30', '30', 20, 8, 1700, 4, 1500)")
         Window.Controls.Find("tbCustomer", True)(0).Text = "ACME" : Window.tbPrjName.Text = "Plant" : Window.tbEquipNo.Text = "WF-1"
         Window.BT_SAVE.PerformClick()
         ' The second line, which is not picked (a picked line takes the standard motor the window offers): 1.5 kW is 2 HP.

@@ -193,20 +193,27 @@ Public Class QaTests
         Assert.Equal("L-100", T.Rows(0)("LICENCE_NO"))
     End Sub
 
-    <Fact> Public Sub LiveTestPointsAreCalculatedSavedAndOpened()
+    ''' <summary>The live test form for 가나상사 (FAN_08 1.2, FAN_11 0.5, FAN_12 20, FAN_20 as given, shaft power logic
+    ''' EFF_TYPE), each measurement (측정값_01, _04, _07) added with its 추가 button.</summary>
+    Private Function MeasuredLiveTest(ByVal FAN_20 As String, ByVal EFF_TYPE As Integer, ByVal Points()() As String) As frm_QA_시험성적서_실테스트
         Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
         Find(Of TextBox)(ChildWin, "PROJECT_00").Text = "가나상사"
         Find(Of TextBox)(ChildWin, "FAN_08").Text = "1.2"
         Find(Of TextBox)(ChildWin, "FAN_11").Text = "0.5"
         Find(Of TextBox)(ChildWin, "FAN_12").Text = "20"
-        Find(Of TextBox)(ChildWin, "FAN_20").Text = "20"
-        ChildWin.EFF_TYPE.SelectedIndex = 3
-        For Each P As String() In {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}}
+        Find(Of TextBox)(ChildWin, "FAN_20").Text = FAN_20
+        ChildWin.EFF_TYPE.SelectedIndex = EFF_TYPE
+        For Each P As String() In Points
             Find(Of TextBox)(ChildWin, "측정값_01").Text = P(0)
             Find(Of TextBox)(ChildWin, "측정값_04").Text = P(1)
             Find(Of TextBox)(ChildWin, "측정값_07").Text = P(2)
             Press(ChildWin.BTN_추가)
         Next
+        Return ChildWin
+    End Function
+
+    <Fact> Public Sub LiveTestPointsAreCalculatedSavedAndOpened()
+        Dim ChildWin = MeasuredLiveTest("20", 3, {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}})
         Assert.Equal(3, ChildWin.lvModel.Items.Count)
         ' 60 x 0.5 x sqrt(2 x 9.8 / 1.2) x sqrt(10) = 383.4 CMM; SHP x 0.95 = 4.75 kW
         Assert.Equal("383.41", ChildWin.lvModel.Items(0).SubItems(0).Text)
@@ -227,18 +234,8 @@ Public Class QaTests
     End Sub
 
     <Fact> Public Sub TwoPointReportFillsItsDataSheet()
-        Dim ChildWin = Shown(New frm_QA_시험성적서_실테스트)
-        Find(Of TextBox)(ChildWin, "PROJECT_00").Text = "가나상사"
-        Find(Of TextBox)(ChildWin, "FAN_08").Text = "1.2"
-        Find(Of TextBox)(ChildWin, "FAN_11").Text = "0.5"
-        Find(Of TextBox)(ChildWin, "FAN_12").Text = "20"
-        Find(Of TextBox)(ChildWin, "FAN_20").Text = "40"
-        For Each P As String() In {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}}
-            Find(Of TextBox)(ChildWin, "측정값_01").Text = P(0)
-            Find(Of TextBox)(ChildWin, "측정값_04").Text = P(1)
-            Find(Of TextBox)(ChildWin, "측정값_07").Text = P(2)
-            Press(ChildWin.BTN_추가)
-        Next
+        ' The form's own shaft power logic (SHP계산, index 0 from its Load).
+        Dim ChildWin = MeasuredLiveTest("40", 0, {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}})
         Press(ChildWin.BTN_검사서인쇄)
 
         Assert.Empty(Boxes)
