@@ -231,6 +231,19 @@ Public Class DesignTests
         Assert.Equal("다라상사", Order.DataGridView.Rows(0).Cells("발주처").Value)
     End Sub
 
+    <Fact> Public Sub TechnicalRequestShowsThePrimeContractorsContact()
+        For Each 거래처 As String In {"대한공조", "한빛건설"}
+            Execute(PROJECT_CNN(), "INSERT INTO [_PrjInfo] ([USER_ID], [Customer]) VALUES (?, ?)", USER_INFO.USER_ID & "", 거래처)
+        Next
+        Execute(CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [직급], [부서명], [전화번호1], [HP], [메일주소]) VALUES ('대한공조', '최원청', '과장', '설비팀', '02-555-1234', '010-1111-2222', 'choi@daehan.example')")
+        Execute(CNN(), "INSERT INTO [담당자] ([거래처명], [담당자명], [직급]) VALUES ('한빛건설', '박발주', '부장')")
+        Dim ChildWin = Shown(New frm_DE_기술의뢰서관리)
+        ChildWin.Cb원청사.SelectedItem = "대한공조"
+        Assert.Equal({"최원청"}, ChildWin.Cb고객명_원청.Items.Cast(Of String)())
+        Assert.Equal({"02-555-1234", "010-1111-2222", "choi@daehan.example", "설비팀", "과장"},
+                     {ChildWin.TB고객연락처_원청.Text, ChildWin.TBHP_원청.Text, ChildWin.TB고객이메일_원청.Text, ChildWin.TB고객부서_원청.Text, ChildWin.TB직급_원청.Text})
+    End Sub
+
     <Fact> Public Sub WeeklyReportListsLastWeeksDrawingsAndCountsThemByDesigner()
         Dim ChildWin = Shown(New frm_DE_주간업무)
         ChildWin.GIJUN_DATE.Value = New Date(2026, 11, 30)
@@ -285,6 +298,17 @@ Public Class DesignTests
         ChildWin.전체도면_재생성하기MenuItem.PerformClick()
         ' Asked for again: the main window's automatic run (AutoDrawingTests) takes it up.
         Assert.Equal(1L, Rows(CNN(), "SELECT [자동생성] FROM [_AUTO_주문서_DWG_MASTER_T]").Rows(0)(0))
+    End Sub
+
+    <Fact> Public Sub OrderDrawingWindowClosesWithAnOrderListed()
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처]) VALUES ('26120005', '가나상사')")
+        Dim ChildWin = Shown(New _ObnoNia.frm_DE_도면자동생성_주문서)
+        ChildWin.TabList.SelectedIndex = 1
+        ChildWin.TB주문서번호검색.Text = "26120005"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+        ' Closing disposes the window and its grids (under Mono an exception there reaches only the message loop).
+        ChildWin.Dispose()
     End Sub
 
     <Fact> Public Sub StandardDrawingsAreMovedToTheOriginAndGetTheirLimitsOnce()

@@ -4,7 +4,7 @@
 
 ''' <summary>
 ''' Points the program at a fresh, empty data folder: DB_FOLDER is set and the connections the program
-''' keeps are dropped, so the next CNN()/PROJECT_CNN()/... makes the catalogs anew from Database/*.sql;
+''' keeps (and its customer list) are dropped, so the next CNN()/PROJECT_CNN()/... makes the catalogs anew from Database/*.sql;
 ''' the user is an outside one again, as at start.
 ''' </summary>
 Public Module TestDatabase
@@ -29,6 +29,7 @@ Public Module TestDatabase
         PJ_CON = Nothing
         HOME_CON = Nothing
         USER_CON = Nothing
+        CUSTOMER_LIST = Nothing
         AlvaVanUser = False
         Return Folder
     End Function

@@ -544,6 +544,11 @@ ERROR_PROCESS:
         발주처처리중 = False
     End Sub
 
+    ''' <summary>The prime contractor's contacts fill its contact list.</summary>
+    Private Sub Cb원청사_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cb원청사.SelectedIndexChanged
+        LOAD_거래처담당자(Cb원청사.Text, Cb고객명_원청)
+    End Sub
+
     ''' <summary>Shows the department, title, phones and mail of the prime contractor's contact.</summary>
     Private Sub Cb고객명_원청_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cb고객명_원청.SelectedIndexChanged
         Dim CMD As New OleDbCommand("SELECT [전화번호1], [HP], [FAX], [메일주소], [부서명], [직급] FROM [담당자] WHERE [거래처명] = ? AND [담당자명] = ?", CNN())

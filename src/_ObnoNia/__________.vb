@@ -844,7 +844,7 @@ ERR_:
         Dim SqlString, 주문서번호 As String
         SqlString = "SELECT *"
         주문서번호 = "999999999"
-        If DataGridView.CurrentRow Is Nothing Then
+        If DataGridView.CurrentRow Is Nothing OrElse Disposing Then
             Exit Sub
         Else
             Call Grid_Data(주문서번호, DataGridView, "주문서번호", -1)
