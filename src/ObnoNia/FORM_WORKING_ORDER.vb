@@ -85,7 +85,7 @@ PPP:
 
                 ' An order number is appended only if its text is not already in the list. The
                 ' list is built as quoted, comma-separated values for the IN clause.
-                If 주문서번호LIST.Contains(UPDATE_WORK_RECORD(i).주문서번호) = False Then
+                If 주문서번호LIST.Contains("'" & Replace(UPDATE_WORK_RECORD(i).주문서번호, "'", "''") & "'") = False Then
                     If 주문서번호LIST <> "" Then
                         주문서번호LIST = 주문서번호LIST & ","
                     End If
@@ -111,6 +111,7 @@ PPP:
                     ' 주문서번호LIST is kept, and the array gets one slot per 제작도면 row counted, so the
                     ' SELECT below fills it from index 0.
                     ReDim UPDATE_WORK_RECORD(i - 1)
+                    READER.Close()
                 End If
             Else
                 READER.Close()
@@ -118,7 +119,8 @@ PPP:
             End If
         Else
             주문서번호LIST = "'" & Replace(주문서번호.Text, "'", "''") & "'"
-            ' Only the order number in the text box is queried, with a single record slot.
+            ' Only the order number in the text box is queried, starting with a single record slot
+            ' that grows as rows are read.
             ReDim UPDATE_WORK_RECORD(0)
         End If
 
@@ -127,6 +129,7 @@ PPP:
         READER = CMD.ExecuteReader()
         i = 0
         Do Until READER.Read = False
+            If i > UPDATE_WORK_RECORD.GetUpperBound(0) Then ReDim Preserve UPDATE_WORK_RECORD(i)
             Call DATA_READ_DB(READER, "도면번호", UPDATE_WORK_RECORD(i).도면번호)
             Call DATA_READ_DB(READER, "REVISION", UPDATE_WORK_RECORD(i).REVISION)
             Call DATA_READ_DB(READER, "주문서번호", UPDATE_WORK_RECORD(i).주문서번호)
