@@ -219,6 +219,7 @@ ERROR_PROCESS:
 
         ' A null in column 18 marks an entry with no report. Column 0 holds the receipt number
         ' used to find the file.
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
         If DataGridView(18, DataGridView.CurrentRow.Index).Value Is System.DBNull.Value Then
             MsgBox("화일이 등록되지 않았습니다")
             Exit Sub

@@ -5,6 +5,7 @@ Partial Public Class frm_SA_주문서_종합검색
     Private Sub BT견적서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT견적서열기.Click
         Dim _견적서번호 As String
         ' An empty order number stops here before it is read as a string or used in the path.
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
         If TypeOf DataGridView(DataGridView.Columns("주문서번호").Index, DataGridView.CurrentRow.Index).Value Is DBNull Then
             MsgBox("화일이 등록되지 않았습니다")
             Exit Sub
