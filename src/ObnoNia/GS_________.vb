@@ -76,7 +76,7 @@ Public Class frm_SA_수금관리
         SQL = "   UPDATE [CUST_T]"
         SQL += "  SET ERP_NO = ( SELECT DISTINCT CUST_CODE  FROM _ERP_주문서_T  AS A, 주문서 AS B"
         SQL += "                 WHERE A.주문서번호 = B.주문서번호 AND B.발주처 = 거래처명 )"
-        SQL += "      WHERE ERP_NO = NULL OR ERP_NO = ''"
+        SQL += "      WHERE ERP_NO IS NULL OR ERP_NO = ''"
         CMD = New OleDbCommand(SQL, PROJECT_CNN)
         CMD.ExecuteNonQuery()
 
@@ -116,7 +116,7 @@ NEXT_TMP:
         For I = 0 To DataGridView.RowCount - 1
             확인할금액 += DataGridView(DataGridView.Columns("확인할금액").Index, I).Value
         Next
-        Me.TB_총금액.Text = Format(확인할금액, "0,000")
+        Me.TB_총금액.Text = Format(확인할금액, "#,##0")
 
 
         Me.DataGridView.Columns("거래처명").HeaderText = "ERP 거래처명"
@@ -318,7 +318,7 @@ NEXT_TMP:
 
                 ' The current receipt covers the whole row, so the full row amount is logged
                 ' against it.
-                If 수금가능금액 > 수금금액 Then
+                If 수금가능금액 >= 수금금액 Then
                     SQL = "INSERT INTO [_수금_H_T] ( [주문서번호],[수금번호],[수금일],[금액] )"
                     ' The collection date is stored as eight-digit year-month-day text taken from
                     ' the local clock.
@@ -351,7 +351,7 @@ NEXT_TMP:
                     DataGridView_index += 1
                     ' No further rows are written once the upper grid has no next receipt.
                     If DataGridView.RowCount <= DataGridView_index And 수금번호 <> "" Then Exit For
-                    Dim sum As Double = 수금금액
+                    Dim sum As Double = 수금금액 - 수금가능금액
                     If 수금번호 <> "" Then
                         수금번호 = CStr(DataGridView(DataGridView.Columns("수금번호").Index, DataGridView_index).Value)
                         수금가능금액 = CDbl(DataGridView(DataGridView.Columns("확인할금액").Index, DataGridView_index).Value)
@@ -359,7 +359,6 @@ NEXT_TMP:
                         CMD = New OleDbCommand(SQL, PROJECT_CNN)
                         CMD.Parameters.AddWithValue("@수금번호", 수금번호)
                         CMD.ExecuteNonQuery()
-                        sum = 수금금액 - 수금가능금액
                     End If
                     REMAIN_ERP_수금금액 = 수금가능금액
                     SQL = "INSERT INTO [_수금_H_T] ( [주문서번호],[수금번호],[수금일],[금액] )"
@@ -422,7 +421,7 @@ NEXT_TMP:
         기수금액 = CDbl(DataGridViewList(DataGridViewList.Columns("기수금액").Index, I).Value)
         수금금액 = 계약금액 - 기수금액
         If 수금금액 >= 결제금액 Then
-            If 결제금액 = 0 And MsgBox("수금처리할 금액이 확인할 금액보다 많습니다." & vbCrLf & "잔액을 처리할까요?" & vbCrLf & "처리할금액 = " & Format(수금금액, "###,###,###"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            If 결제금액 = 0 AndAlso MsgBox("수금처리할 금액이 확인할 금액보다 많습니다." & vbCrLf & "잔액을 처리할까요?" & vbCrLf & "처리할금액 = " & Format(수금금액, "###,###,###"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             Else
                 If 결제금액 > 0 Then 수금금액 = 결제금액
@@ -498,7 +497,7 @@ NEXT_TMP:
             기수금액 = CDbl(DataGridViewList(DataGridViewList.Columns("기수금액").Index, I).Value)
             수금금액 = 계약금액 - 기수금액
             If 수금금액 > 결제금액 Then
-                If 결제금액 = 0 And MsgBox("수금처리할 금액이 확인할 금액보다 많습니다." & vbCrLf & "잔액을 처리할까요?" & vbCrLf & "처리할금액 = " & Format(수금금액, "###,###,###"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                If 결제금액 <= 0 AndAlso MsgBox("수금처리할 금액이 확인할 금액보다 많습니다." & vbCrLf & "잔액을 처리할까요?" & vbCrLf & "처리할금액 = " & Format(수금금액, "###,###,###"), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                     Exit Sub
                 Else
                     If 결제금액 > 0 Then 수금금액 = 결제금액
@@ -568,8 +567,8 @@ NEXT_TMP:
         CMD = New OleDb.OleDbCommand("SELECT COUNT(*) AS CNT FROM _수금_미수_T", PROJECT_CNN)
         RS = CMD.ExecuteReader
         If RS.Read Then
-            ' ReDim takes an upper bound, so both arrays get CNT + 1 slots and the last slot is
-            ' never filled by the loop below.
+            ' ReDim takes an upper bound, so both arrays get CNT + 1 slots; the last slot is
+            ' never filled and is left out of the settlement loop.
             ReDim 미수_ERP_NO(CInt(RS("CNT")))
             ReDim 미수금액(CInt(RS("CNT")))
         End If
@@ -587,7 +586,7 @@ NEXT_TMP:
         RS.Close()
 
         미수금 = 0
-        For I = 0 To 미수금액.GetUpperBound(0)
+        For I = 0 To 미수금액.GetUpperBound(0) - 1
             sql = " select c.erp_no, a.계산서일자, b.발주처, a.주문서번호,  b.부가세, sum (a.수량 * a.단가) as 금액"
             sql += vbCrLf & " from 주문서리스트 as a, 주문서 as b, cust_t as c"
             sql += vbCrLf & " where a.주문서번호 = b.주문서번호 "
@@ -604,7 +603,6 @@ NEXT_TMP:
 
 
             CMD = New OleDb.OleDbCommand(sql, PROJECT_CNN)
-            ' If turns a slot that was never filled into an empty string.
             CMD.Parameters.AddWithValue("@erp_no", If(미수_ERP_NO(I), ""))
             RS = CMD.ExecuteReader
 
