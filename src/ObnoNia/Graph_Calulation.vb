@@ -256,9 +256,9 @@ Function getCurveSYSPt(ByVal v As Double, ByVal x() As Double, ByVal y() As Doub
     Dim N
     Dim stdpt As Integer
     N = x.GetLength(0) - 1
-    ' U_PT and P_PT are not resized here. SetPandU writes them up to index N, so they must still
-    ' be longer than N from an earlier call (101 at start-up).
+    ' U_PT and P_PT are resized here as well, since SetPandU writes them up to index N.
     ReDim X_PT(N), Y_PT(N)
+    ReDim U_PT(N), P_PT(N)
     X_PT = x
     Y_PT = y
 
@@ -285,6 +285,7 @@ Function getCurveSYSPt(ByVal v As Double, ByVal xy() As PointF) As Double
     Dim stdpt As Integer
     N = xy.GetLength(0) - 1
     ReDim X_PT(N), Y_PT(N)
+    ReDim U_PT(N), P_PT(N)
     For i = 0 To N
         X_PT(i) = xy(i).X
         Y_PT(i) = xy(i).Y
@@ -342,14 +343,14 @@ Function getCurvePoint(ByVal i As Integer, ByVal v As Double, Optional ByVal END
     If i = 0 Then i = 1
     Dim c, f As Single
     Dim Rt As Single
-    ' SetPandU never fills U_PT at the last index, so asking for that index, or for a zero-width
-    ' interval, returns -1. Any runtime error also returns -1.
-    If U_PT(i) = 0 Then
-        Rt = -1
-    ElseIf U_PT(i) = 0 And i = U_PT.GetUpperBound(0) And END_PT Then
+    ' SetPandU never fills U_PT at the last index, so asking for that index without END_PT, or for
+    ' a zero-width interval, returns -1. Any runtime error also returns -1.
+    If U_PT(i) = 0 And i = U_PT.GetUpperBound(0) And END_PT Then
         U_PT(i) = U_PT(i - 1)
         c = (v - X_PT(i)) / U_PT(i)
         Rt = c * Y_PT(i) + (1 - c) * Y_PT(i) + U_PT(i) * U_PT(i) * (F_PT(c) * P_PT(i) + F_PT(1 - c) * P_PT(i)) / 6
+    ElseIf U_PT(i) = 0 Then
+        Rt = -1
     Else
         c = (v - X_PT(i)) / U_PT(i)
 
@@ -407,12 +408,12 @@ Sub SetPandU()
     Next i
 
     P_PT(1) = 0
+    ' Natural end condition: zero second derivative at the last knot, as at knot 1.
+    P_PT(G_PT) = 0
 
     For i = G_PT - 1 To 2 Step -1
         P_PT(i) = (T(i) - U_PT(i) * P_PT(i + 1)) / M(i)
     Next i
-    ' Natural end condition: zero second derivative at the last knot, as at knot 1.
-    P_PT(G_PT) = 0
 End Sub
 #End Region
 #Region "NEW DRAW"
@@ -432,8 +433,10 @@ Sub My_DrawString(ByVal Text As String, ByVal Pfont As Font, ByVal LINE As Integ
                     ' size steps down one point at a time and is used at 4 points even if the text
                     ' still does not fit.
                     Graphic.DrawString(Text, rFont, Brushes.Black, Size.Width, LINE * Size.Height * 1.2)
+                    rFont.Dispose()
                     Exit For
                 End If
+                rFont.Dispose()
             Next
         Else
             Graphic.DrawString(Text, Pfont, Brushes.Black, Size.Width, LINE * Size.Height * 1.2)
