@@ -104,6 +104,7 @@ Module Mod_DB_Process
         RdrX.Close()
 
 L0:
+        If RdrX IsNot Nothing AndAlso Not RdrX.IsClosed Then RdrX.Close()
         If Err.Number Then
         End If
     End Sub
@@ -155,7 +156,9 @@ L0:
         RdrX.Close()
 
 L0:
+        If RdrX IsNot Nothing AndAlso Not RdrX.IsClosed Then RdrX.Close()
         If Err.Number Then
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Sub
     Public Sub AMCA_소음_OPEN(ByVal AMCA_NO As String)
@@ -214,7 +217,9 @@ L0:
         RdrX.Close()
 
 L0:
+        If RdrX IsNot Nothing AndAlso Not RdrX.IsClosed Then RdrX.Close()
         If Err.Number Then
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Sub
 
@@ -271,7 +276,9 @@ L0:
         RdrX.Close()
 
 L0:
+        If RdrX IsNot Nothing AndAlso Not RdrX.IsClosed Then RdrX.Close()
         If Err.Number Then
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Sub
 
@@ -332,7 +339,9 @@ L0:
         RdrX.Close()
 
 L0:
+        If RdrX IsNot Nothing AndAlso Not RdrX.IsClosed Then RdrX.Close()
         If Err.Number Then
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
     End Sub
     Public Sub INSEART_CATALOG_SEARCH()
