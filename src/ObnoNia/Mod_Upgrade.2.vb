@@ -52,7 +52,12 @@ Partial Module Mod_Upgrade
         vStream.Close()
         vResponse.Close()
 ErrFound:
-        If Err.Number <> 0 Then Return False
+        If Err.Number <> 0 Then
+            If vFile IsNot Nothing Then vFile.Close()
+            If vStream IsNot Nothing Then vStream.Close()
+            If vResponse IsNot Nothing Then vResponse.Close()
+            Return False
+        End If
         Return vReturn
     End Function
 
@@ -80,7 +85,12 @@ ErrFound:
         vStream.Close()
         vResponse.Close()
 ErrFound:
-        If Err.Number <> 0 Then Return False
+        If Err.Number <> 0 Then
+            If vFile IsNot Nothing Then vFile.Close()
+            If vStream IsNot Nothing Then vStream.Close()
+            If vResponse IsNot Nothing Then vResponse.Close()
+            Return False
+        End If
         Return vReturn
     End Function
 
@@ -119,8 +129,9 @@ ErrFound:
 
         '''''-------------------------------------------------
         '''''-------------------------------------------------
+        Dim asdSourceFile As StreamReader = Nothing
         If BUFFERING IsNot Nothing Then
-            Dim asdSourceFile As New StreamReader(FILE_NAME, System.Text.Encoding.Default)
+            asdSourceFile = New StreamReader(FILE_NAME, System.Text.Encoding.Default)
             BUFFERING = asdSourceFile.ReadToEnd
             asdSourceFile.Close()
 
@@ -129,7 +140,13 @@ ErrFound:
         '''''-------------------------------------------------
         '''''-------------------------------------------------
 ErrFound:
-        If Err.Number <> 0 Then Return False
+        If Err.Number <> 0 Then
+            If asdSourceFile IsNot Nothing Then asdSourceFile.Close()
+            If vFile IsNot Nothing Then vFile.Close()
+            If vStream IsNot Nothing Then vStream.Close()
+            If vResponse IsNot Nothing Then vResponse.Close()
+            Return False
+        End If
         Return vReturn
     End Function
 
