@@ -28,7 +28,7 @@ Partial Module Mod_Upgrade
             파일명 = App_Path & "\DOC\DWG\" & DWG_NAME(자동생성도면_TMP) & ".BAK"
         End If
         표준도면 = App_Path & "\STD_DWG\" & 자동생성도면_TMP.표준도면명
-        If 표준도면.Contains(".DWG") = False Then 표준도면 = 표준도면 & ".DWG"
+        If UCase(표준도면).Contains(".DWG") = False Then 표준도면 = 표준도면 & ".DWG"
 
         Dim NewFileName = FileIO.FileSystem.GetFileInfo(도면파일명)
         ' CopyFile without overwrite fails if the target exists, so an earlier drawing of the same
@@ -52,8 +52,8 @@ Partial Module Mod_Upgrade
         AutoCADObject_AUTO_DWG.Documents.Open(도면파일명)
 
 
-        ' If another document became active, the open is repeated; after 11 failed tries the sub
-        ' returns without saving and without raising an error.
+        ' If another document became active, the open is repeated; after 11 failed tries an error
+        ' is raised and handled at L1.
         If AutoCADObject_AUTO_DWG.ActiveDocument.FullName <> 도면파일명 Or AutoCADObject_AUTO_DWG.ActiveDocument.FullName = "" Then
             Dim OpenCount As Integer = 0
             While (True)
@@ -62,7 +62,7 @@ Partial Module Mod_Upgrade
                 OpenCount += 1
 
                 If AutoCADObject_AUTO_DWG.ActiveDocument.FullName = 도면파일명 Then Exit While
-                If OpenCount > 10 Then Exit Sub
+                If OpenCount > 10 Then Throw New System.InvalidOperationException(도면파일명)
 
             End While
         End If
@@ -92,8 +92,8 @@ Partial Module Mod_Upgrade
         'AUTO Dimension조절
         If (도면내용변환_TMP.OUT_TYPE >= 0) Then OUT_DIMENSION_EDIT(obj_tmp, 도면내용변환_TMP, 자동생성도면_TMP)
 
-        ' The walk runs from the last entity down to index 1, so index 0 is not examined.
-        For Q_COUNT = obj_tmp.Count - 1 To 1 Step -1
+        ' The walk runs from the last entity down to index 0.
+        For Q_COUNT = obj_tmp.Count - 1 To 0 Step -1
             Layer_Name = UCase(obj_tmp.Item(Q_COUNT).Layer)
             Type_Name = obj_tmp.Item(Q_COUNT).EntityName
 
@@ -101,9 +101,9 @@ Partial Module Mod_Upgrade
                 문자열내용 = UCase(obj_tmp.Item(Q_COUNT).TextString)
                 TEXT_OBJ = obj_tmp.Item(Q_COUNT)
 
-                ' Only a one-character text from 7 to 9 passes this test. The last marker found
+                ' Only a text of exactly 7, 8, 9 or 10 passes this test. The last marker found
                 ' sets the height and layer of the added notes.
-                If Val(문자열내용) >= 7 And Val(문자열내용) <= 10 And 문자열내용.Length = 1 Then
+                If Val(문자열내용) >= 7 And Val(문자열내용) <= 10 And (문자열내용.Length = 1 Or 문자열내용 = "10") Then
                     EXCEL = TEXT_OBJ.InsertionPoint
                     A(Val(문자열내용), 0) = EXCEL(0)
                     A(Val(문자열내용), 1) = EXCEL(1)
@@ -372,9 +372,11 @@ L1:
         ' On error the AutoCAD process is killed and the reference cleared, so the next call
         ' starts a fresh instance.
         If Err.Number <> 0 Then
+            Dim Err_ex As System.Exception = Err.GetException()
             Err.Clear()
             Kill_Process("ACAD.EXE")
             AutoCADObject_AUTO_DWG = Nothing
+            Throw Err_ex
         End If
     End Sub
 End Module
