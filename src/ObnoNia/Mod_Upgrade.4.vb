@@ -23,7 +23,7 @@ Partial Module Mod_Upgrade
         ' dialogs; it is restored to 1 afterward.
         Call ACAD_SendCommand("FILEDIA 0 ", AcadDoc_Project)
         Dim SCR_PATH As String = System.Windows.Forms.Application.StartupPath & "\PDF_MAKE.SCR"
-        Call ACAD_SendCommand("SCRIPT " & SCR_PATH & vbCrLf, AcadDoc_Project)
+        Call ACAD_SendCommand("SCRIPT """ & SCR_PATH & """" & vbCrLf, AcadDoc_Project)
         Call ACAD_SendCommand("FILEDIA 1 ", AcadDoc_Project)
         ' Short 200 ms pause before closing the viewers again.
         Call Thread.Sleep(200)
@@ -41,6 +41,7 @@ ERR_RTN:
         Exit Sub
 ERR_RTN:
         If Err.Number <> 0 Then
+            MY_MSGBOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "", "DWG_MAKE_AUTO_DWG error")
         End If
     End Sub
     Public Sub _ACAD_EXE_RUN(ByRef AutoCADObject_)
