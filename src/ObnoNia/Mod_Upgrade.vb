@@ -49,17 +49,17 @@ Partial Module Mod_Upgrade
         ' so an existing copy is never overwritten.
         If GS_금성외부만적용.AlvaVanUser = False Then
             '금성외부만적용에서는 구 버전에서 필요한 파일만 사용 신버전에서는 표준도면 사용
-            If FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRDS.SHX").Exists = False _
+            If FileSystem.GetFileInfo(Path.GetDirectoryName(FILE1) + "\HBRDS.SHX").Exists = False _
                 And FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\STD_DWG\HBRDS.SHX").Exists = True Then
-                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRDS.SHX", _GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRDS.SHX")
+                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRDS.SHX", Path.GetDirectoryName(FILE1) + "\HBRDS.SHX")
             End If
-            If FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRGD.SHX").Exists = False _
+            If FileSystem.GetFileInfo(Path.GetDirectoryName(FILE1) + "\HBRGD.SHX").Exists = False _
                 And FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\STD_DWG\HBRGD.SHX").Exists = True Then
-                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRGD.SHX", _GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRGD.SHX")
+                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRGD.SHX", Path.GetDirectoryName(FILE1) + "\HBRGD.SHX")
             End If
-            If FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRMJ.SHX").Exists = False _
+            If FileSystem.GetFileInfo(Path.GetDirectoryName(FILE1) + "\HBRMJ.SHX").Exists = False _
                 And FileSystem.GetFileInfo(_GS_DATA_Define.App_Path + "\STD_DWG\HBRMJ.SHX").Exists = True Then
-                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRMJ.SHX", _GS_DATA_Define.App_Path + "\AUTODWG\" + 자동생성도면_TMP.저장폴더 + "\HBRMJ.SHX")
+                Call FileSystem.CopyFile(_GS_DATA_Define.App_Path + "\STD_DWG\HBRMJ.SHX", Path.GetDirectoryName(FILE1) + "\HBRMJ.SHX")
             End If
 
         End If
@@ -147,7 +147,7 @@ Partial Module Mod_Upgrade
         Dim ENTITY_NO As Integer = 0
         ' Walks model space backwards by index. Placeholder texts are only replaced when they are
         ' on layer DATA.
-        For ENTITY_NO = AcadModelSpace.Count - 1 To 1 Step -1
+        For ENTITY_NO = AcadModelSpace.Count - 1 To 0 Step -1
             EntityLayer = UCase(AcadModelSpace.Item(ENTITY_NO).Layer)
             EntityName = AcadModelSpace.Item(ENTITY_NO).EntityName
 
@@ -158,7 +158,7 @@ Partial Module Mod_Upgrade
                 ' Numeric marker texts store their insertion point in InsertionPointB, indexed by
                 ' their value. Their height and layer also become the height and layer of the
                 ' notes added after the loop.
-                If Val(ACDBTEXT) >= 7 And Val(ACDBTEXT) <= 10 And ACDBTEXT.Length = 1 Then
+                If Val(ACDBTEXT) >= 7 And Val(ACDBTEXT) <= 10 And (ACDBTEXT.Length = 1 Or ACDBTEXT = "10") Then
                     InsertionPoint3 = TextEntity.InsertionPoint
                     InsertionPointB(Val(ACDBTEXT), 0) = InsertionPoint3(0)
                     InsertionPointB(Val(ACDBTEXT), 1) = InsertionPoint3(1)
