@@ -71,6 +71,7 @@ Module ModuleProject_Sql
             If IsProject() Then GoTo L2
             ' NewProject reports its own failure with a message box, even in silent mode.
             NewProject()
+            If Not 프로젝트저장 Then Exit Function
 
         Else
             If IsProject() Then '프로젝트가 있으면
@@ -946,6 +947,7 @@ L0:
             End If
             sqlReader.Close()
         Catch ex As Exception
+            sqlReader.Close()
             프로젝트저장 = False
             프로젝트STR = 프로젝트STR + ("LoadTestSheet, ")
         End Try
@@ -1035,6 +1037,7 @@ L0:
         sqlCommand = New OleDbCommand(strSQL, PROJECT_CNN)
         If sqlCommand.ExecuteNonQuery() < 1 Then
             MsgBox("샤프트 정보를 업데이트 하지 못하였습니다.", vbCritical, "샤프트 정보 입력")
+            프로젝트저장 = False
             프로젝트STR = 프로젝트STR + ("UpdateTestSheet, ")
 
         End If
@@ -1216,15 +1219,15 @@ L0:
         Dim sQLCommand As OleDbCommand
 
         Try
-            strSQL = "SELECT * FROM _SoundInfo where" & " PrjNo = " & PROJECTINFO.PrjNo
+            strSQL = "SELECT * FROM _SoundInfo where" & " PrjNo = " & PROJECTINFO.PrjNo & WHERE_ADD_USER_ID()
             sQLCommand = New OleDbCommand(strSQL, PROJECT_CNN)
             sqlReader = sQLCommand.ExecuteReader()
             PROJECTINFO.PrjSTS = False
 
             With sqlReader
                 If .Read Then
-                    GraphSheetSys.SAVE = CType(.GetValue(.GetOrdinal("Save")), Boolean)
-                    If GraphSheetSys.SAVE = False Then
+                    SOUNDINFO.Save = CType(.GetValue(.GetOrdinal("Save")), Boolean)
+                    If SOUNDINFO.Save = False Then
                         sqlReader.Close()
                         Exit Sub
                     End If
@@ -1239,7 +1242,7 @@ L0:
                     SOUNDINFO.케이싱재질 = CType(.GetValue(.GetOrdinal("케이싱재질")), String)
                     SOUNDINFO.흡음재종류 = CType(.GetValue(.GetOrdinal("흡음재종류")), String)
                 Else
-                    GraphSheetSys.SAVE = False
+                    SOUNDINFO.Save = False
                 End If
             End With
             sqlReader.Close()
@@ -2155,11 +2158,11 @@ L0:
                         If Lop2 = 2 - IIf(소음, 1, 0) Then Exit For
                         추출Arr(Lop) += ","
                     Next
-                ElseIf 추출Arr2.GetUpperBound(0) <> 2 Then
+                ElseIf 추출Arr2.GetUpperBound(0) <> 2 - IIf(소음, 1, 0) Then
 
                     ' Any other shorter line ends the paste, which includes the empty piece after
-                    ' a final line break. Without 소음, a line of exactly three fields is used as it
-                    ' is.
+                    ' a final line break. A line of exactly three fields (two with 소음) is used as
+                    ' it is.
                     Exit For
                 End If
                 If 소음 Then
@@ -2209,7 +2212,7 @@ L0:
             추출Data = New DataTable
             추출Data = DATA_GRID.DataSource
             Row_Max = 0
-            Row_Max = Math.Max(0, DATA_GRID.RowCount - 2)
+            Row_Max = 추출Data.Rows.Count
             Column_Max = 0
             For Lop = 0 To 추출Arr.GetUpperBound(0)
                 추출Arr2 = 추출Arr(Lop).Split(Chr(9))
@@ -2220,11 +2223,8 @@ L0:
                 If Trim(추출Arr2(0)) = "" Then
                 Else
                     dRow = 추출Data.NewRow
-                    ' The first line adds no row; it is written into the grid's existing first
-                    ' row.
-                    If Lop > 0 Then
-                        추출Data.Rows.Add(dRow)
-                    End If
+                    ' Each line adds a row after the existing ones, from Row_Max.
+                    추출Data.Rows.Add(dRow)
                     DATA_GRID.Update()
                 End If
             Next
@@ -2234,8 +2234,8 @@ L0:
                 If Column_Max > 추출Arr2.GetUpperBound(0) Then Exit For
                 ' DoEvents lets the grid repaint between lines of a long paste.
                 Application.DoEvents()
-                For Lop2 = Row_Max To Math.Min(추출Arr2.GetUpperBound(0), DATA_GRID.ColumnCount - 1)
-                    DATA_GRID.Item(Lop2, Lop).Value = 추출Arr2(Lop2)
+                For Lop2 = 0 To Math.Min(추출Arr2.GetUpperBound(0), DATA_GRID.ColumnCount - 1)
+                    DATA_GRID.Item(Lop2, Row_Max + Lop).Value = 추출Arr2(Lop2)
                 Next Lop2
                 Application.DoEvents()
             Next
@@ -2256,6 +2256,7 @@ L0:
         Dim Lop, Lop2 As Integer
         On Error GoTo L0
         Dim 베지어결과LIst(100) As 베지어스플라인정보
+        Dim 임시정보 As 베지어스플라인정보
 
         For Lop = 0 To Data_Grid.RowCount - 2
             베지어결과LIst(Lop).풍량 = Data_Grid.Item(0, Lop).Value
@@ -2275,9 +2276,9 @@ L0:
                 ' not numeric, normally the blank new-entry row.
                 If IsNumeric(Data_Grid.Item(IIf(Data_Grid.ColumnCount > 2, 2, 1), Lop2).Value) = False Then Exit For
                 If 베지어결과LIst(Lop).풍량 > 베지어결과LIst(Lop2).풍량 Then
-                    베지어결과LIst(50) = 베지어결과LIst(Lop)
+                    임시정보 = 베지어결과LIst(Lop)
                     베지어결과LIst(Lop) = 베지어결과LIst(Lop2)
-                    베지어결과LIst(Lop2) = 베지어결과LIst(50)
+                    베지어결과LIst(Lop2) = 임시정보
                 End If
             Next Lop2
             Data_Grid.Item(0, Lop).Value = 베지어결과LIst(Lop).풍량
