@@ -523,7 +523,7 @@ SKIP:
                         Cnt = Cnt + 1
                     End If
 
-                ElseIf ERPCODE.코드그룹 = "재질" Then
+                ElseIf ERPCODE.코드그룹 = "재질" And .재질 = "" Then
                     If RESULTINFO.Casing.Contains(ERPCODE.참고1) Then
                         .재질 = ERPCODE.CODE
                         Cnt = Cnt + 1
