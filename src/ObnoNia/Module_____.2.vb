@@ -114,7 +114,7 @@ Partial Public Class frm_작업지시서관리
 
             ' The number of pieces is one more than the number of line breaks, so an upper bound
             ' above 0 means a multi-line remark.
-            BIGO_SPLIT = 현재.비고.Split(vbNewLine)
+            BIGO_SPLIT = 현재.비고.Split(New String() {vbNewLine}, StringSplitOptions.None)
             If BIGO_SPLIT.GetUpperBound(0) > 0 Then
 
 
@@ -350,6 +350,9 @@ Partial Public Class frm_작업지시서관리
             If Len(현재.납품예정) >= 8 Then
                 현재.납품예정 = "'" & Val(Mid(현재.납품예정, 5, 2)) & "/" & Val(Mid(현재.납품예정, 7, 2))
             End If
+            If Len(이전.납품예정) >= 8 Then
+                이전.납품예정 = "'" & Val(Mid(이전.납품예정, 5, 2)) & "/" & Val(Mid(이전.납품예정, 7, 2))
+            End If
 
             If 현재.납품예정 <> 이전.납품예정 Or HEAD_FLAG = True Or 현재.납품예정 = "" Then
                 Call EXCELL_CELL_EDIT("Q", ROWS, 현재.납품예정, ExcelApp, mysheet)
@@ -366,6 +369,11 @@ Partial Public Class frm_작업지시서관리
 
                 End If
 
+            End If
+            If 이전.장비번호 <> "" Then
+                If 이전.비고.Contains(이전.장비번호) = False Then
+                    이전.비고 = 이전.비고 & 이전.장비번호
+                End If
             End If
             ' A repeated remark leaves the cell blank rather than showing a ditto mark.
             If 현재.비고 <> 이전.비고 Or HEAD_FLAG = True Or 현재.비고 = "" Then

@@ -208,6 +208,9 @@ Partial Public Class frm_출고대장관리
             If Len(ors_Record.납품예정) >= 8 Then
                 ors_Record.납품예정 = "'" & Val(Mid(ors_Record.납품예정, 5, 2)) & " / " & Val(Mid(ors_Record.납품예정, 7, 2))
             End If
+            If Len(sav.납품예정) >= 8 Then
+                sav.납품예정 = "'" & Val(Mid(sav.납품예정, 5, 2)) & " / " & Val(Mid(sav.납품예정, 7, 2))
+            End If
             If ors_Record.납품예정 <> sav.납품예정 Or H_Count = True Or ors_Record.납품예정 = "" Then
                 EXCELL_CELL_EDIT("S", Yposition, ors_Record.납품예정, ExcelApp, mysheet)
             Else
