@@ -55,7 +55,7 @@ Module Module_영업관리
                 SQL += " USE_FLAG = 0"
             Else
                 If SQL.Contains("WHERE") Then
-                    SQL += " OR "
+                    SQL += " AND "
                 Else
                     SQL += " WHERE "
                 End If
@@ -642,6 +642,9 @@ Module Module_영업관리
                 Exit For
             Else
                 If ii = CUSTOMER_LIST.GetUpperBound(0) Then
+                    CUSTOMER_LIST = Nothing
+                    CUSTOMER_LIST_PROJECT = Nothing
+                    CUSTOMER_LIST_ALL = Nothing
                     READ_CUSTOME_LIST()
                 End If
             End If
@@ -901,20 +904,21 @@ Module Module_영업관리
         GET_공용문서_REV번호 = "1"
 
         On Error GoTo 에러
-        SQL = "SELECT  [REV] FROM [공용문서관리] where  [문서번호] > ? "
+        SQL = "SELECT  [REV] FROM [공용문서관리] where  [문서번호] = ? AND [문서종류] = ? "
         SQL = SQL & " AND [부서명] = ? "
 
         SQL = SQL & " order by [REV] desc "
 
         cmd = New OleDb.OleDbCommand(SQL, CNN())
-        cmd.Parameters.AddWithValue("@문서번호", 문서번호 & "%")
+        cmd.Parameters.AddWithValue("@문서번호", If(문서번호, ""))
+        cmd.Parameters.AddWithValue("@문서종류", If(문서종류, ""))
         cmd.Parameters.AddWithValue("@부서명", If(부서명, ""))
         rd = cmd.ExecuteReader
         GET_공용문서_REV번호 = "1"
 
         If rd.Read Then
             Dim RT As Integer
-            RT = Val(IIf(TypeOf rd.GetValue(1) Is DBNull, "0", rd.GetValue(1)))
+            RT = Val(IIf(TypeOf rd.GetValue(0) Is DBNull, "0", rd.GetValue(0)))
             RT += 1
             GET_공용문서_REV번호 = RT
         Else
@@ -924,6 +928,7 @@ Module Module_영업관리
         rd.Close()
 에러:
         If Err.Number <> 0 Then
+            If rd IsNot Nothing AndAlso Not rd.IsClosed Then rd.Close()
         End If
 
     End Function
@@ -1307,7 +1312,7 @@ ERR_:
         Dim 계약_SUM, 매출_SUM As Double
         계약매출_SUM = ""
         If ERP Then
-            Return 계약매출_SUM_ERP()
+            Return 계약매출_SUM_ERP(MODE, YY, ERP)
         End If
         On Error GoTo 에러
         If YY = "00" Then
@@ -1761,7 +1766,7 @@ ERROR_:
     End Sub
     Public Function VBNEWLINE_CHANGE(ByVal STRING_TEXT As String)
         Dim STR() As String
-        STR = Split(STRING_TEXT, vbCrLf)
+        STR = Split(Replace(Replace(STRING_TEXT, vbCrLf, vbLf), vbCr, vbLf), vbLf)
         STRING_TEXT = ""
         For ii As Integer = 0 To STR.GetUpperBound(0)
 
