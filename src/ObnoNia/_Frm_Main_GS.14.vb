@@ -19,10 +19,10 @@ Partial Public Class _frm_Main_GS
     Public WithEvents tbQty_Stanby As System.Windows.Forms.TextBox
 
     ''' <summary>
-    ''' Only a change to the standby box recalculates the total. Val reads leading digits and gives
+    ''' A change to either quantity box recalculates the total. Val reads leading digits and gives
     ''' 0 for text with none, so "3" plus "1" shows " = 4[EA]" and "2x" counts as 2.
     ''' </summary>
-    Private Sub tbQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbQty_Stanby.TextChanged
+    Private Sub tbQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbQty.TextChanged, tbQty_Stanby.TextChanged
         _Label_TOT_QTY.Text = " = " & CStr(Val(tbQty.Text) + Val(tbQty_Stanby.Text)) & "[EA]"
     End Sub
 
