@@ -43,6 +43,7 @@ Partial Public Class _frm_Main_GS
 
         If myReader.Read Then
             DATA_READ_DB(myReader, "CNT", nIndex)
+            myReader.Close()
             ' The count sizes SearchData exactly. With zero rows the array is empty and the loop
             ' below reads nothing.
             ReDim SearchData(nIndex - 1)
