@@ -103,7 +103,7 @@ Partial Module _GS_DATA_Define
 
                 '######################################
                 SplineData(Point).풍량 = 풍량(Point + 1) * NEWRPM / Val(AMCA_성능_M.RPM)
-                SplineData(Point).정압 = 정압(Point + 1) * NEWRPM / (Val(AMCA_성능_M.RPM)) ^ 2
+                SplineData(Point).정압 = 정압(Point + 1) * (NEWRPM / Val(AMCA_성능_M.RPM)) ^ 2
             Next
         End If
         qSolution = -1
@@ -539,8 +539,8 @@ SearchSPLINE_Error:
         End With
         SQL_STRING = "SELECT RPM FROM 모터P WHERE MOTORHP = ? AND POLE = ?"
         SQL_CMD = New OleDbCommand(SQL_STRING, GS_금성외부만적용.CNN())
-        SQL_CMD.Parameters.AddWithValue("@MOTORHP", RESULTINFO.MotorHP)
-        SQL_CMD.Parameters.AddWithValue("@POLE", RESULTINFO.MotorP)
+        SQL_CMD.Parameters.AddWithValue("@MOTORHP", MotorHP)
+        SQL_CMD.Parameters.AddWithValue("@POLE", MotorP)
         OLEDBDATA = SQL_CMD.ExecuteReader
         RPM = 0
 
@@ -658,7 +658,7 @@ SearchSPLINE_Error:
         End If
 
         OLEDBDATA = SQL_CMD.ExecuteReader
-        If M_Frm Is Nothing Then Exit Sub
+        If M_Frm Is Nothing Then OLEDBDATA.Close() : Exit Sub
         M_Frm.cboMotorkw.Items.Clear()
         With OLEDBDATA
             Do While .Read
