@@ -52,8 +52,9 @@ Partial Module _GS_DATA_Define
         With tmpReader
             If .Read() Then
                 RESULTINFO.Driver = .GetValue(.GetOrdinal("중량"))
-                ' IndexCount is set only when full motor data is read. With Driver_Only non-zero
-                ' it stays -1, so the query without the maker filter below also runs.
+                IndexCount = 1
+                ' IndexCount is set whenever a row is found, so the query without the maker
+                ' filter below runs only when no row matches the selected maker.
                 If Driver_Only = 0 Then
                     RESULTINFO.MotorRPM = .GetValue(.GetOrdinal("RPM"))
                     RESULTINFO.Motor효율 = .GetValue(.GetOrdinal("효율"))
