@@ -438,9 +438,10 @@ Partial Module _GS_DATA_Define
             ReDim SplineData_Direct(cnt - 1)
             sql = "SELECT *  FROM 정보목록   "
             sql = sql & "WHERE FanType = " & CurFanInfo.FanNo & " "
-            sql = sql & "  AND MODEL = " & SearchData(SelectedModelIndex).Model
+            sql = sql & "  AND 사용유무 = 1 AND MODEL = " & SearchData(SelectedModelIndex).Model
             cmd = New OleDb.OleDbCommand(sql, CNN)
             rs = cmd.ExecuteReader
+            Try
             cnt = 0
             While rs.Read
                 Dim 날개각도 As Double
@@ -483,7 +484,9 @@ Partial Module _GS_DATA_Define
 
                 cnt = cnt + 1
             End While
+            Finally
             rs.Close()
+            End Try
         End If
         Return kk
     End Function
