@@ -319,7 +319,7 @@ NextRec:
                         SplineData(R).정압 = SplineData(R).정압 * (SearchData(SelectedModelIndex).회전수 / SearchRPM) ^ 2
                         SplineData(R).축동력 = SplineData(R).축동력 * (SearchData(SelectedModelIndex).회전수 / SearchRPM) ^ 3
 
-                        DynamicHead = SplineData(R).정압 + CalcDynamicPress(SearchData(SelectedModelIndex).풍량사양점, OP_Q, OP_Ps)
+                        DynamicHead = SplineData(R).정압 + CalcDynamicPress(SplineData(R).풍량, OP_Q, OP_Ps)
                         SplineData(R).효율 = SplineData(R).풍량 * DynamicHead / 6120 / SplineData(R).축동력 * 100
                     Next
                     AMCA_CALC_EFF = 0
@@ -340,7 +340,7 @@ NextRec:
                             SplineData_Direct(I).SplineData(R).풍량 = SplineData(R).풍량 * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수)
                             SplineData_Direct(I).SplineData(R).정압 = SplineData(R).정압 * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수) ^ 2
                             SplineData_Direct(I).SplineData(R).축동력 = SplineData(R).축동력 * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수) ^ 3
-                            DynamicHead = SplineData(R).정압 + CalcDynamicPress(SplineData_Direct(I).SplineData(R).풍량, OP_Q, OP_Ps)
+                            DynamicHead = SplineData_Direct(I).SplineData(R).정압 + CalcDynamicPress(SplineData_Direct(I).SplineData(R).풍량, OP_Q, OP_Ps)
                             SplineData(R).효율 = SplineData_Direct(I).SplineData(R).풍량 * DynamicHead / 6120 / SplineData_Direct(I).SplineData(R).축동력 * 100
                             SplineData_Direct(I).SplineData(R).효율 = SplineData(R).효율
                             ' Efficiency is computed before this conversion, so it always uses
@@ -356,7 +356,7 @@ NextRec:
                         ReDim SplineData_Direct(I).효율표시포인트(0 To 3)
                         ReDim SplineData_Direct(I).효율표시_PT_DISP(0 To 3)
                         SplineData_Direct(I).효율표시포인트(0) = SplineData_Direct(I).SplineData(0).풍량
-                        SplineData_Direct(I).효율표시포인트(1) = (SplineData_Direct(I).SplineData(0).풍량 + MAX_ETA_PTR) * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수) / 2
+                        SplineData_Direct(I).효율표시포인트(1) = (SplineData_Direct(I).SplineData(0).풍량 + MAX_ETA_PTR * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수)) / 2
                         SplineData_Direct(I).효율표시포인트(2) = MAX_ETA_PTR * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수)
                         SplineData_Direct(I).효율표시포인트(3) = SplineData_Direct(I).SplineData(SplineData_Direct(I).SplineData.GetUpperBound(0)).풍량
                         ' If 1.6 times the left gap is less than the right gap, five markers
@@ -367,7 +367,7 @@ NextRec:
                             ReDim SplineData_Direct(I).효율표시포인트(0 To 4)
                             ReDim SplineData_Direct(I).효율표시_PT_DISP(0 To 4)
                             SplineData_Direct(I).효율표시포인트(0) = SplineData_Direct(I).SplineData(0).풍량
-                            SplineData_Direct(I).효율표시포인트(1) = (SplineData_Direct(I).SplineData(0).풍량 + MAX_ETA_PTR) * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수) / 2
+                            SplineData_Direct(I).효율표시포인트(1) = (SplineData_Direct(I).SplineData(0).풍량 + MAX_ETA_PTR * (APP_TMP_RPM(I) / SearchData(SelectedModelIndex).회전수)) / 2
                             SplineData_Direct(I).효율표시포인트(4) = SplineData_Direct(I).SplineData(SplineData_Direct(I).SplineData.GetUpperBound(0)).풍량
                             SplineData_Direct(I).효율표시포인트(2) = CDbl(SplineData_Direct(I).효율표시포인트(4) - CDbl(SplineData_Direct(I).효율표시포인트(1))) / 3 + CDbl(SplineData_Direct(I).효율표시포인트(1))
                             SplineData_Direct(I).효율표시포인트(3) = CDbl(SplineData_Direct(I).효율표시포인트(4) - CDbl(SplineData_Direct(I).효율표시포인트(1))) * 2 / 3 + CDbl(SplineData_Direct(I).효율표시포인트(1))
@@ -674,8 +674,7 @@ NextRec:
         Private Sub zMapDrive(ByVal psUsername As String, ByVal psPassword As String)
 
             ' Any error, including the Win32Exception thrown below, lands at L1. L1 unmaps twice
-            ' and retries once, and the retry's result raises nothing, so MapDrive returns
-            ' normally either way.
+            ' and retries once, and a failed retry raises a Win32Exception to the caller.
             On Error GoTo L1
 
             Dim loNetRes As structNetResource
@@ -736,6 +735,8 @@ L0:
                 'Ignored.
                 If Err.Number <> 0 Then
                 End If
+                On Error GoTo -1
+                On Error GoTo L1
             End If
 
             ' The A entry point takes ANSI strings, which matches the default DllImport string
@@ -753,6 +754,9 @@ L1:
                 Me.zUnMapDrive(True)
                 Me.zUnMapDrive(True)
                 liResult = WNetAddConnection2A(loNetRes, psPassword, psUsername, liFlags)
+                If liResult > 0 Then
+                    Throw New Win32Exception(liResult)
+                End If
             End If
 
         End Sub
