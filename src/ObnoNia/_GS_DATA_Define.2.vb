@@ -252,7 +252,7 @@ Error_Renamed:
         Cmd = New OleDbCommand(SQL, GS_금성외부만적용.CNN())
         DR = Cmd.ExecuteReader
         SET_GraphControlVar.풍량표시 = VGraphData(i - 1).풍량
-        If DR.Read = True Then
+        If DR.Read = True AndAlso Not DR.IsDBNull(0) Then
             SET_GraphControlVar.풍량표시 = DR.GetValue(0)
         Else
             SET_GraphControlVar.풍량표시 = VGraphData(i - 1).풍량
@@ -274,7 +274,7 @@ Error_Renamed:
 
         Cmd.Connection.Open()
         DR = Cmd.ExecuteReader
-        If DR.Read = True Then
+        If DR.Read = True AndAlso Not DR.IsDBNull(0) Then
             SET_GraphControlVar.정압표시 = DR.GetValue(0)
         End If
 
@@ -292,7 +292,7 @@ Error_Renamed:
 
         Cmd.Connection.Open()
         DR = Cmd.ExecuteReader
-        If DR.Read = True Then
+        If DR.Read = True AndAlso Not DR.IsDBNull(0) Then
             SET_GraphControlVar.축동력표시 = DR.GetValue(0)
 
         End If
