@@ -241,7 +241,7 @@ ERR_Sub:
         On Error GoTo ERR_Sub
 
         Dim flag As Integer
-        Dim intYpos As Integer = 0
+        Dim intYpos As Double = 0
         Dim intXpos As Integer = 0
 
         ReDim BZPT(1)
@@ -256,9 +256,11 @@ ERR_Sub:
         Dim bmp As New Bitmap(Picture.Width, Picture.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
 
-        ' Assigning a fresh bitmap replaces whatever the PictureBox was showing, even though
-        ' nothing is drawn on it here.
-        Picture.Image = bmp
+        ' Nothing is drawn here, so the PictureBox keeps what it was showing and these objects
+        ' are released straight away.
+        g.Dispose()
+        bmp.Dispose()
+        pC_New.Dispose()
         ' Points shift up by one so that index 1 holds the first point, and index 0 stays 0.
         ' VGraphData needs at least cntGraphPoint entries.
         For i = 0 To cntGraphPoint - 1
@@ -286,8 +288,7 @@ ERR_Sub:
                     GetSYSPT.정압효율 = GetCPoint(j, pX, z, z1)
                     GetSYSPT.축동력 = GetCPoint(j, pX, z, y2)
                     GetSYSPT.풍량 = pX
-                    ' 정압 passes through the Integer intYpos, so it is carried in whole pressure
-                    ' units.
+                    ' 정압 passes through intYpos at full precision.
                     GetSYSPT.정압 = intYpos
                     '//교차점
                     dP = SYSTEM_A * (pX ^ 2)
@@ -381,6 +382,7 @@ ERR_Sub:
         bmp = New Bitmap(Picture.Width, Picture.Height)
 
         g = Graphics.FromImage(bmp)
+        If Not Picture.Image Is Nothing Then Picture.Image.Dispose()
         Picture.Image = bmp
         For i = 0 To cntGraphPoint - 1
             z(i + 1) = VGraphData(i).풍량
@@ -436,6 +438,8 @@ ERR_Sub:
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
             "[에러내용]:[" & Err.Description & "]")
         End If
+        If Not g Is Nothing Then g.Dispose()
+        If Not pC Is Nothing Then pC.Dispose()
     End Function
 
     ''' <summary>
@@ -544,6 +548,7 @@ ERR_Sub:
         bmp = New Bitmap(Picture.Width, Picture.Height)
 
         g = Graphics.FromImage(bmp)
+        If Not Picture.Image Is Nothing Then Picture.Image.Dispose()
         Picture.Image = bmp
         For i = 0 To cntGraphPoint - 1
             z(i + 1) = VGraphData(i).풍량
@@ -565,7 +570,7 @@ ERR_Sub:
 
         ' When VISIBLE is False the values are returned without drawing, but the PictureBox
         ' already shows the blank bitmap set above.
-        If (Not VISIBLE) Then Exit Function
+        If (Not VISIBLE) Then GoTo ERR_Sub
         LX = CInt(120 - OrgX + pX * ScaleX)
         LY = CInt(Picture.Height - 40 - LY * ScaleY * GVar.정압배율)
 
@@ -586,6 +591,8 @@ ERR_Sub:
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
             "[에러내용]:[" & Err.Description & "]")
         End If
+        If Not g Is Nothing Then g.Dispose()
+        If Not pC Is Nothing Then pC.Dispose()
     End Function
 
     Public Sub DrawCurveGrid_CATALOG(ByVal graphic As Graphics,
