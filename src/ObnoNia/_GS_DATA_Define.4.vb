@@ -52,6 +52,7 @@ Partial Module _GS_DATA_Define
         ' contain no comma.
         MIN_MAX_REC.CMS = ""
         For m = 0 To i
+            If LOG_ARRAY.GetUpperBound(0) < m + n Then Exit For
             MIN_MAX_REC.CMS = MIN_MAX_REC.CMS & LOG_ARRAY(m + n)
             If m < i Then MIN_MAX_REC.CMS = MIN_MAX_REC.CMS & ","
         Next
@@ -109,6 +110,7 @@ Partial Module _GS_DATA_Define
         brushLetStep = New SolidBrush(Color.Blue)
         PTBRUSH = New SolidBrush(System.Drawing.Color.Red)
         penCenterLine.Brush = System.Drawing.Brushes.Black
+        brushLetChar.Dispose()
         ' Replaces the white brush from 97, so every label drawn with brushLetChar is black.
         brushLetChar = System.Drawing.Brushes.Black
         penCenterLine.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
@@ -163,7 +165,7 @@ Partial Module _GS_DATA_Define
         '풍량  눈금 표시(단위 m3/min)
         i = MIN_MAX_REC.CMS_.GetUpperBound(0) 'GRID LINE 여부 판단 
         GridX = MIN_MAX_REC.GX + MIN_MAX_REC.MARGINE_LRLEFT + (Math.Log10(Val(MIN_MAX_REC.CMS_(i))) - (Math.Log10(MIN_MAX_REC.MIN풍량))) * MIN_MAX_REC.SCALEX
-        CMSTEMP = Val(MIN_MAX_REC.CMS_(i)) * 60 * 60
+        CMSTEMP = Val(MIN_MAX_REC.CMS_(i)) * 60
         CMSString = Format(CMSTEMP, "0")
         CMSPOINTF = graphic.MeasureString(CMSString, Ft_CMS)
         GridX = GridX - (CMSPOINTF.Width / 2) - 10
@@ -464,6 +466,12 @@ DrawCurveGrid_CATALOG_Error:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]", , "그래프 Drawing Error")
         End If
+        If Ft_CMS IsNot Nothing Then Ft_CMS.Dispose()
+        If penCenterLine IsNot Nothing Then penCenterLine.Dispose()
+        If Pen_BORDER IsNot Nothing Then Pen_BORDER.Dispose()
+        If penLet IsNot Nothing Then penLet.Dispose()
+        If brushLetStep IsNot Nothing Then brushLetStep.Dispose()
+        If PTBRUSH IsNot Nothing Then PTBRUSH.Dispose()
     End Sub
 
     ''' <summary>
