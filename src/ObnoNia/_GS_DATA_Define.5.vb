@@ -49,6 +49,7 @@ Partial Module _GS_DATA_Define
         aBrush = New System.Drawing.SolidBrush(System.Drawing.Color.White)
         ' The black brush replaces the pen's blue colour, so the grid lines come out black.
         DrawPenLine.Brush = System.Drawing.Brushes.Black
+        aBrush.Dispose()
         aBrush = System.Drawing.Brushes.Black
         DrawPenLine.DashStyle = System.Drawing.Drawing2D.DashStyle.Dot
         DrawPenLine.DashPattern = New Single() {2, 1, 2, 1}
@@ -322,8 +323,14 @@ Partial Module _GS_DATA_Define
         graphic.DrawLine(BlackPen, 0 + X_SHIFT, 0 + Y_SHIFT, 0 + X_SHIFT, pbGraph_Height + Y_SHIFT + ((VB.IIf(SystemPrintSTS, fntArial9.Height, 0)) * 2) - 8)
         graphic.DrawLine(BlackPen, 0 + X_SHIFT, pbGraph_Height + Y_SHIFT + ((VB.IIf(SystemPrintSTS, fntArial9.Height, 0)) * 2) - 8, pbGraph_Width + X_SHIFT, pbGraph_Height + Y_SHIFT + ((VB.IIf(SystemPrintSTS, fntArial9.Height, 0)) * 2) - 8)
         graphic.DrawLine(BlackPen, pbGraph_Width + X_SHIFT, 0 + Y_SHIFT, pbGraph_Width + X_SHIFT, pbGraph_Height + Y_SHIFT + ((VB.IIf(SystemPrintSTS, fntArial9.Height, 0)) * 2) - 8)
+        BlackPen.Dispose()
+        DrawPenLine.Dispose()
+        fntArial9.Dispose()
         Exit Sub
 ErrorHandler:
+        If Not BlackPen Is Nothing Then BlackPen.Dispose()
+        If Not DrawPenLine Is Nothing Then DrawPenLine.Dispose()
+        fntArial9.Dispose()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "그래프 Drawing Error")
         End If
