@@ -170,7 +170,7 @@ Partial Module _GS_DATA_Define
         ' example, a step of 0.25 gives 0.25, 0.5, 0.75, 1, so the format is "0.00". Whole-number
         ' steps give "#0".
         For i = 1 To 4
-            AA = i * GVar.축동력표시
+            AA = (i * GVar.축동력표시).ToString(System.Globalization.CultureInfo.InvariantCulture)
 
             If InStr(AA, ".") > 0 Then
                 AA = Mid(AA, InStr(AA, ".") + 1, Len(AA))

@@ -18,7 +18,7 @@ Partial Module _GS_DATA_Define
         Dim Coral_Bruash As Brush = New SolidBrush(Color.Cyan)
 #End Region
         ' The brush overrides the pen's blue, so grid lines are black.
-        gPen.Brush = Brushes.Black : TempBrush = Brushes.Black
+        gPen.Brush = Brushes.Black : TempBrush.Dispose() : TempBrush = Brushes.Black
         gPen.DashStyle = Drawing2D.DashStyle.Dot
         gPen.DashPattern = New Single() {2, 1, 2, 1}
         gPen.Width = 0.2 * 0.01
@@ -132,12 +132,13 @@ Partial Module _GS_DATA_Define
 
         ' All tick values are formatted with the largest decimal count found among them. For
         ' example, 축동력표시 = 0.25 with 4 ticks gives 0.25, 0.5, 0.75 and 1, so imax = 2 and every
-        ' label uses "0.00". CStr follows the current culture, so with a comma separator no "." is
-        ' found and "#0" is used.
+        ' label uses "0.00". CStr follows the current culture, so that culture's decimal separator
+        ' is searched for.
+        Dim DecSep As String = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         For i = 1 To GVar.축동력_눈금갯수
             TempDesign = CStr(i * GVar.축동력표시)
-            If InStr(TempDesign, ".") > 0 Then
-                TempDesign = Mid(TempDesign, InStr(TempDesign, ".") + 1, TempDesign.Length)
+            If InStr(TempDesign, DecSep) > 0 Then
+                TempDesign = Mid(TempDesign, InStr(TempDesign, DecSep) + DecSep.Length, TempDesign.Length)
 
                 If imax < TempDesign.Length Then imax = TempDesign.Length
 
@@ -215,10 +216,15 @@ Partial Module _GS_DATA_Define
         graphic.DrawLine(Pen_Black, 0 + X_SHIFT, 0 + Y_SHIFT, 0 + X_SHIFT, pbGraph_Height + Y_SHIFT + (IIf(SystemPrintSTS, ITEMFONTSTR.Height, 0)) * 2 - 8)
         graphic.DrawLine(Pen_Black, 0 + X_SHIFT, pbGraph_Height + Y_SHIFT + (IIf(SystemPrintSTS, ITEMFONTSTR.Height, 0)) * 2 - 8, pbGraph_Width + X_SHIFT, pbGraph_Height + Y_SHIFT + (IIf(SystemPrintSTS, ITEMFONTSTR.Height, 0)) * 2 - 8)
         graphic.DrawLine(Pen_Black, pbGraph_Width + X_SHIFT, 0 + Y_SHIFT, pbGraph_Width + X_SHIFT, pbGraph_Height + Y_SHIFT + (IIf(SystemPrintSTS, ITEMFONTSTR.Height, 0)) * 2 - 8)
+        Pen_Black.Dispose() : gPen.Dispose() : Coral_Bruash.Dispose() : ITEMFONTSTR.Dispose()
         Exit Sub
 
 ERR_DRAW_GRID:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "그래프 Drawing Error")
+        If Pen_Black IsNot Nothing Then Pen_Black.Dispose()
+        If Coral_Bruash IsNot Nothing Then Coral_Bruash.Dispose()
+        If gPen IsNot Nothing Then gPen.Dispose()
+        If ITEMFONTSTR IsNot Nothing Then ITEMFONTSTR.Dispose()
     End Sub
 
 

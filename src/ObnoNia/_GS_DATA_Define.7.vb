@@ -159,10 +159,10 @@ Partial Module _GS_DATA_Define
         Next  '축동력측 숫자
         ' Finds the most decimal places among the eight shaft-power labels so that all of them
         ' share one format. For example, a step of 0.25 gives 0.25 to 2.00 and the format "0.00".
-        ' The digits are counted from the default string form of each product.
+        ' The digits are counted from the invariant-culture string form of each product.
         Dim RS_ShaftPowerDotCount As Integer : RS_ShaftPowerDotCount = 0
         For i = 1 To 8
-            RS_SNDATA = i * GVar.축동력표시
+            RS_SNDATA = (i * GVar.축동력표시).ToString(System.Globalization.CultureInfo.InvariantCulture)
             If InStr(RS_SNDATA, ".") > 0 Then
                 RS_SNDATA = Mid(RS_SNDATA, InStr(RS_SNDATA, ".") + 1, RS_SNDATA.Length)
                 If RS_ShaftPowerDotCount < RS_SNDATA.Length Then
