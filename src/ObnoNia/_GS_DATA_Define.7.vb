@@ -19,6 +19,7 @@ Partial Module _GS_DATA_Define
 
         Pen_대림.Brush = Brushes.Black
         ' From here on all text uses this brush, which is black, not white.
+        Brush_WHITE.Dispose()
         Brush_WHITE = Brushes.Black
         Pen_대림.DashStyle = DashStyle.Dot
         Pen_대림.DashPattern = New Single() {2.0F, 1.0F, 2.0F, 1.0F}
@@ -273,6 +274,9 @@ Err_Renamed:
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                    "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "그래프 Drawing Error")
         End If
+        If aPen IsNot Nothing Then aPen.Dispose()
+        Pen_대림.Dispose()
+        Font_B_9.Dispose()
     End Sub
 
     ''' <summary>
