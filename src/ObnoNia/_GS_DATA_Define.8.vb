@@ -155,7 +155,7 @@ Partial Module _GS_DATA_Define
         aPen.Width = 1
         d_Brush = New SolidBrush(aPen.Color)
         ' In print mode captions are black, whatever the pen colour.
-        If PRTMode = True Then d_Brush = New SolidBrush(Color.Black)
+        If PRTMode = True Then d_Brush.Dispose() : d_Brush = New SolidBrush(Color.Black)
 
 
         Dim T_FONT As Font
@@ -232,11 +232,11 @@ Partial Module _GS_DATA_Define
                 graphic.DrawString("측정결과시스템저항곡선", T_FONT, d_Brush, CSng(NX) - (graphic.MeasureString("측정결과시스템저항곡선", T_FONT)).Width, CSng(NYP))
 
             Case 20
-                T_FONT = New Font("Arial", 12)
+                T_FONT.Dispose() : T_FONT = New Font("Arial", 12)
                 ' Centred on NX and lifted one text height plus 10 above NYP.
                 graphic.DrawString(CATALOG_EFF, T_FONT, d_Brush, CSng(NX) - (graphic.MeasureString(CATALOG_EFF, T_FONT)).Width / 2, CSng(NYP) - ((graphic.MeasureString(CATALOG_EFF, T_FONT)).Height + 10))
             Case 21
-                T_FONT = New Font("Arial", 12)
+                T_FONT.Dispose() : T_FONT = New Font("Arial", 12)
                 graphic.DrawString(CATALOG_RPM, T_FONT, d_Brush, CSng(StartX) - (graphic.MeasureString(CATALOG_RPM, T_FONT)).Width, CSng(StartY) - (graphic.MeasureString(CATALOG_RPM, T_FONT)).Height / 2)
 
             Case 87
@@ -250,7 +250,7 @@ Partial Module _GS_DATA_Define
                 graphic.DrawString("⑧", T_FONT, d_Brush, CSng(NX), CSng(NYP))
 
             Case 99
-                T_FONT = New Font("Arial", 12)
+                T_FONT.Dispose() : T_FONT = New Font("Arial", 12)
                 graphic.DrawString(GRAPH_TEXT, T_FONT, d_Brush, CSng(NX), CSng(NYP))
 
             Case -1
@@ -260,6 +260,8 @@ Partial Module _GS_DATA_Define
 Error_Renamed:
         ' Any error ends the sub silently, and the caller gets no sign that nothing was drawn.
         If Err.Number <> 0 Then Err.Clear()
+        If d_Brush IsNot Nothing Then d_Brush.Dispose()
+        If T_FONT IsNot Nothing Then T_FONT.Dispose()
 
     End Sub
 
@@ -328,7 +330,7 @@ Error_Renamed:
             u(i) = x(i + 1) - x(i)
         Next i
         For i = 2 To n - 1
-            di(i) = 6 * ((y(i + 1) - y(i)) / y(i) - (y(i) - y(i - 1)) / y(i - 1))
+            di(i) = 6 * ((y(i + 1) - y(i)) / u(i) - (y(i) - y(i - 1)) / u(i - 1))
         Next i
         ' Forward elimination, then back substitution below. g(1) and g(n) stay 0 at the ends.
         ' With n=2 the loops do nothing, and the result is plain linear interpolation.
@@ -416,6 +418,7 @@ Error_Renamed:
 
 Error_Renamed:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "GetBaseSPLINE")
+        If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
 
     End Sub
 
@@ -507,7 +510,12 @@ POINT100:
 
                 SPLINE_TEMP(RecCnt).풍량 = READER.Item("풍량")
                 SPLINE_TEMP(RecCnt).정압 = READER.Item("정압")
-                SPLINE_TEMP(RecCnt).축동력 = READER.Item("축동력")
+                ' A missing power is stored as 0.
+                If TypeOf READER.Item("축동력") Is DBNull Then
+                    SPLINE_TEMP(RecCnt).축동력 = 0
+                Else
+                    SPLINE_TEMP(RecCnt).축동력 = READER.Item("축동력")
+                End If
                 RecCnt = RecCnt + 1
 
             Loop
@@ -543,6 +551,7 @@ Error_Renamed:
         ' Errors only show a message box. SEARCHCOUNT and SplineData may keep values from an
         ' earlier call.
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "GetBaseSPLINE")
+        If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
 
     End Sub
 End Module
