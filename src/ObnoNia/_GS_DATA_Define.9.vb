@@ -244,6 +244,7 @@ DataReadok:
 
         ' The chosen query is run again through a copy of the command, so rows are read from the
         ' first one whichever branch chose it.
+        READER.Close()
         CMD = CMD.Clone()
         CMD.Connection = CNN()
         READER = CMD.ExecuteReader()
@@ -411,8 +412,8 @@ DataReadok:
         '정압효율로 변경
         For i = 0 To SEARCHCOUNT - 1
 
-            ' Power is scaled by a fixed factor, independent of NEWRPM and SEARCHRPM.
-            VSplineData(i).축동력 = SplineData(i).축동력 * 1.124864
+            ' Power is scaled by the cube of the speed ratio NEWRPM / SEARCHRPM.
+            VSplineData(i).축동력 = SplineData(i).축동력 * (NEWRPM / SEARCHRPM) ^ 3
 
             VSplineData(i).전압효율 = (VSplineData(i).풍량 * VSplineData(i).전압 / 6120 / VSplineData(i).축동력) * 100
             VSplineData(i).정압효율 = (VSplineData(i).풍량 * VSplineData(i).정압 / 6120 / VSplineData(i).축동력) * 100
@@ -503,6 +504,7 @@ DataReadok:
             YQ(i) = READER.GetValue(READER.GetOrdinal("정압손실"))
             i = i + 1
         End While
+        READER.Close()
 
         ' A speed at or below the first table speed returns 0, as does one beyond the last.
         If XQ(1) >= QSpeed Then
