@@ -19,7 +19,7 @@ Partial Module _GS_DATA_Define
         On Error GoTo ERR_RTN
 
 
-        Dim READER As OleDb.OleDbDataReader
+        Dim READER As OleDb.OleDbDataReader = Nothing
         Dim sSql As String
         Dim iCNT As Integer
         Dim CMD As OleDb.OleDbCommand
@@ -67,6 +67,7 @@ ERR_RTN:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                        "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "__분리형_기초자료_LST_INIT")
+            If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
         End If
     End Sub
     ''' <summary>
@@ -178,7 +179,7 @@ ERR_RTN:
         INET_CONNECT = False '인터넷 연결 여부
         ' Only the first resolved address is kept. An empty address list raises and is handled
         ' like a failed lookup.
-        IP_RETURN = Net.Dns.Resolve("www.fanworks.example").AddressList(0).ToString
+        IP_RETURN = Net.Dns.Resolve(ADDRESS).AddressList(0).ToString
 ERR_RTN:
         ' On failure the function returns Nothing and INET_CONNECT stays False.
         If Err.Number <> 0 Then
@@ -229,7 +230,7 @@ ERR_RTN:
     Public Sub _제품그룹코드_READ()
         On Error GoTo ERR_RTN
 
-        Dim READER As OleDb.OleDbDataReader
+        Dim READER As OleDb.OleDbDataReader = Nothing
         Dim sSql As String
         Dim iCNT As Integer
         Dim 참고 As String = ""
@@ -288,6 +289,7 @@ ERR_RTN:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                   "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "_제품그룹코드_READ" & 참고)
+            If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
         End If
     End Sub
 End Module
