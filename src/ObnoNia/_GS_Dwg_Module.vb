@@ -187,8 +187,7 @@ L0:
                     AutoCADObject.Documents.Item(i).Close(False)
                     FileIO.FileSystem.DeleteFile(TARGET_DWG)
                     FileIO.FileSystem.CopyFile(ORG_DWG, TARGET_DWG, True)
-                    AutoCADObject.Documents.Open(TARGET_DWG)
-                    AcadDoc_BLOCK = AutoCADObject.Documents.Item(i)
+                    AcadDoc_BLOCK = AutoCADObject.Documents.Open(TARGET_DWG)
                     Exit For
                 Else
                     If i = AutoCADObject.Documents.Count - 1 Then
@@ -270,9 +269,9 @@ L0:
     End Sub
     Public Sub ACAD_SCALE(ByVal AcadBlockReference As Object, ByVal XSCALE As Double, ByVal YSCALE As Double)
 
-        AcadBlockReference.YScaleFactor = XSCALE
+        AcadBlockReference.YScaleFactor = YSCALE
 
-        AcadBlockReference.XScaleFactor = YSCALE
+        AcadBlockReference.XScaleFactor = XSCALE
 
     End Sub
     Public Sub ACAD_Close(ByVal _AcadDocument)
@@ -300,7 +299,7 @@ L0:
     Public Sub SET_BLOCK_RADIAN(ByVal AcadBlockReference As Object, ByVal RAD As Double)
         Dim D As Double
         D = 2 * PI * RAD / 360
-        NOW_BLOCK.Rotation = D
+        AcadBlockReference.Rotation = D
 
 
     End Sub
@@ -599,7 +598,7 @@ L0:
         ' With FILEDIA at 0, SCRIPT takes the path from the command line instead of opening a file
         ' dialog. The setting is turned back to 1 afterwards.
         ACAD_SendCommand("FILEDIA 0 ", AcadDoc_Project)
-        ACAD_SendCommand("SCRIPT " & S & vbCrLf, AcadDoc_Project)
+        ACAD_SendCommand("SCRIPT """ & S & """" & vbCrLf, AcadDoc_Project)
         ACAD_SendCommand("FILEDIA 1 ", AcadDoc_Project)
 
     End Sub
@@ -628,7 +627,7 @@ L0:
         ' The Height argument is always replaced, so text from here is always 15 high.
         Height = 15
         DWG_TEXT_WRITE = DWG_TEXT_WRITE_(TEXT, PT, TEXT_HEIGHT, CENTER_ALIGN, STYLENAME, Height, UP_DOWN)
-        CHANGE_COLOR(COLOR_)
+        If TEXT <> "" Then CHANGE_COLOR(COLOR_)
 L0:
 
 
