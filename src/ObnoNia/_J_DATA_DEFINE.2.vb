@@ -108,7 +108,7 @@ Partial Module _J_DATA_DEFINE
             TEMP_CODE_REC(CUR_NO).CODE_NAME = TEMP_CODE_REC(CUR_NO).CODE_NAME.Replace("`", "'")
             TEMP_CODE_REC(CUR_NO).SUB_NAME = TEMP_CODE_REC(CUR_NO).SUB_NAME.Replace("`", "'")
             TEMP_CODE_REC(CUR_NO).REMARK = TEMP_CODE_REC(CUR_NO).REMARK.Replace("`", "'")
-            For I = 0 To 20
+            For I = 0 To TEMP_CODE_REC(CUR_NO).VAL.GetUpperBound(0)
                 TEMP_CODE_REC(CUR_NO).VAL(I) = TEMP_CODE_REC(CUR_NO).VAL(I).Replace("`", "'")
             Next
 
@@ -164,7 +164,7 @@ ERROR_RTN:
             ' The size is compared as a number, so text like "12.0" still matches a MODEL of 12.
             If VB.Val(STR) = MODEL Then
                 MARK_HIGH = 1
-                Exit Sub
+                Exit Do
             End If
         Loop
         RS.Close()
