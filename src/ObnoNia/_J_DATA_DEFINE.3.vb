@@ -89,14 +89,15 @@ Partial Module _J_DATA_DEFINE
         Else
             If FTP Then
                 If Val(REVISION) > 0 Then
-                    ' The server copy is always .XLS, while the local target from 견적서_FILE_ ends
-                    ' in .XLSX, so the download is saved under the .XLSX name.
+                    ' The server copy is always .XLS, so the download is saved under the .XLS
+                    ' name from 견적서_FILE_.
                     FTP_URL = 견적서번호 & "-" & Val(REVISION) & ".XLS"
                 Else
                     FTP_URL = 견적서번호 & ".XLS"
                 End If
 
                 REMOTE_FILE_NAME = "견적서/" & Mid(견적서번호, 1, 4) & "/" & FTP_URL
+                XLS_FILE = 견적서_FILE_(견적서번호, REVISION, ".XLS")
 
                 FTP_CLIENT = New Mod_FtpNew.FTPclient(금성내부서버주소, 금성내부서버ID, 금성내부서버PW)
 
@@ -464,6 +465,7 @@ NOW_GRID_MOVING_ERR:
                                 If FileIO.FileSystem.GetFileInfo(LISTVIEW1).Exists Then
                                     _FAN_출구_모터방향_확인 = 1
                                 End If
+                                If _FAN_출구_모터방향_확인 > 0 Then Exit For
 
                                 Rotation_표준도면코드 = NEW_표준도면코드 & Format(COUNT, "00") & POT_CODE(POT_INDEX) & ORG_COUNT
                                 LISTVIEW1 = 폴더파일 & "\" & Rotation_표준도면코드 & ".DWG"
