@@ -105,9 +105,9 @@ Partial Module _J_DATA_DEFINE
                 If Val(GRID_DATA_STR(DataGridView, "단가", J)) > 0 Then
                     CurrSheet.Cells(NJ, 6).Value = GRID_DATA_STR(DataGridView, "단가", J)
                 End If
-                ' Val returns Double and the product is rounded into an Integer, e.g. 3 × 1500 =
+                ' Val returns Double and the product is rounded into a Long, e.g. 3 × 1500 =
                 ' 4500. A blank quantity or price gives 0 and leaves the cell empty.
-                Dim AmountSum As Integer = Val(GRID_DATA_STR(DataGridView, "수량", J)) * Val(GRID_DATA_STR(DataGridView, "단가", J))
+                Dim AmountSum As Long = Val(GRID_DATA_STR(DataGridView, "수량", J)) * Val(GRID_DATA_STR(DataGridView, "단가", J))
                 If AmountSum > 0 Then
                     CurrSheet.Cells(NJ, 7).Value = AmountSum
                 End If
