@@ -22,9 +22,8 @@ Module _J_DATA_DEFINE
         ' The folder of DEST_FILE is created first, so both the copy and the downloads have a
         ' place to write.
         If GetFileInfo(ORG_PATH).Exists Then
-            ' CopyFile without the overwrite argument throws if DEST_FILE already exists. This
-            ' function has no error handler, so the exception reaches the caller.
-            CopyFile(ORG_PATH, DEST_FILE)
+            ' CopyFile with the overwrite argument replaces DEST_FILE if it already exists.
+            CopyFile(ORG_PATH, DEST_FILE, True)
         Else
             '설정된 폴더가 없을때 FTP서버로부터 파일을 다운로드
             Call Mod_Upgrade.UpdateFtp.DownloadFile(ORG_FILE, ORG_PATH) '파일을 다운로드
@@ -66,6 +65,7 @@ Module _J_DATA_DEFINE
                 ' Select activates the named sheet, which is why ActiveSheet is read right after
                 ' it.
                 COMMON_mysheet = COMMON_xlBook.Item(BOOK_INDEX).ActiveSheet
+                If mysheet_ Is Nothing Then _GS_DATA_Define.COMMON_mysheet = COMMON_mysheet
                 Exit Sub
             End If
         Next
@@ -276,8 +276,9 @@ EXCEL_CELL_GET:
         VALUE = Val(HOLD)
 EXCEL_CELL_GET:
         If Err.Number <> 0 Then
-            ' On an error only HOLD is reset, and VALUE keeps the value the caller passed in.
+            ' On an error VALUE is reset to 0.
             HOLD = 0
+            VALUE = 0
         End If
     End Sub
 
@@ -306,6 +307,7 @@ EXCEL_CELL_GET:
 EXCEL_CELL_GET:
         If Err.Number <> 0 Then
             HOLD = 0
+            VALUE = 0
         End If
     End Sub
 
@@ -357,6 +359,7 @@ EXCEL_CELL_GET:
 EXCEL_CELL_GET:
         If Err.Number <> 0 Then
             HOLD = 0
+            VALUE = 0
         End If
     End Sub
 

@@ -66,10 +66,11 @@ Partial Module _J_DATA_DEFINE
         ' Thousands separators are removed so Val reads "1,234" as 1234. An empty cell reads as 0.
         ret = ret.Replace(",", "")
         VALUE = Val(ret)
-' On an error, VALUE keeps whatever the caller passed in.
+' On an error VALUE is reset to 0.
 ErrorPROC:
         If Err.Number <> 0 Then
             ret = 0
+            VALUE = 0
         End If
     End Sub
     Public Function ALPHABET_NUM(ByVal ALPHA As String, Optional ByVal START_0 As Boolean = True) As Integer
