@@ -131,6 +131,7 @@ ErrorPROC:
 
         CMD = New OleDbCommand(SELECT_STR, CNN())
         READER = CMD.ExecuteReader
+        Try
         i = 0
         Do Until (READER.Read = False)
 
@@ -175,7 +176,9 @@ ErrorPROC:
             End If
             i = i + 1
         Loop
+        Finally
         READER.Close()
+        End Try
     End Sub
 
     Public Function GET_MOTOR_금액(ByRef _견적서_자동검색_REC As _J_DATA_DEFINE._견적서_자동검색, _
@@ -348,6 +351,9 @@ ErrorPROC:
                 VALUE = VALUE / 10
             Next
             VALUE = Math.Floor(VALUE)
+            For I = 0 To DIGIT - 1
+                VALUE = VALUE * 10
+            Next
         End If
         MY_ROUND_DOWN = VALUE
     End Function
@@ -444,6 +450,7 @@ ErrorPROC:
         READER.Close()
 ErrorPROC:
         If Err.Number <> 0 Then
+            If Not READER Is Nothing Then READER.Close()
             Call MY_MSGBOX("Error Modul Name" & vbCrLf & PROC_NAME, "", "")
         End If
     End Sub
