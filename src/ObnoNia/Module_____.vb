@@ -1916,7 +1916,7 @@ ERROR_:
         Next
 끝내라:
         EXCELL_WORK_SHEET.Cells.EntireColumn.AutoFit()
-        EXCELL_APP.ActiveWorkbook.SaveAs(FileName:=FILENAME)
+        EXCELL_APP.ActiveWorkbook.SaveAs(FileName:=FILENAME, FileFormat:=IIf(Val(EXCELL_APP.Version) >= 12, 56, -4143))
         MsgBox(TITLE + " 출력이 완료되었습니다." + vbCrLf + "확인 바랍니다")
 에러:
         If Err.Number <> 0 Then

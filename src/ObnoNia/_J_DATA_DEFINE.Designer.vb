@@ -129,7 +129,7 @@ Partial Module _J_DATA_DEFINE
             'UPGRADE_WARNING: Couldn't resolve default property of object Sheet1.Cells.EntireColumn. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             Sheet1.cells.entirecolumn.autofit()
             'UPGRADE_WARNING: Couldn't resolve default property of object xlBook.SaveAs. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-            xlBook.SaveAs(FileName:=FileName)
+            xlBook.SaveAs(FileName:=FileName, FileFormat:=IIf(Val(xlApp.Version) >= 12, 56, -4143))
 
             MsgBox(TITLE & " 출력이 완료되었습니다." & vbCrLf & "확인 바랍니다")
 

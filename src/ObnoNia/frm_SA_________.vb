@@ -283,7 +283,7 @@ ERROR_RTN:
         ' Earlier sheets are fitted when the next month starts. This fits the last one.
         objWorkSheet.Cells.EntireColumn.AutoFit() '열 넓이 자동 주정
 
-        objExcel.ActiveWorkbook.SaveAs(FileName:=EXCEL_FileName)
+        objExcel.ActiveWorkbook.SaveAs(FileName:=EXCEL_FileName, FileFormat:=IIf(Val(objExcel.Version) >= 12, 56, -4143))
 
         MsgBox(" 출력이 완료되었습니다." & vbNewLine & "확인 바랍니다")
 

@@ -18,6 +18,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public DisplayAlerts As Object
         Public ReadOnly Workbooks As Workbooks
         Public ReadOnly ActiveWindow As New Window
+        Public ReadOnly Version As String = "16.0"
         Friend ActiveBook As Workbook
         Friend SelectionObject As Object
         Friend ActiveCellRange As Range
@@ -182,7 +183,8 @@ Namespace Microsoft.Office.Interop.Excel
             If FullName <> "" Then Write(FullName)
         End Sub
 
-        Public Sub SaveAs(ByVal FileName As String)
+        ' The stand-in writes its one text format whatever FileFormat asks for.
+        Public Sub SaveAs(ByVal FileName As String, Optional ByVal FileFormat As Object = Nothing)
             FullName = FileName
             Name = Path.GetFileName(FileName)
             Write(FullName)
