@@ -90,6 +90,7 @@ Partial Module _J_DATA_DEFINE
 
 ' Reached on normal completion as well. Err.Number is 0 then, so no message is shown.
 ERROR_RTN:
+        If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", vbOKOnly, "ETC_FAN_DATA_INIT")
         End If
@@ -117,19 +118,22 @@ ERROR_RTN:
 
 
         ' FAN_AIR_SELECT_ stops at the first row above the pressure, so it relies on rows arriving
-        ' in ascending 정압 order. This query sets no order.
-        SQL = "SELECT * FROM FAN_AIR_SELECT_T "
+        ' in ascending 정압 order. This query sorts by 정압.
+        SQL = "SELECT * FROM FAN_AIR_SELECT_T ORDER BY [정압] "
         oledbcomm = New OleDbCommand(SQL, CNN())
         READER = oledbcomm.ExecuteReader
 
         I = 0
-        Do While READER.Read
-            FAN_AIR_SELECT_REC(I).정압 = READER("정압")
-            FAN_AIR_SELECT_REC(I).출구_MIN = READER("출구_MIN")
-            FAN_AIR_SELECT_REC(I).출구_MAX = READER("출구_MAX")
-            I = I + 1
-        Loop
-        READER.Close()
+        Try
+            Do While READER.Read
+                FAN_AIR_SELECT_REC(I).정압 = READER("정압")
+                FAN_AIR_SELECT_REC(I).출구_MIN = READER("출구_MIN")
+                FAN_AIR_SELECT_REC(I).출구_MAX = READER("출구_MAX")
+                I = I + 1
+            Loop
+        Finally
+            READER.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Returns the outlet min, max and their midpoint for the first row whose 정압 is above the given
@@ -272,6 +276,7 @@ ERROR_RTN:
 
 
 ERROR_RTN:
+        If READER IsNot Nothing AndAlso Not READER.IsClosed Then READER.Close()
         If Err.Number <> 0 Then
             MY_MSGBOX("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", "", "_FAN_INFO_REC_INIT error")
         End If
