@@ -25,7 +25,14 @@ ERROR_:
         If Err.Number <> 0 Then
             If DBCOMMAND.Connection.State = System.Data.ConnectionState.Closed And CNT = 0 Then
                 MY_CON = Nothing
+                REOPEN_CON_(CON_)
                 Return SELECT_QUERY(SQL, 1, CON_)
+            End If
+            If DBCOMMAND.Connection.State <> System.Data.ConnectionState.Closed Then
+                MY_MSGBOX("Error Modul Name" & vbCrLf &
+                          MSG_TITLE & vbCrLf &
+                          Err.Description, "", "")
+                SELECT_ = Nothing
             End If
             If DBCOMMAND.Connection.State = System.Data.ConnectionState.Closed And CNT = 1 Then
                 MY_MSGBOX("Error Modul Name" & vbCrLf &
@@ -38,6 +45,13 @@ ERROR_:
         End If
         Return SELECT_
     End Function
+
+    Private Sub REOPEN_CON_(ByVal CON_ As OleDbConnection)
+        Try
+            CON_.Open()
+        Catch
+        End Try
+    End Sub
 
 
     ''' <summary>
