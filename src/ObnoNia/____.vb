@@ -38,6 +38,7 @@ Public Class frm_재고현황판
         Call COMBO_INIT()
         FORM_LOADING = True
         Call ITEM_CODE_INIT(True)
+        Call TB_CODE_NAME_SelectedIndexChanged(Nothing, Nothing)
         BT_CODE_MAKE.Visible = False
         STORE_CODE.Visible = False
         BT_COMBO_REMAKE.Visible = False
@@ -59,9 +60,9 @@ Public Class frm_재고현황판
             TB_CODE_NAME.Items.Add(Temp_Str)
         Loop
         Read_DB.Close()
-        ' Needs at least three group names; with fewer this throws, and there is no error handler
-        ' here.
-        TB_CODE_NAME.SelectedIndex = 2
+        ' Selects the third group name, or the last one when there are fewer; there is no error
+        ' handler here.
+        TB_CODE_NAME.SelectedIndex = Math.Min(2, TB_CODE_NAME.Items.Count - 1)
     End Sub
 
     Private Sub TB_CODE_NAME_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB_CODE_NAME.SelectedIndexChanged
@@ -234,14 +235,14 @@ ERROR_PROC:
                     MsgBox("자재코드오류입니다." & vbCrLf & _
                     "자재코드=" & TARGET_ITEM_CODE & vbCrLf & _
                     "화면내용을 덤프하여 관리자에게 메일보내주세요.")
-                    ' Leaving here keeps items booked earlier in this loop and does not refresh
-                    ' the grid.
-                    Exit Sub
+                    ' Leaving here keeps items booked earlier in this loop; the grid is reloaded
+                    ' so their inputs are cleared.
+                    GoTo RELOAD_GRID
                 End If
                 If STOCK_PART_INOUT(TARGET_ITEM_CODE, CURRENT_STORE_CODE, CURRENT_QTY, Edit_Date, CURRENT_COST) = False Then
                     MsgBox("자재 입출고 오류입니다." & vbCrLf & _
                     "화면내용을 덤프하여 관리자에게 메일보내주세요.")
-                    Exit Sub
+                    GoTo RELOAD_GRID
                 End If
 Skip_Cell:
                 ' With the loop step this jumps from the input cell past the cost cell to the
@@ -250,6 +251,7 @@ Skip_Cell:
             Next
         Next
         ' Reloads the group so the new stock shows and the inputs are cleared.
+RELOAD_GRID:
         Call TB_CODE_NAME_SelectedIndexChanged(Nothing, Nothing)
 ERROR_PROC:
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "BT_SAVE_Click")
@@ -495,7 +497,7 @@ ERROR_PROC:
                     End If
                     TARGET_ITEM_CODE = DataGridView(LAST_CELL + 2, Start_Row).Value.ToString
                     TEMP_STR = DataGridView(LAST_CELL + 3, Start_Row).Value.ToString
-                    If TARGET_ITEM_CODE <> "" And TEMP_STR <> "" Then
+                    If TARGET_ITEM_CODE = "" Or TEMP_STR = "" Then
                         DISP_COUNT(2) = DISP_COUNT(2) + 1
                     End If
 
