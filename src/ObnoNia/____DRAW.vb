@@ -205,8 +205,8 @@ Public Class 추세선_DRAW
                     Y(0) = CType(T(K - 1), Single)
                 End If
                 If X(0) <> "" Then
-                    X(0) += ","
-                    Y(0) += ","
+                    X(0) += ";"
+                    Y(0) += ";"
                 End If
                 X(0) &= CType(T(K), Single)
                 Y(0) &= CType(T(K + 1), Single)
@@ -221,17 +221,17 @@ Public Class 추세선_DRAW
 
         If 카다로그_DWG_ Then
             If X(0) <> "" Then
-                X(0) += ","
-                Y(0) += ","
+                X(0) += ";"
+                Y(0) += ";"
             End If
             X(0) &= PT(PT.GetUpperBound(0)).X
             Y(0) &= PT(PT.GetUpperBound(0)).Y
         End If
 
         If 카다로그_DWG_ Then
-            ' Coordinates were joined with commas above and are split back into points here.
-            Dim hXS() As String = X(0).Split(","c)
-            Dim hYS() As String = Y(0).Split(","c)
+            ' Coordinates were joined with semicolons above and are split back into points here.
+            Dim hXS() As String = X(0).Split(";"c)
+            Dim hYS() As String = Y(0).Split(";"c)
             ReDim HP_(hXS.GetUpperBound(0))
 
             For K = 0 To HP_.GetUpperBound(0)

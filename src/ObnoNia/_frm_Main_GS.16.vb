@@ -413,7 +413,7 @@ Partial Public Class _frm_Main_GS
                                 If rpmList <> "" Then
                                     rpmList &= ","
                                     poleList &= ","
-                                    kwList &= ","
+                                    kwList &= ";"
                                 End If
                                 rpmList &= FAN_DIRECTION_MOTOR_REC(i).RPM.ToString()
                                 poleList &= FAN_DIRECTION_MOTOR_REC(i).POLE.ToString()
@@ -431,7 +431,7 @@ Partial Public Class _frm_Main_GS
 
                         tempMotorRPM = rpmList.Split(","c)
                         temp_MotorMp = poleList.Split(","c)
-                        tempMotorKW = kwList.Split(","c)
+                        tempMotorKW = kwList.Split(";"c)
 
                         '#. 회전수 순서로 정렬
                         For i = 0 To tempMotorRPM.GetUpperBound(0) - 1
