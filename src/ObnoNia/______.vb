@@ -45,6 +45,7 @@ Public Class frm_DB_정보목록관리
         Do While DataReader.Read()
             cboFan.Items.Add(DataReader.GetValue(0))
         Loop
+        DataReader.Close()
 
         ' Starts the chain that fills cboFanDetail and the grid when a fan type came back.
         If cboFan.Items.Count > 0 Then cboFan.SelectedIndex = 0
@@ -74,6 +75,7 @@ Public Class frm_DB_정보목록관리
             FanDNo(i) = DataReader.GetValue(1)
             i = i + 1
         Loop
+        DataReader.Close()
 
         Select Case cboFan.Text
             ' Setting an index here fires cboFanDetail_SelectedIndexChanged and so reloads the
@@ -137,10 +139,10 @@ Public Class frm_DB_정보목록관리
             ' Reads by column position, not by name, so reordering the SELECT list changes what
             ' lands in these arrays. CDbl and CInt throw on a null cell.
             For i = 0 To DataGridView.RowCount - 1
-                DIA(i) = CDbl(DataGridView.Item(9, i).Value)
-                X(i) = CDbl(DataGridView.Item(10, i).Value)
-                Y(i) = CDbl(DataGridView.Item(11, i).Value)
-                RPM(i) = CInt(DataGridView.Item(6, i).Value)
+                DIA(i) = CDbl(DataGridView.Item(11, i).Value)
+                X(i) = CDbl(DataGridView.Item(12, i).Value)
+                Y(i) = CDbl(DataGridView.Item(13, i).Value)
+                RPM(i) = CInt(DataGridView.Item(8, i).Value)
                 FANNO(i) = CInt(DataGridView.Item(1, i).Value)
             Next
         End If
