@@ -14,7 +14,7 @@ Public Class frm_CO_표준도면다운로드
 
     Private Sub CMD_DOWN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMD_DOWN.Click
         On Error GoTo ExceptionFail
-        If ListBoxFan.SelectedItems Is Nothing Then Exit Sub
+        If ListBoxFan.SelectedItems.Count = 0 Then Exit Sub
 
         Dim strMsg As String = "선택하신 내용을 다운로드 하시겠습니까?"
         Dim iRst As MsgBoxResult = MsgBox(strMsg, MsgBoxStyle.YesNo)
@@ -57,6 +57,7 @@ ExceptionFail:
         Dim aNewFileName() As String
 
         Dim 파일명 As String = ""
+        Dim streamWriter As FileStream = Nothing
         Dim currentDepthPath As String
 
         Dim ppppp As Integer
@@ -100,27 +101,27 @@ ExceptionFail:
             Application.DoEvents()
 
             aNewFileName = ze.Name.Split("\")
-            newFileName = (파일명 & "\STD_DWG\" & ze.Name)
-            If Not IsInsideFolder(파일명 & "\STD_DWG", newFileName) Then
+            newFileName = (FLD.FullName & "\STD_DWG\" & ze.Name)
+            If Not IsInsideFolder(FLD.FullName & "\STD_DWG", newFileName) Then
                 Continue Do
             End If
 
-            CopyFile = 파일명 & "\STD_DWG\" & aNewFileName(0) & "\" & aNewFileName(1)
+            CopyFile = FLD.FullName & "\STD_DWG\" & aNewFileName(0) & "\" & aNewFileName(1)
 
             If CopyFile <> currentDepthPath Then
-                currentDepthPath = 파일명 & "\STD_DWG"
+                currentDepthPath = FLD.FullName & "\STD_DWG"
 
                 FileIO.FileSystem.CreateDirectory(currentDepthPath)
-                currentDepthPath = 파일명 & "\STD_DWG\" & aNewFileName(0)
+                currentDepthPath = FLD.FullName & "\STD_DWG\" & aNewFileName(0)
 
                 FileIO.FileSystem.CreateDirectory(currentDepthPath)
-                currentDepthPath = 파일명 & "\STD_DWG\" & "\" & aNewFileName(0) & "\" & aNewFileName(1)
+                currentDepthPath = FLD.FullName & "\STD_DWG\" & "\" & aNewFileName(0) & "\" & aNewFileName(1)
 
                 FileIO.FileSystem.CreateDirectory(currentDepthPath)
 
             End If
 
-            Dim streamWriter As FileStream = New FileStream(newFileName, FileMode.Create, FileAccess.Write, FileShare.Write)
+            streamWriter = New FileStream(newFileName, FileMode.Create, FileAccess.Write, FileShare.Write)
             Dim data As Byte() = New Byte(10240) {}
             Dim size As Integer = 0
             Do
@@ -146,6 +147,9 @@ ExceptionFail:
         If Err.Number <> 0 Then
             Dim bRet As Boolean = False
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+            If streamWriter IsNot Nothing Then streamWriter.Close()
+            If zipStream IsNot Nothing Then zipStream.Close()
+            If origStream IsNot Nothing Then origStream.Close()
             Return bRet
         End If
         Return True
@@ -157,6 +161,7 @@ ExceptionFail:
 
         Dim 파일명 As String = ""
         Dim FLD_DEST As String = _GS_DATA_Define.App_Path
+        Dim streamWriter As FileStream = Nothing
         Dim currentDepthPath As String
 
         Dim ppppp As Integer
@@ -220,7 +225,7 @@ ExceptionFail:
 
             End If
 
-            Dim streamWriter As FileStream = New FileStream(newFileName, FileMode.Create, FileAccess.Write, FileShare.Write)
+            streamWriter = New FileStream(newFileName, FileMode.Create, FileAccess.Write, FileShare.Write)
             Dim data As Byte() = New Byte(10240) {}
             Dim size As Integer = 0
             Do
@@ -246,6 +251,9 @@ ExceptionFail:
         If Err.Number <> 0 Then
             Dim bRet As Boolean = False
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+            If streamWriter IsNot Nothing Then streamWriter.Close()
+            If zipStream IsNot Nothing Then zipStream.Close()
+            If origStream IsNot Nothing Then origStream.Close()
             Return bRet
         End If
         Return True
