@@ -81,6 +81,7 @@ Partial Public Class _frm_Main_GS
             '----------------------------------------------
             '전동기
             '----------------------------------------------
+            MOTOR_KW = ""
             For K = 0 To 23
                 If Motor_KW_HP(K, 0) = rsDB08_BOM("MotorHP") Then
                     MOTOR_KW = Motor_KW_HP(K, 1)
@@ -161,6 +162,7 @@ Partial Public Class _frm_Main_GS
 errHandle:
         Me.Cursor = Cursors.Arrow
         If Not Err.Number = 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & "[에러내용]:[" & Err.Description & "]")
+        If Not rsDB08_BOM Is Nothing AndAlso Not rsDB08_BOM.IsClosed Then rsDB08_BOM.Close()
 
     End Sub
 
