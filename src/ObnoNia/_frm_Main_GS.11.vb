@@ -20,6 +20,7 @@ Partial Public Class _frm_Main_GS
       ' err_.
       Dim NM As String = sender.NAME
       Dim NM2 As String = sender.text
+      Dim 자동도면중지 As Boolean = False
       If NM2 = "사용자관리" Or NM = "사용자관리ToolStripMenuItem" Then
          Dim ChildWin As New frm_User_Manager
          ChildWin.Show()
@@ -85,8 +86,9 @@ Partial Public Class _frm_Main_GS
       ElseIf NM2 = "도면자동생성실행(개발)" Or NM = "도면자동생성실행개발ToolStripMenuItem" Then
          ' The timer is stopped so its tick cannot start an overlapping generation run while this
          ' one executes. If either run raises an error, control jumps to err_ and the timer is
-         ' left disabled.
+         ' enabled again there.
          TimerAutoDWG.Enabled = 0
+         자동도면중지 = True
          ' The general run goes first, then the order-based run, both on the UI thread, so the
          ' window is unresponsive until both finish.
          RUNAutoDWG()
@@ -94,6 +96,7 @@ Partial Public Class _frm_Main_GS
          TimerAutoDWG.Enabled = 1
       ElseIf NM2 = "도면자동생성실행(개발)주문서" Or NM = "도면자동생성실행개발주문서ToolStripMenuItem" Then
          TimerAutoDWG.Enabled = 0
+         자동도면중지 = True
          RUNAutoDWG_주문서()
          TimerAutoDWG.Enabled = 1
       ElseIf NM2 = "특성커브만들기1" Or NM = "커브생성유틸ToolStripMenuItem" Then
@@ -391,6 +394,7 @@ Partial Public Class _frm_Main_GS
       ' This label is also reached by normal fall-through after the If chain. The Err.Number check
       ' below is what keeps a successful click from showing a message.
       err_:
+      If 자동도면중지 Then TimerAutoDWG.Enabled = 1
       ' Err.Number is 0 when no error was raised, so the box appears only after a real failure. It
       ' shows the error number and description.
       If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
