@@ -88,6 +88,7 @@ Partial Public Class _frm_Main_GS
         Next
 
 ErrorProc:
+        If Not myDataReader Is Nothing AndAlso Not myDataReader.IsClosed Then myDataReader.Close()
         If Err.Number <> 0 Then
         End If
     End Sub

@@ -355,6 +355,7 @@ Partial Public Class _frm_Main_GS
         Next
 
 마무리:
+        If Not DataReader Is Nothing AndAlso Not DataReader.IsClosed Then DataReader.Close()
         ' This also runs after an error. Only orders with at least one successful drawing get
         ' master 자동생성 = 2 and 시트생성 = 0.
         If strApproval <> "" Then

@@ -387,6 +387,7 @@ Partial Public Class _frm_Main_GS
 
         Exit Sub
 ERR_RTN:
+        If Not dr Is Nothing AndAlso Not dr.IsClosed Then dr.Close()
         ' Errors are swallowed. The header keeps its raised counter, so it is retried at most once
         ' more.
         If Err.Number <> 0 Then
