@@ -260,7 +260,7 @@ Partial Public Class _frm_Main_GS
 
         ' With cbUnitPrint = 1, Vane and IGGane are multiplied by a factor chosen from the
         ' pressure-unit text. The match is exact and case-sensitive on "pa" and "Kpa"; any other
-        ' unit prints the raw values. Example: Vane 2.0 with "pa" prints 203.94 when mmAq_STR
+        ' unit prints the raw values. Example: Vane 2.0 with "pa" prints 19.61 when mmAq_STR
         ' shows two decimals.
         If RESULTINFO.cbUnitPrint = 1 Then
             PressureDish = RESULTINFO.Vane
@@ -269,12 +269,12 @@ Partial Public Class _frm_Main_GS
 
             Select Case BASICINFO.cbommAq
                 Case "pa"
-                    PressureDish = RESULTINFO.Vane * 101.9716
-                    PressureSuct = RESULTINFO.IGGane * 101.9716
+                    PressureDish = RESULTINFO.Vane * 9.80665
+                    PressureSuct = RESULTINFO.IGGane * 9.80665
 
                 Case "Kpa"
-                    PressureDish = RESULTINFO.Vane * 0.1019716
-                    PressureSuct = RESULTINFO.IGGane * 0.1019716
+                    PressureDish = RESULTINFO.Vane * 0.00980665
+                    PressureSuct = RESULTINFO.IGGane * 0.00980665
             End Select
 
             If cbVane.Checked Then
@@ -899,7 +899,7 @@ END_AA4:
                 Dim NNN As Integer
 
 
-                arySTRING = {"ONE", "TWO", "THREE", "FOUR", "FIVE", "SIX", "SEVEN", "EIGHT", "NINE", "TEN", "ELEVEN", "THIRTEEN"}
+                arySTRING = {"ONE", "TWO", "THREE", "FOUR", "FIVE", "SIX", "SEVEN", "EIGHT", "NINE", "TEN", "ELEVEN", "TWELVE", "THIRTEEN"}
 
                 NNN = 0
 
@@ -912,7 +912,7 @@ END_AA4:
 
                     If BASICINFO.FanTypeDetail = "SQUARE" Then
                         ptext = ptext & "-" & "ㅁ" & Val(RESULTINFO.출구치수) & "(" & SearchData(SelectedModelIndex).날개각도 & ")"
-                    ElseIf BASICINFO.FanTypeDetail = "SQUARE" Then
+                    Else
                         ptext = ptext & "-" & "D" & Val(RESULTINFO.출구치수) & "(" & SearchData(SelectedModelIndex).날개각도 & ")"
                     End If
                     ' Stage count comes from the plenum quantity. Blank text gives Val = 0, so -1
@@ -929,7 +929,7 @@ END_AA4:
 
                 End If
 
-                ' NNN is clamped only from below. A value above 11 is out of range for arySTRING.
+                ' NNN is clamped only from below. A value above 12 is out of range for arySTRING.
                 If NNN < 0 Then NNN = 0
 
                 ptext = "Fan Model       : " & ptext
@@ -1448,7 +1448,7 @@ END_AA4:
                     My_DrawString(ptext, pfont, linecount1 + 3.5, compoint - 1, graphic)
 
                 ElseIf FanStageNo = "TWO" Then
-                    ptext = StrConvert(Format(SOUNDINFO.SOUND1(j), "0"), 5)
+                    If j <= 8 Then ptext = StrConvert(Format(SOUNDINFO.SOUND1(j), "0"), 5)
 
                     My_DrawString(ptext, pfont, linecount1 + 3.5, compoint - 1, graphic)
                 End If
@@ -1593,9 +1593,8 @@ END_AA4:
                     ' = 49.7 Hz.
                     ptext = ptext + (vbCrLf & "2.Inverter set Frequency : " & MY_ROUND(SearchData(SelectedModelIndex).회전수 / dblHZ * Val(cboMotorCycle.Text), 1) & " Hz")
                     ' Capacity is scaled by dblHZ / fan rpm. Example: 1750 / 1450 × 30000 ≈
-                    ' 36206.9. Pressure scales 정압입력(0) by 한계회전수 / 회전수 and then adds 정압입력(1)
-                    ' unscaled.
-                    ptext = ptext + (vbCrLf & "3." & Val(cboMotorCycle.Text) & "Hz Fan Spec' : " & MY_ROUND(dblHZ / SearchData(SelectedModelIndex).회전수 * BASICINFO.tbCapacityH, 1) & " " & BASICINFO.cboCMH & ", " & MY_ROUND(SearchData(SelectedModelIndex).한계회전수 / SearchData(SelectedModelIndex).회전수 * RESULTINFO.정압입력(0) + RESULTINFO.정압입력(1), 1) & " " & BASICINFO.cbommAq)
+                    ' 36206.9. Pressure scales 정압입력(0) + 정압입력(1) by the square of dblHZ / 회전수.
+                    ptext = ptext + (vbCrLf & "3." & Val(cboMotorCycle.Text) & "Hz Fan Spec' : " & MY_ROUND(dblHZ / SearchData(SelectedModelIndex).회전수 * BASICINFO.tbCapacityH, 1) & " " & BASICINFO.cboCMH & ", " & MY_ROUND((dblHZ / SearchData(SelectedModelIndex).회전수) ^ 2 * (RESULTINFO.정압입력(0) + RESULTINFO.정압입력(1)), 1) & " " & BASICINFO.cbommAq)
                 Else
                     If CurFanInfo.FanDetailName = "CIRCULAR" Then
                         READ_CURVE_OTHER_ANGLE(True)
