@@ -52,6 +52,7 @@ Namespace ObnoNia
             Dim 전압 As Double
             Dim NoiseCalc As Double
             Dim PreNoise As Double
+            Dim PreNoiseRPM As Double
             Dim AMCA_SoundLevel() As Double
             Dim 축동력1 As Double, Max축동력 As Double
             Dim TMP_Q As Double
@@ -158,13 +159,14 @@ Retry_AF_DIR:
             CMD.Parameters.AddWithValue("?", CurFanInfo.FanNo)
 
             RecSet = CMD.ExecuteReader
+            Try
 
-            ' CDbl throws on empty or non-numeric text. Because And does not short-circuit,
-            ' tbTemp.Text is converted below even when rbTempAt is unchecked.
+            ' CDbl throws on empty or non-numeric text. tbTemp.Text is converted below only
+            ' when rbTempAt is checked.
             RESULTINFO.풍량입력 = CDbl(tbCapacityM.Text)
             RESULTINFO.공기압력 = Val(tb공기압력.Text)
             RESULTINFO.cbo공기 = cbo공기.Text
-            If rbTempAt.Checked = True And CDbl(tbTemp.Text) <> 20 Then
+            If rbTempAt.Checked = True AndAlso CDbl(tbTemp.Text) <> 20 Then
                 RESULTINFO.SpGravty = 1.2047 * TEMP_CONVERT(Val(tbTemp.Text))
                 RESULTINFO.정압변환 = True
             Else
@@ -351,6 +353,7 @@ Retry_AF_DIR:
                 ' Models at or above their own 출구유속 limit are skipped unless CB유속 is ticked.
                 ' Skipped models still pass through Model_Check.
                 If (MaxStatic >= RPM_AIR_FOIL_AMCA Or RPM_AIR_FOIL_AMCA >= 출구유속) And Not CB유속.Checked Then
+                    SearchData_Ok = False
                     GoTo Model_Check
                 End If
 
@@ -381,7 +384,7 @@ Retry_AF_DIR:
                 ' losses, times 1.2047 over 공기압력. Example: 50 + 30 + 5 + 0 with 공기압력 1.2047 gives
                 ' 85. A zero or empty 공기압력 makes the target infinite.
                 TempData.정압지정 = (VV1 + vv2 + vv3) * (1.2047 / RESULTINFO.공기압력)
-                If rbTempAt.Checked = True And CDbl(tbTemp.Text) <> 20 Then
+                If rbTempAt.Checked = True AndAlso CDbl(tbTemp.Text) <> 20 Then
                     TempData.정압지정 = TempData.정압지정 / TEMP_CONVERT(Val(tbTemp.Text))
                 End If
 
@@ -481,11 +484,11 @@ Retry_AF_DIR:
                                 ' Math.Log(10) is log10.
                                 If RecCount <> 0 Then
                                     If 날개경 = 날개경1 Then
-                                        NoiseCalc = PreNoise + 50 * Math.Log(NEW_MIN_RPM / preRPM) / Math.Log(10)
-                                    ElseIf NEW_MIN_RPM = preRPM Then
+                                        NoiseCalc = PreNoise + 50 * Math.Log(NEW_MIN_RPM / PreNoiseRPM) / Math.Log(10)
+                                    ElseIf NEW_MIN_RPM = PreNoiseRPM Then
                                         NoiseCalc = PreNoise + 70 * Math.Log(날개경 / 날개경1) / Math.Log(10)
                                     Else
-                                        NoiseCalc = PreNoise + 70 * Math.Log(날개경 / 날개경1) / Math.Log(10) + 50 * Math.Log(NEW_MIN_RPM / preRPM) / Math.Log(10)
+                                        NoiseCalc = PreNoise + 70 * Math.Log(날개경 / 날개경1) / Math.Log(10) + 50 * Math.Log(NEW_MIN_RPM / PreNoiseRPM) / Math.Log(10)
                                     End If
                                 Else
                                     NoiseCalc = Noise + 10 * (Math.Log(TempData.풍량 * 전압 ^ 2) / Math.Log(10))
@@ -737,6 +740,7 @@ Retry_AF_DIR:
                                 ' next model. preRPM becomes this rpm.
                                 RecCount = RecCount + 1
                                 preRPM = NEW_MIN_RPM
+                                PreNoiseRPM = NEW_MIN_RPM
                                 Exit Do
                             End If
 
@@ -784,8 +788,6 @@ Retry_AF_DIR:
                             End If
                         End If
 
-                        PreNoise = NoiseCalc
-                        날개경1 = 날개경
                         ' The branches above only add back. The move to the next rpm to test
                         ' happens here, by the current step size.
                         NEW_MIN_RPM -= JUMP_RPM
@@ -805,7 +807,10 @@ Model_Check:
                 End If
 다음Model:
             Loop
+            Finally
             RecSet.Close()
+            CMD.Dispose()
+            End Try
 
             ' This is the end of the first pass for belt-driven DUCT types. The models found are
             ' written into the first empty DELETE_MODEL slots, and the query runs again with
@@ -943,7 +948,7 @@ Model_Check:
                     K = 0
                     ModelList(0) = CStr(SearchData(0).Model)
                     ModelCnt(0) = 1
-                    For I = 0 To RecCount - 1
+                    For I = 1 To RecCount - 1
                         If ModelList(K) = CStr(SearchData(I).Model) Then
                             ModelCnt(K) = ModelCnt(K) + 1
                             If ModelKind = 0 Then ModelKind = 1
@@ -951,7 +956,7 @@ Model_Check:
                             K = K + 1
                             ModelList(K) = CStr(SearchData(I).Model)
                             ModelChk(K) = CStr(-1)
-                            ModelKind = K
+                            ModelKind = K + 1
                             ModelCnt(K) = 1
                         End If
                     Next I

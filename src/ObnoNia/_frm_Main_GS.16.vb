@@ -811,8 +811,6 @@ Partial Public Class _frm_Main_GS
                                 End If
                             End If
 
-                            prevNoise = 소음
-                            prevDia = 날개경
                             LimitRPM = LimitRPM - rpmStep
 
                             ' In motor-speed-only mode each model gets at most two spline lookups.
