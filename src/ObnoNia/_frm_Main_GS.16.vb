@@ -89,6 +89,7 @@ Partial Public Class _frm_Main_GS
         Dim 소음 As Double
         Dim prevNoise As Double
         Dim prevDia As Double
+        Dim prevRpm As Double
         Dim amcaSound() As Double
         Dim max출구유속 As Double
         Dim 출구유속 As Double
@@ -184,7 +185,7 @@ Partial Public Class _frm_Main_GS
             RESULTINFO.cbo공기 = cbo공기.Text
             ' SpGravty ends as 1.2047 × TEMP_CONVERT, and the target pressure is later divided by
             ' the same factor.
-            If rbTempAt.Checked = True And tbTemp.Text <> 20 Then
+            If rbTempAt.Checked = True And Val(tbTemp.Text) <> 20 Then
                 RESULTINFO.SpGravty = 1.2047 / ((273 + Val(tbTemp.Text)) / 293)
                 RESULTINFO.SpGravty = 1.2047 * TEMP_CONVERT(CInt(Val(tbTemp.Text)))
                 RESULTINFO.정압변환 = True
@@ -358,7 +359,7 @@ Partial Public Class _frm_Main_GS
                     ' Example: 40 + 10 with 공기압력 1.2047 stays 50. A blank or zero 공기압력 makes the
                     ' divisor 0.
                     TempData.정압지정 = (totalInputPress + vanePress + igPress) * (1.2047 / RESULTINFO.공기압력)
-                    If rbTempAt.Checked = True And tbTemp.Text <> 20 Then
+                    If rbTempAt.Checked = True And Val(tbTemp.Text) <> 20 Then
                         TempData.정압지정 = TempData.정압지정 / TEMP_CONVERT(CInt(Val(tbTemp.Text)))
                     End If
 
@@ -585,17 +586,17 @@ Partial Public Class _frm_Main_GS
                                     If RecCount <> 0 Then
                                         ' Later records are estimated from the previous one:
                                         ' +70·log10 of the diameter ratio and +50·log10 of the
-                                        ' speed ratio. currentMaxAirVolume holds a speed set
-                                        ' earlier in this method. Example: same diameter at 1750
+                                        ' speed ratio. prevRpm holds the previous stored record's
+                                        ' speed. Example: same diameter at 1750
                                         ' against 1450 adds about 4.1. The first record uses noise
                                         ' + 10·log10(flow × total pressure²); flow 100 and
                                         ' pressure 60 add about 55.6.
                                         If 날개경 = prevDia Then
-                                            소음 = prevNoise + 50 * Math.Log(LimitRPM / currentMaxAirVolume) / Math.Log(10)
-                                        ElseIf LimitRPM = currentMaxAirVolume Then
+                                            소음 = prevNoise + 50 * Math.Log(LimitRPM / prevRpm) / Math.Log(10)
+                                        ElseIf LimitRPM = prevRpm Then
                                             소음 = prevNoise + 70 * Math.Log(날개경 / prevDia) / Math.Log(10)
                                         Else
-                                            소음 = prevNoise + 70 * Math.Log(날개경 / prevDia) / Math.Log(10) + 50 * Math.Log(LimitRPM / currentMaxAirVolume) / Math.Log(10)
+                                            소음 = prevNoise + 70 * Math.Log(날개경 / prevDia) / Math.Log(10) + 50 * Math.Log(LimitRPM / prevRpm) / Math.Log(10)
                                         End If
                                     Else
                                         소음 = noise + 10 * (Math.Log(TempData.풍량 * totalPress ^ 2) / Math.Log(10))
@@ -759,6 +760,7 @@ Partial Public Class _frm_Main_GS
                                     ' estimate then starts from this record's speed.
                                     RecCount = RecCount + 1
                                     currentMaxAirVolume = LimitRPM
+                                    prevRpm = LimitRPM
                                     currentLIMIT_VALUE = fanModel
                                     Exit Do
                                 End If
@@ -994,7 +996,7 @@ LSTNPASS:
                 ' Groups consecutive records by model and counts records per model, relying on
                 ' equal models being stored together.
                 modelList(0) = SearchData(0).Model
-                CountA(0) = 1
+                CountA(0) = 0
 
                 For j = 0 To RecCount - 1
                     If modelList(count_model) = CStr(SearchData(j).Model) Then
@@ -1012,7 +1014,7 @@ LSTNPASS:
                 Next
 
 
-                For i = 0 To countC - 1
+                For i = 0 To count_model
                     If CountA(i) <> 1 Then
                         For j = 0 To RecCount - 1
 
