@@ -33,7 +33,11 @@ Partial Public Class _frm_Main_GS
             tbAreaSuct.Text = IIf(RESULTINFO.흡입구단면적 = 0, "-", Format(RESULTINFO.흡입구단면적, "##0.0#"))
 
             ' Capacity is divided by the area in m², then by 60 to get a per-second speed.
-            RESULTINFO.흡입구속도 = BASICINFO.Capacity / RESULTINFO.흡입구단면적 / 60
+            If RESULTINFO.흡입구단면적 = 0 Then
+                RESULTINFO.흡입구속도 = 0
+            Else
+                RESULTINFO.흡입구속도 = BASICINFO.Capacity / RESULTINFO.흡입구단면적 / 60
+            End If
 
             ' A name containing "양흡입x2" also contains "양흡입", so both halvings apply and the speed
             ' ends up at a quarter.
@@ -74,7 +78,7 @@ Partial Public Class _frm_Main_GS
             ' This compares against the area still shown from the previous entry, so it must run
             ' before tbAreaDish is rewritten below. A box that is empty or "-" gives Val 0 and
             ' skips the recalculation.
-            If Val(tbAreaDish.Text) > 0 And Val(tbAreaDish.Text) <> MY_ROUND(RESULTINFO.출구단면적, 2) Then
+            If Val(tbAreaDish.Text) > 0 And Val(tbAreaDish.Text) <> MY_ROUND(RESULTINFO.출구단면적, 2) And RESULTINFO.출구단면적 <> 0 Then
                 Dim dynamicPress_Far, airSpeed_Far As Double
 
                 dynamicPress_Far = CalcDynamicPress(TempData.풍량지정, RESULTINFO.출구단면적)
@@ -96,7 +100,11 @@ Partial Public Class _frm_Main_GS
 
             tbAreaDish.Text = IIf(RESULTINFO.출구단면적 = 0, "-", Format(RESULTINFO.출구단면적, "##0.0#"))
 
-            RESULTINFO.출구속도 = BASICINFO.Capacity / RESULTINFO.출구단면적 / 60
+            If RESULTINFO.출구단면적 = 0 Then
+                RESULTINFO.출구속도 = 0
+            Else
+                RESULTINFO.출구속도 = BASICINFO.Capacity / RESULTINFO.출구단면적 / 60
+            End If
 
             RESULTINFO.출구유속 = RESULTINFO.출구속도
             tbSpeedArea.Text = IIf(RESULTINFO.출구속도 = 0 Or Not IsNumeric(RESULTINFO.출구속도), "-", Format(RESULTINFO.출구속도, "##0.0#"))
@@ -221,9 +229,11 @@ Partial Public Class _frm_Main_GS
                             DorriVio_FTP.Download("/dorrivio/FANIMAGE/" & _FAN_INFO_REC(n).DISP_SEQ & ".ZIP", g_FileName, True)
                         End If
                         If FileIO.FileSystem.GetFileInfo(g_FileName).Exists Then
-                            Dim fs As New FileStream(g_FileName, FileMode.Open)
-                            Label_WALL.BackgroundImage = New Bitmap(fs)
-                            fs.Close()
+                            Using fs As New FileStream(g_FileName, FileMode.Open)
+                                Using tmpBmp As New Bitmap(fs)
+                                    Label_WALL.BackgroundImage = New Bitmap(tmpBmp)
+                                End Using
+                            End Using
                         Else
                             Label_WALL.BackgroundImage = Nothing
                         End If
