@@ -158,7 +158,7 @@ NextCode:
                 Call DATA_READ_DB(DBReader, "Motor효율", RESULTINFO.Motor효율)
                 Call DATA_READ_DB(DBReader, "Motor역률", RESULTINFO.Motor역률)
                 Call DATA_READ_DB(DBReader, "Motor풀리최소직경", RESULTINFO.Motor풀리최소직경)
-                Call DATA_READ_DB(DBReader, "MotorKW", RESULTINFO.MotorKW)
+                If RESULTINFO.MotorKW = 0 Then Call DATA_READ_DB(DBReader, "MotorKW", RESULTINFO.MotorKW)
                 Call DATA_READ_DB(DBReader, "Confirm", RESULTINFO.Confirm)
                 Call DATA_READ_DB(DBReader, "Non_NameValue", RESULTINFO.Non_NameValue)
 
@@ -245,7 +245,7 @@ nextName:
 
             If DBReader.Read Then
                 ' Only the first matching row is used.
-                rtStr = DBReader("MODEL_NAME")
+                rtStr = DBReader("MODEL_NAME").ToString()
             End If
 
         End With
