@@ -51,20 +51,20 @@ Partial Public Class _frm_Main_GS
 
             Me.tbCustomer.Text = S1
             S2 = mysheet.Cells(2, 2).Value
-            If S2.Contains("㈜") Then S2 = S2.Replace("㈜", "(주)")
+            If S2 IsNot Nothing AndAlso S2.Contains("㈜") Then S2 = S2.Replace("㈜", "(주)")
             Me.tbPrjName.Text = S2
 
             S3 = mysheet.Cells(3, 2).Value
-            If S3.Contains("㈜") Then S3 = S3.Replace("㈜", "(주)")
+            If S3 IsNot Nothing AndAlso S3.Contains("㈜") Then S3 = S3.Replace("㈜", "(주)")
             Me.tbLocal.Text = S3
 
             S4 = mysheet.Cells(4, 2).Value
-            If S4.Contains("㈜") Then S4 = S4.Replace("㈜", "(주)")
+            If S4 IsNot Nothing AndAlso S4.Contains("㈜") Then S4 = S4.Replace("㈜", "(주)")
             Me.tbPrepared.Text = S4
 
 
             S5 = mysheet.Cells(5, 2).Value
-            If S5.Contains("㈜") Then S5 = S5.Replace("㈜", "(주)")
+            If S5 IsNot Nothing AndAlso S5.Contains("㈜") Then S5 = S5.Replace("㈜", "(주)")
             Me.tbChecked.Text = S5
 
 
@@ -98,13 +98,13 @@ Partial Public Class _frm_Main_GS
 
                 S2 = mysheet.Cells(iRow, 3).Value
 
-                ' Column C must hold at least one character, because the first letter is taken
-                ' with Substring.
-                If UCase(S2).Substring(0, 1) = "S" Then
+                ' The fan type is taken from the first letter of column C; a blank cell matches
+                ' nothing.
+                If Mid(UCase(S2), 1, 1) = "S" Then
                     Me.cbFAN_TYPE1.Checked = True
-                ElseIf UCase(S2).Substring(0, 1) = "R" Then
+                ElseIf Mid(UCase(S2), 1, 1) = "R" Then
                     Me.cbFAN_TYPE2.Checked = True
-                ElseIf UCase(S2).Substring(0, 1) = "E" Then
+                ElseIf Mid(UCase(S2), 1, 1) = "E" Then
                     Me.cbFAN_TYPE3.Checked = True
                 End If
                 Application.DoEvents()
@@ -325,14 +325,14 @@ Partial Public Class _frm_Main_GS
 
 
                 S21 = mysheet.Cells(iRow, 21).Value
-                ' Column U must not be blank, because its first letter is taken with Substring.
-                If UCase(S21).Substring(0, 1) = "N" Then
+                ' The isolator is taken from the first letter of column U; a blank cell matches nothing.
+                If Mid(UCase(S21), 1, 1) = "N" Then
                     Me.cboPartISO1.Text = "None"
-                ElseIf UCase(S21).Substring(0, 1) = "R" Then
+                ElseIf Mid(UCase(S21), 1, 1) = "R" Then
                     Me.cboPartISO1.Text = "Rubber"
-                ElseIf UCase(S21).Substring(0, 1) = "S" Then
+                ElseIf Mid(UCase(S21), 1, 1) = "S" Then
                     Me.cboPartISO1.Text = "Spring"
-                ElseIf UCase(S21).Substring(0, 1) = "H" Then
+                ElseIf Mid(UCase(S21), 1, 1) = "H" Then
                     Me.cboPartISO1.Text = "Hanger"
                 End If
 
