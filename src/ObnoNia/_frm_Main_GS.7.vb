@@ -92,6 +92,7 @@ Partial Public Class _frm_Main_GS
             ' Pass 0 tries the current material. Pass 1 runs only when 재질 is not "S", and retries
             ' the same orientations with the standard casing material.
             For INDEX = 0 To IIf(자동생성도면.재질 = "S", 0, 1)
+                If TRY_DWG_CRIT Then Exit For
                 If INDEX = 1 Then
                     ' The design-change note is recorded only for non-standard, non-SS400, non-STS
                     ' materials. The casing is switched to the standard material in every case.
