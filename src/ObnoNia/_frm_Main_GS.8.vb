@@ -126,6 +126,7 @@ Partial Public Class _frm_Main_GS
         Loop
 
         DataReader.Close()
+        ReDim Preserve _J_DATA_DEFINE._주문서_자동생성_REC(ii - 1)
 
 
         _ACAD_EXE_RUN(AutoCADObject_AUTO_DWG)
@@ -326,7 +327,7 @@ Partial Public Class _frm_Main_GS
 
                         ' Each order number is added once, quoted and with single quotes doubled,
                         ' to build the IN list used at 317.
-                        If strApproval.Contains(_J_DATA_DEFINE._주문서_자동생성_REC(i).주문서번호) = False Then
+                        If ("," & strApproval & ",").Contains(",'" & _J_DATA_DEFINE._주문서_자동생성_REC(i).주문서번호.Replace("'", "''") & "',") = False Then
                             If strApproval <> "" Then
                                 strApproval = strApproval & ","
                             End If
@@ -366,6 +367,7 @@ Partial Public Class _frm_Main_GS
         End If
 
         If Err.Number <> 0 Then
+            Me.ToolStripStatusLabel2.Text = Err.Description
         End If
     End Sub
 End Class
