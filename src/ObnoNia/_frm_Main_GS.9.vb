@@ -86,7 +86,7 @@ Partial Public Class _frm_Main_GS
             Strsql = Strsql & " where (자동생성 = 1 or 자동생성 = 2)"
         Else
             ' This WHERE clause must match the one in the SELECT below. The array is sized from
-            ' this count, so a larger result there would index past its end.
+            ' this count and grows in the loop if the select returns more rows.
             If Db Then
                 Strsql = Strsql & " where ([견적서번호] = ? AND [Revision] = ?) and 도면번호 <> '' "
             Else
@@ -175,6 +175,9 @@ Partial Public Class _frm_Main_GS
 
         Do While dr.Read
             No = No + 1
+            If No > _견적서_자동검색_REC_AUTO.GetUpperBound(0) Then
+                ReDim Preserve _견적서_자동검색_REC_AUTO(No)
+            End If
             _견적서_자동검색_REC_AUTO(No).PrjNo = IIf(TypeOf dr("PrjNo") Is DBNull, "0", dr("PrjNo"))
             _견적서_자동검색_REC_AUTO(No).견적서번호 = IIf(TypeOf dr("견적서번호") Is DBNull, "", dr("견적서번호"))
             _견적서_자동검색_REC_AUTO(No).Revision = IIf(TypeOf dr("Revision") Is DBNull, "", dr("Revision"))
