@@ -25,21 +25,21 @@ Partial Public Class frm_AS
         TB문제점발생요인.Text = IIf(TypeOf (DataGridView.Item(15, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(15, DataGridView.CurrentRow.Index).Value)
         TB재발방지대책.Text = IIf(TypeOf (DataGridView.Item(16, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(16, DataGridView.CurrentRow.Index).Value)
 
-        TB유상수리.Checked = IIf(TypeOf (DataGridView.Item(17, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(17, DataGridView.CurrentRow.Index).Value)
-        TB무상수리.Checked = IIf(TypeOf (DataGridView.Item(18, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(18, DataGridView.CurrentRow.Index).Value)
-        TB부품교환.Checked = IIf(TypeOf (DataGridView.Item(19, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(19, DataGridView.CurrentRow.Index).Value)
-        TB전체교환.Checked = IIf(TypeOf (DataGridView.Item(20, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(20, DataGridView.CurrentRow.Index).Value)
+        TB유상수리.Checked = IIf(TypeOf (DataGridView.Item(17, DataGridView.CurrentRow.Index).Value) Is DBNull, False, DataGridView.Item(17, DataGridView.CurrentRow.Index).Value)
+        TB무상수리.Checked = IIf(TypeOf (DataGridView.Item(18, DataGridView.CurrentRow.Index).Value) Is DBNull, False, DataGridView.Item(18, DataGridView.CurrentRow.Index).Value)
+        TB부품교환.Checked = IIf(TypeOf (DataGridView.Item(19, DataGridView.CurrentRow.Index).Value) Is DBNull, False, DataGridView.Item(19, DataGridView.CurrentRow.Index).Value)
+        TB전체교환.Checked = IIf(TypeOf (DataGridView.Item(20, DataGridView.CurrentRow.Index).Value) Is DBNull, False, DataGridView.Item(20, DataGridView.CurrentRow.Index).Value)
         TB불량유형.Text = IIf(TypeOf (DataGridView.Item(21, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(21, DataGridView.CurrentRow.Index).Value)
         TB사내담당자.Text = IIf(TypeOf (DataGridView.Item(22, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(22, DataGridView.CurrentRow.Index).Value)
         TB현장담당전화.Text = IIf(TypeOf (DataGridView.Item(23, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(23, DataGridView.CurrentRow.Index).Value)
 
         ' Date columns hold 8-character strings: four-digit year, then two-digit month and day. A
         ' DBNull falls back to today's date in the same form, so the pickers always receive a
-        ' value.
+        ' value. A DBNull 처리일 falls back to "", meaning not complete.
         TB접수일자 = IIf(TypeOf (DataGridView.Item(5, DataGridView.CurrentRow.Index).Value) Is DBNull, Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00"), DataGridView.Item(5, DataGridView.CurrentRow.Index).Value)
         TB출하일자 = IIf(TypeOf (DataGridView.Item(8, DataGridView.CurrentRow.Index).Value) Is DBNull, Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00"), DataGridView.Item(8, DataGridView.CurrentRow.Index).Value)
         TB처리예정일자 = IIf(TypeOf (DataGridView.Item(9, DataGridView.CurrentRow.Index).Value) Is DBNull, Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00"), DataGridView.Item(9, DataGridView.CurrentRow.Index).Value)
-        TB처리일 = IIf(TypeOf (DataGridView.Item(11, DataGridView.CurrentRow.Index).Value) Is DBNull, Format(Today.Year, "0000") & Format(Today.Month, "00") & Format(Today.Day, "00"), DataGridView.Item(11, DataGridView.CurrentRow.Index).Value)
+        TB처리일 = IIf(TypeOf (DataGridView.Item(11, DataGridView.CurrentRow.Index).Value) Is DBNull, "", DataGridView.Item(11, DataGridView.CurrentRow.Index).Value)
 
         Dim TEMP日 As Date
 
@@ -55,8 +55,8 @@ Partial Public Class frm_AS
         TEMP日 = Mid(TB처리예정일자, 1, 4) & "-" & Mid(TB처리예정일자, 5, 2) & "-" & Mid(TB처리예정일자, 7, 2)
         CB처리예정일자_C.Text = TEMP日
 
-        ' A DBNull 처리일 was already replaced by today's date above. So this branch sees "" only
-        ' when the stored value is an empty string, which is what saving with 처리완료 unchecked
+        ' A DBNull 처리일 was already replaced by "" above. So this branch sees "" when the stored
+        ' value is NULL or an empty string, which is what saving with 처리완료 unchecked
         ' writes.
         If TB처리일 = "" Then
             처리완료.Checked = False
