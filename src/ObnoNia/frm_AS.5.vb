@@ -135,7 +135,7 @@ Partial Public Class frm_AS
     ''' form fields into table row NO, so row index 0 can never be written through this path.
     ''' </summary>
     Public Sub UPDATE_GRID(Optional ByVal NO As Integer = 0)
-        ' Any runtime error, such as no current row or NO out of range, ends in a message box
+        ' Any runtime error, such as NO out of range, ends in a message box
         ' instead of being thrown.
         On Error GoTo Err_Renamed
         Dim Sql_STR As String
@@ -143,7 +143,7 @@ Partial Public Class frm_AS
 
         If NO = 0 Then
 
-            NO = DataGridView.CurrentRow.Index
+            If DataGridView.CurrentRow IsNot Nothing Then NO = DataGridView.CurrentRow.Index
 
             Sql_STR = "SELECT   [접수번호], [거래처], [거래처담당자],[제품명],[주문번호],"
             Sql_STR = Sql_STR & " [접수일자], [현장명], [현장담당자],[출하일자],[처리예정일자],"
