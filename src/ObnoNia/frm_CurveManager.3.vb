@@ -318,6 +318,9 @@ Error_Renamed:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                    "[에러내용]:[" & Err.Description & "]")
+            If Not _CURVE_MANAGER_REC Is Nothing AndAlso _CURVE_MANAGER_REC.Length > LV_CURVE.Items.Count Then
+                DEL__CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0))
+            End If
         End If
 
     End Sub
