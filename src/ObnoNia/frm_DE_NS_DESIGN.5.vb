@@ -71,6 +71,7 @@ Partial Public Class frm_DE_NS_DESIGN
             ' their earlier values.
             If _DESIGN_FAN_REC.NS_CURVE_TYPE_LIST = "" Then
                 MsgBox("주속도 = " & _DESIGN_FAN_REC.G28 & vbCrLf & "해당하는 커브가 존재하지 않습니다.")
+                ING_CALCULATION = False
                 Exit Sub
             End If
 
@@ -109,13 +110,19 @@ Partial Public Class frm_DE_NS_DESIGN
         _DESIGN_FAN_REC.G36 = MY_ROUND(_DESIGN_FAN_REC.G34 / _DESIGN_FAN_REC.I36 * _DESIGN_FAN_REC.I37, 2)
 
         ' The first rating not below the shaft power wins, so the table must be in ascending
-        ' order. If no rating fits, iMOTOR_KW stays "" and CDbl below throws.
+        ' order. If no rating fits, iMOTOR_KW stays "" and the calculation stops below.
         For I = 0 To Motor_KW_HP.GetUpperBound(0)
             If Motor_KW_HP(I, 1) >= _DESIGN_FAN_REC.G36 Then
                 iMOTOR_KW = Motor_KW_HP(I, 1)
                 Exit For
             End If
         Next
+
+        If iMOTOR_KW = "" Then
+            MsgBox("축동력 = " & _DESIGN_FAN_REC.G36 & vbCrLf & "해당하는 모터가 존재하지 않습니다.")
+            ING_CALCULATION = False
+            Exit Sub
+        End If
 
         _DESIGN_FAN_REC.KW = CDbl(iMOTOR_KW)
         _DESIGN_FAN_REC.A38 = "               " & _DESIGN_FAN_REC.KW & "kW X " & _DESIGN_FAN_REC.모터_POLE & "P x " & _DESIGN_FAN_REC.모터_HZ & "Hz x " & _DESIGN_FAN_REC.모터_VOLT & "V"
