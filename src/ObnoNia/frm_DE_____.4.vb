@@ -14,6 +14,7 @@ Partial Public Class frm_DE_도면검색
         On Error GoTo ERR_Renamed
 
         Dim Values As New List(Of String)
+        Dim Tran As OleDbTransaction = Nothing
 
         SQL = "INSERT INTO [제작도면] ( [도면번호],[주문서번호],[주문일련번호],[거래처],[모델],[규격],[풍량],[정압],[온도],[HP],[p],[Hz],[Volt],[RPM],[F_BEARING],"
         SQL = SQL & "[M_BEARING], [EQUIP_NO], [PROJECT], [DRIVER], [방진], [댐퍼], [조인트], [소음기], [IVD], [비고1], [비고2], [비고3], "
@@ -74,6 +75,8 @@ Partial Public Class frm_DE_도면검색
         For Each Value As String In Values
             Cmd.Parameters.AddWithValue("?", Value)
         Next
+        Tran = PROJECT_CNN.BeginTransaction()
+        Cmd.Transaction = Tran
         Cmd.ExecuteNonQuery()
 
         '기존파일 삭제
@@ -90,6 +93,7 @@ Partial Public Class frm_DE_도면검색
 
         '기존파일 복사
         FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME)
+        Tran.Commit()
 
         MsgBox("정상등록 되었습니다.")
 
@@ -113,12 +117,15 @@ Partial Public Class frm_DE_도면검색
             부품도면(I) = ""
         Next
 
-' Any error after the INSERT lands here with the row already stored, even if the file copy never
-' ran. The normal path also falls through here, with Err.Number still 0.
+' Any error after the INSERT and before the file copy completes lands here and the row is rolled
+' back. The normal path also falls through here, with Err.Number still 0.
 ERR_Renamed:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine &
                     "[에러내용]:[" & Err.Description & "]")
+            If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then
+                Tran.Rollback()
+            End If
         End If
 
     End Sub

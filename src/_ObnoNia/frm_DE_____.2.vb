@@ -184,6 +184,7 @@ ERR_I:
     Public Sub ADD_DWG()
         On Error GoTo ERR_I
         Dim CMD As New OleDb.OleDbCommand
+        Dim Tran As OleDbTransaction = Nothing
 
         ' OleDb binds "?" placeholders by position and ignores parameter names. The order of
         ' values built below must match this column list exactly. The checkbox columns are written
@@ -305,11 +306,12 @@ ERR_I:
 
         CMD.CommandText = SQL
         CMD.Connection = PROJECT_CNN()
+        Tran = PROJECT_CNN.BeginTransaction()
+        CMD.Transaction = Tran
         CMD.ExecuteNonQuery()
 
 
-        ' The row is inserted before the file is copied, so a copy failure leaves the row in
-        ' place.
+        ' The row is committed only after the file is copied, so a copy failure rolls it back.
         SAVE_FILENAME = App_Path & "\DOC\DWG\" & DWG_NAME()
         ' CopyFile without overwrite throws if the target exists, so an existing file is deleted
         ' first. Otherwise the folders are created; CreateDirectory does nothing if they already
@@ -325,6 +327,7 @@ ERR_I:
 
         Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(TB도면.Text,
            SAVE_FILENAME)
+        Tran.Commit()
 
         MsgBox("정상등록 되었습니다.")
 
@@ -354,6 +357,9 @@ ERR_I:
 ERR_I:
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+            If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then
+                Tran.Rollback()
+            End If
         End If
 
     End Sub

@@ -22,6 +22,11 @@ Namespace System.Data.OleDb
             _connection = connection
         End Sub
 
+        Public Sub New(cmdText As String, connection As OleDbConnection, transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+            DbTransaction = transaction
+        End Sub
+
         Public Overrides Property CommandText As String = ""
         Public Overrides Property CommandTimeout As Integer = 30
         Public Overrides Property CommandType As CommandType = CommandType.Text
@@ -72,6 +77,9 @@ Namespace System.Data.OleDb
         Private Function ToSqlite() As SqliteCommand
             If _connection Is Nothing OrElse _connection.State <> ConnectionState.Open Then
                 Throw New InvalidOperationException("ExecuteReader requires an open connection.")
+            End If
+            If _connection.Pending IsNot Nothing AndAlso DbTransaction IsNot _connection.Pending Then
+                Throw New InvalidOperationException("The command has no transaction while its connection is in a pending local transaction.")
             End If
             Dim others As New HashSet(Of String)
             Dim args As New List(Of String), taken As New List(Of Integer)

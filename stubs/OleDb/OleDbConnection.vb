@@ -22,6 +22,8 @@ Namespace System.Data.OleDb
         Private _file As String = ""
         ''' <summary>The catalog: Initial Catalog, or the Jet file's name, in lower case.</summary>
         Friend Catalog As String = ""
+        ''' <summary>The transaction begun on this connection and not yet finished.</summary>
+        Friend Pending As OleDbTransaction
 
         Shared Sub New()
             TSql.RegisterFunctions()
@@ -240,7 +242,7 @@ Namespace System.Data.OleDb
         End Function
 
         Protected Overrides Function BeginDbTransaction(isolationLevel As IsolationLevel) As DbTransaction
-            Throw New NotSupportedException("The program sends no transactions.")
+            Return New OleDbTransaction(Me)
         End Function
     End Class
 
