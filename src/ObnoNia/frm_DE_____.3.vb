@@ -144,16 +144,15 @@ Partial Public Class frm_DE_도면검색
         CMD.ExecuteNonQuery()
         If Not TB도면.Text = "" Then
             SAVE_FILENAME = App_Path & "\DOC\DWG\" & DWG_NAME()
-            ' CopyFile without overwrite throws if the target exists, so any old copy is deleted
-            ' first. CreateDirectory does nothing for folders that already exist.
+            ' CopyFile is called with the overwrite flag, so an old copy stays in place until the
+            ' copy replaces it. CreateDirectory does nothing for folders that already exist.
             If FileIO.FileSystem.GetFileInfo(SAVE_FILENAME).Exists Then
-                FileIO.FileSystem.DeleteFile(SAVE_FILENAME)
             Else
                 FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\DWG")
                 ' Mid with fewer than four characters returns the whole drawing number.
                 FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\DWG\" & Mid(TB도면번호.Text, 1, 4))
             End If
-            FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME) '윗도면을 매번 덮어 씌운다.
+            FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME, True) '윗도면을 매번 덮어 씌운다.
         End If
         ' Everything up to here runs in order. A failed file copy after ExecuteNonQuery leaves the
         ' row updated and the grid showing its old values.

@@ -13,10 +13,11 @@ Partial Public Class frm_DE_도면관리
             Dim MSG As String
             MSG = "도면이 없습니다." & vbCrLf & OPEN_FILENAME & vbCrLf & "기존에 작업하신 도면을 등록하시겠습니까?"
             If MsgBox(MSG, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                FILE_CHK = False
                 Call 도면선택()
 
-                ' FILE_CHK can still be True from an earlier selection, not only from the dialog
-                ' just closed.
+                ' FILE_CHK is cleared before the dialog, so it is True only when a file was chosen
+                ' in the dialog just closed.
                 If FILE_CHK Then
                     SAVE_FILENAME = _GS_DATA_Define.App_Path & "\" & "DOC" & "\" & "DWG" & "\" & DWG_NAME()
                     '폴더 생성
@@ -27,6 +28,7 @@ Partial Public Class frm_DE_도면관리
                     ' need to overwrite.
                     FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME)
                     MsgBox("정상등록 되었습니다.")
+                    FILE_CHK = False
                 End If
             End If
         End If
@@ -243,10 +245,8 @@ Partial Public Class frm_DE_도면관리
         If TB도면.Text <> "" Then
             SAVE_FILENAME = _GS_DATA_Define.App_Path & "\" & "DOC" & "\" & "DWG" & "\" & DWG_NAME()
             If FileIO.FileSystem.GetFileInfo(SAVE_FILENAME).Exists Then
-                ' FileSystem.CopyFile without the overwrite flag throws if the target exists, so
-                ' an existing drawing is deleted first. If the copy then fails, the old file is
-                ' already gone.
-                FileIO.FileSystem.DeleteFile(SAVE_FILENAME)
+                ' FileSystem.CopyFile is called with the overwrite flag, so an existing drawing
+                ' stays in place until the copy replaces it.
             Else
                 '폴더 생성
                 FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\" & "DOC" & "\" & "DWG")
@@ -255,7 +255,7 @@ Partial Public Class frm_DE_도면관리
                 ' exists.
                 FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\" & "DOC" & "\" & "DWG" & "\" & Strings.Mid(TB도면번호.Text, 1, 4))
             End If
-            FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME)
+            FileIO.FileSystem.CopyFile(TB도면.Text, SAVE_FILENAME, True)
         End If
 
         MsgBox("정상등록 되었습니다.")
