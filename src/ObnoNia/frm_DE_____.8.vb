@@ -75,8 +75,6 @@ Partial Public Class frm_DE_도면관리
             Exit Sub
         End If
 
-        A = 500 : D0 = 75 : SPLIT1 = 50
-
         ' For example, A=500, BB0=100, BB1=20 and BB2=30 give B1=550.
         B1 = A + BB0 - BB1 - BB2
         C1 = A - CC0 - CC1
@@ -119,7 +117,7 @@ Partial Public Class frm_DE_도면관리
         AcadApp.Visible = True          'Turn on AutoCAD
 
         ' Only single-letter text on layer DATA is replaced, and the match ignores case.
-        For K = Ent_Num.Count - 1 To 1 Step -1        '역순으로 읽힘..
+        For K = Ent_Num.Count - 1 To 0 Step -1        '역순으로 읽힘..
             If UCase(Ent_Num.Item(K).Layer) = "DATA" Then
 
                 If UCase(Ent_Num.Item(K).EntityName) = "ACDBTEXT" Then
