@@ -37,7 +37,7 @@ Partial Public Class frm_DE_표준도면등록
                     ' becomes "ABC.ZIP".
                     STD_DWG_NAME_ZIP = UCase(STD_DWG_NAME).Replace(".DWG", ".ZIP")
                     STD_DWG_NAME_ZIP_UP = UPLOAD_FTP & STD_DWG_NAME.Replace(".DWG", ".ZIP")
-                    FILE_DATE = SRC_FILE.LastWriteTime.ToString("yyyyMMddhhmmss")
+                    FILE_DATE = SRC_FILE.LastWriteTime.ToString("yyyyMMddHHmmss")
                     If Not _FAN_DWG_LIST_T_DB_SAVE() Then Continue For
                     ftpsvr.Upload(ZIP_STD_DWG(), STD_DWG_NAME_ZIP_UP)
                     ' The library path is <library>\<chars 0-2>\<chars 5-7>\<name>, the fan type
@@ -61,12 +61,13 @@ TEST:
                     Application.DoEvents()
                 Next
             End If
+            STD_GRID_DISP()
+            Cursor.Current = Cursors.Default
+            MsgBox("업로드가 완료되었습니다.")
         End If
-        STD_GRID_DISP()
-        Cursor.Current = Cursors.Default
-        MsgBox("업로드가 완료되었습니다.")
 ' Normal completion also reaches this label. Err.Number is 0 then, so no message appears.
 ERASE_EXIT:
+        Cursor = Cursors.Default
         Cursor.Current = Cursors.Default
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
@@ -84,7 +85,7 @@ ERASE_EXIT:
         ' Names shorter than 8 characters return False, so the caller skips the upload and the
         ' library copy.
         If STD_DWG_NAME.Length < 8 Then Exit Function
-        NOW_DATE = Date.Now.ToString("yyyyMMddhhmmss")
+        NOW_DATE = Date.Now.ToString("yyyyMMddHHmmss")
         SELECT_SQL = "select COUNT(*) AS CNT FROM  " & TABLE_FAN_STD_DWG_T & " WHERE STD_DWG_NAME = ?"
         SELECT_CMD = New OleDb.OleDbCommand(SELECT_SQL, CNN_IDC)
         SELECT_CMD.Parameters.AddWithValue("@STD_DWG_NAME", STD_DWG_NAME)

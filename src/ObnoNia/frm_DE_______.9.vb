@@ -364,7 +364,7 @@ L0:
             STD_DWG_NAME = UCase(FI.Name)
             STD_DWG_NAME_ZIP = UCase(STD_DWG_NAME).Replace(".DWG", ".ZIP")
             STD_DWG_NAME_ZIP_UP = UPLOAD_FTP + STD_DWG_NAME.Replace(".DWG", ".ZIP")
-            Me.FILE_DATE = FI.LastWriteTime.ToString("yyyyMMddhhmmss")
+            Me.FILE_DATE = FI.LastWriteTime.ToString("yyyyMMddHHmmss")
 
             ' The FTP upload and library copy happen only after the database row is saved.
             If _FAN_DWG_LIST_T_DB_SAVE() = True Then
