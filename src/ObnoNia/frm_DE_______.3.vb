@@ -411,6 +411,7 @@ ERR_Renamed:
         토출 = IIf(TypeOf DataGridViewList.Item(DataGridViewList.Columns("토출").Index, DataGridViewList.CurrentRow.Index).Value Is DBNull, "", DataGridViewList.Item(DataGridViewList.Columns("토출").Index, DataGridViewList.CurrentRow.Index).Value)
         ' The project is opened with the designer, motor and outlet of the current row.
         M_Frm.PROJECT_OPEN_OTHER_FORM(PRJNO, TB_설계담당자.Text, 모터, 토출)
+        Me.Cursor = Cursors.Default
         Exit Sub
 ERR_Renamed:
         Me.Cursor = Cursors.Default
