@@ -127,8 +127,8 @@ ERR_ROW:
                 MsgBox("도면번호가 없습니다." & vbCrLf & "버튼 '자동생성요청으로 도면을 생성하세요.")
                 Exit Sub
             End If
-            모터 = DataGridViewList.Item(DataGridViewList.Columns("모터").Index, i).Value
-            토출 = DataGridViewList.Item(DataGridViewList.Columns("토출").Index, i).Value
+            모터 = Convert.ToString(DataGridViewList.Item(DataGridViewList.Columns("모터").Index, i).Value)
+            토출 = Convert.ToString(DataGridViewList.Item(DataGridViewList.Columns("토출").Index, i).Value)
             ' Only the text "False", in any case, marks an unchecked row.
             If UCase(자동생성) = "FALSE" Then Continue For
             라인번호 = DataGridViewList.Item(DataGridViewList.Columns("LINE_NO").Index, i).Value
@@ -223,7 +223,7 @@ ERR_ROW:
 
             Dim 표준도면코드 As String = ""
             Grid_Data(표준도면코드, DataGridViewList, "표준도면코드", -1)
-            표준도면코드 = Val(표준도면코드.Substring(3, 3)) / 10
+            표준도면코드 = Val(Mid(표준도면코드, 4, 3)) / 10
 
             frm_외장_SIZE.AUTO_SET_DATA(표준도면코드, OUT_W, OUT_E, OUT_D, OUT_H_CNT, OUT_축간거리)
             frm_외장_SIZE.Show()
