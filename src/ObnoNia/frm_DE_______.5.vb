@@ -24,6 +24,7 @@ Namespace ObnoNia
             Dim nPath As String = OPEN_Path & 승인서류Path & Now.ToString("yyMMdd")
 
             Dim MyDataReader As OleDb.OleDbDataReader
+            Dim ResultInfo As OleDb.OleDbDataReader
 
             Dim 견적서번호 As String
             Grid_Data(견적서번호, DataGridView, "견적서번호", -1)
@@ -260,7 +261,6 @@ Namespace ObnoNia
                 If _견적서_자동검색_REC.PrjNo > 0 Then
                     SQLCMD = "SELECT * FROM _ResultInfo  where PRJNO = " & _견적서_자동검색_REC.PrjNo
                     Dim ACMD1 As New OleDbCommand(SQLCMD, CNN())
-                    Dim ResultInfo As OleDb.OleDbDataReader
                     ResultInfo = ACMD1.ExecuteReader
                     ResultInfo.Read()
                     ' The power supply is shown as Phase/Voltage/Cycle.
@@ -307,6 +307,8 @@ Namespace ObnoNia
 ' This label is also reached on success. Err.Number is then 0, so no message is shown.
 ERROR_RTN:
             Me.Cursor = Cursors.Default
+            If ResultInfo IsNot Nothing AndAlso Not ResultInfo.IsClosed Then ResultInfo.Close()
+            If MyDataReader IsNot Nothing AndAlso Not MyDataReader.IsClosed Then MyDataReader.Close()
             If Err.Number <> 0 Then
                 Dim msg As String
                 msg = "[에러번호]:[" & Err.Number & "]" & Chr(13) & Chr(10)
