@@ -157,7 +157,7 @@ ERR_RTN:
         MIN_XY(0) = 9999999
         MIN_XY(1) = 9999999
 
-        ' Extents come only from entities whose name contains LINE but not POLY. Example: lines
+        ' Extents come only from plain line entities. Example: lines
         ' spanning (100,50)-(400,250) give a move from 100,50 and limits 0,0 to 300,200.
         For A = 0 To AcadModelSpace.Count - 1
 
@@ -165,7 +165,8 @@ ERR_RTN:
 
             Application.DoEvents()
 
-            If TEMP_ENTITYNAME.Contains("LINE") And Not TEMP_ENTITYNAME.Contains("POLY") Then
+            If TEMP_ENTITYNAME = "ACDBLINE" Then
+                COUNT = COUNT + 1
 
                 Application.DoEvents()
 
@@ -187,8 +188,10 @@ ERR_RTN:
         Next
 
         ' MOVE must run before LIMITS, because the limits are sized from the origin outward.
-        ACAD_SendCommand("MOVE all  " & MIN_XY(0) & "," & MIN_XY(1) & " 0,0 ", AcadDoc_Project)
-        ACAD_SendCommand("LIMITS 0,0 " & MAX_XY(0) - MIN_XY(0) & "," & MAX_XY(1) - MIN_XY(1) & " ", AcadDoc_Project)
+        If COUNT > 0 Then
+            ACAD_SendCommand("MOVE all  " & MIN_XY(0) & "," & MIN_XY(1) & " 0,0 ", AcadDoc_Project)
+            ACAD_SendCommand("LIMITS 0,0 " & MAX_XY(0) - MIN_XY(0) & "," & MAX_XY(1) - MIN_XY(1) & " ", AcadDoc_Project)
+        End If
         ACAD_SendCommand("limits ON ", AcadDoc_Project)
         ACAD_SendCommand("ZOOM E ", AcadDoc_Project)
         ACAD_SendCommand("QSAVE ", AcadDoc_Project)
