@@ -23,7 +23,7 @@ Partial Public Class frm_DE_표준도면등록
             If MsgBox("선택하신 폴더내의을 표준도면(하위폴더포함)으로  등록하시겠습니까?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
             DIR_INFO = New DirectoryInfo(DirPath)
             Cursor = Cursors.WaitCursor
-            Call ZipProcess(DIR_INFO, "*.dwg")
+            If Not ZipProcess(DIR_INFO, "*.dwg") Then GoTo ERASE_EXIT
             If UPLOAD_FILE_LIST IsNot Nothing Then
                 Dim ftpsvr As New FTPclient(FTPSITE, FTP_USER, FTP_PW)
 

@@ -295,12 +295,8 @@ ERR_DB_Command:
         End If
 
         If REV_IF = True Then
-            If FileIO.FileSystem.GetFileInfo(OPEN_DWG_FILENAME).Exists = True Then
-                ' Removed first for the same reason as the working copy, since CopyFile does not
-                ' overwrite here.
-                FileIO.FileSystem.DeleteFile(OPEN_DWG_FILENAME)
-            End If
-            FileIO.FileSystem.CopyFile(OpenFileDialog1.FileName, OPEN_DWG_FILENAME)
+            ' Overwritten by the copy, so the old standard drawing stays until the copy succeeds.
+            FileIO.FileSystem.CopyFile(OpenFileDialog1.FileName, OPEN_DWG_FILENAME, True)
 
             ' Runs only after the copy succeeds; a copy error jumps to the handler and skips this
             ' call.

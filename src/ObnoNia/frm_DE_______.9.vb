@@ -25,13 +25,15 @@ Partial Public Class frm_DE_표준도면등록
             If MsgBox("표준도면번호 : (" & TB표준도면코드.Text & ")로 등록하시겠습니까?", vbYesNo) = vbYes Then UPDATE_OK = True
         End If
         If UPDATE_OK = True Then
-            ' CopyFile without the overwrite flag fails if the target exists, so the old copy is
-            ' deleted first. The document is saved before copying so the copy has the latest
-            ' edits.
-            If FileIO.FileSystem.GetFileInfo(OPEN_DWG_FILENAME).Exists Then FileIO.FileSystem.DeleteFile(OPEN_DWG_FILENAME)
+            ' The old copy is deleted only after the new copy is written beside it. The document
+            ' is saved before copying so the copy has the latest edits.
             AutoCADObject.ActiveDocument.Save()
-            '20190220
-            FileIO.FileSystem.CopyFile(AutoCADObject.activedocument.fullname, OPEN_DWG_FILENAME)
+            If UCase(AutoCADObject.ActiveDocument.FullName) <> UCase(OPEN_DWG_FILENAME) Then
+                '20190220
+                FileIO.FileSystem.CopyFile(AutoCADObject.activedocument.fullname, OPEN_DWG_FILENAME & ".tmp", True)
+                If FileIO.FileSystem.GetFileInfo(OPEN_DWG_FILENAME).Exists Then FileIO.FileSystem.DeleteFile(OPEN_DWG_FILENAME)
+                FileIO.FileSystem.MoveFile(OPEN_DWG_FILENAME & ".tmp", OPEN_DWG_FILENAME)
+            End If
             ' Each registration, including a re-registration, appends another history row.
             INSERT_STD_DWG()
         End If
@@ -153,10 +155,9 @@ L0:
     Private Sub Bt표준도면으로저장_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt표준도면으로저장.Click
         ' Attaches to an AutoCAD instance that is already running, so the save acts on its active
         ' document.
+        On Error GoTo L0
         AutoCADObject = GetObject(vbNullString, "AutoCAD.Application")
         If AutoCADObject Is Nothing Then Exit Sub
-
-        On Error GoTo L0
 
         Dim UPDATE_OK As Boolean = False
         If Me.Lb표준도면유무.Text = "도면 존재" Then
@@ -165,13 +166,15 @@ L0:
             If MsgBox("표준도면번호 : (" & TB표준도면코드.Text & ")로 등록하시겠습니까?", vbYesNo) = vbYes Then UPDATE_OK = True
         End If
         If UPDATE_OK = True Then
-            ' CopyFile without the overwrite flag fails if the target exists, so the old copy is
-            ' deleted first. The document is saved before copying so the copy has the latest
-            ' edits.
-            If FileIO.FileSystem.GetFileInfo(OPEN_DWG_FILENAME).Exists Then FileIO.FileSystem.DeleteFile(OPEN_DWG_FILENAME)
+            ' The old copy is deleted only after the new copy is written beside it. The document
+            ' is saved before copying so the copy has the latest edits.
             AutoCADObject.ActiveDocument.Save()
-            '20190220
-            FileIO.FileSystem.CopyFile(AutoCADObject.activedocument.fullname, OPEN_DWG_FILENAME)
+            If UCase(AutoCADObject.ActiveDocument.FullName) <> UCase(OPEN_DWG_FILENAME) Then
+                '20190220
+                FileIO.FileSystem.CopyFile(AutoCADObject.activedocument.fullname, OPEN_DWG_FILENAME & ".tmp", True)
+                If FileIO.FileSystem.GetFileInfo(OPEN_DWG_FILENAME).Exists Then FileIO.FileSystem.DeleteFile(OPEN_DWG_FILENAME)
+                FileIO.FileSystem.MoveFile(OPEN_DWG_FILENAME & ".tmp", OPEN_DWG_FILENAME)
+            End If
             INSERT_STD_DWG()
         End If
 
@@ -454,7 +457,7 @@ L0:
         FILE_SIZE = 0
 
         For CTN = 0 To SUB_DIR.GetUpperBound(0)
-            ZipProcess(SUB_DIR(CTN))
+            If ZipProcess(SUB_DIR(CTN)) = False Then Return False
         Next
 
 L0:
