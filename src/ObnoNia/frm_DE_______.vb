@@ -271,6 +271,7 @@ Public Class frm_DE_도면내용복사
         If DataGridViewOrg.RowCount <= 1 Then Exit Sub
         If cb_multi.Checked Then
             Result2 = MsgBox("다중복사 하시겠습니까?" & vbCrLf & DataGridViewOrg.SelectedRows.Count & "개 행이 복사됩니다.", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation)
+            If Result2 <> MsgBoxResult.Yes Then Exit Sub
         Else
             ' Cancel stops. No stops when more than one row is selected. Yes copies every selected
             ' row.
