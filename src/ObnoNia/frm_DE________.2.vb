@@ -132,9 +132,9 @@ Partial Public Class frm_DE_기술의뢰서관리
             If TB_주문서번호.Text <> "" Then
                 EXCELL_CELL_EDIT("B", 18, TB_주문서번호.Text, ExcelApp, mysheet)
                 If Me.승인접수.Checked = True Then
-                    EXCELL_CELL_EDIT("D", 18, "□승인접수", ExcelApp, mysheet)
+                    EXCELL_CELL_EDIT("D", 18, "■승인접수", ExcelApp, mysheet)
                 Else
-                    EXCELL_CELL_EDIT("H", 8, "■승인접수", ExcelApp, mysheet)
+                    EXCELL_CELL_EDIT("D", 18, "□승인접수", ExcelApp, mysheet)
                 End If
             End If
             EXCELL_CELL_EDIT("B", 19, "도면번호:" & TB도면번호.Text, ExcelApp, mysheet)
