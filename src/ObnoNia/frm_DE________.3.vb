@@ -27,7 +27,11 @@ Public Class frm_DE_표준도면업로드
             ' The first character of the list item ("A", "S" or "T") selects the fan type, so list
             ' item text must keep starting with the matching code.
             SELECT_STR = Mid(ListBoxFan.SelectedItems(I), 1, 1)
-            Call ZipProcess(FPath, SELECT_STR)
+            If ZipProcess(FPath, SELECT_STR) = False Then
+                CMD_DOWN.Enabled = True
+                CMD_EXIT.Enabled = True
+                Exit Sub
+            End If
         Next
         CMD_DOWN.Enabled = True
         CMD_EXIT.Enabled = True
@@ -65,6 +69,7 @@ SUB_ERR:
         Dim fileSize As Double
 
         Dim CurrentFile As FileStream
+        Dim stream As FileStream
         Dim OutPutStream As ICSharpCode.SharpZipLib.Zip.ZipOutputStream
         Dim ZipEntry1 As Object
 
@@ -104,7 +109,7 @@ SUB_ERR:
                         ' Each file is read whole into memory; a length above Int32 range fails in
                         ' CInt and jumps to SUB_ERR.
                         Dim MyData(CInt(File.Length) - 1) As Byte
-                        Dim stream As New FileStream(File.FullName, FileMode.Open, FileAccess.Read, FileShare.Read)
+                        stream = New FileStream(File.FullName, FileMode.Open, FileAccess.Read, FileShare.Read)
                         stream.Read(MyData, 0, MyData.Length)
                         stream.Close()
 
@@ -143,6 +148,11 @@ SUB_ERR:
         If (con.Upload(ZIP_NAME, FTP_PATH & FPDF) = True) Then
             Me.Cursor = Cursors.WaitCursor
             MsgBox("UPLOAD 가 완료되었습니다.")
+        Else
+            MsgBox("UPLOAD 에 실패하였습니다.")
+            Me.Cursor = Cursors.Default
+            ZipProcess = False
+            Exit Function
         End If
 
 ' Normal completion also reaches this label; Err.Number 0 marks success.
@@ -151,6 +161,8 @@ SUB_ERR:
         If Err.Number <> 0 Then
             ZipProcess = False
             MsgBox("[에러번호]:[" & CStr(Err.Number) & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+            If Not stream Is Nothing Then stream.Close()
+            If Not CurrentFile Is Nothing Then CurrentFile.Close()
             Exit Function
         Else
             ZipProcess = True
