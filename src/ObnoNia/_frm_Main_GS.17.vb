@@ -226,7 +226,7 @@ Partial Public Class _frm_Main_GS
                         If Not FileIO.FileSystem.GetFileInfo(g_FileName).Exists Then
                             FileIO.FileSystem.CreateDirectory(App_Path & "\FANIMAGE")
                             Dim DorriVio_FTP = New Mod_FtpNew.FTPclient(FTPSITE, FTP_USER, FTP_PW)
-                            DorriVio_FTP.Download("/dorrivio/FANIMAGE/" & _FAN_INFO_REC(n).DISP_SEQ & ".ZIP", g_FileName, True)
+                            DorriVio_FTP.Download("/dorrivio/FANIMAGE/" & _FAN_INFO_REC(n).DISP_SEQ & ".zip", g_FileName, True)
                         End If
                         If FileIO.FileSystem.GetFileInfo(g_FileName).Exists Then
                             Using fs As New FileStream(g_FileName, FileMode.Open)

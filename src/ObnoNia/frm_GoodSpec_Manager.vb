@@ -107,10 +107,10 @@ ERR_PRO:
             IMAGENAME.Text = APP_NAME
             ' The server copy is fetched only when the local copy is missing. Its server name
             ' comes from DISP_SEQ, not from the stored file name: DISP_SEQ 1005 reads
-            ' /dorrivio/FANIMAGE/1005.ZIP.
+            ' /dorrivio/FANIMAGE/1005.zip.
             If FileIO.FileSystem.FileExists(APP_NAME) = False Then
                 Dim FTP_CLIENT As FTPclient = New FTPclient(FTPSITE, FTP_USER, FTP_PW)
-                FTP_CLIENT.Download("/dorrivio/FANIMAGE/" & DISP_SEQ & ".ZIP", APP_NAME, True)
+                FTP_CLIENT.Download("/dorrivio/FANIMAGE/" & DISP_SEQ & ".zip", APP_NAME, True)
             End If
             If FileIO.FileSystem.FileExists(APP_NAME) Then
                 Call IMAGE_VIEW(APP_NAME, OLD_FILE)
@@ -184,6 +184,8 @@ ERR_PRO:
         Dim I As Integer
         Dim SPEC_DESC As String
         Dim SPEC_TITLE As String
+        Dim Conn As OleDbConnection
+        Dim Tran As OleDbTransaction = Nothing
 
         On Error GoTo ERR_PRO
 
@@ -194,12 +196,14 @@ ERR_PRO:
         If MsgBox("입력하신 내용을 등록 하시겠습니까?", vbYesNo) = vbNo Then Exit Sub
 
         ' All stored spec rows for this fan and model are deleted before any insert runs. If a
-        ' later insert raises an error, control jumps to ERR_PRO and the remaining rows are not
-        ' written.
+        ' later insert raises an error, control jumps to ERR_PRO and the delete and inserts are
+        ' rolled back.
         sSql = " DELETE FROM FANInfo_Good_Deatil "
         sSql = sSql & vbCrLf & " WHERE FanNo = " & FanNo & "  and model = " & MODEL
 
-        Command = New OleDbCommand(sSql, CNN())
+        Conn = CNN()
+        Tran = Conn.BeginTransaction()
+        Command = New OleDbCommand(sSql, Conn, Tran)
         Command.ExecuteNonQuery()
 
 
@@ -219,7 +223,7 @@ ERR_PRO:
 
             sSql = "INSERT INTO FANInfo_Good_Deatil (FanNo, model, SEQ_NO, SPEC_TITLE, SPEC_DESC) VALUES (?, ?, ?, ?, ?)"
 
-            Command = New OleDbCommand(sSql, CNN())
+            Command = New OleDbCommand(sSql, Conn, Tran)
             Command.Parameters.AddWithValue("@FanNo", FanNo)
             Command.Parameters.AddWithValue("@model", MODEL)
             Command.Parameters.AddWithValue("@SEQ_NO", I)
@@ -233,11 +237,13 @@ NEXT_PRO:
 
         Next
 
+        Tran.Commit()
         MsgBox("등록이 완료되었습니다.")
 ERR_PRO:
         Me.Cursor = Cursors.Default
 
         If Err.Number <> 0 Then
+            If Tran IsNot Nothing Then Tran.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]")
         End If
@@ -263,7 +269,7 @@ ERR_PRO:
         tempFilename = FileIO.FileSystem.GetFileInfo(MSG_FILENAME).Name
 
         tempFileExtension = FileIO.FileSystem.GetFileInfo(MSG_FILENAME).Extension
-        APP_FILENAME = tempFilename.Replace(tempFileExtension, ".ZIP")
+        APP_FILENAME = If(tempFileExtension = "", tempFilename & ".ZIP", tempFilename.Replace(tempFileExtension, ".ZIP"))
 
         APP_FILENAME = APP_FILENAME.Replace(" ", "")
 
@@ -321,17 +327,20 @@ ERR_PRO:
     ''' </summary>
     Public Function MY_IMAGE_LOAD(ByVal FILE_NAME As String) As Image
         On Error GoTo ERR_PRO
-        Dim m_fs As FileStream
+        Dim m_fs As FileStream = Nothing
 
         If FileIO.FileSystem.GetFileInfo(FILE_NAME).Exists = False Then
             MY_IMAGE_LOAD = Nothing
         Else
             m_fs = New FileStream(FILE_NAME, FileMode.Open)
-            MY_IMAGE_LOAD = New Bitmap(m_fs)
+            Dim m_bmp As Bitmap = New Bitmap(m_fs)
+            MY_IMAGE_LOAD = New Bitmap(m_bmp)
+            m_bmp.Dispose()
             m_fs.Close()
         End If
 
 ERR_PRO:
+        If m_fs IsNot Nothing Then m_fs.Close()
 
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _

@@ -486,15 +486,15 @@ ERROR_PROC:
     End Sub
     ''' <summary>
     ''' Builds a display server name: the extension becomes ".ZIP" and spaces are removed. Example:
-    ''' "my pic.png" becomes "mypic.ZIP" before FILE_NAME_NAMING. A name with no extension passes an
-    ''' empty string to Replace, which throws, and the caller's handler reports it.
+    ''' "my pic.png" becomes "mypic.ZIP" before FILE_NAME_NAMING. A name with no extension gets
+    ''' ".ZIP" appended.
     ''' </summary>
     Function FILE_NAMING(ByVal MSG_FILENAME As String) As String
         Dim rtn As String = ""
         Dim FNAME, EXT As String
         FNAME = FileIO.FileSystem.GetFileInfo(MSG_FILENAME).Name
         EXT = FileIO.FileSystem.GetFileInfo(MSG_FILENAME).Extension
-        rtn = FNAME.Replace(EXT, ".ZIP")
+        rtn = If(EXT = "", FNAME & ".ZIP", FNAME.Replace(EXT, ".ZIP"))
         rtn = rtn.Replace(" ", "")
         rtn = FILE_NAME_NAMING(rtn)
         Return rtn
@@ -532,16 +532,20 @@ ERROR_PROC:
     End Sub
     Public Function MY_IMAGE_LOAD(ByVal FILE_NAME As String) As Image
         On Error GoTo ERROR_PROC
+        Dim FS As FileStream = Nothing
         If Not FileIO.FileSystem.GetFileInfo(FILE_NAME).Exists Then
             MY_IMAGE_LOAD = Nothing
         Else
-            Dim FS As New FileStream(FILE_NAME, FileMode.Open)
-            MY_IMAGE_LOAD = New Bitmap(FS)
+            FS = New FileStream(FILE_NAME, FileMode.Open)
+            Dim BMP As New Bitmap(FS)
+            MY_IMAGE_LOAD = New Bitmap(BMP)
+            BMP.Dispose()
             FS.Close()
 
 
         End If
 ERROR_PROC:
+        If FS IsNot Nothing Then FS.Close()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If

@@ -85,14 +85,18 @@ ErrorHandler:
     Public Function MY_IMAGE_LOAD(ByVal FILE_NAME As String) As Image
         Dim R_IMG As Image
         On Error GoTo ERROR_EXIT
+        Dim fileStream As System.IO.FileStream = Nothing
         If FileIO.FileSystem.GetFileInfo(FILE_NAME).Exists = False Then
             R_IMG = Nothing
         Else
-            Dim fileStream As New System.IO.FileStream(FILE_NAME, IO.FileMode.Open)
-            R_IMG = New Bitmap(fileStream)
+            fileStream = New System.IO.FileStream(FILE_NAME, IO.FileMode.Open)
+            Dim BMP As New Bitmap(fileStream)
+            R_IMG = New Bitmap(BMP)
+            BMP.Dispose()
             fileStream.Close()
         End If
 ERROR_EXIT:
+        If fileStream IsNot Nothing Then fileStream.Close()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
