@@ -43,6 +43,7 @@ Partial Public Class frm_Graph_GS
         Dim MaxCol As Integer = pageSetting.PaperSize.Width - pageSetting.Margins.Left - pageSetting.Margins.Right
 
         bitmap = New Bitmap(MaxCol, MaxRow)
+        bitmap.Dispose()
         pageSetting = Nothing
 
 
@@ -92,6 +93,7 @@ Partial Public Class frm_Graph_GS
             ' The table page passes 1, 1 to the header instead of 0, 0. The returned value is the
             ' first free row below the header.
             sigradio = HEAD_TITLE_PRINT(graphic, 1, 1, "")
+            PRINT_Mode = False
         End If
 
 
