@@ -8,15 +8,15 @@ Partial Public Class frm_Graph_GS
     ''' ones, marks the spec point and leaves three rows in P_VGraphData for printing.
     ''' </summary>
     Sub DrawGraph_ALL()
-        ' Any runtime error jumps to err_, which does nothing, so the remaining drawing, labels
-        ' and DATA_SAVE are skipped without a message.
+        ' Any runtime error jumps to err_, which shows its description; the remaining drawing,
+        ' labels and DATA_SAVE are skipped.
         On Error GoTo err_
         Dim pt, n, pt1 As Integer
         Dim TX, TY, TX_SPEC As Double
         Dim PX, PY As Integer
         Dim drawPen1 As Pen
         Dim N_FAN, N_MAN, N_KW, N_RPM As Double
-        Dim img1 As New Bitmap(pbGraph2.Width, pbGraph2.Height)
+        Dim img1 As Bitmap
         Dim gstr As String
         Dim n_RPM1 As Double
         Dim ReturnValue(2), getCurveRPM(2) As Double
@@ -51,17 +51,21 @@ Partial Public Class frm_Graph_GS
             If Button1.Text = "축소" Then
                 pbGraph.Visible = True
                 pbGraph2.Visible = False
+                If graphic IsNot Nothing Then graphic.Dispose()
                 img1 = New Bitmap(pbGraph2.Width, pbGraph2.Height)
                 graphic = Graphics.FromImage(img1)
                 img1.SetResolution(pbGraph2.Height, pbGraph2.Width)
+                If pbGraph2.BackgroundImage IsNot Nothing Then pbGraph2.BackgroundImage.Dispose()
                 pbGraph2.BackgroundImage = img1
                 gstr = "pbGraph"
             Else
                 pbGraph.Visible = False
                 pbGraph2.Visible = True
+                If graphic IsNot Nothing Then graphic.Dispose()
                 img1 = New Bitmap(pbGraph2.Width, pbGraph2.Height)
                 graphic = Graphics.FromImage(img1)
                 img1.SetResolution(pbGraph2.Height, pbGraph2.Width)
+                If pbGraph2.BackgroundImage IsNot Nothing Then pbGraph2.BackgroundImage.Dispose()
                 pbGraph2.BackgroundImage = img1
                 gstr = "pbGraph2"
             End If
@@ -181,7 +185,7 @@ Partial Public Class frm_Graph_GS
             CHK(0) = 1  '설계온도
             If CB_RPM.Checked And IsNumeric(tB_RPM.Text) Then
                 CHK(2) = 1   '설계온도 운전RPM
-                TITLE_STR(2) = tbSet_Temp.Text & " [℃]" & "    " & tB_RPM.Text & " [RPM]"
+                TITLE_STR(2) = "20 [℃]" & "    " & tB_RPM.Text & " [RPM]"
                 For pt = 0 To PT_MAX - 1
                     T_VGraphData(2, pt).풍량 = T_VGraphData(0, pt).풍량 * N_RPM
                     T_VGraphData(2, pt).정압 = T_VGraphData(0, pt).정압 * Math.Pow(N_RPM, 2)
@@ -192,8 +196,8 @@ Partial Public Class frm_Graph_GS
                     T_VGraphData(2, pt).정압효율 = T_VGraphData(2, pt).풍량 * T_VGraphData(2, pt).정압 / 6120 / T_VGraphData(2, pt).축동력 * 100
                     T_VGraphData(2, pt).공기동력전압 = T_VGraphData(2, pt).풍량 * T_VGraphData(2, pt).전압 / 6120
                     T_VGraphData(2, pt).공기동력정압 = T_VGraphData(2, pt).풍량 * T_VGraphData(2, pt).정압 / 6120
+                    P_VGraphData(2, pt) = T_VGraphData(2, pt) ' 설계온도 데이타 복사
                 Next
-                P_VGraphData(2, pt) = T_VGraphData(2, pt) ' 설계온도 데이타 복사
             End If
         End If
 
@@ -207,16 +211,18 @@ Partial Public Class frm_Graph_GS
                     T_VGraphData(3, pt).풍량 = T_VGraphData(1, pt).풍량 * N_RPM
                     T_VGraphData(3, pt).정압 = T_VGraphData(1, pt).정압 * Math.Pow(N_RPM, 2)
                     T_VGraphData(3, pt).축동력 = T_VGraphData(1, pt).축동력 * Math.Pow(N_RPM, 3)
-                    T_VGraphData(3, pt).동압 = CalcDynamicPress(T_VGraphData(3, pt).풍량, Val(TestTube.Text), 0)
+                    T_VGraphData(3, pt).동압 = CalcDynamicPress(T_VGraphData(3, pt).풍량, Val(TestTube.Text), 0) * TEMP_CONVERT(CInt(Set_Temp)) '온도변환
                     T_VGraphData(3, pt).전압 = T_VGraphData(3, pt).정압 + T_VGraphData(3, pt).동압
                     T_VGraphData(3, pt).전압효율 = T_VGraphData(3, pt).풍량 * T_VGraphData(3, pt).전압 / 6120 / T_VGraphData(3, pt).축동력 * 100
                     T_VGraphData(3, pt).정압효율 = T_VGraphData(3, pt).풍량 * T_VGraphData(3, pt).정압 / 6120 / T_VGraphData(3, pt).축동력 * 100
                     T_VGraphData(3, pt).공기동력전압 = T_VGraphData(3, pt).풍량 * T_VGraphData(3, pt).전압 / 6120
                     T_VGraphData(3, pt).공기동력정압 = T_VGraphData(3, pt).풍량 * T_VGraphData(3, pt).정압 / 6120
+                    P_VGraphData(2, pt) = T_VGraphData(3, pt) ' 설계온도 데이타 복사
                 Next
-                P_VGraphData(2, pt) = T_VGraphData(3, pt) ' 설계온도 데이타 복사
             Else
-                P_VGraphData(2, pt) = T_VGraphData(1, pt) ' 설계온도 데이타 복사
+                For pt = 0 To PT_MAX - 1
+                    P_VGraphData(2, pt) = T_VGraphData(1, pt) ' 설계온도 데이타 복사
+                Next
             End If
         End If
         '최대값을 구한다.
@@ -227,7 +233,7 @@ Partial Public Class frm_Graph_GS
         MIN축동력 = 1000
         For pt = 0 To PT_MAX - 1
             For n = 0 To 3
-                If CHK(n) = 1 Then
+                If CHK(n) = 1 Or (n = 0 And CHK(1) = 0) Then
                     If T_VGraphData(n, pt).풍량 > MAX풍량 Then MAX풍량 = T_VGraphData(n, pt).풍량
                     If T_VGraphData(n, pt).풍량 < MIN풍량 Then MIN풍량 = T_VGraphData(n, pt).풍량
                     If T_VGraphData(n, pt).정압 > MAX정압 Then MAX정압 = T_VGraphData(n, pt).정압
@@ -332,6 +338,7 @@ Partial Public Class frm_Graph_GS
                         PX = GX + RESULTINFO.풍량사양점 * ScaleX + IIf(Print_Mode = True, X_SHIFT, 0)
                         PY = GY - P_VGraphData(2, pt).정압 * ScaleY * GVar.정압배율 + IIf(Print_Mode = True, Y_SHIFT, 0)
                         graphic.DrawEllipse(drawPen1, PX - 3, PY - 3, 6, 6)
+                        drawPen1.Dispose()
                     End If ' 사용자온도
                     ' 0 records that no point was inserted, so PRINT_MAX becomes PT_MAX - 1.
                     PT_MAX_CHK = 0
@@ -389,9 +396,8 @@ Partial Public Class frm_Graph_GS
                         Exit For
                     End If
                 Next
-                ' Set before searching, so it stays 1 even when no sample exceeds TX and nothing
-                ' is inserted.
-                PT_MAX_CHK = 1
+                ' Cleared before searching; set to 1 only when a point is inserted.
+                PT_MAX_CHK = 0
                 ' Takes the direction with the smaller gap; a tie goes to the upward result.
                 If Math.Abs(ZeroX(0) - RESULTINFO.정압) > Math.Abs(ZeroX(1) - RESULTINFO.정압) Then
                     TX = tx1(1)
@@ -423,7 +429,7 @@ Partial Public Class frm_Graph_GS
                             P_VGraphData(n, pt).풍량 = TX
                             P_VGraphData(n, pt).정압 = ReturnValue(n)
                             P_VGraphData(n, pt).축동력 = getCurveRPM(n)
-                            P_VGraphData(n, pt).동압 = CalcDynamicPress(RESULTINFO.풍량, Val(TestTube.Text), 0)
+                            P_VGraphData(n, pt).동압 = CalcDynamicPress(TX, Val(TestTube.Text), 0)
                             P_VGraphData(n, pt).전압 = ReturnValue(n) + P_VGraphData(n, pt).동압
                             P_VGraphData(n, pt).전압효율 = TX * P_VGraphData(n, pt).전압 / 6120 / P_VGraphData(n, pt).축동력 * 100
                             P_VGraphData(n, pt).정압효율 = TX * P_VGraphData(n, pt).정압 / 6120 / P_VGraphData(n, pt).축동력 * 100
@@ -436,6 +442,7 @@ Partial Public Class frm_Graph_GS
                             PX = GX + RESULTINFO.풍량사양점 * ScaleX + IIf(Print_Mode = True, X_SHIFT, 0)
                             PY = GY - P_VGraphData(2, pt).정압 * ScaleY * GVar.정압배율 + IIf(Print_Mode = True, Y_SHIFT, 0)
                             graphic.DrawEllipse(drawPen1, PX - 3, PY - 3, 6, 6)
+                            drawPen1.Dispose()
                         End If
                         PT_MAX_CHK = 1
 
@@ -453,6 +460,7 @@ Partial Public Class frm_Graph_GS
                         PX = GX + RESULTINFO.풍량사양점 * ScaleX + IIf(Print_Mode = True, X_SHIFT, 0)
                         PY = GY - P_VGraphData(2, pt).정압 * ScaleY * GVar.정압배율 + IIf(Print_Mode = True, Y_SHIFT, 0)
                         graphic.DrawEllipse(drawPen1, PX - 3, PY - 3, 6, 6)
+                        drawPen1.Dispose()
                     End If ' 사용자온도
                     PT_MAX_CHK = 0
                     Exit For
@@ -493,6 +501,7 @@ Partial Public Class frm_Graph_GS
                             PX = GX + RESULTINFO.풍량사양점 * ScaleX + IIf(Print_Mode = True, X_SHIFT, 0)
                             PY = GY - P_VGraphData(2, pt).정압 * ScaleY * GVar.정압배율 + IIf(Print_Mode = True, Y_SHIFT, 0)
                             graphic.DrawEllipse(drawPen1, PX - 3, PY - 3, 6, 6)
+                            drawPen1.Dispose()
                         End If
                         PT_MAX_CHK = 1
                         Exit For
@@ -555,8 +564,9 @@ Partial Public Class frm_Graph_GS
                     P_VGraphData(n, pt).풍량 = tempPx(pt)
                     P_VGraphData(n, pt).정압 = getCurvePt(tempPx(pt), dataX, dataY)
                     P_VGraphData(n, pt).축동력 = getCurvePt(tempPx(pt), dataX, dataY1)
-                    ' All three rows take the test temperature and ×1.2, as row 5 does.
-                    P_VGraphData(n, pt).동압 = CalcDynamicPress(P_VGraphData(n, pt).풍량, Val(TestTube.Text), 0) * TEMP_CONVERT(TestSheet.Test_Temp) * 1.2 '온도변환
+                    ' Each row keeps the temperature factor of its source curve: row 0 the test
+                    ' temperature and ×1.2, as row 5 does.
+                    P_VGraphData(n, pt).동압 = CalcDynamicPress(P_VGraphData(n, pt).풍량, Val(TestTube.Text), 0) * IIf(n = 0, TEMP_CONVERT(TestSheet.Test_Temp) * 1.2, IIf(n = 1 Or (CHK(2) = 1 And CHK(1) = 0), 1, TEMP_CONVERT(CInt(Set_Temp)))) '온도변환
                     P_VGraphData(n, pt).전압 = P_VGraphData(n, pt).정압 + P_VGraphData(n, pt).동압
                     P_VGraphData(n, pt).전압효율 = P_VGraphData(n, pt).풍량 * P_VGraphData(n, pt).전압 / 6120 / P_VGraphData(n, pt).축동력 * 100
                     P_VGraphData(n, pt).정압효율 = P_VGraphData(n, pt).풍량 * P_VGraphData(n, pt).정압 / 6120 / P_VGraphData(n, pt).축동력 * 100
@@ -581,6 +591,7 @@ Partial Public Class frm_Graph_GS
         DATA_SAVE()
 err_:
         If Err.Number <> 0 Then
+            MsgBox(Err.Description)
         End If
     End Sub
 End Class
