@@ -10,6 +10,7 @@ Partial Public Class frm_Graph_GS
         Dim Arr_CNT As Integer
 
         Dim Cvt2Bitmap As New Bitmap(pbGraph.Width, pbGraph.Height)
+        Cvt2Bitmap.Dispose()
 
         Dim StyleStr As String
 
@@ -88,7 +89,7 @@ Partial Public Class frm_Graph_GS
                 H_VGraphData(DrV, i).전압효율 = (H_VGraphData(DrV, i).풍량 * H_VGraphData(DrV, i).전압) / 6120 / H_VGraphData(DrV, i).축동력 * 100
                 H_VGraphData(DrV, i).정압효율 = (H_VGraphData(DrV, i).풍량 * H_VGraphData(DrV, i).정압) / 6120 / H_VGraphData(DrV, i).축동력 * 100
                 H_VGraphData(DrV, i).공기동력전압 = (H_VGraphData(DrV, i).풍량 * H_VGraphData(DrV, i).전압) / 6120
-                H_VGraphData(DrV, i).공기동력전압 = (H_VGraphData(DrV, i).풍량 * H_VGraphData(DrV, i).정압) / 6120
+                H_VGraphData(DrV, i).공기동력정압 = (H_VGraphData(DrV, i).풍량 * H_VGraphData(DrV, i).정압) / 6120
             Next i
         Next DrV
 
