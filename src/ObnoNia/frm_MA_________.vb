@@ -130,8 +130,8 @@ ERROR_:
                 TMP += vbCrLf + "( [납기일자] = ? OR  발주번호 " +
                             "IN (SELECT DISTINCT 발주번호 FROM __구매_발주_LIST_T " +
                             " WHERE 납기일자 LIKE ? ))"
-                ' The 납기일자 condition has two placeholders, so the same value is added twice.
-                params.Add(TB_납기일자_검색.Text + "%")
+                ' The 납기일자 condition has two placeholders: the exact value first, then the prefix pattern.
+                params.Add(TB_납기일자_검색.Text)
                 params.Add(TB_납기일자_검색.Text + "%")
                 Search_count = Search_count + 1
             End If
@@ -207,6 +207,7 @@ ERROR_:
                 TB주문변경사항.Text = IIf(TypeOf objReader.Item("주문변경사항") Is DBNull, "", objReader.Item("주문변경사항"))
                 납품처 = IIf(TypeOf objReader.Item("발주처") Is DBNull, "", objReader.Item("발주처"))
             Loop
+            objReader.Close()
             주문서번호_OLD = TMP
         End If
     End Sub
@@ -220,7 +221,7 @@ ERROR_:
         Dim SQL As String
 
         '발주리스트 클리어
-        SQL = " SELECT 주문서번호, 품목코드, 품명, 규격, 방향, 수량, 입고수량 AS 기입고수량, 0 입고수량, " +
+        SQL = " SELECT 일련번호, 주문서번호, 품목코드, 품명, 규격, 방향, 수량, 입고수량 AS 기입고수량, 0 입고수량, " +
             "단가, 납기일자, 납품처, 비고 FROM __구매_발주_LIST_T WHERE 발주번호 = '00000000'"
 
         d_Adapter = New OleDbDataAdapter(SQL, PROJECT_CNN())
@@ -242,8 +243,8 @@ ERROR_:
         Dim 발주번호 As String = GRID_DATA_STR(DataGridView발주마스터, "발주번호", -1)
 
         '발주리스트
-        SQL = " SELECT 주문서번호, 품목코드, 품명, 규격, 방향, 수량, 입고수량 AS 기입고수량, 0 AS 입고수량, " +
-            "단가, 납기일자, 납품처, 비고 FROM __구매_발주_LIST_T WHERE 발주번호 = ? AND REVISION = ''"
+        SQL = " SELECT 일련번호, 주문서번호, 품목코드, 품명, 규격, 방향, 수량, 입고수량 AS 기입고수량, 0 AS 입고수량, " +
+            "단가, 납기일자, 납품처, 비고 FROM __구매_발주_LIST_T WHERE 발주번호 = ? AND REVISION = '' ORDER BY 일련번호"
 
         Dim adapter As New OleDbDataAdapter(SQL, PROJECT_CNN())
         adapter.SelectCommand.Parameters.AddWithValue("?", 발주번호)
@@ -389,9 +390,8 @@ ERROR_:
             MMM += vbCrLf + ", [수량]     =  ? "
             MMM += vbCrLf + ", [입고수량] =  ? "
             MMM += vbCrLf + ", [단가]     =  ? "
-            ' Rows are matched by grid position, so the I-th grid row must be the line whose 일련번호
-            ' is I + 1; re-sorting the grid would update the wrong lines.
-            MMM += vbCrLf + "where [발주번호] = ? AND REVISION = '' AND 일련번호 = " + CStr(I + 1)
+            ' Rows are matched by the 일련번호 shown in each grid row.
+            MMM += vbCrLf + "where [발주번호] = ? AND REVISION = '' AND 일련번호 = " + CStr(Val(GRID_DATA_STR(DataGridView발주리스트, "일련번호", I)))
             cmd = New OleDbCommand(MMM, PROJECT_CNN())
             cmd.Parameters.AddWithValue("?", GRID_DATA_STR(DataGridView발주리스트, "품목코드", I))
             cmd.Parameters.AddWithValue("?", GRID_DATA_STR(DataGridView발주리스트, "수량", I))
@@ -406,7 +406,7 @@ ERROR_:
                  " ( [발주번호], [일련번호], [입고일자], [담당자], [입고수량] " +
                  vbCrLf + " ) Values  ("
             MMM += vbCrLf + "  ?"
-            MMM += vbCrLf + ",  " + CStr(I + 1) + " "
+            MMM += vbCrLf + ",  " + CStr(Val(GRID_DATA_STR(DataGridView발주리스트, "일련번호", I))) + " "
             MMM += vbCrLf + ", ?"
             MMM += vbCrLf + ", ?"
             MMM += vbCrLf + ",  ? "
