@@ -60,7 +60,6 @@ Partial Public Class frm_MainProject
             End If
 
         Next
-        MYFTP.Download(NEW_DWGFILE, SAVE_FILE, True)
 
 
     End Sub
