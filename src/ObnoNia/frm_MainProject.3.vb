@@ -12,8 +12,8 @@ Partial Public Class frm_MainProject
     ''' </summary>
     Private Sub BT_EQUIPMENT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_EQUIPMENT.Click
         Dim FAN_TYPE As String
-        ' Any runtime error skips all remaining steps and jumps to EventExit. A reader or Excel
-        ' instance opened before the error is not closed there.
+        ' Any runtime error skips all remaining steps and jumps to EventExit. An Excel instance
+        ' opened before the error is not closed there.
         On Error GoTo EventExit
 
         ' Choosing No exits before any array, query or file is touched.
@@ -48,6 +48,7 @@ Partial Public Class frm_MainProject
             Grid_Data(PROJECT(J).EquipName, DataGridViewEQUIP, "EquipName", J)
             Grid_Data(PROJECT(J).Location, DataGridViewEQUIP, "Location", J)
             Grid_Data(PROJECT(J).SiteName, DataGridViewEQUIP, "SiteName", J)
+            Grid_Data(PROJECT(J).Remark, DataGridViewEQUIP, "Remark", J)
             Grid_Data(FAN_TYPE, DataGridViewEQUIP, "FAN_TYPE", J)
 
             ' Val returns 0 for blank or non-numeric text, so those values and 0 or 1 all map to
@@ -67,8 +68,7 @@ Partial Public Class frm_MainProject
             PROJECT(J).Qty_StandBy = Val(FAN_TYPE)
 
         Next J
-        ' The ORDER BY fixes the read order that the pairing with grid rows depends on. Both
-        ' queries reuse this same clause, so they return rows in the same order.
+        ' Both queries reuse this same clause; each row read is paired with its grid row by PrjNo.
         strWhere = "PrjNo in (" & PrjNo_tmp.ToString & ") " & WHERE_ADD_USER_ID() & " order by PrjNo "
 
         strSQL = "SELECT * FROM _BasicInfo where " & strWhere
@@ -82,6 +82,8 @@ Partial Public Class frm_MainProject
         I = 0
 
         Do While MyRecordset.Read = True
+            I = FIND_PRJ_INDEX(MyRecordset("PrjNo").ToString)
+            If I < 0 Then Continue Do
 
             DATA_READ_DB(MyRecordset, "Location", BASIC_DATA(I).Location)
             DATA_READ_DB(MyRecordset, "Capacity", BASIC_DATA(I).Capacity)
@@ -128,6 +130,8 @@ Partial Public Class frm_MainProject
         I = 0
 
         Do While MyRecordset.Read = True
+            I = FIND_PRJ_INDEX(MyRecordset("PrjNo").ToString)
+            If I < 0 Then Continue Do
 
             DATA_READ_DB(MyRecordset, "Model", RESULT_DATA(I).Model)
             DATA_READ_DB(MyRecordset, "풍량", RESULT_DATA(I).풍량)
@@ -325,9 +329,18 @@ Partial Public Class frm_MainProject
 EventExit:
         ' Restores the default cursor on both the success path and the error path.
         Me.Cursor = Cursors.Default
+        If Not MyRecordset Is Nothing AndAlso Not MyRecordset.IsClosed Then MyRecordset.Close()
         If Err.Number <> 0 Then
             Call MsgBox("[에러번호]:[" & CStr(Err.Number) & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
     End Sub
+
+    Private Function FIND_PRJ_INDEX(ByVal PrjNo As String) As Integer
+        Dim K As Integer
+        For K = 0 To PROJECT.Length - 1
+            If (PROJECT(K).PrjNo & "") = PrjNo Then Return K
+        Next K
+        Return -1
+    End Function
 End Class
 End Namespace
