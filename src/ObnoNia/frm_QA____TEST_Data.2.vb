@@ -48,7 +48,7 @@ Partial Public Class frm_QA_암카_TEST_Data
             End If
         Next
 
-        암카단위기준.Text = AMCA_MASTER_T(AMCA_MASTER_T.Columns(Trim("암카단위기준")).Index, AMCA_MASTER_T.CurrentRow.Index).Value
+        암카단위기준.Text = Convert.ToString(AMCA_MASTER_T(AMCA_MASTER_T.Columns(Trim("암카단위기준")).Index, AMCA_MASTER_T.CurrentRow.Index).Value)
 
 
         SQL = "SELECT [NO], [Pt], [Pv], [Ps], [Q], [H], [Kp], [etat], [etas] " & _
@@ -559,25 +559,25 @@ ErrorHandle:
 
         Y = GetPointOnCurve(CURVE_전압(0), LOCATION.X)
         ' Total pressure shares the static pressure scale.
-        Y = (pbGraph.Height - 40 - Y) / GVar.정압배율
+        If Y >= 0 Then Y = (pbGraph.Height - 40 - Y) / GVar.정압배율
         LB전압.Text = Format(Y, "##0.00")
 
         Y = GetPointOnCurve(CURVE_축동력(0), LOCATION.X)
-        Y = (pbGraph.Height - 40 - Y) / GVar.축동력배율
+        If Y >= 0 Then Y = (pbGraph.Height - 40 - Y) / GVar.축동력배율
         LB축동력.Text = Format(Y, "##0.0###")
 
         Y = GetPointOnCurve(CURVE_정압효율(0), LOCATION.X)
         ' Both efficiency curves use Scale효율.
-        Y = (pbGraph.Height - 40 - Y) / Scale효율
+        If Y >= 0 Then Y = (pbGraph.Height - 40 - Y) / Scale효율
         LB정압효율.Text = Format(Y, "##0.00")
 
         Y = GetPointOnCurve(CURVE_전압효율(0), LOCATION.X)
-        Y = (pbGraph.Height - 40 - Y) / Scale효율
+        If Y >= 0 Then Y = (pbGraph.Height - 40 - Y) / Scale효율
         LB전압효율.Text = Format(Y, "##0.00")
 
         Y = GetPointOnCurve(CURVE_소음(0), LOCATION.X)
-        ' Only the noise value keeps -1 unconverted, so it shows as -1.00 when the curve does not
-        ' cover this flow.
+        ' Each value keeps -1 unconverted, so it shows as -1.00 when its curve does not cover this
+        ' flow.
         If Y >= 0 Then Y = (pbGraph.Height - 40 - Y) / GVar.소음배율
         LB소음.Text = Format(Y, "##0.00")
 
