@@ -58,16 +58,19 @@ Partial Public Class frm_QA_내부감사
         ORACLE_READER = ORACLE_CNN.ExecuteReader
 
         SqlName = ""
-        While ORACLE_READER.Read
+        Try
+            While ORACLE_READER.Read
 
-            If SqlName.Contains(ORACLE_READER("mem_part")) Then
+                If ORACLE_READER("mem_part") & "" = "" OrElse ("," & SqlName & ",").Contains("," & ORACLE_READER("mem_part") & ",") Then
 
-            Else
-                If SqlName <> "" Then SqlName += ","
-                SqlName += ORACLE_READER("mem_part")
-            End If
-        End While
-        ORACLE_READER.Close()
+                Else
+                    If SqlName <> "" Then SqlName += ","
+                    SqlName += ORACLE_READER("mem_part")
+                End If
+            End While
+        Finally
+            ORACLE_READER.Close()
+        End Try
 
 
         부서명 = SqlName.Split(",")
