@@ -14,15 +14,17 @@ Partial Public Class frm_QA_내부감사
         Dim TABLE_NAME이름 As String
         Dim TABLE_NAME_CONTENTS As String
         Dim mycommand As OleDbCommand
+        Dim tran As OleDbTransaction = Nothing
         Const PROCEDURE_NAME As String = "감사계획_SAVE"
 
         If DataGridView감사년도.RowCount <= 1 Then Exit Sub
 
 
         ' The year's plan is replaced by deleting every row for that 년도 and inserting the grid
-        ' rows again. If a later insert fails, the delete stays and only the rows inserted before
-        ' the error remain.
+        ' rows again. If a later insert fails, the delete and the earlier inserts are rolled back.
+        tran = PROJECT_CNN.BeginTransaction()
         mycommand = New OleDbCommand("delete from " & TABLE_NAME & " where 년도 = ?", PROJECT_CNN)
+        mycommand.Transaction = tran
         mycommand.Parameters.AddWithValue("@년도", 감사계획서_년도.Text)
         mycommand.ExecuteNonQuery()
 
@@ -35,6 +37,7 @@ Partial Public Class frm_QA_내부감사
             TABLE_NAME이름 = "INSERT INTO [" & TABLE_NAME & "] ([년도], [작성일자], [팀명]"
             TABLE_NAME_CONTENTS = ") VALUES (?, ?, ?"
             mycommand = New OleDbCommand("", PROJECT_CNN)
+            mycommand.Transaction = tran
             mycommand.Parameters.AddWithValue("@년도", 감사계획서_년도.Text)
             ' 작성일자 is the save day as an eight-character string: the year, then a two-digit month
             ' and a two-digit day, so month 3, day 5 gives "0305" after the year.
@@ -73,6 +76,8 @@ Partial Public Class frm_QA_내부감사
             mycommand.ExecuteNonQuery()
 
         Next
+        tran.Commit()
+        tran = Nothing
         MsgBox("정상등록되었습니다.")
         '//
         Exit Sub
@@ -80,6 +85,7 @@ Partial Public Class frm_QA_내부감사
 ERR_SECTION:
         ' Any error stops the save at the failing step and shows only the procedure name, not the
         ' error text.
+        If Not tran Is Nothing Then tran.Rollback()
         If Err.Number <> 0 Then MY_MSGBOX("Error Modul Name" & vbCrLf & PROCEDURE_NAME, "", "")
 
     End Sub
