@@ -24,6 +24,7 @@ Partial Public Class frm_QA_내부감사
         Dim BUHO As String
         Dim DATA_REC As Int32
         Dim 값 As New System.Collections.Generic.List(Of Object)
+        Dim TRN As System.Data.OleDb.OleDbTransaction = Nothing
 
         ' The highest result number for the year comes first, so the first row read gives the
         ' current maximum.
@@ -70,11 +71,10 @@ Partial Public Class frm_QA_내부감사
             '// 20140515일 추가 
         Else
             If MsgBox("수정등록 하시겠습니까?", MsgBoxStyle.YesNo, "수정등록") = vbNo Then Exit Sub
-            SQL_COMMAND = " UPDATE " & TABLE_NAME_결과_MASTER & " SET 감사일자 = ?, 감사범위 = ?, 감사목적 = ?, 감사일자 = ?, 피감사팀 = ?, 감사소견 = ?, 감사종류 = ?, 감사원 = ?"
+            SQL_COMMAND = " UPDATE " & TABLE_NAME_결과_MASTER & " SET 감사일자 = ?, 감사범위 = ?, 감사목적 = ?, 피감사팀 = ?, 감사소견 = ?, 감사종류 = ?, 감사원 = ?"
             값.Add(감사결과_감사일자.Text())
             값.Add(감사범위.Text())
             값.Add(감사목적.Text())
-            값.Add(체크리스트_감사일자.Text())
             값.Add(피감사팀.Text())
             값.Add(감사소견.Text())
             If 정기감사.Checked Then
@@ -84,7 +84,7 @@ Partial Public Class frm_QA_내부감사
             End If
             값.Add(결과_감사원.Text())
             '// 20140515일 추가 
-            SQL_COMMAND = SQL_COMMAND & vbCrLf & " WHERE 년도 = ? AND 페이지 = ?"
+            SQL_COMMAND = SQL_COMMAND & vbCrLf & " WHERE 년도 = ? AND 감사결과번호 = ?"
         End If
 
         SQL_CMD = New System.Data.OleDb.OleDbCommand(SQL_COMMAND, PROJECT_CNN())
@@ -101,6 +101,8 @@ Partial Public Class frm_QA_내부감사
         ' grid, so rows removed in the grid disappear from the table.
         V_SQL(0) = "DELETE FROM [" & TABLE_NAME_결과_LIST & "] WHERE 년도 = ? AND 감사결과번호 = ?"
         SQL_CMD = New System.Data.OleDb.OleDbCommand(V_SQL(0), PROJECT_CNN())
+        TRN = SQL_CMD.Connection.BeginTransaction()
+        SQL_CMD.Transaction = TRN
         SQL_CMD.Parameters.AddWithValue("@년도", 감사결과_년도.Text)
         SQL_CMD.Parameters.AddWithValue("@감사결과번호", 감사결과번호.Text())
         SQL_CMD.ExecuteNonQuery()
@@ -158,17 +160,20 @@ Partial Public Class frm_QA_내부감사
             SQL_COMMAND = SQL
 
 
-            SQL_CMD = New System.Data.OleDb.OleDbCommand(SQL_COMMAND, PROJECT_CNN())
+            SQL_CMD = New System.Data.OleDb.OleDbCommand(SQL_COMMAND, TRN.Connection, TRN)
             ADD_PARAMETERS(SQL_CMD, 값)
             SQL_CMD.ExecuteNonQuery()
         Next
+        TRN.Commit()
+        TRN = Nothing
         MsgBox("정상등록되었습니다.")
         DISP_감사결과리스트()
 
         Exit Sub
-' Any failure above jumps here, and statements that already ran stay in the database.
+' Any failure above jumps here; pending recommendation row changes are rolled back, and earlier statements stay in the database.
 ERR_RTN:
         If Err.Number <> 0 Then
+            If Not TRN Is Nothing Then TRN.Rollback()
             MY_MSGBOX("Error Modul Name" & vbCrLf & MODULE_NAME)
         End If
     End Sub
