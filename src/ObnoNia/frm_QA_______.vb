@@ -24,6 +24,7 @@ Public Class frm_QA_검수일정등록
     Private Cell_DblClick As Boolean = True
     Private PreSelectOrder As Boolean = False
     Private ERROR_DATE As Boolean = False
+    Private 수정등록_성공 As Boolean = False
     Private d_Adapter As System.Data.Common.DbDataAdapter
     Private LIST_table As New DataTable
     '폼이 외부에서 열리며 특정값을 대입하며
@@ -251,6 +252,9 @@ Public Class frm_QA_검수일정등록
         Grid_Data(Me.검사완료, Me.DataGridView, "검사완료", -1)
         Grid_Data(Me.TB_성적서발송, Me.DataGridView, "성적서발송", -1)
 
+        Grid_Data(Me.고객요청사항, Me.DataGridView, "고객요청사항", -1)
+        Grid_Data(Me.검수결과, Me.DataGridView, "검수결과", -1)
+
         ' A schedule date passed in by the opener overrides the stored 검사일 on screen, so a save
         ' writes it back.
         If 검수일정_지정 <> "" Then
@@ -327,6 +331,7 @@ UPDATEGRID_ERR2:
     ''' </summary>
     Public Sub 주문서_수정등록()
         On Error GoTo ERR_출고처등록
+        수정등록_성공 = False
         Dim SQL1 As String
         Dim SQL_CNN As Object
         '필수영역
@@ -361,6 +366,7 @@ UPDATEGRID_ERR2:
 
         SQL_CNN = New OleDbCommand(SQL1, PROJECT_CNN)
         SQL_CNN.ExecuteNonQuery()
+        수정등록_성공 = True
         ' Reached only if the command did not raise an error. Otherwise the handler shows "등록오류".
         MsgBox("정상등록되었습니다.")
 ERR_출고처등록:
@@ -381,7 +387,7 @@ ERR_출고처등록:
         주문서_수정등록()
         ' Passing 0 keeps the current result list and selection. A nonzero value would replace the
         ' list with this one order.
-        UPDATE_GRID(0)
+        If 수정등록_성공 Then UPDATE_GRID(0)
     End Sub
 
 End Class
