@@ -61,7 +61,7 @@ Public Class frm_QA_성적서출하대장
             SQL = SQL & vbCrLf & " Where " & MSG
         Else
             If Now.Day < 10 And Now.Month = 1 Then
-                SQL = SQL & vbCrLf & " Where 성적서번호 >= '" & Now.Year & "01" & "'"
+                SQL = SQL & vbCrLf & " Where 성적서번호 >= '" & (Now.Year - 1) & "12" & "'"
             ElseIf Now.Day < 10 And Now.Month > 1 Then
                 SQL = SQL & vbCrLf & " Where 성적서번호 >= '" & Now.Year & Format(Now.Month - 1, "00") & "'"
             Else
