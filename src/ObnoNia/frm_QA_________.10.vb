@@ -190,7 +190,7 @@ ERR_SUB:
 
         Dim FILE_PATH As String = App_Path & "\DOC\PDF_MAKE.SCR"
 
-        Call ACAD_SendCommand("SCRIPT " & FILE_PATH & vbCrLf, AcadDoc_Project)
+        Call ACAD_SendCommand("SCRIPT " & Chr(34) & FILE_PATH & Chr(34) & vbCrLf, AcadDoc_Project)
 
 ERR_SUB:
         If Err.Number <> 0 Then
@@ -294,6 +294,8 @@ ERR_SUB:
     Public Sub 카다로그_출력()
         On Error GoTo ERR_SUB
 
+        Dim DWG_OPEN As Boolean = False
+
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         If CB_PRINT_DWG.Checked = True Then
@@ -310,6 +312,7 @@ ERR_SUB:
             If FileIO.FileSystem.GetFileInfo(카다로그_WORK_DWG).Exists = True Then Call FileIO.FileSystem.DeleteFile(카다로그_WORK_DWG)
 
             Call AUTOCAD_OPEN(카다로그_ORG_DWG, 카다로그_WORK_DWG)
+            DWG_OPEN = True
         End If
 
         PRINT_NOW = True
@@ -324,6 +327,7 @@ ERR_SUB:
 
         PRINT_NOW = False
 
+        DWG_OPEN = False
         Call ACAD_Close(AcadDoc_Sheet)
 
 ERR_SUB:
@@ -332,6 +336,8 @@ ERR_SUB:
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        ' ACAD_Close clears Err, so it comes after the message.
+        If DWG_OPEN = True Then Call ACAD_Close(AcadDoc_Sheet)
     End Sub
 
 
