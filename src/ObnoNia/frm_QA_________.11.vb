@@ -33,34 +33,34 @@ Partial Public Class frm_QA_암카카다로그생성
             If Val(TB_G_CMM_Q.Text) < 4 Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "CMM X 축 갯수는 4 이상 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
 
             ElseIf Val(TB_G_DBA_START.Text) < 0 Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "소음 시작은 0보다 크게 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
 
             ElseIf Val(TB_G_DBA_END.Text) <= 0 Or Val(TB_G_DBA_START.Text) >= Val(TB_G_DBA_END.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "소음 종료는 0 이상, 소음 시작보다 크게 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
 
             ElseIf Val(TB_G_CMM_S.Text) < 0 Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "CMM X 축 시작은 0 이상을 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
             ElseIf Val(TB_G_CMM_E.Text) <= 0 Or Val(TB_G_CMM_S.Text) >= Val(TB_G_CMM_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "CMM X 축 종료는 0 이상, 시작풍량보다 크게 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
             ElseIf Val(TB_G_MMAQ_S.Text) < 0 Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "mmAq X 축 시작은 0 이상을 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
             ElseIf Val(TB_G_MMAQ_E.Text) <= 0 Or Val(TB_G_MMAQ_S.Text) >= Val(TB_G_MMAQ_E.Text) Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "mmAq X 축 종료는 0 이상, 시작mmAq보다 크게 입력하세요."
-                Exit Function
+                GoTo LINE_EXIT
             End If
 
         ElseIf INIPUT_STR = "MIN_MAX_CALCULATION" Then
@@ -71,23 +71,23 @@ Partial Public Class frm_QA_암카카다로그생성
                 If TB_G_LIST_RPM.Text = "" Then
                     TB_G_LIST_RPM.Focus()
                     LBL_MESSAGE.Text = "RPM 리스트를 입력하세요."
-                    Exit Function
+                    GoTo LINE_EXIT
                 ElseIf DataGrid소음.RowCount <= 0 Then
                     LBL_MESSAGE.Text = "소음데이타를 기본자료를 입력하세요."
                     TB_AMCA_DBA.Focus()
-                    Exit Function
+                    GoTo LINE_EXIT
 
                 Else
                     LBL_MESSAGE.Text = "성능데이타를 기본자료를 입력하세요."
                     TB_AMCA_CURVE.Focus()
-                    Exit Function
+                    GoTo LINE_EXIT
                 End If
 
             ElseIf Val(TB_G_CMM_S.Text) = 0 And Val(TB_G_CMM_E.Text) = 0 And Val(TB_G_CMM_Q.Text) = 0 Then
                 LBL_MESSAGE.BackColor = Color.Yellow
                 LBL_MESSAGE.Text = "성능데이타를 기본자료를 입력하세요."
                 TB_AMCA_CURVE.Focus()
-                Exit Function
+                GoTo LINE_EXIT
             End If
 
         End If
