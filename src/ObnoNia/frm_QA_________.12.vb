@@ -89,7 +89,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 For k = 0 To LOG_ARRAY.GetUpperBound(0)
                     If MIN_MAX(i, j) < LOG_ARRAY(k) Then
                         If j = 1 Then
-                            MIN_MAX(i, j) = LOG_ARRAY(k + 1)
+                            MIN_MAX(i, j) = LOG_ARRAY(Math.Min(k + 1, LOG_ARRAY.GetUpperBound(0)))
                             Exit For
                         ElseIf j = 0 And k >= 2 Then
                             MIN_MAX(i, j) = LOG_ARRAY(k - 2)
@@ -132,8 +132,8 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             End If
         Next
 
-        ' Levels are read from the table starting at index i, stopping when the table runs out.
-        ReDim bKW_CURVE(j)
+        ' Levels are read from the table from index i up to the rounded maximum at index j - 1.
+        ReDim bKW_CURVE(Math.Max(j - 1, 0) - i)
         For j = 0 To bKW_CURVE.GetUpperBound(0)
             If LOG_ARRAY_축동력.GetUpperBound(0) < j + i Then
                 Exit For
