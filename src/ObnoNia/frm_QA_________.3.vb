@@ -23,6 +23,7 @@ Partial Public Class frm_QA_부적합보고서관리
         SQL = "SELECT DISTINCT mem_part FROM [tbl_member] "
         MyCommand = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
         MyRecordset = MyCommand.ExecuteReader
+        Try
 
         Do While MyRecordset.Read
 
@@ -36,7 +37,9 @@ Partial Public Class frm_QA_부적합보고서관리
             회신부서명.Items.Add(임시KEY)
         Loop
 
+        Finally
         MyRecordset.Close()
+        End Try
 
     End Sub
 
@@ -68,6 +71,7 @@ Partial Public Class frm_QA_부적합보고서관리
         MyCommand = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
         MyCommand.Parameters.AddWithValue("?", If(부서명, ""))
         MyRecordset = MyCommand.ExecuteReader
+        Try
 
         Do While MyRecordset.Read
 
@@ -81,7 +85,9 @@ Partial Public Class frm_QA_부적합보고서관리
 
         Loop
 
+        Finally
         MyRecordset.Close()
+        End Try
 
         ' The first name is preselected only when the department has members; otherwise the boxes
         ' stay empty with no selection.
