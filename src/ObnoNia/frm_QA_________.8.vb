@@ -142,6 +142,7 @@ Partial Public Class frm_QA_암카카다로그생성
 
 ' The normal path also falls through to here. Err.Number is 0 then, so no message is shown.
 ToError:
+        If RecPos IsNot Nothing AndAlso Not RecPos.IsClosed Then RecPos.Close()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "QA_FEG_CURVE_REC_INIT")
         End If
