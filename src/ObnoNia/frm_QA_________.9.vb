@@ -127,9 +127,13 @@ Continue_I:
             COLUMN_TEXT = COLUMN_TEXT.Replace("BHP", "")
             COLUMN_TEXT = COLUMN_TEXT.Replace("RPM", "")
             COLUMN_TEXT = COLUMN_TEXT.Replace("DIFF", "")
+            COLUMN_TEXT = COLUMN_TEXT.Replace("PWL", "")
+            COLUMN_TEXT = COLUMN_TEXT.Replace("SPL", "")
 
             If Val(COLUMN_TEXT) > LIST_MMAQ.GetUpperBound(0) Then
                 DataGrid_SHEET_T.Columns(J).Visible = False
+            Else
+                DataGrid_SHEET_T.Columns(J).Visible = True
             End If
         Next J
 
