@@ -39,14 +39,6 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 SAVE_화일명칭 = App_Path & "\DOC\카다로그\" & TB송풍기종류.Text & "_" & TB흡입방법.Text & "_" & TB호수.Text & ".XLS"
             End If
 
-            ' CopyFile without the overwrite flag raises an error when the target exists, so any
-            ' old output is deleted first.
-            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists = True Then
-                FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
-            End If
-
-            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
-
             ' The earlier instance is saved and closed before Quit. Otherwise the sheets built so
             ' far in an all-catalogue run would be lost.
             If ExcelApp IsNot Nothing Then
@@ -56,6 +48,14 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 End If
                 ExcelApp.QUIT()
             End If
+
+            ' CopyFile without the overwrite flag raises an error when the target exists, so any
+            ' old output is deleted first.
+            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists = True Then
+                FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
+            End If
+
+            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
 
             ExcelApp = START_EXCELL()
             ExcelApp.visible = True
@@ -497,7 +497,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists Then
                 Dim 그림위치 As Integer
 
-                그림위치 = DataGridCatalog_SHEET_T.RowCount + 8
+                그림위치 = L_대기여력수 + 8
 
                 mysheet.Range(_VALVALIX_Define.ALPHABET(1) & 그림위치).Select()
 
@@ -513,7 +513,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
 ' An all-catalogue run does not save here. Its workbook is saved when the next call closes it
 ' before starting Excel again.
 ErrorPart:
-        If Not ALL_CATALOG_MAKE Then
+        If Not ALL_CATALOG_MAKE AndAlso ExcelApp IsNot Nothing AndAlso ExcelApp.ActiveWorkbook IsNot Nothing Then
             ExcelApp.ActiveWorkbook.Save()
         End If
 
