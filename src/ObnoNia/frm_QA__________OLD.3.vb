@@ -38,11 +38,6 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 End If
             End If
 
-            ' FileSystem.CopyFile without overwrite throws if the target exists, so the old
-            ' catalogue file is deleted first.
-            If (FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists) Then FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
-            Call FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
-
             If Not ExcelApp Is Nothing Then
                 ' In whole-catalogue mode the workbook is saved only here, when a later fresh call
                 ' closes it. Quitting without this would lose every sheet added since.
@@ -52,6 +47,11 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 End If
                 ExcelApp.QUIT()
             End If
+
+            ' FileSystem.CopyFile without overwrite throws if the target exists, so the old
+            ' catalogue file is deleted first.
+            If (FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists) Then FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
+            Call FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
 
             ExcelApp = START_EXCELL()
             ExcelApp.visible = True
@@ -266,7 +266,7 @@ NEXT_J:
 
 L0:
         ' In whole-catalogue mode saving is left to the next fresh call.
-        If Not ALL_CATALOG_MAKE Then
+        If Not ALL_CATALOG_MAKE AndAlso Not ExcelApp Is Nothing AndAlso Not ExcelApp.ActiveWorkbook Is Nothing Then
             ExcelApp.ActiveWorkbook.Save()
         End If
         ' Err.Number is non-zero only when L0 was reached by an error.

@@ -43,14 +43,6 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 SAVE_화일명칭 = _GS_DATA_Define.App_Path & "\DOC\카다로그\" & Me.TB송풍기종류.Text & "_" & Me.TB흡입방법.Text & "_" & Me.TB호수.Text & "_NON_GRAPH.XLS"
             End If
 
-            ' The old output is deleted first because CopyFile fails when the target already
-            ' exists.
-            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists = True Then
-                FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
-            End If
-
-            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
-
             If Not ExcelApp Is Nothing Then
                 ' In all-catalogue mode the previous workbook is saved before Excel quits, so its
                 ' sheets are kept.
@@ -60,6 +52,14 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 End If
                 ExcelApp.QUIT()
             End If
+
+            ' The old output is deleted first because CopyFile fails when the target already
+            ' exists.
+            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists = True Then
+                FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
+            End If
+
+            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
 
             ExcelApp = Module_영업관리.START_EXCELL()
             ExcelApp.visible = True

@@ -40,10 +40,6 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             Else
                 SAVE_화일명칭 = App_Path & "\DOC\카다로그\" & TB송풍기종류.Text & "_" & TB흡입방법.Text & "_" & TB호수.Text & ".XLS"
             End If
-            ' The old file is deleted first so CopyFile does not fail on an existing target.
-            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists Then FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
-            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
-
             ' In batch mode the previous workbook is saved and closed before Excel quits, so
             ' earlier model sheets are kept.
             If (ExcelApp Is Nothing) = False Then
@@ -53,6 +49,9 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 End If
                 ExcelApp.QUIT()
             End If
+            ' The old file is deleted first so CopyFile does not fail on an existing target.
+            If FileIO.FileSystem.GetFileInfo(SAVE_화일명칭).Exists Then FileIO.FileSystem.DeleteFile(SAVE_화일명칭)
+            FileIO.FileSystem.CopyFile(OPEN_화일명칭, SAVE_화일명칭)
             ExcelApp = START_EXCELL()
             ExcelApp.visible = True
             ExcelApp.Workbooks.Open(SAVE_화일명칭)
