@@ -118,7 +118,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
 
 ' This label is reached after both success and error, so a single-fan file is saved in both cases.
 A_1:
-        If ALL_CATALOG_MAKE = False Then
+        If ALL_CATALOG_MAKE = False AndAlso ExcelApp IsNot Nothing AndAlso ExcelApp.ActiveWorkbook IsNot Nothing Then
             ExcelApp.ActiveWorkbook.Save()
         End If
         If Err.Number <> False Then
