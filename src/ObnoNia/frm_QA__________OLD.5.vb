@@ -152,7 +152,7 @@ Line248:
 ' Errors jump here, but the workbook is still saved outside batch mode before the message appears.
 L0:
 
-        If ALL_CATALOG_MAKE = False Then
+        If ALL_CATALOG_MAKE = False AndAlso (ExcelApp Is Nothing) = False Then
             If ExcelApp.ActiveWorkbook Is Nothing = False Then
                 ExcelApp.ActiveWorkbook.Save()
             End If
