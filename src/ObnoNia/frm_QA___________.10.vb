@@ -285,7 +285,7 @@ Partial Public Class frm_QA_시험성적서_이력관리
         ' The tube combo items are filled before TestTube.Text is set below.
         SetTest_Tube()
 
-        TestSheet.Test_Temp = Test_Temp.Text
+        Test_Temp.Text = TestSheet.Test_Temp
         ' These copies mirror GET_RPM_EDIT field for field.
         Test_RPM(0) = TestSheet.Test_RPM0 : Test_RPM(1) = TestSheet.Test_RPM1
         Test_RPM(2) = TestSheet.Test_RPM2 : Test_RPM(3) = TestSheet.Test_RPM3
