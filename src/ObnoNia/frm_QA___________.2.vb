@@ -24,15 +24,18 @@ Partial Public Class frm_QA_시험성적서_실테스트
     Sub DrawGraph_ALL(Optional ByVal PRINT As Integer = 0)
         Dim TotRows As Integer = lvModel.Items.Count
         Dim i As Integer
-        Dim myBitmap As New Bitmap(pbGraph.Width, pbGraph.Height)
+        Dim myBitmap As Bitmap = Nothing
         If FORM_INIT = False Then Exit Sub
         PRINT_OPTION = PRINT
         Dim Glist_CtrlName As String = "pbGraph2"
         If PRINT = 0 Then
             myBitmap = New Bitmap(pbGraph.Width, pbGraph.Height)
+            If graphic IsNot Nothing Then graphic.Dispose()
             graphic = Graphics.FromImage(myBitmap)
             myBitmap.SetResolution(pbGraph.Height, pbGraph.Width)
+            Dim oldImage As Image = pbGraph.BackgroundImage
             pbGraph.BackgroundImage = myBitmap
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             Glist_CtrlName = "pbGraph"
             pbGraph2.Visible = False
         Else
@@ -109,7 +112,7 @@ Partial Public Class frm_QA_시험성적서_실테스트
                     BASICINFO.cboCMH = "CMH"
                     BASICINFO.cboCMM = "CMM"
                 Case "NCMH"
-                    BASICINFO.cboCMH = "NCMM"
+                    BASICINFO.cboCMH = "NCMH"
                     BASICINFO.cboCMM = "NCMM"
                 Case "CFH"
                     BASICINFO.cboCMH = "CFH"
@@ -124,8 +127,8 @@ Partial Public Class frm_QA_시험성적서_실테스트
             정압단위비율 = 1.0
         End If
 
-        ' CDbl throws on non-numeric text, whereas Val returns 0.
-        Duct_Area = CDbl(Fan(11).Text)
+        ' Val returns 0 for non-numeric text.
+        Duct_Area = Val(Fan(11).Text)
         graphic.PixelOffsetMode = Drawing2D.PixelOffsetMode.HighQuality
 
         If CB_TEMP_SELECT.Checked = True Then
