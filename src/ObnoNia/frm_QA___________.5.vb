@@ -103,7 +103,7 @@ Partial Public Class frm_QA_시험성적서_실테스트
             Dim value As Double
 
             ' Reads K3 back from the sheet, so K3 must already hold a number.
-            value = Sinh(19.6 / (293 / (273 + Val(Fan(12).Text)) * 1.2)) * 60 * xlSheet.Range("K3").Value
+            value = Sqrt(19.6 / (293 / (273 + Val(Fan(12).Text)) * 1.2)) * 60 * xlSheet.Range("K3").Value
             xlSheet.Range("A40").Value = Format(value, "##0.###0")
 
             xlSheet.Range("A41").Value = ""
