@@ -8,11 +8,13 @@ Partial Public Class frm_QA_시험성적서_실테스트
         Dim i%
         Dim TestNo_$ = Me.TestNo.Text
         Dim Mycmd1 As OleDb.OleDbCommand
+        Dim Tran As OleDb.OleDbTransaction = Nothing
         Const ConstSaveA$ = "INSERT INTO [Test_CURVE] ([Project_No],[풍량],[정압],[전압],[축동력]) VALUES ("
 
         '사이에명령1
         Dim Str$ = "DELETE FROM Test_CURVE where Project_NO = ?"
-        Mycmd1 = New OleDb.OleDbCommand(Str, PROJECT_CNN)
+        Tran = PROJECT_CNN.BeginTransaction()
+        Mycmd1 = New OleDb.OleDbCommand(Str, PROJECT_CNN, Tran)
         Mycmd1.Parameters.AddWithValue("@Project_No", TestNo_)
         Dim rows0%
         rows0 = Mycmd1.ExecuteNonQuery()
@@ -29,16 +31,18 @@ Partial Public Class frm_QA_시험성적서_실테스트
                 ' Shaft power is scaled by 1.2 divided by the value in Fan(8). For example, Fan(8)
                 ' = 1.0 stores 1.2 times the curve power. Non-numeric text raises an error.
                 Str &= Format(1.2 / CDbl(Fan(8).Text) * P_VGraphData(i).축동력, "0.####") & ")"
-                Mycmd1 = New OleDb.OleDbCommand(Str, PROJECT_CNN)
+                Mycmd1 = New OleDb.OleDbCommand(Str, PROJECT_CNN, Tran)
                 ' The single "?" in the statement takes the project number.
                 Mycmd1.Parameters.AddWithValue("@Project_No", TestNo_)
                 rows0 = Mycmd1.ExecuteNonQuery()
             Next
         End With
+        Tran.Commit()
 
 
         Exit Sub
 ErrPart:
+        If Tran IsNot Nothing Then Tran.Rollback()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
@@ -48,7 +52,7 @@ ErrPart:
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         On Error GoTo ErrPart
 
-        Dim rsTemp As OleDbDataReader
+        Dim rsTemp As OleDbDataReader = Nothing
         Dim mycmd1 As OleDbCommand
         Dim ProjectNo_$
         Dim searchStr$ = "SELECT  Project_No FROM [Test_Project] ORDER BY [Project_No] DESC"
@@ -76,6 +80,7 @@ ErrPart:
 
         Exit Sub
 ErrPart:
+        If rsTemp IsNot Nothing AndAlso Not rsTemp.IsClosed Then rsTemp.Close()
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
