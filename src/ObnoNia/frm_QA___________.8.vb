@@ -102,7 +102,7 @@ Partial Public Class frm_QA_시험성적서_이력관리
             T_VGraphData(1, Num).전압효율 = (T_VGraphData(1, Num).풍량 * T_VGraphData(1, Num).전압) / (102 * 60) / (T_VGraphData(1, Num).축동력) * 100
             T_VGraphData(1, Num).정압효율 = (T_VGraphData(1, Num).풍량 * T_VGraphData(1, Num).정압) / (102 * 60) / (T_VGraphData(1, Num).축동력) * 100
             T_VGraphData(1, Num).공기동력전압 = (T_VGraphData(1, Num).풍량 * T_VGraphData(1, Num).전압) / (102 * 60)
-            T_VGraphData(1, Num).공기동력전압 = (T_VGraphData(1, Num).풍량 * T_VGraphData(1, Num).정압) / (102 * 60)
+            T_VGraphData(1, Num).공기동력정압 = (T_VGraphData(1, Num).풍량 * T_VGraphData(1, Num).정압) / (102 * 60)
         Next
         color1 = Color.Yellow
         color2 = Color.Cyan
