@@ -43,8 +43,6 @@ Partial Public Class frm_QA_시험성적서_이력관리
         ReDim A20Cx(2)
         ReDim A20Cy(2)
 
-        Chartbitmap1 = New Bitmap(pbGraph.Width, pbGraph.Height)
-
         ' Nothing is drawn until FORM_INIT is set.
         If FORM_INIT = False Then Exit Sub
         CHK(0) = 0
@@ -80,16 +78,20 @@ Partial Public Class frm_QA_시험성적서_이력관리
                 pbGraph.Visible = True
                 pbGraph2.Visible = False
                 Chartbitmap = New Bitmap(pbGraph.Width, pbGraph.Height)
+                If graphic IsNot Nothing Then graphic.Dispose()
                 graphic = Graphics.FromImage(Chartbitmap)
                 Chartbitmap.SetResolution(pbGraph.Height, pbGraph.Width)
+                If pbGraph.BackgroundImage IsNot Nothing Then pbGraph.BackgroundImage.Dispose()
                 pbGraph.BackgroundImage = Chartbitmap
                 ST1 = "pbGraph"
             Else
                 pbGraph.Visible = False
                 pbGraph2.Visible = True
                 Chartbitmap = New Bitmap(pbGraph2.Width, pbGraph2.Height)
+                If graphic IsNot Nothing Then graphic.Dispose()
                 graphic = Graphics.FromImage(Chartbitmap)
                 Chartbitmap.SetResolution(pbGraph2.Height, pbGraph2.Width)
+                If pbGraph2.BackgroundImage IsNot Nothing Then pbGraph2.BackgroundImage.Dispose()
                 pbGraph2.BackgroundImage = Chartbitmap
 
                 ST1 = "pbGraph2"
@@ -222,9 +224,8 @@ Partial Public Class frm_QA_시험성적서_이력관리
                     T_VGraphData(2, i).정압효율 = T_VGraphData(2, i).풍량 * T_VGraphData(2, i).정압 / 6120 / T_VGraphData(2, i).축동력 * 100
                     T_VGraphData(2, i).공기동력전압 = T_VGraphData(2, i).풍량 * T_VGraphData(2, i).전압 / 6120
                     T_VGraphData(2, i).공기동력정압 = T_VGraphData(2, i).풍량 * T_VGraphData(2, i).정압 / 6120
+                    P_VGraphData(2, i) = T_VGraphData(2, i)
                 Next i
-
-                P_VGraphData(2, i) = T_VGraphData(2, i)
             End If
 
         End If
@@ -248,9 +249,8 @@ Partial Public Class frm_QA_시험성적서_이력관리
                     T_VGraphData(3, i).정압효율 = T_VGraphData(3, i).풍량 * T_VGraphData(3, i).정압 / 6120 / T_VGraphData(3, i).축동력 * 100
                     T_VGraphData(3, i).공기동력전압 = T_VGraphData(3, i).풍량 * T_VGraphData(3, i).전압 / 6120
                     T_VGraphData(3, i).공기동력정압 = T_VGraphData(3, i).풍량 * T_VGraphData(3, i).정압 / 6120
+                    P_VGraphData(2, i) = T_VGraphData(3, i)
                 Next i
-
-                P_VGraphData(2, i) = T_VGraphData(3, i)
             Else
                 P_VGraphData(2, i) = T_VGraphData(1, i)
             End If
@@ -368,7 +368,8 @@ Partial Public Class frm_QA_시험성적서_이력관리
         ' Places the rated airflow among the calibrated points in P row 1. An exact match is
         ' marked as it is; otherwise the duty point is inserted before the first larger airflow.
         ' This keeps airflow order only if the points are already ascending. If the rated airflow
-        ' exceeds every point, neither branch runs and PT_MAX_CHK keeps its previous value.
+        ' exceeds every point, neither branch runs and PT_MAX_CHK stays 0.
+        PT_MAX_CHK = 0
         For i = 0 To PT_MAX - 1
             PT_POSITION = i
             If RESULTINFO.풍량 = P_VGraphData(1, i).풍량 Then
@@ -473,9 +474,9 @@ TEST0:
                 ' GASU_PT(i). Example: first 100, last 500, i = 4 and GASU_PT(4) = 0.05 give 100 +
                 ' 400 × 4/8 × 1.05 = 310.
                 AC(i) = P_VGraphData(0, 0).풍량 + (P_VGraphData(0, PRINT_MAX).풍량 - P_VGraphData(0, 0).풍량) * i / 8 * (1 + GASU_PT(i))
-                ' 평균풍량 starts as a tolerance of 1000 and then shrinks to the best distance found.
-                ' The nearest slot within 1000 wins, and ties go to the later slot.
-                If Math.Abs(RESULTINFO.풍량 - AC(i)) <= 평균풍량 Then
+                ' 평균풍량 starts as a tolerance of 1000 and then becomes the best distance found.
+                ' The nearest slot wins, even beyond 1000, and ties go to the later slot.
+                If CHK(0) = -1 OrElse Math.Abs(RESULTINFO.풍량 - AC(i)) <= 평균풍량 Then
                     CHK(0) = i
                     평균풍량 = Math.Abs(RESULTINFO.풍량 - AC(i))
                 End If
