@@ -161,10 +161,10 @@ L1:
             str = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "01"
         End If
         rs.Close()
-' Any database error falls back to the first number of the day.
+' Any database error is passed on to the caller.
 L0:
         If Err.Number Then
-            str = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00") & "01"
+            Err.Raise(Err.Number, Err.Source, Err.Description)
         End If
         Get_Project_No = str
     End Function
