@@ -231,7 +231,7 @@ ER해요:
         Else
 
             STRSQL = "INSERT INTO [CUST_T]  ( IDX, 거래처명, 사업자등록번호, 대표자, 업태, 종목, 우편번호, 주소, 전화, 팩스, 홈페이지, ERP_NO ) "
-            STRSQL = STRSQL & "              (SELECT 1111, [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
+            STRSQL = STRSQL & "              (SELECT (SELECT ISNULL(MAX(IDX), 0) + 1 FROM [CUST_T]), [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
             CMD = New System.Data.OleDb.OleDbCommand(STRSQL, PROJECT_CNN())
             CMD.Parameters.AddWithValue("?", If(ERP_NO, ""))
             CMD.ExecuteNonQuery()

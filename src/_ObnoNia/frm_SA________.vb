@@ -74,7 +74,7 @@ Public Class frm_SA_거래처코드등록
                     cmd.ExecuteNonQuery()
                 Else
                     문자열 = "INSERT INTO [CUST_T]  ( IDX, 거래처명, 사업자등록번호, 대표자, 업태, 종목, 우편번호, 주소, 전화, 팩스, 홈페이지, ERP_NO ) "
-                    문자열 = 문자열 & "              (SELECT 1111, [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
+                    문자열 = 문자열 & "              (SELECT (SELECT ISNULL(MAX(IDX), 0) + 1 FROM [CUST_T]), [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
                     Dim cmd As New System.Data.OleDb.OleDbCommand(문자열, PROJECT_CNN())
                     cmd.Parameters.AddWithValue("?", If(ERP_NO, ""))
                     cmd.ExecuteNonQuery()
@@ -213,7 +213,7 @@ ERR_RTN:
             cmd.ExecuteNonQuery()
         Else
             문자열 = "INSERT INTO [CUST_T]  ( IDX, 거래처명, 사업자등록번호, 대표자, 업태, 종목, 우편번호, 주소, 전화, 팩스, 홈페이지, ERP_NO ) "
-            문자열 = 문자열 & "              (SELECT 1111, [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
+            문자열 = 문자열 & "              (SELECT (SELECT ISNULL(MAX(IDX), 0) + 1 FROM [CUST_T]), [거래처명],[사업자등록번호],[대표자],[업태],[종목],[우편번호],[주소],[전화],[팩스],[홈페이지], [CUST_CODE] FROM [_CUST_T_E] WHERE [CUST_CODE] = ? )"
             Dim cmd As New System.Data.OleDb.OleDbCommand(문자열, PROJECT_CNN())
             cmd.Parameters.AddWithValue("?", If(ERP_NO, ""))
             cmd.ExecuteNonQuery()
