@@ -219,7 +219,7 @@ Partial Public Class frm_SA_고객관리
         If CB_제품그룹.SelectedIndex = 0 Then
             WHERE = ""
         Else
-            TB_영업담당.SelectedIndex = CB_제품그룹.SelectedIndex - 1
+            TB제품그룹.SelectedIndex = CB_제품그룹.SelectedIndex - 1
             WHERE = " WHERE 거래처 IN (SELECT 거래처명 FROM CUST_T WHERE [제품그룹] = '" & Replace(CB_제품그룹.Text, "'", "''") & "')"
         End If
         거래처_검색(WHERE)
