@@ -278,6 +278,7 @@ Err_trap:
             ' Nothing changes when the folder already exists.
             FileIO.FileSystem.CreateDirectory(dest_FOLDER)
 
+            Grid_Data(_내용증명_T, TB_등록번호.Text, "등록번호")
             첨부화일_FILE_NAME = TB_등록번호.Text & FFF.Extension
             dest_FOLDER = dest_FOLDER & "\" & 첨부화일_FILE_NAME
 

@@ -266,6 +266,7 @@ GS_ERROR_Exit:
             ' Does nothing if the folder already exists.
             FileIO.FileSystem.CreateDirectory(서버_PATH)
 
+            Grid_Data(Me._보증증권_T, Me.TB_보증번호.Text, "보증번호", -1)
             첨부화일_FILE_NAME = Me.TB_보증번호.Text & 원도우_FILE_INFO.Extension
             서버_PATH = 서버_PATH & "\" & 첨부화일_FILE_NAME
             If FileIO.FileSystem.FileExists(서버_PATH) Then
