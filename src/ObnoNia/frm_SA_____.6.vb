@@ -62,8 +62,8 @@ Public Class frm_SA_월간실적
         Me.EDATE.Text = EDATE
     End Sub
 
-    Private Sub GIJUN_DATE_ValueChanged(sender As System.Object, e As System.EventArgs) Handles SDATE.ValueChanged
-        ' Keeps the strings in step when the start date changes, so an export without a new search
+    Private Sub GIJUN_DATE_ValueChanged(sender As System.Object, e As System.EventArgs) Handles SDATE.ValueChanged, EDATE.ValueChanged
+        ' Keeps the strings in step when either date changes, so an export without a new search
         ' still prints the chosen period.
         SDATE_STR = SDATE.Text.Replace("-", "")
         EDATE_STR = EDATE.Text.Replace("-", "")
@@ -283,7 +283,7 @@ Public Class frm_SA_월간실적
         SQL_STR = SQL_STR & vbNewLine & "FROM _SALES_MONTHLY_REPORT_T('" & SDATE_STR & "', '" & EDATE_STR & "')"
         SQL_STR = SQL_STR & vbNewLine & "GROUP BY 업종구분"
 
-        table_담당자별_계매수 = New DataTable
+        table_업종별_계매수 = New DataTable
         adapter = New OleDb.OleDbDataAdapter(SQL_STR, PROJECT_CNN())
         table_업종별_계매수.Locale = System.Globalization.CultureInfo.InvariantCulture
         table_업종별_계매수.Clear()
@@ -349,8 +349,8 @@ EXIT_:
         Call EXCELL_CELL_EDIT("A", EXCEL_DATA_ROW, SHEET_NAME, ExcelApp, mysheet)
 
         EXCEL_DATA_ROW = EXCEL_DATA_ROW + 1
-        ' SDATE_STR and EDATE_STR must already hold eight characters. Exporting before any search
-        ' or date change raises an error here, which ends the export at the first sheet.
+        ' SDATE_STR and EDATE_STR hold the pickers' dates as eight characters, kept in step from the
+        ' load on.
         Call EXCELL_CELL_EDIT("A", EXCEL_DATA_ROW, SDATE_STR.Substring(0, 4) & "-" & SDATE_STR.Substring(4, 2) & "-" & SDATE_STR.Substring(6, 2) & " ~ " & EDATE_STR.Substring(0, 4) & "-" & EDATE_STR.Substring(4, 2) & "-" & EDATE_STR.Substring(6, 2), ExcelApp, mysheet)
 
         EXCEL_DATA_ROW = EXCEL_DATA_ROW + 1
