@@ -833,7 +833,7 @@ Partial Class frm_SA_고객관리
         Me.납품방법.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.납품방법.FormattingEnabled = True
         Me.납품방법.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.납품방법.Items.AddRange(New Object() {"상차(현불)", "상차(현불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
+        Me.납품방법.Items.AddRange(New Object() {"상차(현불)", "상차(착불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
         Me.납품방법.Location = New System.Drawing.Point(493, 222)
         Me.납품방법.Name = "납품방법"
         Me.납품방법.Size = New System.Drawing.Size(96, 21)

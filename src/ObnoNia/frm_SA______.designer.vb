@@ -1083,7 +1083,7 @@ Partial Class frm_SA_견적서관리
         '
         Me.납품방법.FormattingEnabled = True
         Me.납품방법.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.납품방법.Items.AddRange(New Object() {"상차(현불)", "상차(현불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
+        Me.납품방법.Items.AddRange(New Object() {"상차(현불)", "상차(착불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
         Me.납품방법.Location = New System.Drawing.Point(996, 43)
         Me.납품방법.Name = "납품방법"
         Me.납품방법.Size = New System.Drawing.Size(219, 20)
