@@ -43,17 +43,13 @@ Partial Public Class frm_AS
 
         Dim TEMP日 As Date
 
-        ' The stored string is cut into year-month-day and implicitly converted to Date. A value
-        ' shorter than 8 characters or not a real date raises a cast error here, and this handler
-        ' has no error trap.
-        TEMP日 = Mid(TB접수일자, 1, 4) & "-" & Mid(TB접수일자, 5, 2) & "-" & Mid(TB접수일자, 7, 2)
-        TB접수일_C.Text = TEMP日
+        ' The stored string is cut into year-month-day and read as a Date. A value shorter than 8
+        ' characters or not a real date leaves the date box blank.
+        If Date.TryParse(Mid(TB접수일자, 1, 4) & "-" & Mid(TB접수일자, 5, 2) & "-" & Mid(TB접수일자, 7, 2), TEMP日) Then TB접수일_C.Text = TEMP日 Else TB접수일_C.Text = ""
 
-        TEMP日 = Mid(TB출하일자, 1, 4) & "-" & Mid(TB출하일자, 5, 2) & "-" & Mid(TB출하일자, 7, 2)
-        CB출하일자_C.Text = TEMP日
+        If Date.TryParse(Mid(TB출하일자, 1, 4) & "-" & Mid(TB출하일자, 5, 2) & "-" & Mid(TB출하일자, 7, 2), TEMP日) Then CB출하일자_C.Text = TEMP日 Else CB출하일자_C.Text = ""
 
-        TEMP日 = Mid(TB처리예정일자, 1, 4) & "-" & Mid(TB처리예정일자, 5, 2) & "-" & Mid(TB처리예정일자, 7, 2)
-        CB처리예정일자_C.Text = TEMP日
+        If Date.TryParse(Mid(TB처리예정일자, 1, 4) & "-" & Mid(TB처리예정일자, 5, 2) & "-" & Mid(TB처리예정일자, 7, 2), TEMP日) Then CB처리예정일자_C.Text = TEMP日 Else CB처리예정일자_C.Text = ""
 
         ' A DBNull 처리일 was already replaced by "" above. So this branch sees "" when the stored
         ' value is NULL or an empty string, which is what saving with 처리완료 unchecked
@@ -65,8 +61,7 @@ Partial Public Class frm_AS
             ' loaded row.
             DATA_DISP = True
             처리완료.Checked = True
-            TEMP日 = Mid(TB처리일, 1, 4) & "-" & Mid(TB처리일, 5, 2) & "-" & Mid(TB처리일, 7, 2)
-            CB처리일_C.Text = TEMP日
+            If Date.TryParse(Mid(TB처리일, 1, 4) & "-" & Mid(TB처리일, 5, 2) & "-" & Mid(TB처리일, 7, 2), TEMP日) Then CB처리일_C.Text = TEMP日 Else CB처리일_C.Text = ""
             DATA_DISP = False
         End If
     End Sub

@@ -93,12 +93,9 @@ Partial Public Class frm_SA_주문서관리
         If TB용도.Text = "" Then TB용도.Text = "공조"
 
         ' TB접수일 must be an eight-character yyyyMMdd string, which becomes yyyy-MM-dd here. If it
-        ' is empty or malformed, the string-to-Date conversion throws, and this method has no
-        ' handler.
-        NALJA = Mid$(TB접수일, 1, 4) & "-" & Mid$(TB접수일, 5, 2) & "-" & Mid$(TB접수일, 7, 2)
-        CB접수일_C.Text = NALJA
-        NALJA = Mid$(TB요청납기, 1, 4) & "-" & Mid$(TB요청납기, 5, 2) & "-" & Mid$(TB요청납기, 7, 2)
-        CB요청납기_C.Text = NALJA
+        ' is empty or malformed, the date box shows today.
+        If Date.TryParse(Mid$(TB접수일, 1, 4) & "-" & Mid$(TB접수일, 5, 2) & "-" & Mid$(TB접수일, 7, 2), NALJA) Then CB접수일_C.Text = NALJA Else CB접수일_C.Text = ""
+        If Date.TryParse(Mid$(TB요청납기, 1, 4) & "-" & Mid$(TB요청납기, 5, 2) & "-" & Mid$(TB요청납기, 7, 2), NALJA) Then CB요청납기_C.Text = NALJA Else CB요청납기_C.Text = ""
 
         SLIST = "SELECT  [NO],[품명],[비표준],[옥내외],[수량],[방향],[풍량],[정압],[온도],[HP],[P],[V],[HZ],[사양],[케이싱],[임펠라],[축],[단가],[납품예정],[입고일자],[출하일자],[납기완료],[계산서일자],[장비번호],[비고],[주문취소] "
         SLIST += " FROM [주문서리스트] where [주문서번호] = ? order by [일련번호] "

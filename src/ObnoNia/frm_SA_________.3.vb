@@ -87,13 +87,11 @@ Partial Public Class frm_SA_주문서_종합검색
         If TB용도.Text = "" Then TB용도.Text = "공조"
 
         ' 접수일자 설정
-        날짜 = Mid(TB접수일, 1, 4) & "-" & Mid(TB접수일, 5, 2) & "-" & Mid(TB접수일, 7, 2)
         ' TB접수일 is expected as yyyyMMdd and is rebuilt as yyyy-MM-dd. An empty or shorter value
-        ' gives a string that cannot become a Date, and the assignment throws.
-        CB접수일_C.Text = 날짜
+        ' shows today in the date box.
+        If Date.TryParse(Mid(TB접수일, 1, 4) & "-" & Mid(TB접수일, 5, 2) & "-" & Mid(TB접수일, 7, 2), 날짜) Then CB접수일_C.Text = 날짜 Else CB접수일_C.Text = ""
         ' 요청납기 설정
-        날짜 = Mid(TB요청납기, 1, 4) & "-" & Mid(TB요청납기, 5, 2) & "-" & Mid(TB요청납기, 7, 2)
-        CB요청납기_C.Text = 날짜
+        If Date.TryParse(Mid(TB요청납기, 1, 4) & "-" & Mid(TB요청납기, 5, 2) & "-" & Mid(TB요청납기, 7, 2), 날짜) Then CB요청납기_C.Text = 날짜 Else CB요청납기_C.Text = ""
 
         '----------------------------------------------------------------------------
         ' 품목리스트는 테이블, 그리드 미리 구성후 값 대입
