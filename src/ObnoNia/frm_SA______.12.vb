@@ -209,7 +209,6 @@ Partial Public Class frm_SA_주문서관리
                 If temp_txt = "" Then
                     STR = TB특이사항.Text.Replace(vbNewLine, "|").Split("|")
                 Else
-                    temp_txt = "* 페인트지정사양:" & vbNewLine & temp_txt
                     STR = temp_txt.Replace(vbNewLine, "|").Split("|")
                 End If
                 '----------------------------------------------------------------------------------------------------------------
