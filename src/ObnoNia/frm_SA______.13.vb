@@ -5,6 +5,7 @@ Partial Public Class frm_SA_주문서관리
     Private Sub BT견적서열기_Click(sender As Object, e As EventArgs) Handles BT견적서열기.Click
         ' Check for DBNull before reading the value, because assigning DBNull to the String 이름
         ' would throw.
+        If DataGridView.CurrentRow Is Nothing Then Exit Sub
         If TypeOf DataGridView.Item(DataGridView.Columns("주문서번호").Index, DataGridView.CurrentRow.Index).Value Is System.DBNull Then
             MsgBox("화일이 등록되지 않았습니다")
             Exit Sub
