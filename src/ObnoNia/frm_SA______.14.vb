@@ -405,7 +405,7 @@ RED:
                 End If
             End If
 
-            READ_COLR = IIf(TypeOf DataGridViewList(DataGridViewList.Columns("출하일자").Index, i).Value Is DBNull, "", DataGridViewList(DataGridViewList.Columns("계산서일자").Index, i).Value)
+            READ_COLR = IIf(TypeOf DataGridViewList(DataGridViewList.Columns("출하일자").Index, i).Value Is DBNull, "", DataGridViewList(DataGridViewList.Columns("출하일자").Index, i).Value)
             If READ_COLR <> "" Then
                 If DATE_CHECK_OLD(READ_COLR, CHAGE_DAY, 3) = False Then
                     DataGridViewList(DataGridViewList.Columns("출하일자").Index, i).Style.BackColor = Color.Red
@@ -425,7 +425,7 @@ EROOR_PRO:
         If TB주문취소.Checked = True Then
             TB주문취소.BackColor = Color.LightGreen
         Else
-            TB주문취소.BackColor = Color.FromArgb(RGB(192, 192, 192))
+            TB주문취소.BackColor = Color.FromArgb(192, 192, 192)
         End If
     End Sub
     Public Sub 주문취소_COLOR()
@@ -590,9 +590,10 @@ EROOR_PRO:
     Private Sub 줄삽입후붙여넣기ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 줄삽입후붙여넣기ToolStripMenuItem.Click
         Dim j As Integer
 
-        ' LINE_INSERT shifts rows from the current one down by one. A 복사줄 at or below the current
-        ' row then points one row above its moved contents.
+        ' LINE_INSERT shifts rows from the current one down by one, so a 복사줄 at or below the current
+        ' row moves down with its contents.
         LINE_INSERT()
+        If 복사줄 >= DataGridViewList.CurrentRow.Index Then 복사줄 = 복사줄 + 1
         For j = 0 To DataGridViewList.Columns.Count - 1
             DataGridViewList(j, DataGridViewList.CurrentRow.Index).Value = DataGridViewList(j, 복사줄).Value
         Next
