@@ -70,17 +70,21 @@ Partial Public Class frm_SA_주문서관리
         If _부서명부_REC.부서명.Contains("영업") = False Then Exit Sub
 
         ' Import reads the sheet that LIST_TO_EXCEL left open in mysheet, so an export must come
-        ' first in this session. All current rows are dropped before reading.
-        LIST_table.Clear()
+        ' first in this session. All current rows are dropped once the sheet has been scanned.
         k = 1
-        ' Finds the first sheet row from row 2 where columns 1 and 2 are both empty, checking at
-        ' most 1001 rows. If none is empty, 마지막줄 stays 0 and nothing is copied.
-        For i = 0 To 1000
-            If CStr(mysheet.Cells(k + 1 + i, 1).Value) = "" And CStr(mysheet.Cells(k + 1 + i, 2).Value) = "" Then
-                마지막줄 = i
-                Exit For
-            End If
-        Next
+        ' Finds the first sheet row from row 2 where columns 1 and 2 are both empty, checking up
+        ' to the last row of the sheet. Without a sheet the list is left as it is.
+        Try
+            For i = 0 To mysheet.Rows.Count - 2
+                If CStr(mysheet.Cells(k + 1 + i, 1).Value) = "" And CStr(mysheet.Cells(k + 1 + i, 2).Value) = "" Then
+                    마지막줄 = i
+                    Exit For
+                End If
+            Next
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        LIST_table.Clear()
         ' One extra row is added before the loop, so the table holds one more row than the sheet
         ' rows read.
         NEWROW = LIST_table.NewRow()
@@ -133,7 +137,7 @@ Partial Public Class frm_SA_주문서관리
 
     Public Sub GET_품명_규격_(NO_ As Integer, ByRef 품명 As String, ByRef 규격1 As String, ByRef 규격2 As String)
         Dim 모델코드, 규격코드 As String, LOOP1 As Integer, 규격 As String
-        규격 = DataGridViewList.Item(DataGridViewList.Columns("품명").Index, NO_).Value
+        규격 = Convert.ToString(DataGridViewList.Item(DataGridViewList.Columns("품명").Index, NO_).Value)
         품명 = "" : 규격1 = "" : 규격2 = ""
         ' At least 8 characters are needed, because the spec code is taken from characters 5 to 7.
         If 규격.Length > 7 Then
@@ -157,7 +161,7 @@ Partial Public Class frm_SA_주문서관리
                 End With
             Next
         End If
-        If 품명 = "" Then 품명 = DataGridViewList.Item(DataGridViewList.Columns("품명").Index, NO_).Value
+        If 품명 = "" Then 품명 = 규격
         If 규격1 <> "" Then
             규격1 = 규격1 & " - " & Val(DataGridViewList.Item(DataGridViewList.Columns("풍량").Index, NO_).Value) & " CMM"
             규격1 = 규격1 & " * " & Val(DataGridViewList.Item(DataGridViewList.Columns("정압").Index, NO_).Value) & " mmAq"

@@ -302,6 +302,13 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
+        ' Read for its Count, the sheet's number of rows: one cell a row.
+        Public ReadOnly Property Rows As Range
+            Get
+                Return New Range(Me, 1, 1, MaxRow, 1)
+            End Get
+        End Property
+
         Public Function Columns(ByVal Index As Object) As Range
             If TypeOf Index Is String Then Return New Range(Me, CStr(Index))
             Return New Range(Me, 1, CInt(Index), MaxRow, CInt(Index))
@@ -431,6 +438,12 @@ Namespace Microsoft.Office.Interop.Excel
             Me.Row2 = row2
             Me.Column2 = column2
         End Sub
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return (Row2 - Row1 + 1) * (Column2 - Column1 + 1)
+            End Get
+        End Property
 
         Friend Sub New(ByVal sheet As Worksheet, ByVal address As String)
             Me.Sheet = sheet
