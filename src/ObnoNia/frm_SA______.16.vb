@@ -111,7 +111,7 @@ Partial Public Class frm_SA_주문서관리
         If 사업자등록번호.Length >= 13 Then
             사업자등록번호 = 사업자등록번호.Substring(0, 6) & "-" & 사업자등록번호.Substring(6, 7)
         ElseIf 사업자등록번호.Length >= 10 Then
-            사업자등록번호 = 사업자등록번호.Substring(0, 3) & "-" & 사업자등록번호.Substring(3, 2) & "-" & 사업자등록번호.Substring(5, 5) & "-"
+            사업자등록번호 = 사업자등록번호.Substring(0, 3) & "-" & 사업자등록번호.Substring(3, 2) & "-" & 사업자등록번호.Substring(5, 5)
         End If
 
         ' Name number is yy*100000 + month*1000 + day*10 + 1. The last digit is a sequence, and
@@ -184,6 +184,7 @@ Partial Public Class frm_SA_주문서관리
 
                 If V_Row >= 27 Then
                     Pages = Pages + 1
+                    V_Row = 0
                 End If
             Next
         Next
