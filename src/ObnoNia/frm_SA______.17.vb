@@ -141,7 +141,7 @@ Partial Public Class frm_SA_주문서관리
                     Record(진행).NO &= Format(Val(품명_ARR(PRENO)), "00")
                 Next
             Else
-                Record(진행).NO = Format(Val(Record(진행).NO), "00")
+                If Trim(Record(진행).NO) <> "" Then Record(진행).NO = Format(Val(Record(진행).NO), "00") Else Record(진행).NO = ""
             End If
 
             Record(진행).출고대장번호 = Record(진행).주문서번호 & "-" & Record(진행).NO
