@@ -84,7 +84,7 @@ Partial Public Class frm_SA_견적서관리
                 견적서_을지선택(False)
             Else
                 MsgBox("견적서에는 견적서갑지, 견적서을지 시트가 있어야합니다." & Chr(13) & Chr(10) & "견적서를 확인후 다시 시도바랍니다.")
-                GoTo 이후
+                Exit Sub
             End If
 
         Next
@@ -298,7 +298,7 @@ Partial Public Class frm_SA_견적서관리
         Search(13) = "덕트"
         Search(14) = "TURBO"
         Dim Tname(14) As String
-        Tname(0) = "AIR FOIL"
+        Tname(0) = "SIROCCO"
         Tname(1) = "AIR FOIL"
         Tname(2) = "AIR FOIL"
         Tname(3) = "AIR FOIL"
