@@ -848,7 +848,7 @@ Partial Class frm_SA_주문서_종합검색
         '
         Me.CB운송.FormattingEnabled = True
         Me.CB운송.ImeMode = System.Windows.Forms.ImeMode.Hangul
-        Me.CB운송.Items.AddRange(New Object() {"상차(현불)", "상차(현불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
+        Me.CB운송.Items.AddRange(New Object() {"상차(현불)", "상차(착불)", "지정장소", "설치", "택배(현불)", "택배(착불)"})
         Me.CB운송.Location = New System.Drawing.Point(299, 85)
         Me.CB운송.Name = "CB운송"
         Me.CB운송.Size = New System.Drawing.Size(121, 20)
