@@ -8,6 +8,12 @@ Public Class CoreTests
         Assert.Equal(400.0, getCurvePt(20, X, New Double() {0, 100, 400, 900, 1600}), 3)
         Assert.Equal(35.0, getCurvePt(15, X, New Double() {5, 25, 45, 65, 85}), 3)
         Assert.Equal(-1.0, getCurvePt(50, X, New Double() {5, 25, 45, 65, 85}))
+        ' A longer table after a shorter one; past the last knot the end-point curve gives the last value.
+        Assert.Equal(35.0, getCurvePt(15, New Double() {0, 10, 20}, New Double() {5, 25, 45}), 3)
+        Assert.Equal(35.0, getCurveSYSPt(15, X, New Double() {5, 25, 45, 65, 85}), 3)
+        Assert.Equal(85.0, getCurvePt_1(50, X, New Double() {5, 25, 45, 65, 85}), 3)
+        ' The search's own spline (GetCPoint, 1-based, index 0 unused) is straight on a line too.
+        Assert.Equal(35.0, GetCPoint(2, 15, New Double() {0, 0, 10, 20, 30, 40}, New Double() {0, 5, 25, 45, 65, 85}), 6)
     End Sub
 
     <Fact> Public Sub PressureAndFlowFollowTheChosenUnits()

@@ -146,6 +146,27 @@ Public Class CurveTests
         Assert.NotNull(F.IMAGE_FILE_PIC.BackgroundImage)
     End Sub
 
+    <Fact> Public Sub ProductSpecImageIsUploadedAndFetchedBackWhenNotCached()
+        Execute(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, ImageName) VALUES (1001, 7, 'TEST FAN', ''), (1002, 8, 'SR FAN', '')")
+        ' A drawing file whose name has no extension.
+        Dim Picked As String = IO.Path.Combine(IO.Path.GetTempPath(), "outline" & Guid.NewGuid.ToString("N"))
+        Using Outline As New Bitmap(8, 8)
+            Outline.Save(Picked, Imaging.ImageFormat.Png)
+        End Using
+        Dim Served As String = Nothing
+        Using StartFtpServer("<FTP_USER>", "<FTP_PASSWORD>", Served)
+            Dim F = Shown(New Frm_GoodSpec_Manager)
+            F.IMAGENAME.Text = Picked
+            Press(F, "BT_IMAGE_SAVE")
+            ' The cached copy is gone, so picking the fan again fetches the uploaded one from the server.
+            IO.File.Delete(F.IMAGENAME.Text)
+            F.DataGridView.CurrentCell = F.DataGridView.Rows(1).Cells(0)
+            F.DataGridView.CurrentCell = F.DataGridView.Rows(0).Cells(0)
+            Assert.NotNull(F.IMAGE_FILE_PIC.BackgroundImage)
+        End Using
+        Assert.DoesNotContain(Boxes, Function(B) B.Contains("에러"))
+    End Sub
+
     <Fact> Public Sub AmcaCurveEfficienciesAreShownInPercent()
         Execute(CNN(), "INSERT INTO AMCA_MASTER_T (AMCA_NO, FAN모델, RPM, InletArea_dia_mm) VALUES ('2026010101', 'AF500', '1000', '500')")
         Execute(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, etat, etas) VALUES ('2026010101', 1, 85, 5, 80, 100, 3, 0.72, 0.68)")

@@ -40,6 +40,18 @@ Public Class DesignTests
         Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]").Rows.Count)
     End Sub
 
+    <Fact> Public Sub DrawingWhoseFileCannotBeCopiedIsNotRegistered()
+        ' The picked file is gone by the time 신규등록 copies it: no row is kept.
+        Dim Picked As String = Path.Combine(Folder, "picked.dwg")
+        File.WriteAllText(Picked, "AutoCAD stand-in drawing")
+        FileToChoose = Picked
+        Dim ChildWin = Shown(New frm_DE_도면관리)
+        ChildWin.TB도면선택.PerformClick()
+        File.Delete(Picked)
+        ChildWin.BT신규등록.PerformClick()
+        Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [제작도면]").Rows.Count)
+    End Sub
+
     <Fact> Public Sub DrawingSearchShowsThisMonthAndFindsByEveryCondition()
         Const 도면 As String = "INSERT INTO [제작도면] ([도면번호], [REVISION], [거래처], [모델], [규격], [방진], [IVD], [케이싱도면], [날개도면], [축도면], [BOSS도면], [MOTOR도면], [M_BASE도면]) VALUES (?, 0, ?, ?, ?, 0, 0, 1, 0, 0, 0, 0, 0)"
         Execute(PROJECT_CNN(), 도면, 년월 & "0001", "가나상사", "SIROCCO", "#3")
@@ -97,6 +109,11 @@ Public Class DesignTests
             Http.WaitForExit()
         End Try
         Assert.Equal("AutoCAD stand-in drawing", File.ReadAllText(App_Path & "\STD_DWG\AFD\030\AFDS030S.DWG"))
+    End Sub
+
+    <Fact> Public Sub StandardDrawingDownloadWithNoFanTypeChosenAsksNothing()
+        Press(Shown(New frm_CO_표준도면다운로드), "CMD_DOWN")
+        Assert.Empty(Boxes)
     End Sub
 
     <Fact> Public Sub StandardDrawingFolderIsRegisteredUploadedAndDownloaded()

@@ -87,6 +87,15 @@ Public Class MainTests
         Assert.True(Blue.Min(Function(P) P.Y) > Page.Height / 3)
     End Sub
 
+    <Fact> Public Sub CurveWithNeitherTemperatureTickedIsStillDrawnOnItsScale()
+        PickModel()
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.lvModel, {EventArgs.Empty})
+        Application.DoEvents()
+        Dim Curve As frm_Graph_GS = Application.OpenForms.OfType(Of frm_Graph_GS).Single
+        Curve.CB_20.Checked = False : Curve.CB_AT.Checked = False
+        Assert.NotEmpty(Pixels(FirstPage(Curve.PrintDocument1), Color.Blue))
+    End Sub
+
     <Fact> Public Sub DataSheetOfThePickedModelIsPreviewed()
         PickModel()
         Main.cmdDataSheet.PerformClick()
@@ -190,6 +199,19 @@ Public Class MainTests
         Assert.Equal(10.054, RESULTINFO.MotorHP, 3)
     End Sub
 
+    <Fact> Public Sub LimitSpeedIsThatOfTheMotorAskedFor()
+        ' No high-efficiency motor of that rating, so the exact rating and pole asked for decide, not those of the result.
+        Execute(CNN(), "INSERT INTO 모터P (MOTORHP, POLE, RPM) VALUES (10, 4, 1750), (20, 2, 3550)")
+        RESULTINFO.MotorHP = 10 : RESULTINFO.MotorP = 4
+        Assert.Equal(3550.0, Get한계회전수(20, 2, "", 60))
+    End Sub
+
+    <Fact> Public Sub TotalQuantityAddsTheStandbyToEitherBoxChanged()
+        Main.tbQty_Stanby.Text = "1"
+        Main.tbQty.Text = "7"
+        Assert.Equal(" = 8[EA]", Main._Label_TOT_QTY.Text)
+    End Sub
+
     <Fact> Public Sub IsolatorChoiceNarrowsToTheMakersModels()
         PickModel()
         Main.cbo_Model.SelectedItem = "스프링마운트"
@@ -198,6 +220,14 @@ Public Class MainTests
         Main.cbo_Delta1.SelectedItem = "40"
         Assert.Equal("SMB-40", Main.cbo_delta2.Text)
         Assert.Equal("SMB-40", ISOINFO.ResultModel)
+    End Sub
+
+    <Fact> Public Sub InletAndOutletOfSizeZeroGetNoSpeed()
+        PickModel()
+        Main.tbDIASuct.Text = "0"
+        Main.tbDimDish.Text = "0"
+        Assert.Equal({"-", "-"}, {Main.tbSpeedSuct.Text, Main.tbSpeedArea.Text})
+        Assert.Equal({0.0, 0.0}, {RESULTINFO.흡입구속도, RESULTINFO.출구속도})
     End Sub
 
     <Fact> Public Sub ProjectIsSavedOpenedAndDeleted()
@@ -357,6 +387,17 @@ Public Class MainTests
         Service.BT신규등록.PerformClick()
         Assert.Equal("SR-500", Rows(PROJECT_CNN(), "SELECT 제품명 FROM [고객불만처리] WHERE 거래처 = 'ACME'").Rows(0)(0))
     End Sub
+    <Fact> Public Sub AfterSalesComplaintNotYetDoneShowsAsOpen()
+        ' Not yet processed: no completion date, and a repair flag never set.
+        Execute(PROJECT_CNN(), "INSERT INTO [고객불만처리] ([접수번호], [거래처], [접수일자], [출하일자], [처리예정일자], [처리일], [유상수리]) VALUES ('AS01', 'ACME', '20261201', '20261201', '20261210', NULL, NULL)")
+        Dim Service = Shown(New frm_AS)
+        Service.Cb거래처_검색.Text = "ACME"
+        Service.bt검색.PerformClick()
+        Service.DataGridView.CurrentCell = Service.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("AS01", Service.TB접수번호.Text)
+        Assert.False(Service.TB유상수리.Checked)
+        Assert.False(Service.처리완료.Checked)
+    End Sub
     <Fact> Public Sub DrawingOfThePickedModelIsMadeFromItsStandardDrawing()
         App_Path = IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))
         SeedStandardDrawing()
@@ -442,6 +483,20 @@ Public Class MainTests
         Assert.Equal({"SF-1", "SF-2"}, {CStr(Sheet.Range("A6").Value), CStr(Sheet.Range("A7").Value)})
         Assert.Equal(150.0, CDbl(Sheet.Range("F6").Value))
         Assert.Equal("SR-500", CStr(Sheet.Range("H7").Value))
+    End Sub
+
+    <Fact> Public Sub EquipmentListRowsKeepTheirOwnResultAndRemarkInAnyGridOrder()
+        SaveEquipment("SF-1", "SF-2")
+        Execute(PROJECT_CNN(), "UPDATE _ResultInfo SET 풍량 = 200 WHERE PrjNo = (SELECT PrjNo FROM _PrjInfo WHERE EquipNo = 'SF-2')")
+        Execute(PROJECT_CNN(), "UPDATE _PrjInfo SET Remark = '옥상' WHERE EquipNo = 'SF-2'")
+        App_Path = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "main_" & Guid.NewGuid.ToString("N"))).FullName
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EqupmentFan.xls"), App_Path & "\EqupmentFan.xls")
+        Dim Projects = Shown(New frm_MainProject)
+        ' Sorted by equipment number, last first, as a click on the column header sorts it.
+        Projects.DataGridViewEQUIP.Sort(Projects.DataGridViewEQUIP.Columns("EquipNo"), ComponentModel.ListSortDirection.Descending)
+        Projects.BT_EQUIPMENT.PerformClick()
+        Dim Sheet As Object = COMMON_ExcelApp.ActiveSheet
+        Assert.Equal({"SF-2", "200", "옥상"}, {CStr(Sheet.Range("A6").Value), CStr(Sheet.Range("F6").Value), CStr(Sheet.Range("L6").Value)})
     End Sub
 
     <Fact> Public Sub DrawingsAreRequestedForEveryListedProject()

@@ -62,6 +62,13 @@ Public Class ProductionTests
         Assert.Equal(11200.0, Val(GRID.Item(GRID.Columns("VALUE_03").Index, 0).Value.ToString))
     End Sub
 
+    <Fact> Public Sub StockBoardWithOneGroupOpensOnIt()
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_T] ([ITEM_CODE], [ITEM_NAME], [ITEM_PRICE]) VALUES ('M-001', '볼트', 1500)")
+        Execute(CNN(), "INSERT INTO [WORK_ITEM_CODE_T] ([CODE_NAME], [SEQ_NO], [VALUE_00], [VALUE_01]) VALUES ('철물', 1, 'CODE', 'M-001')")
+        Dim GRID = Shown(New frm_재고현황판).DataGridView
+        Assert.Equal("1500", GRID.Item(GRID.Columns("VALUE_02").Index, 0).Value.ToString)
+    End Sub
+
     <Fact> Public Sub ShippingRegisterFindsItsRowsAndDeletesOne()
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-1', 'W-1', '1', '현장A', 0)")
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([출고대장번호], [작업지시서번호], [NO], [현장명], [작업진행]) VALUES ('S-2', 'W-2', '1', '현장B', 0)")
@@ -193,6 +200,21 @@ Public Class ProductionTests
         Assert.Equal("5", History.DataGridView발주마스터.Item(History.DataGridView발주마스터.Columns("입고수량").Index, 0).Value.ToString)
     End Sub
 
+
+    <Fact> Public Sub GoodsReceiptFindsOrdersByDeliveryDateAndBooksEachLineByItsNumber()
+        PurchaseOrders()
+        ' The order's second line is numbered 3: line 2 was taken out of the order.
+        Execute(PROJECT_CNN(), "INSERT INTO [__구매_발주_LIST_T] (발주번호, REVISION, 일련번호, 주문서번호, 품명, 수량, 입고수량) VALUES (?, '', 3, '2612001', '모터 11kW', 4, 0)", 년월 & "0001")
+        Dim ChildWin = Shown(New frm_MA_발주서_입고관리)
+        ChildWin.TB_납기일자_검색.Text = "20261220"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(2, DataRows(ChildWin.DataGridView발주마스터))
+        ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(1).Cells(0)
+        Dim LIST = ChildWin.DataGridView발주리스트
+        LIST.Item(LIST.Columns("입고수량").Index, 1).Value = 2
+        ChildWin.BT_등록.PerformClick()
+        Assert.Equal(2.0, Val(Rows(PROJECT_CNN(), "SELECT [입고수량] FROM [__구매_발주_LIST_T] WHERE 일련번호 = 3").Rows(0)(0).ToString))
+    End Sub
 
     <Fact> Public Sub WorkOrderIsFinishedAndShippedInTheListAndTheShippingRegister()
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [NO], [현장명], [작업진행], [작성일]) VALUES ('W-1', 'S-1', '1', '현장A', 1, ?)", Format(Now, "yyyyMMdd") & "_01")
@@ -383,6 +405,20 @@ Public Class ProductionTests
         Assert.Equal(2, ChildWin.ListDwg.Items.Count)
         Assert.EndsWith("ABCD1234-R01.DWG", ChildWin.ListDwg.Items(0).ToString)
         Assert.EndsWith("ABCD1234-R01_C.DWG", ChildWin.ListDwg.Items(1).ToString)
+    End Sub
+
+    <Fact> Public Sub ShippingRegisterListsEveryDrawingOfTheTypedOrder()
+        Execute(CNN(), "INSERT INTO [제작도면] ([도면번호], [REVISION], [주문서번호], [주문일련번호]) VALUES ('ABCD1234', '1', '2612001', '1'), ('ABCD5678', '0', '2612001', '2')")
+        IO.Directory.CreateDirectory(App_Path & "\DOC\DWG\ABCD")
+        For Each F As String In {"ABCD1234-R01.DWG", "ABCD5678.DWG"}
+            IO.File.WriteAllText(App_Path & "\DOC\DWG\ABCD\" & F, "DWG")
+        Next
+        Dim ChildWin = Shown(New frm_출고대장관리)
+        ' Not the whole list: only the order typed in.
+        Reply = DialogResult.No
+        ChildWin.주문서번호.Text = "2612001"
+        ChildWin.도면출력.PerformClick()
+        Assert.Equal(2, ChildWin.ListDwg.Items.Count)
     End Sub
 
     <Fact> Public Sub DocumentIsAddedToItsClassWithItsFileAndChanged()

@@ -74,6 +74,25 @@ Public Class QaTests
         Assert.Equal(0, Rows(PROJECT_CNN(), "SELECT * FROM [_QA_내부감사_결과_MASTER_T]").Rows.Count)
     End Sub
 
+    <Fact> Public Sub AuditResultIsChangedWithItsNewDate()
+        Dim ChildWin = Shown(New frm_QA_내부감사)
+        Front(ChildWin.BT_추가등록_감사결과)
+        ChildWin.감사결과_년도.SelectedIndex = 0
+        ChildWin.감사결과_감사일자.Text = "2026-03-05"
+        ChildWin.감사범위.Text = "전 부서"
+        ChildWin.체크리스트_감사일자.Text = "2026-01-20"
+        Press(ChildWin.BT_추가등록_감사결과)
+        Assert.Equal("1", ChildWin.감사결과번호.Text)
+
+        ' The user changes the date of the shown result and saves it with the update button.
+        ChildWin.감사결과_감사일자.Text = "2026-04-10"
+        Press(ChildWin.BT_수정등록_감사결과)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [감사일자], [감사범위] FROM [_QA_내부감사_결과_MASTER_T]")
+        Assert.Equal(1, T.Rows.Count)
+        Assert.Equal("2026-04-10", T.Rows(0)("감사일자"))
+        Assert.Equal("전 부서", T.Rows(0)("감사범위"))
+    End Sub
+
     <Fact> Public Sub ComplaintLooksUpTheOrderLinePickedInTheOrderSearch()
         Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [납품장소], [주문취소]) VALUES ('2601005', '가나공조', '서울병원', '김영업', '서울', 0)")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [방향]) VALUES ('2512001', '1', 'OLD', 'LH'), ('2601005', '1', 'SIROCCO #3', 'LH'), ('2601005', '2', 'SIROCCO #4', 'RH')")
@@ -141,6 +160,27 @@ Public Class QaTests
         Dim T = Rows(PROJECT_CNN(), "SELECT [검사업체], [검사일] FROM [주문서] WHERE [주문서번호] = '2612001'")
         Assert.Equal("검사소", T.Rows(0)("검사업체"))
         Assert.Equal("2026-12-20", T.Rows(0)("검사일"))
+    End Sub
+
+    <Fact> Public Sub InspectionRequestStaysWithItsOrder()
+        Rows(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명]) VALUES ('2612001', '가나상사', '현장C'), ('2612002', '다라상사', '현장D')")
+        Dim ChildWin = Shown(New frm_QA_검수일정등록)
+        ChildWin.TB주문서번호검색.Text = "26120"
+        Press(ChildWin.bt검색)
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(1).Cells(0)
+        ChildWin.고객요청사항.Text = "도장 색상 확인"
+        Press(ChildWin.DB등록)
+
+        ' The next order shows its own (empty) request, and a save keeps the first order's text out of it.
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
+        Assert.Equal("2612002", ChildWin.TB주문서번호.Text)
+        Assert.Equal("", ChildWin.고객요청사항.Text)
+        Press(ChildWin.DB등록)
+        Dim T = Rows(PROJECT_CNN(), "SELECT [주문서번호], [고객요청사항] FROM [주문서] ORDER BY [주문서번호]")
+        Assert.Equal("도장 색상 확인", T.Rows(0)("고객요청사항"))
+        Assert.Equal("", T.Rows(1)("고객요청사항"))
+        ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(1).Cells(0)
+        Assert.Equal("도장 색상 확인", ChildWin.고객요청사항.Text)
     End Sub
 
     <Fact> Public Sub ResearchProjectIsAdded()
@@ -233,6 +273,15 @@ Public Class QaTests
         Assert.Equal("383.41", Reopened.lvModel.Items(0).SubItems(0).Text)
     End Sub
 
+    <Fact> Public Sub LiveTestCurveIsKeptWhenItsRewriteFails()
+        Dim ChildWin = MeasuredLiveTest("20", 3, {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}})
+        Press(ChildWin.Button2)
+        ' A fan value of 0 leaves no shaft power to write: the curve saved before stays whole.
+        Find(Of TextBox)(ChildWin, "FAN_08").Text = "0"
+        Press(ChildWin.Button2)
+        Assert.Equal(3, Rows(PROJECT_CNN(), "SELECT * FROM [Test_CURVE] WHERE [Project_No] = ?", ChildWin.TestNo.Text).Rows.Count)
+    End Sub
+
     <Fact> Public Sub TwoPointReportFillsItsDataSheet()
         ' The form's own shaft power logic (SHP계산, index 0 from its Load).
         Dim ChildWin = MeasuredLiveTest("40", 0, {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}})
@@ -244,6 +293,13 @@ Public Class QaTests
         ' Row 17 the static pressures as measured, row 30 at the 40 °C design temperature: 50 x 293 / 313 = 46.81, 40 x 293 / 313 = 37.44.
         Assert.StartsWith(",,50,40,", Sheet(DataSheet + 17))
         Assert.Equal({46.81, 37.44}, Sheet(DataSheet + 30).Split(","c).Skip(2).Take(2).Select(Function(V) Math.Round(CDbl(V), 2)))
+    End Sub
+
+    <Fact> Public Sub LiveTestGraphIsRedrawnWithAnEmptyDuctArea()
+        Dim ChildWin = MeasuredLiveTest("20", 3, {New String() {"50", "10", "5"}, New String() {"40", "14", "5.5"}, New String() {"25", "18", "6"}})
+        Find(Of TextBox)(ChildWin, "FAN_11").Text = ""
+        Press(ChildWin.BTN_추가)
+        Assert.Equal(3, ChildWin.lvModel.Items.Count)
     End Sub
 
 End Class

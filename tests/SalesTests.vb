@@ -95,6 +95,13 @@ Public Class SalesTests
         Press(F, "BT수정등록")
         Assert.Equal("현장2", Rows(PROJECT_CNN(), "SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
         Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+
+        ' The second line copied, then pasted into a line inserted above the first.
+        G.CurrentCell = G(0, 1)
+        F.복사ToolStripMenuItem.PerformClick()
+        G.CurrentCell = G(0, 0)
+        F.줄삽입후붙여넣기ToolStripMenuItem.PerformClick()
+        Assert.Equal({"AXF-0500", "SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
         F.Close()
     End Sub
 
@@ -116,10 +123,14 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub DeliverySheetNamesEveryLineByItsProductGroup()
-        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('납품표상사', '10300')")
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO], [사업자등록번호]) VALUES ('납품표상사', '10300', '1234567890')")
         Execute(PROJECT_CNN(), "INSERT INTO [_BOM_제품CODE_T] ([그룹번호], [SEQ_NO], [코드명칭], [CODE], [참고1]) VALUES (1, 1, '시로코팬', 'SRF', ''), (1, 2, '축류팬', 'AXF', ''), (4, 1, '#4.5', '450', '45')")
         Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [접수일], [요청납기], [주문취소]) VALUES ('2401005', '납품표상사', '20240105', '20240220', 0)")
         Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [주문취소]) VALUES ('2401005', '1', 'SRF-0450', 2, '120', '50', 0), ('2401005', '2', 'AXF-0500', 1, '300', '30', 0)")
+        ' 28 lines: the 28th opens the second page, 29 rows further down.
+        For N As Integer = 3 To 28
+            Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [주문취소]) VALUES ('2401005', ?, 'AXF-0500', ?, 0)", CStr(N), N)
+        Next
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         Directory.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         File.WriteAllText(_GS_DATA_Define.App_Path & "\DOC\거래명세표.xls", "")
@@ -134,6 +145,8 @@ Public Class SalesTests
         Assert.True(File.Exists(_GS_DATA_Define.App_Path & "\DOC\납품장\납품표상사\" & Format(Today, "yyMMdd") & "1.XLS"))
         Dim SHEET1 As Object = Sheet(F, "거래명세서(공급받는자)")
         Assert.Equal({"시로코팬", "#4.5 - 120 CMM * 50 mmAq", "축류팬"}, {SHEET1.Cells(9, 2).Value, SHEET1.Cells(9, 3).Value, SHEET1.Cells(10, 2).Value})
+        Assert.Equal("123-45-67890", SHEET1.Cells(2, 3).Value)
+        Assert.Equal(28.0, CDbl(SHEET1.Cells(9 + 29, 6).Value))
         F.Close()
     End Sub
 
@@ -286,6 +299,17 @@ Public Class SalesTests
         Assert.Equal(700000.0, CDbl(F.GRID_출고.Rows.Cast(Of DataGridViewRow).Single(Function(R) Not R.IsNewRow).Cells("출고금액").Value))
         F.매출확인ToolStripMenuItem.PerformClick()
         Assert.Equal("20240215", F.GRID_매출.Rows(0).Cells("전표일자").Value)
+
+        ' An order whose dates were never filled in opens with its lines.
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [주문취소]) VALUES ('2401010', 'ERP상사', 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [주문취소]) VALUES ('2401010', '1', 'SRF-0450', 1, 0)")
+        F.TB주문서번호검색.Text = "2401010"
+        Press(F, "bt검색")
+        Assert.Equal("SRF-0450", F.DataGridViewList("품명", 0).Value)
+        ' Taken back from Excel before any export to it: the line stays.
+        USER_INFO.DEPT_NAME = "영업부"
+        Press(F, "LIST_FROM_EXCEL")
+        Assert.Equal("SRF-0450", F.DataGridViewList("품명", 0).Value)
         F.Close()
     End Sub
 
@@ -332,10 +356,11 @@ Public Class SalesTests
         F.TB_비고.Text = "2차 발송"
         Press(F, "BT_UPDATE")
         Assert.Equal("2차 발송", Rows(PROJECT_CNN(), "SELECT [비고] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
-        ' The scanned letter is copied under the letter's number.
+        ' The scanned letter is copied under the selected letter's number, whatever the number box holds.
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         FileToChoose = Path.Combine(Folder, "scan.pdf")
         File.WriteAllText(FileToChoose, "PDF")
+        F.TB_등록번호.Text = "999"
         Press(F, "BT_UPLOAD")
         Assert.Equal(NO & ".pdf", Rows(PROJECT_CNN(), "SELECT [FILE_NAME] FROM [_내용증명_T] WHERE [등록번호] = ?", NO).Rows(0)(0))
         Assert.Equal("PDF", File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\내용증명\" & NO & ".pdf"))
@@ -366,6 +391,7 @@ Public Class SalesTests
         _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         FileToChoose = Path.Combine(Folder, "bond.pdf")
         File.WriteAllText(FileToChoose, "PDF")
+        F.TB_보증번호.Text = "999"
         Press(F, "BT_UPLOAD")
         Assert.Equal(BOND.Rows(0)(0) & ".pdf", Rows(PROJECT_CNN(), "SELECT [FILE_NAME] FROM [_보증증권_T] WHERE [보증번호] = ?", BOND.Rows(0)(0)).Rows(0)(0))
         Press(F, "BTN_DELETE")
@@ -576,6 +602,12 @@ Public Class SalesTests
         Press(F, "ERP거래처검색")
         Press(F, "BT_신규추가")
         Assert.Equal("울산 남구", Rows(PROJECT_CNN(), "SELECT [주소] FROM [CUST_T] WHERE [거래처명] = '신규상사' AND [ERP_NO] = 'E300'").Rows(0)(0))
+        ' A second one gets a key of its own.
+        Execute(PROJECT_CNN(), "INSERT INTO [_CUST_T_E] ([CUST_CODE], [거래처명], [주소]) VALUES ('E400', '신설상사', '울산 북구')")
+        F.ERP_거래처.Text = "신설"
+        Press(F, "ERP거래처검색")
+        Press(F, "BT_신규추가")
+        Assert.Equal("울산 북구", Rows(PROJECT_CNN(), "SELECT [주소] FROM [CUST_T] WHERE [ERP_NO] = 'E400'").Rows(0)(0))
         F.Close()
     End Sub
 
@@ -603,6 +635,23 @@ Public Class SalesTests
         Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [수금금액] FROM [_수금_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [금액] FROM [_수금_H_T] WHERE [주문서번호] = '2401001' AND [수금번호] = 'R1'").Rows(0)(0)))
         Assert.Equal(600000.0, CDbl(Rows(PROJECT_CNN(), "SELECT [적용금액] FROM [_수금_ERP_T] WHERE [ERP_수금번호] = 'R1'").Rows(0)(0)))
+        F.Close()
+    End Sub
+
+    <Fact> Public Sub CollectionBeyondAReceiptTakesOnlyTheRestFromTheNext()
+        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
+        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000), ('R2', '20240215', '10001', '수금상사', '제예금', 300000)")
+        Dim F As New frm_SA_수금관리
+        Shown(F)
+        F.Cb발주처_검색.Text = "수금상사"
+        Press(F, "bt검색")
+        F.DataGridViewList.Rows(0).Cells("수금금액").Value = 800000
+        Press(F, "BT_수금확인")
+        ' All of one receipt and 200,000 of the other, applied and logged once.
+        Assert.Equal(800000.0, CDbl(Rows(PROJECT_CNN(), "SELECT SUM([적용금액]) FROM [_수금_ERP_T]").Rows(0)(0)))
+        Assert.Equal(800000.0, CDbl(Rows(PROJECT_CNN(), "SELECT SUM([금액]) FROM [_수금_H_T] WHERE [주문서번호] = '2401001'").Rows(0)(0)))
         F.Close()
     End Sub
 
@@ -660,6 +709,13 @@ Public Class SalesTests
             Press(F, "BT_EXCELL")
             Assert.Equal({"2024-03-01 ~ 2024-03-31", "담당자", "홍길동", "1000000"}, {Sheet(F, "주문_담당자통계").Cells(2, 1), Sheet(F, "주문_담당자통계").Cells(3, 1), Sheet(F, "주문_담당자통계").Cells(4, 1), Sheet(F, "주문_담당자통계").Cells(4, 2)}.Select(Function(C) C.Value.ToString))
             Assert.Equal("2403002", Sheet(F, "견적리스트").Cells(5, 1).Value)
+            F.Close()
+            ' A new period exported without a new search.
+            F = Shown(New frm_SA_월간실적)
+            F.SDATE.Value = New Date(2024, 4, 1)
+            F.EDATE.Value = New Date(2024, 4, 15)
+            Press(F, "BT_EXCELL")
+            Assert.Equal("2024-04-01 ~ 2024-04-15", Sheet(F, "견적리스트").Cells(2, 1).Value)
             F.Close()
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = CULTURE
