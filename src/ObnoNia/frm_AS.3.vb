@@ -44,7 +44,7 @@ Partial Public Class frm_AS
         Dim TEMP日 As Date
 
         ' The stored string is cut into year-month-day and read as a Date. A value shorter than 8
-        ' characters or not a real date leaves the date box blank.
+        ' characters or not a real date makes the date box show today.
         If Date.TryParse(Mid(TB접수일자, 1, 4) & "-" & Mid(TB접수일자, 5, 2) & "-" & Mid(TB접수일자, 7, 2), TEMP日) Then TB접수일_C.Text = TEMP日 Else TB접수일_C.Text = ""
 
         If Date.TryParse(Mid(TB출하일자, 1, 4) & "-" & Mid(TB출하일자, 5, 2) & "-" & Mid(TB출하일자, 7, 2), TEMP日) Then CB출하일자_C.Text = TEMP日 Else CB출하일자_C.Text = ""

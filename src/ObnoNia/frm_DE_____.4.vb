@@ -121,11 +121,11 @@ Partial Public Class frm_DE_도면검색
 ' back. The normal path also falls through here, with Err.Number still 0.
 ERR_Renamed:
         If Err.Number <> 0 Then
-            MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine &
-                    "[에러내용]:[" & Err.Description & "]")
             If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then
                 Tran.Rollback()
             End If
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine &
+                    "[에러내용]:[" & Err.Description & "]")
         End If
 
     End Sub

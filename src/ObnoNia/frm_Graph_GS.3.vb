@@ -42,8 +42,6 @@ Partial Public Class frm_Graph_GS
         Dim MaxRow As Integer = pageSetting.PaperSize.Height - pageSetting.Margins.Top - pageSetting.Margins.Bottom
         Dim MaxCol As Integer = pageSetting.PaperSize.Width - pageSetting.Margins.Left - pageSetting.Margins.Right
 
-        bitmap = New Bitmap(MaxCol, MaxRow)
-        bitmap.Dispose()
         pageSetting = Nothing
 
 

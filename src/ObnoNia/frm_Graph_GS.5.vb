@@ -9,8 +9,6 @@ Partial Public Class frm_Graph_GS
         Dim Card As Integer
         Dim Arr_CNT As Integer
 
-        Dim Cvt2Bitmap As New Bitmap(pbGraph.Width, pbGraph.Height)
-        Cvt2Bitmap.Dispose()
 
         Dim StyleStr As String
 

@@ -356,10 +356,10 @@ ERR_I:
 
 ERR_I:
         If Err.Number <> 0 Then
-            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
             If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then
                 Tran.Rollback()
             End If
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
         End If
 
     End Sub
