@@ -611,15 +611,22 @@ Public Class SalesTests
         F.Close()
     End Sub
 
-    <Fact> Public Sub CollectionIsAppliedToTheOrderAndItsReceipt()
+    ''' <summary>수금관리 searched for 수금상사, whose order 2401001 has a contract of 1,000,000 and nothing
+    ''' collected, with the ERP receipts given as VALUES rows.</summary>
+    Private Function CollectionForm(ByVal Receipts As String) As frm_SA_수금관리
         Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
         Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
         Execute(PROJECT_CNN(), "INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
-        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
+        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES " & Receipts)
         Dim F As New frm_SA_수금관리
         Shown(F)
         F.Cb발주처_검색.Text = "수금상사"
         Press(F, "bt검색")
+        Return F
+    End Function
+
+    <Fact> Public Sub CollectionIsAppliedToTheOrderAndItsReceipt()
+        Dim F = CollectionForm("('R1', '20240210', '10001', '수금상사', '제예금', 600000)")
         Assert.Equal(600000.0, CDbl(F.DataGridView.Rows(0).Cells("확인할금액").Value))
         Assert.Equal(1000000.0, CDbl(F.DataGridViewList.Rows(0).Cells("계약금액").Value))
 
@@ -639,14 +646,7 @@ Public Class SalesTests
     End Sub
 
     <Fact> Public Sub CollectionBeyondAReceiptTakesOnlyTheRestFromTheNext()
-        Execute(PROJECT_CNN(), "INSERT INTO [CUST_T] ([거래처명], [ERP_NO]) VALUES ('수금상사', '10001')")
-        Execute(PROJECT_CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자]) VALUES ('2401001', '수금상사', 'E동', '홍길동')")
-        Execute(PROJECT_CNN(), "INSERT INTO [_수금_T] ([주문서번호], [계약금액], [수금금액]) VALUES ('2401001', 1000000, 0)")
-        Execute(PROJECT_CNN(), "INSERT INTO [_ERP_수금_T] ([수금번호], [수금일], [CUST_CODE], [CUST_NAME], [수금종류], [수금액]) VALUES ('R1', '20240210', '10001', '수금상사', '제예금', 600000), ('R2', '20240215', '10001', '수금상사', '제예금', 300000)")
-        Dim F As New frm_SA_수금관리
-        Shown(F)
-        F.Cb발주처_검색.Text = "수금상사"
-        Press(F, "bt검색")
+        Dim F = CollectionForm("('R1', '20240210', '10001', '수금상사', '제예금', 600000), ('R2', '20240215', '10001', '수금상사', '제예금', 300000)")
         F.DataGridViewList.Rows(0).Cells("수금금액").Value = 800000
         Press(F, "BT_수금확인")
         ' All of one receipt and 200,000 of the other, applied and logged once.
