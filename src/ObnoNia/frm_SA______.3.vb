@@ -21,7 +21,7 @@ Partial Public Class frm_SA_견적서관리
         Dim _문자블럭 As String
         ' "AT" is tested before "MAX". The number is the text between the first and second "A",
         ' with "T" removed: "AT100" splits to {"", "T100"}, which gives 100.
-        If 모터크기.Contains("AT") Then
+        If 모터크기.Replace("WAT", "").Contains("AT") Then
             Dim tt = 모터크기.Split("A")
             _견적서_자동검색_REC.AT_MAX = "AT"
             tt(1) = tt(1).Replace("T", "")
@@ -122,6 +122,7 @@ Partial Public Class frm_SA_견적서관리
             ElseIf 모터크기.Contains("DDL") Then
                 If UCase(_견적서_자동검색_REC.모터타입).Contains("2") Then
                     _견적서_자동검색_REC.흡입형태 = "양흡입x2"
+                    _견적서_자동검색_REC.DDL_DDH_ = "DDL"
                     If UCase(_견적서_자동검색_REC.REMARK).Contains("모터X2") Then
                         _견적서_자동검색_REC.모터타입 = "전동기2대일체형"
                     ElseIf _견적서_자동검색_REC.REMARK.Contains("1대") Or _견적서_자동검색_REC.REMARK.Contains("2-1") Then
@@ -270,6 +271,7 @@ Partial Public Class frm_SA_견적서관리
 
         Exit Sub
 ERROR_PROC:
+        NOW_SEARCH = False
 
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
