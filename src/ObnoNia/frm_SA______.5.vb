@@ -31,6 +31,8 @@ On Error GoTo EVENT_ERR
                 If Not 견적서_OPEN() Then
                     Exit Sub
                 End If
+            Else
+                Exit Sub
             End If
         End If
 
@@ -181,7 +183,7 @@ On Error GoTo EVENT_ERR
                             mysheet.Cells(_견적서_자동검색_REC(Tline).LINE_NO, 3).Value = RESULTINFO.ModelName
                         ElseIf UCase(CurFanInfo.FanTypeName).Contains("DUCT") Then
                             mysheet.Cells(_견적서_자동검색_REC(Tline).LINE_NO, 3).Value = RESULTINFO.ModelName
-                            If 검증_POS <> -1 And SelectedModelIndex >= 0 Then
+                            If 검증_POS <> -1 And SelectedModelIndex >= 0 And Val(_견적서_자동검색_REC(Tline).검증_날개) = 0 Then
                                 mysheet.Cells(_견적서_자동검색_REC(Tline).LINE_NO, 검증_POS).Value = "날개" & SearchData(SelectedModelIndex).날개각도
                             End If
                         ElseIf UCase(CurFanInfo.FanTypeName).Contains("TURBO") Then
@@ -338,8 +340,8 @@ On Error GoTo EVENT_ERR
                                              _견적서_자동검색_REC(Tline).자동검색_OK, _견적서_자동검색_REC(Tline).토출, _
                                              _견적서_자동검색_REC(Tline).모터, _견적서_자동검색_REC(Tline).PrjNo, _
                                              도면확인_오류내용, _견적서_자동검색_REC(Tline).도장, _
-                                             _견적서_자동검색_REC(Tline).색상, _견적서_자동검색_REC(Tline).설치위치, _
-                                             _견적서_자동검색_REC(Tline).용도, _견적서_자동검색_REC(Tline).효율소음중량, _
+                                             _견적서_자동검색_REC(Tline).색상, _견적서_자동검색_REC(Tline).용도, _
+                                             _견적서_자동검색_REC(Tline).설치위치, _견적서_자동검색_REC(Tline).효율소음중량, _
                                              _견적서_자동검색_REC(Tline).액세서리, _견적서_자동검색_REC(Tline).비고, _
                                              _견적서_자동검색_REC(Tline).검색결과, _견적서_자동검색_REC(Tline).옵션, _
                                              도면확인_표준도면코드, 도면확인_적용도면코드}
@@ -364,7 +366,7 @@ On Error GoTo EVENT_ERR
                     Next
                     cmd.ExecuteNonQuery()
                 End If
-                성공건수 = 성공건수 + 1
+                If _견적서_자동검색_REC(Tline).자동검색_OK = 1 Then 성공건수 = 성공건수 + 1
             Next
 
             If 견적자동계산 Then
