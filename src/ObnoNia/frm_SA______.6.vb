@@ -143,7 +143,11 @@ Partial Public Class frm_SA_견적서관리
                         If 옵션_POS_LIST(OPJ) = _COST_OPTION_REC(RO).OPTION_(OPI) Then
                             '// 같은 옵션면 그대로 사용한다.
                             _견적서_자동검색_REC(I).견적_옵션_금액(OPJ) = _COST_REC(Ri).OPTION_(OPI, 0)
-                            _견적서_자동검색_REC(I).실행_옵션_금액 += _COST_REC(Ri).OPTION_(OPI, 0)
+                            If _COST_REC(Ri).OPTION_(OPI, 1) = 0 And _COST_REC(Ri).OPTION_(OPI, 0) > 0 Then
+                                _견적서_자동검색_REC(I).실행_옵션_금액 += _COST_REC(Ri).OPTION_(OPI, 0)
+                            Else
+                                _견적서_자동검색_REC(I).실행_옵션_금액 += _COST_REC(Ri).OPTION_(OPI, 1)
+                            End If
                             Exit For
                         ElseIf 옵션_POS_LIST(OPJ) = "" Then
                             _견적서_자동검색_REC(I).견적_옵션_금액(OPJ) = _COST_REC(Ri).OPTION_(OPI, 0)
