@@ -57,17 +57,17 @@ Public Class frm_SA_납품실적서
         '0. 담당자
         Dim 담당자 As String = Cb담당자검색.Text
         '1. 주문번호 시작
-        Dim ORDER_NO_FR As String = TB작성시작일.Text
+        Dim ORDER_NO_FR As String = TB작성시작일.Text.Replace("'", "''")
         '2. 주문번호 끝
-        Dim ORDER_NO_TO As String = TB작성종료일.Text
+        Dim ORDER_NO_TO As String = TB작성종료일.Text.Replace("'", "''")
         '3. 제품구분
         Dim 제품구분 As String = CB_제품그룹.Text
         '4. 제품명
         Dim 제품명 As String = TB_품명.Text.Replace("))", ")")
         '5. 현장명
-        Dim 현장명 As String = TB_현장명.Text
+        Dim 현장명 As String = TB_현장명.Text.Replace("'", "''")
         '6. 거래처명
-        Dim 거래처 As String = TB_거래처.Text
+        Dim 거래처 As String = TB_거래처.Text.Replace("'", "''")
 
         If 담당자 = "전체" Then 담당자 = ""
         If 제품구분 = "전체" Then 제품구분 = ""
@@ -131,22 +131,22 @@ Public Class frm_SA_납품실적서
         End If
 
         If 풍량_TEXT.Text <> "" Then
-            SQL += vbCrLf & "AND 풍량 = '" & 풍량_TEXT.Text & "' "
+            SQL += vbCrLf & "AND 풍량 = '" & 풍량_TEXT.Text.Replace("'", "''") & "' "
         End If
         If 정압_TEXT.Text <> "" Then
-            SQL += vbCrLf & "AND 정압 = '" & 정압_TEXT.Text & "' "
+            SQL += vbCrLf & "AND 정압 = '" & 정압_TEXT.Text.Replace("'", "''") & "' "
         End If
         If HP_TEXT.Text <> "" Then
-            SQL += vbCrLf & "AND HP   = '" & HP_TEXT.Text & "' "
+            SQL += vbCrLf & "AND HP   = '" & HP_TEXT.Text.Replace("'", "''") & "' "
         End If
 
 
         If 재질_TEXT.Text <> "" Then
-            SQL += vbCrLf & "AND 케이싱 LIKE '%" & 재질_TEXT.Text & "%' "
+            SQL += vbCrLf & "AND 케이싱 LIKE '%" & 재질_TEXT.Text.Replace("'", "''") & "%' "
         End If
 
         If TEMP_TEXT.Text <> "" Then
-            SQL += vbCrLf & "AND 온도 LIKE '%" & TEMP_TEXT.Text & "%' "
+            SQL += vbCrLf & "AND 온도 LIKE '%" & TEMP_TEXT.Text.Replace("'", "''") & "%' "
         End If
 
 
@@ -346,7 +346,7 @@ L0:
             End If
 
             제품구분 = "CMH"
-            If TypeOf (DataGridViewList.Item(DataGridViewList.Columns("풍량").Index, m).Value) Is System.DBNull Then
+            If Not DataGridViewList.Columns.Contains("풍량") OrElse TypeOf (DataGridViewList.Item(DataGridViewList.Columns("풍량").Index, m).Value) Is System.DBNull Then
                 제품구분 = ""
             Else
                 If IsNumeric(DataGridViewList.Item(DataGridViewList.Columns("풍량").Index, m).Value) Then
@@ -441,7 +441,7 @@ L0:
             End If
 
             제품구분 = "CMH"
-            If TypeOf (DataGridViewSUM.Item(DataGridViewSUM.Columns("풍량").Index, m).Value) Is System.DBNull Then
+            If Not DataGridViewSUM.Columns.Contains("풍량") OrElse TypeOf (DataGridViewSUM.Item(DataGridViewSUM.Columns("풍량").Index, m).Value) Is System.DBNull Then
                 제품구분 = ""
             Else
                 If IsNumeric(DataGridViewSUM.Item(DataGridViewSUM.Columns("풍량").Index, m).Value) Then
@@ -452,7 +452,7 @@ L0:
             End If
 
 
-            mysheet.Cells(행 + m, j + 1).Value = "=CONCATENATE(F" & 4 + m & ", ""-#""" & ",H" & 4 + m & ",""" & 라인 & "-""" & ",I" & 4 + m & ", """ & 제품구분 & " X """ & ", J" & 4 + m & ", ""mmAq-"", K" & 4 + m & ", ""HP"")"
+            mysheet.Cells(행 + m, j + 1).Value = "=CONCATENATE(F" & 4 + m & ", ""-#""" & ",G" & 4 + m & ",""" & 라인 & "-""" & ",H" & 4 + m & ", """ & 제품구분 & " X """ & ", I" & 4 + m & ", ""mmAq-"", J" & 4 + m & ", ""HP"")"
         Next
 
 
