@@ -178,6 +178,7 @@ Public Class frm_SA_수금달력_ERP
         Dim PARAM_LIST As New List(Of String)
 
 
+        On Error Resume Next
         Dim SELECT_DATE As String = MyCalendar.SELECT_CLICK_DAY
         ' Hyphens are stripped so the date compares with the stored compact dates. If no day is
         ' selected, the value stays Nothing and is bound as "". The range "" <= column <= "" then
@@ -304,6 +305,7 @@ Public Class frm_SA_수금달력_ERP
         ' is stored the same way. An empty 어음만기일 always compares as overdue.
         ST_DATE = Format(Now, "yyyyMMdd")
 
+        Dim SRC_DATA As Object = DataGridView.DataSource
         For I = 0 To DataGridView.RowCount - 1
             CUST_NAME = IIf(DataGridView.Item(DataGridView.Columns("거래처명").Index, I).Value Is System.DBNull.Value, "", DataGridView.Item(DataGridView.Columns("거래처명").Index, I).Value)
             수금번호_1 = IIf(DataGridView.Item(DataGridView.Columns("수금번호").Index, I).Value Is System.DBNull.Value, "", DataGridView.Item(DataGridView.Columns("수금번호").Index, I).Value)
@@ -326,9 +328,8 @@ Public Class frm_SA_수금달력_ERP
                 SET_COMMENT = "어음발행일:" & 어음발행일_1
                 SET_COMMENT = SET_COMMENT & vbCrLf & "어음만기일:" & 어음만기일_1
             End If
-            ' COL_INDEX has no initializer inside the loop, so a 수금종류 not listed below keeps the
-            ' previous row's colour (0 on the first row). That includes 3 left by an overdue row.
-            Dim COL_INDEX As Integer
+            ' COL_INDEX starts at 0 on every row, so a 수금종류 not listed below uses colour 0.
+            Dim COL_INDEX As Integer = 0
 
             If 수금종류_1 = "대손세액공제" Then
                 COL_INDEX = 0
@@ -427,6 +428,7 @@ Public Class frm_SA_수금달력_ERP
             ' DoEvents keeps the form painting during a long loop. It also runs queued clicks, so
             ' another reload can start before this loop ends.
             Application.DoEvents()
+            If DataGridView.DataSource IsNot SRC_DATA OrElse I + 1 >= DataGridView.RowCount Then Exit For
         Next
     End Sub
 
