@@ -299,9 +299,16 @@ PROC_ERR:
         DOC_NO.Text = ""
         거래처.Text = ""
         시작일.Text = ""
+        종료일.Text = ""
+        구분.Text = ""
         담당자.Text = ""
         TB발주예정일 = ""
+        활동일시.Text = ""
         활동대상.Text = ""
+        활동장소.Text = ""
+        홍보방법.Text = ""
+        기대성과.Text = ""
+        지적사항.Text = ""
         목표.Text = ""
     End Sub
 
@@ -431,8 +438,6 @@ CONTINUE_NEXT:
         Dim 내용1 As String
 
         SAVE_PATH = _GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & Mid(DOC_NO.Text, 3, 4) & "\" & DOC_NO.Text & ".XLS"
-
-        SAVE_PATH = _GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & DOC_NO.Text
 
         FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC")
         FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC\영업활동계획")
