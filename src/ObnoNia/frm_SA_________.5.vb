@@ -25,9 +25,8 @@ Partial Public Class frm_SA_주문서_종합검색
         TB_주문서화일 = TB_주문서폴더 & "\" & TB주문서번호.Text & ".XLS"
         TB사내담당자.Text = System.Net.Dns.GetHostName()
 
-        ' Any runtime error from here on jumps straight to ERROR_화일등록. That skips every later
-        ' step, including the Excel copy and the 수금 insert, while the rows already written stay in
-        ' the database.
+        ' A runtime error in the database steps jumps straight to ERROR_화일등록. That skips every
+        ' later step, while the rows already written stay in the database.
         On Error GoTo ERROR_화일등록
 
         Dim INSERT쿼리문 As String
@@ -113,6 +112,8 @@ Partial Public Class frm_SA_주문서_종합검색
         If 주문서리스트_등록() = True Then
             MsgBox("정상등록되었습니다." & vbCrLf & "문서를 작성하세요")
 
+            On Error GoTo ERROR_엑셀작성
+
             ' Each folder level is created in turn. A folder that already exists raises no error.
             FileIO.FileSystem.CreateDirectory(App_Path & "\DOC")
             FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\" & "주문서")
@@ -146,6 +147,13 @@ Partial Public Class frm_SA_주문서_종합검색
         Else
             MsgBox("주문서 리스트등록을 하지 못하였습니다." & vbCrLf & "검색부터 다시 시도하시기 바랍니다.")
         End If
+
+ERROR_엑셀작성:
+        If Err.Number Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
+        On Error GoTo -1
+        On Error GoTo ERROR_화일등록
 
         ' This insert runs whether or not 주문서리스트_등록 succeeded. If the order has no 주문서리스트 rows,
         ' the grouped SELECT returns nothing, so no 수금 row is added.
