@@ -271,7 +271,7 @@ Partial Class frm_SA_주문서_종합검색
                     mysheet.Cells(a, 5).Value = j
                 ElseIf DataGridViewList.Columns(ii).Name = "정압" And j <> "" Then
                     If CStr(mysheet.Cells(a, 5).Value) = "" Then
-                        j = "'" & CStr(mysheet.Cells(a, 5).Value) & "/" & j
+                        mysheet.Cells(a, 5).Value = "'" & CStr(mysheet.Cells(a, 5).Value) & "/" & j
                     Else
                         ' The leading apostrophe makes Excel store text, so values such as
                         ' "100/20" are not read as dates or fractions.
