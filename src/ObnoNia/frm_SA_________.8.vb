@@ -10,21 +10,23 @@ Partial Public Class frm_SA_주문서_종합검색
         Dim Table_Type As DataTable
         Dim TEMP_COUNT As Integer
         Dim INSERT_OK As Boolean
+        Dim I_TRANS As OleDbTransaction = Nothing
 
         INSERT_OK = True
         TEMP_COUNT = 0
         On Error GoTo Error_Renamed
 
-        ' Every saved line for this order number is deleted first, so the inserts below replace
-        ' the whole list rather than add to it. Rows deleted here stay deleted if a later insert
-        ' fails, because the handler only reports the error.
-        UPDATE_STRING = "DELETE FROM [주문서리스트] WHERE [주문서번호] = ? "
-        I_COMMNAD = New OleDbCommand(UPDATE_STRING, PROJECT_CNN)
-        I_COMMNAD.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
-        I_COMMNAD.ExecuteNonQuery()
-
         Call REG_고객전화번호(TB발주처.Text, TB고객담당자.Text, TB직급.Text,
                           TBTEL.Text, TBFAX.Text, TBHP.Text, TB메일.Text, TB고객부서.Text)
+
+        ' Every saved line for this order number is deleted first, so the inserts below replace
+        ' the whole list rather than add to it. Rows deleted here are restored by the rollback in
+        ' the handler if a later insert fails.
+        I_TRANS = PROJECT_CNN.BeginTransaction()
+        UPDATE_STRING = "DELETE FROM [주문서리스트] WHERE [주문서번호] = ? "
+        I_COMMNAD = New OleDbCommand(UPDATE_STRING, PROJECT_CNN, I_TRANS)
+        I_COMMNAD.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
+        I_COMMNAD.ExecuteNonQuery()
 
         If DataGridViewList.RowCount >= 2 Then
             '[주문서정보]를 등록하는 SQL문 작성
@@ -121,7 +123,7 @@ Partial Public Class frm_SA_주문서_종합검색
                     TEMP_string &= " ) "
                     TEMP_string = INSERT_STRING & TEMP_string
 
-                    I_COMMNAD = New OleDbCommand(TEMP_string, PROJECT_CNN)
+                    I_COMMNAD = New OleDbCommand(TEMP_string, PROJECT_CNN, I_TRANS)
                     I_COMMNAD.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
                     For Each PARAM_VALUE In ROW_PARAMS
                         ' OleDb binds "?" placeholders by position, not by name. The order number
@@ -134,11 +136,14 @@ Partial Public Class frm_SA_주문서_종합검색
             Next TEMP_ROW
             Call DataGridViewList_ColorChange()
         End If
+        I_TRANS.Commit()
+        I_TRANS = Nothing
 Error_Renamed:
         ' INSERT_OK is False only after an error. An empty grid or rows with no data still return
         ' True.
         If Err.Number <> 0 Then
             INSERT_OK = False
+            If I_TRANS IsNot Nothing Then I_TRANS.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf &
                    "[에러내용]:[" & Err.Description & "]", , "주문서리스트_DB등록오류")
         End If
