@@ -60,10 +60,10 @@ Public Class frm_SA_년매출종합보고서
         ' shows only May. Month items are two-digit, so year plus month is a six-character yyyyMM
         ' prefix, e.g. "2013" & "05" = "201305", and the range compares as text.
         If MM_S.Text = MM_E.Text Or Val(MM_S.Text) >= Val(MM_E.Text) Then
-            SQL1 = SQL1 & vbCrLf & " AND SUBSTRING(A.CLS_DT ,1,6) = '" & YEAR_COMBO.Text & MM_S.Text & "'"
+            SQL1 = SQL1 & vbCrLf & " AND SUBSTRING(A.CLS_DT ,1,6) = ?"
         Else
-            SQL1 = SQL1 & vbCrLf & " AND SUBSTRING(A.CLS_DT ,1,6) >= '" & YEAR_COMBO.Text & MM_S.Text & "'"
-            SQL1 = SQL1 & vbCrLf & " AND  SUBSTRING(A.CLS_DT ,1,6) <= '" & YEAR_COMBO.Text & MM_E.Text & "'"
+            SQL1 = SQL1 & vbCrLf & " AND SUBSTRING(A.CLS_DT ,1,6) >= ?"
+            SQL1 = SQL1 & vbCrLf & " AND  SUBSTRING(A.CLS_DT ,1,6) <= ?"
         End If
 
         If Cb거래처_검색.Text <> "" Then
@@ -75,6 +75,12 @@ Public Class frm_SA_년매출종합보고서
         SQL1 = SQL1 & vbCrLf & "ORDER BY A.CLS_DT, A.TR_CD "
 
         Dim Adapter_월 As New System.Data.OleDb.OleDbDataAdapter(SQL1, PROJECT_CNN)
+        If MM_S.Text = MM_E.Text Or Val(MM_S.Text) >= Val(MM_E.Text) Then
+            Adapter_월.SelectCommand.Parameters.AddWithValue("?", YEAR_COMBO.Text & MM_S.Text)
+        Else
+            Adapter_월.SelectCommand.Parameters.AddWithValue("?", YEAR_COMBO.Text & MM_S.Text)
+            Adapter_월.SelectCommand.Parameters.AddWithValue("?", YEAR_COMBO.Text & MM_E.Text)
+        End If
         If Cb거래처_검색.Text <> "" Then
             ' OLE DB binds parameters by position, not by name. This value must be added exactly
             ' when the LIKE ? clause is. The % on both sides makes it a contains match.
@@ -124,7 +130,7 @@ Public Class frm_SA_년매출종합보고서
 
         ' The yearly grid covers the whole selected year. The month range only limits the lower
         ' grid.
-        SQL2 = SQL2 & vbCrLf & "WHERE SUBSTRING([전표일자] ,1,4) = '" & YEAR_COMBO.Text & "'"
+        SQL2 = SQL2 & vbCrLf & "WHERE SUBSTRING([전표일자] ,1,4) = ?"
 
 
         If Cb거래처_검색.Text <> "" Then
@@ -134,6 +140,7 @@ Public Class frm_SA_년매출종합보고서
         SQL2 = SQL2 & vbCrLf & "GROUP BY [CUST_NAME]"
 
         Dim Adapter_년 As New System.Data.OleDb.OleDbDataAdapter(SQL2, PROJECT_CNN)
+        Adapter_년.SelectCommand.Parameters.AddWithValue("?", YEAR_COMBO.Text)
         If Cb거래처_검색.Text <> "" Then
             Adapter_년.SelectCommand.Parameters.AddWithValue("?", "%" & Cb거래처_검색.Text & "%")
         End If
