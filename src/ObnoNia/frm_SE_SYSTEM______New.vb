@@ -87,9 +87,12 @@ EXIT_SUB:
             FILE_INFO(II).FILENAME_UPLOAD = drow.Cells("FILE_NAME").Value
             FILE_INFO(II).FILENAME_UPLOAD_NOW = FILE_INFO(II).FILENAME_UPLOAD
 
-            ' This is overwritten on each pass, so only the last selected row's IDX=LOCAL_FILE
-            ' pair reaches the log entry.
-            IDX_STR = FILE_INFO(II).IDX & "=" & FILE_INFO(II).FILE_NAME
+            ' Each selected row's IDX=LOCAL_FILE pair is appended, one per line, for the log
+            ' entry.
+            If IDX_STR <> "" Then
+                IDX_STR = IDX_STR & vbCrLf
+            End If
+            IDX_STR = IDX_STR & FILE_INFO(II).IDX & "=" & FILE_INFO(II).FILE_NAME
             FILE_INFO(II).FILENAME_UPLOAD = drow.Cells("FILE_NAME").Value.ToString
             FILE_INFO(II).FILENAME_COPY_FILE_ORG_NAME = dirMain & "\\_실행화일\\" & FILE_INFO(II).FILE_NAME
 
@@ -131,6 +134,7 @@ EXIT_SUB:
                 ' The finished file's bytes move into the running total only when its upload
                 ' succeeds.
                 UPLOAD_LENGTH(2) += ftp.UPLOAD_LENGTH
+                UPLOAD_LENGTH(0) = 0
                 ' Only files that uploaded get this run's stamp and notes; failed ones keep their
                 ' previous values.
                 SQL_NEW = "UPDATE ___SYSTEM_UPDATE_T SET DATE = ?, UPDATE_ = ? where IDX = ?"
@@ -177,7 +181,7 @@ EXIT_SUB:
         ' The "##,##0" format groups thousands, e.g. 1234567 shows as 1,234,567 and zero as 0.
         UPLOAD_SIZE_NOW.Text = ftp.UPLOAD_LENGTH.ToString("##,##0") & " / " & UPLOAD_LENGTH(1).ToString("##,##0")
         '=========================================================
-        UPLOAD_SIZE_TOT_NOW.Text = (ftp.UPLOAD_LENGTH + UPLOAD_LENGTH(2)).ToString("##,##0") & " / " & UPLOAD_LENGTH(3).ToString("##,##0")
+        UPLOAD_SIZE_TOT_NOW.Text = (UPLOAD_LENGTH(0) + UPLOAD_LENGTH(2)).ToString("##,##0") & " / " & UPLOAD_LENGTH(3).ToString("##,##0")
         Dim PER_DATA As Integer
 
         ' Share of all selected bytes sent, e.g. 30,000 done of 120,000 gives 25.
@@ -261,6 +265,7 @@ EXIT_SUB:
     End Sub
 
     Private Sub timerUpload_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerUpload.Tick
+        UPLOAD_LENGTH(0) = ftp.UPLOAD_LENGTH
         UPLOAD_DISP()
     End Sub
 End Class

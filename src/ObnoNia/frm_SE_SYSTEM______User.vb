@@ -81,9 +81,11 @@ ERR_RTN:
                 UPLOAD_REC(I).FILE_NAME = .Cells("LOCAL_FILE").Value
                 UPLOAD_REC(I).FILENAME_UPLOAD = .Cells("FILE_NAME").Value
                 UPLOAD_REC(I).FILENAME_UPLOAD_NOW = UPLOAD_REC(I).FILENAME_UPLOAD
-                ' This is overwritten on each pass, so only the last selected row's IDX=file pair
-                ' reaches the log.
-                IDX_STR = UPLOAD_REC(I).IDX & "=" & UPLOAD_REC(I).FILE_NAME
+                ' Each selected row's IDX=file pair is appended, one per line, for the log.
+                If IDX_STR <> "" Then
+                    IDX_STR = IDX_STR & ControlChars.CrLf
+                End If
+                IDX_STR = IDX_STR & UPLOAD_REC(I).IDX & "=" & UPLOAD_REC(I).FILE_NAME
                 UPLOAD_REC(I).FILENAME_UPLOAD = .Cells("FILE_NAME").Value.ToString
                 UPLOAD_REC(I).FILENAME_COPY_FILE_ORG_NAME = PRT_PATH & "\\_실행화일\\" & UPLOAD_REC(I).FILE_NAME
 
