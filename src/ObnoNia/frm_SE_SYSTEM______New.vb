@@ -122,6 +122,7 @@ EXIT_SUB:
         FTP_USER = "update_user"
         FTP_PW = "<FTP_PASSWORD>"
         ftp = New FTPclient(FTPSITE, FTP_USER, FTP_PW)
+        Dim FAIL_CNT As Integer = 0
         For II = 0 To DataGrid.SelectedRows.Count - 1
 
             UPLOAD_FILE_NAME.Text = FILE_INFO(II).FILE_NAME
@@ -144,6 +145,7 @@ EXIT_SUB:
                 oCmd.Parameters.AddWithValue("@IDX", FILE_INFO(II).IDX)
                 oCmd.ExecuteNonQuery()
             Else
+                FAIL_CNT = FAIL_CNT + 1
                 MsgBox("upload error")
             End If
         Next
@@ -166,10 +168,11 @@ EXIT_SUB:
         End If
 
 
-        MsgBox("FTP UPLOAD 성공")
+        If FAIL_CNT = 0 Then MsgBox("FTP UPLOAD 성공")
 
         GoTo EXIT_SUB
 ERR_:
+        timerUpload.Enabled = False
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]")

@@ -118,6 +118,7 @@ ERR_RTN:
 
         ftp = New FTPclient(_GS_DATA_Define.FTPSITE, _GS_DATA_Define.FTP_USER, _GS_DATA_Define.FTP_PW)
         Dim RES As Boolean
+        Dim FAIL_CNT As Integer = 0
         For I = 0 To Me.DataGrid.SelectedRows.Count - 1
             Me.UPLOAD_FILE_NAME.Text = UPLOAD_REC(I).FILE_NAME
 
@@ -134,6 +135,7 @@ ERR_RTN:
             ' keeps its old values.
             If RES = True Then
                 UPLOAD_LENGTH(2) = UPLOAD_LENGTH(2) + ftp.UPLOAD_LENGTH
+                UPLOAD_LENGTH(0) = 0
 
                 ' OleDb binds ? placeholders by position, not by name, so parameters must be added
                 ' in the same order as the ?s.
@@ -145,6 +147,7 @@ ERR_RTN:
                 CMD.ExecuteNonQuery()
 
             Else
+                FAIL_CNT = FAIL_CNT + 1
                 MsgBox("upload error")
             End If
         Next
@@ -164,17 +167,18 @@ ERR_RTN:
         If 메일.Checked Then
             Call SendMail_Update()
         End If
-        MsgBox("FTP UPLOAD 성공")
+        If FAIL_CNT = 0 Then MsgBox("FTP UPLOAD 성공")
 
         Exit Sub
 ERR_RTN:
+        timerUpload.Enabled = False
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & ControlChars.CrLf & "[에러내용]:[" & Err.Description & "]")
         End If
     End Sub
     Sub UPLOAD_DISP()
         Me.UPLOAD_SIZE_NOW.Text = Me.ftp.UPLOAD_LENGTH.ToString("##,##0") & " / " & Me.UPLOAD_LENGTH(1).ToString("##,##0")
-        Me.UPLOAD_SIZE_TOT_NOW.Text = (Me.ftp.UPLOAD_LENGTH + Me.UPLOAD_LENGTH(2)).ToString("##,##0") & " / " & Me.UPLOAD_LENGTH(3).ToString("##,##0")
+        Me.UPLOAD_SIZE_TOT_NOW.Text = (Me.UPLOAD_LENGTH(0) + Me.UPLOAD_LENGTH(2)).ToString("##,##0") & " / " & Me.UPLOAD_LENGTH(3).ToString("##,##0")
         Dim PERCENT1 As Integer
         ' Percent of the whole batch, e.g. (0 + 300) * 100 / 1200 = 25 when 300 of 1200 bytes are
         ' done.
@@ -248,6 +252,7 @@ ERR_RTN:
     ''' Refreshes the progress display while timerUpload is enabled during an upload.
     ''' </summary>
     Private Sub timerUpload_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerUpload.Tick
+        UPLOAD_LENGTH(0) = ftp.UPLOAD_LENGTH
         UPLOAD_DISP()
     End Sub
 End Class
