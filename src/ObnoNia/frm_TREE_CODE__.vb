@@ -44,16 +44,16 @@ Public Class frm_TREE_CODE등록
 
         Dim Row_i%
         Dim Next_ROW%
-        ' A DBNull code ends the whole duplicate scan. An empty code only ends the comparisons for
-        ' that row.
+        ' Rows with a DBNull or empty code are left out of the comparisons.
         For Row_i = 0 To TableGrid.RowCount - 2
-            If TypeOf (TableGrid.Item(0, Row_i).Value) Is DBNull Then Exit For
+            If TypeOf (TableGrid.Item(0, Row_i).Value) Is DBNull Then Continue For
             For Next_ROW = Row_i + 1 To TableGrid.RowCount - 1
-                If TypeOf (TableGrid.Item(0, Next_ROW).Value) Is DBNull Then Exit For
+                If TypeOf (TableGrid.Item(0, Next_ROW).Value) Is DBNull Then Continue For
                 If TypeOf (TableGrid.Item(0, Row_i).Value) Is DBNull Then Exit For
-                If TableGrid.Item(0, Row_i).Value = "" Or TableGrid.Item(0, Next_ROW).Value = "" Then
+                If TableGrid.Item(0, Row_i).Value = "" Then
                     Exit For
                 End If
+                If TableGrid.Item(0, Next_ROW).Value = "" Then Continue For
                 If TableGrid.Item(0, Row_i).Value = TableGrid.Item(0, Next_ROW).Value Then
                     MsgBox("문서속성을 같은코드를 사용하실수 없습니다.")
                     Exit Sub
@@ -62,8 +62,8 @@ Public Class frm_TREE_CODE등록
         Next
 
         Dim SQL_DELETE$
-        ' "@@" or Nothing means the root level, whose rows have a NULL or empty P_CODE.
-        If SelectedNode_Tag Is Nothing Or SelectedNode_Tag = "@@" Then
+        ' "@@", "" or Nothing means the root level, whose rows have a NULL or empty P_CODE.
+        If SelectedNode_Tag = "" Or SelectedNode_Tag = "@@" Then
             SQL_DELETE = "DELETE FROM [" & m_Tree_Table & "] WHERE P_CODE IS NULL OR P_CODE = ''"
             ' This label text becomes P_CODE and the COMBI_CODE prefix of every inserted row.
             CodeCtl_LabelBox(0).Text = ""
@@ -71,10 +71,12 @@ Public Class frm_TREE_CODE등록
             SQL_DELETE = "DELETE  FROM [" & m_Tree_Table & "] WHERE P_CODE = ? "
             CodeCtl_LabelBox(0).Text = SelectedNode_Tag
         End If
-        ' The delete and the inserts are separate commands. An error partway through leaves the
-        ' old children deleted and only the rows inserted before the error.
-        Dim COMMAND1 As New OleDbCommand(SQL_DELETE, PROJECT_CNN())
-        If Not (SelectedNode_Tag Is Nothing Or SelectedNode_Tag = "@@") Then
+        ' The delete and the inserts run in one transaction. An error partway through rolls back
+        ' the delete and every insert.
+        Dim CNN As OleDbConnection = PROJECT_CNN()
+        Dim TRANS As OleDbTransaction = CNN.BeginTransaction()
+        Dim COMMAND1 As New OleDbCommand(SQL_DELETE, CNN, TRANS)
+        If Not (SelectedNode_Tag = "" Or SelectedNode_Tag = "@@") Then
             COMMAND1.Parameters.AddWithValue("@P_CODE", SelectedNode_Tag)
         End If
         COMMAND1.ExecuteNonQuery()
@@ -88,8 +90,8 @@ Public Class frm_TREE_CODE등록
                     "VALUES ( "
         Dim ROW_i_2%
         For ROW_i_2 = 0 To TableGrid.RowCount - 1
-            ' The first DBNull code ends the insert loop.
-            If TypeOf (TableGrid.Item(0, ROW_i_2).Value) Is DBNull Then Exit For
+            ' A DBNull code skips the row.
+            If TypeOf (TableGrid.Item(0, ROW_i_2).Value) Is DBNull Then Continue For
             ' The new-row placeholder has no code to save, and Mono's grid can't hold a DIR in it.
             If TableGrid.Rows(ROW_i_2).IsNewRow Then Exit For
 
@@ -107,7 +109,7 @@ Public Class frm_TREE_CODE등록
             If TableGrid.Item(0, ROW_i_2).Value = "" Then Continue For
             SQL_DELETE = "?, ?, ?, ?, ?, ?, ?, ? )"
             SQL_DELETE = SQL_inset & SQL_DELETE
-            Dim COMMAND2 As New OleDbCommand(SQL_DELETE, PROJECT_CNN())
+            Dim COMMAND2 As New OleDbCommand(SQL_DELETE, CNN, TRANS)
             COMMAND2.Parameters.AddWithValue("@P_CODE", CodeCtl_LabelBox(0).Text)
             COMMAND2.Parameters.AddWithValue("@C_CODE", "" & TableGrid.Item(0, ROW_i_2).Value)
             COMMAND2.Parameters.AddWithValue("@CODE_NAME", "" & TableGrid.Item(1, ROW_i_2).Value)
@@ -122,6 +124,8 @@ Public Class frm_TREE_CODE등록
             COMMAND2.Parameters.AddWithValue("@DIR", strDir & "")
             COMMAND2.ExecuteNonQuery()
         Next
+        TRANS.Commit()
+        TRANS = Nothing
         SAVED = True
         MsgBox("저장되었습니다.")
         Dispose()
@@ -129,6 +133,7 @@ Public Class frm_TREE_CODE등록
 ' shown.
 SAVE_ERR:
         If Err.Number <> 0 Then
+            If Not TRANS Is Nothing Then TRANS.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbNewLine & _
                    "[에러내용]:[" & Err.Description & "]")
         End If
@@ -234,16 +239,15 @@ Load_ERR:
         If ROW_NUM < 0 Then
             ROW_NUM = TableGrid.CurrentRow.Index
         End If
-        ' The placeholder is not a VIEW_table row, so the new row goes one position up, but never
-        ' below 0.
+        ' The placeholder is not a VIEW_table row, so the new row is added at the end of the table
+        ' and takes the placeholder's position.
         If ROW_NUM = TableGrid.RowCount - 1 Then
             Application.DoEvents()
-            VIEW_table.Rows.InsertAt(iCurRow, Math.Max(ROW_NUM - 1, 0))
+            VIEW_table.Rows.Add(iCurRow)
             TableGrid.Update()
             For COLI = 0 To (Me.TableGrid.Columns.Count - 1)
-                ' Cells get "" rather than DBNull, so the save treats the row as skipped instead
-                ' of as the end of the data.
-                TableGrid.Item(COLI, Math.Max(ROW_NUM - 1, 0)).Value = ""
+                ' Cells get "" rather than DBNull; the save skips the row either way.
+                TableGrid.Item(COLI, ROW_NUM).Value = ""
                 Me.TableGrid.Update()
             Next
         Else
