@@ -31,7 +31,7 @@ Public Class frm_TableEdit
         Grid_Change = True
         Me.Cursor = Cursors.WaitCursor
         ' This first query is used only to read the column names and the column count.
-        Dim SqlStr As String = "SELECT * FROM " & Table_Name(cboTableName.SelectedIndex)
+        Dim SqlStr As String = "SELECT * FROM [" & Table_Name(cboTableName.SelectedIndex) & "]"
         Dim RD As OleDbDataReader
         Dim I As Integer
         Dim DB As New OleDbCommand(SqlStr, PROJECT_CNN())
@@ -148,7 +148,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                     End If
                 ElseIf TypeOf TableGrid.Item(0, CurrentRowIndex).Value Is System.DBNull Then
                     KeyValue = 0
-                ElseIf TableGrid.Item(0, CurrentRowIndex).Value <> Nothing And TableGrid.Item(0, CurrentRowIndex).Value <> "" Then
+                ElseIf CStr(TableGrid.Item(0, CurrentRowIndex).Value) <> "" Then
                     KeyValue = 1
                 Else
                     KeyValue = 0
@@ -185,8 +185,10 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                                 Else
                                     Sql += "0 "
                                 End If
+                            ElseIf Column_Type(ColumnInt) = 3 Then
+                                Sql += DateLiteral(TableGrid.Item(ColumnInt, CurrentRowIndex).Value)
                             ElseIf Column_Type(ColumnInt) >= 1 Then
-                                ' Types 1 and 3 are written unquoted through Val. Val reads only
+                                ' Type 1 is written unquoted through Val. Val reads only
                                 ' the leading number, for example "12.5kW" gives 12.5.
                                 Sql += Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString
                             Else
@@ -219,6 +221,8 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                                 Else
                                     Sql += "0  "
                                 End If
+                            ElseIf Column_Type(ColumnInt) = 3 Then
+                                Sql += "  [" & Column_Text(ColumnInt) & "]  =  " & DateLiteral(TableGrid.Item(ColumnInt, CurrentRowIndex).Value) & " "
                             ElseIf Column_Type(ColumnInt) >= 1 Then
                                 Sql += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
                             Else
@@ -243,6 +247,8 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                                 Else
                                     PrimaryColumnWhereStr += "0  "
                                 End If
+                            ElseIf Column_Type(ColumnInt - Column_CNT) = 3 Then
+                                PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  " & DateLiteral(TableGrid.Item(ColumnInt, CurrentRowIndex).Value) & " "
                             ElseIf Column_Type(ColumnInt - Column_CNT) >= 1 Then
                                 PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
                             Else
@@ -284,6 +290,8 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                         Else
                             PrimaryColumnWhereStr += "0  "
                         End If
+                    ElseIf Column_Type(ColumnInt) = 3 Then
+                        PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  " & DateLiteral(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value) & " "
                     ElseIf Column_Type(ColumnInt) >= 1 Then
                         PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
                     Else
@@ -350,6 +358,7 @@ L0:
         End If
     End Sub
     Private Sub FROMEXCELL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FROMEXCELL.Click
+        Dim ImportTran As OleDbTransaction = Nothing
         On Error GoTo L0
         ' The button is enabled only after TOEXCELL created ExcelApp. If the workbook was closed
         ' in Excel, nothing is changed.
@@ -362,9 +371,11 @@ L0:
         Me.Cursor = Cursors.WaitCursor
         ExcelApp.DisplayAlerts = False
         ' Every stored row is removed first, so the sheet becomes the whole table. Statements run
-        ' one at a time, so an error stops the import at the row that failed.
+        ' in one transaction, so an error or a failed key check undoes the whole import.
         Sql = " DELETE FROM [" & Table_Name(cboTableName.SelectedIndex) & "]"
         Dim cmd As New OleDbCommand(Sql, PROJECT_CNN())
+        ImportTran = cmd.Connection.BeginTransaction()
+        cmd.Transaction = ImportTran
         cmd.ExecuteNonQuery()
         Dim OneRowSql As String
         Dim HeadSql As String
@@ -396,9 +407,12 @@ L0:
             End If
             If KeyValue = 1 Then
                 For ColumnCnt = 0 To Column_CNT - 1
-                    ' Types 1, 2 and 3 all go through Val unquoted. Text cells are quoted with
+                    ' Non-empty date cells are written as quoted date literals. Types 1, 2 and
+                    ' other type 3 cells go through Val unquoted. Text cells are quoted with
                     ' their single quotes doubled.
-                    If Column_Type(ColumnCnt) >= 1 Then
+                    If Column_Type(ColumnCnt) = 3 AndAlso mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value IsNot Nothing Then
+                        OneRowSql += DateLiteral(mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value)
+                    ElseIf Column_Type(ColumnCnt) >= 1 Then
                         OneRowSql += Val(mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value).ToString
                     Else
                         ' An empty text cell is stored as an empty string, not NULL.
@@ -414,15 +428,20 @@ L0:
                 Next
                 OneRowSql += ") "
                 Sql = OneRowSql
-                Dim cmd1 As New OleDbCommand(Sql, PROJECT_CNN())
+                Dim cmd1 As New OleDbCommand(Sql, cmd.Connection, ImportTran)
                 cmd1.ExecuteNonQuery()
+            Else
+                Err.Raise(vbObjectError + 1, , "첫 열 값이 숫자가 아닙니다: " & (XCntr + 2) & "행")
             End If
         Next
+        ImportTran.Commit()
+        ImportTran = Nothing
         MsgBox("저장되었습니다")
         FROMEXCELL.Enabled = False
         ExcelApp.Quit()
         TABLE_VIEW_GRID()
 L0:     Me.Cursor = Cursors.Arrow
+        If ImportTran IsNot Nothing Then ImportTran.Rollback()
         If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
     End Sub
 
@@ -434,7 +453,7 @@ L0:     Me.Cursor = Cursors.Arrow
 
         ' This replaces the fixed list set in the designer.
         cboTableName.Items.Clear()
-        ' Holds up to 101 tables. Table_Name(i) belongs to combo item i.
+        ' Starts with room for 101 tables and grows as needed. Table_Name(i) belongs to combo item i.
         ReDim Table_Name(100)
         Dim cNT As Integer = 0
         With RD
@@ -442,6 +461,7 @@ L0:     Me.Cursor = Cursors.Arrow
                 ' The combo shows the second selected column. The first, kept in Table_Name, is
                 ' the table used in the SQL.
                 cboTableName.Items.Add(.GetValue(1))
+                If cNT > UBound(Table_Name) Then ReDim Preserve Table_Name(cNT * 2)
                 Table_Name(cNT) = .GetValue(0)
                 cNT += 1
             End While
@@ -462,5 +482,9 @@ L0:
     Private Sub TableGrid_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles TableGrid.RowsRemoved
         If Grid_Change Then Exit Sub
     End Sub
+
+    Private Function DateLiteral(ByVal Value As Object) As String
+        Return "'" & CDate(Value).ToString("yyyy-MM-dd'T'HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "'"
+    End Function
 End Class
 End Namespace
