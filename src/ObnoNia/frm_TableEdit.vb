@@ -157,7 +157,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                     ' A row with no loaded copy of the first column did not come from the
                     ' database, so it is inserted instead of updated.
                     If TableGrid.Rows(CurrentRowIndex).IsNewRow = True Or TypeOf TableGrid.Item(Column_CNT, CurrentRowIndex).Value Is System.DBNull Then
-                        Sql = "INSERT INTO " & Table_Name(cboTableName.SelectedIndex) & " ( "
+                        Sql = "INSERT INTO [" & Table_Name(cboTableName.SelectedIndex) & "] ( "
                         For ColumnInt = 0 To Column_CNT - 1
                             Sql += " [" & Column_Text(ColumnInt) & "]"
                             If ColumnInt < Column_CNT - 1 Then
@@ -190,7 +190,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                             ElseIf Column_Type(ColumnInt) >= 1 Then
                                 ' Type 1 is written unquoted through Val. Val reads only
                                 ' the leading number, for example "12.5kW" gives 12.5.
-                                Sql += Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString
+                                Sql += Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString(System.Globalization.CultureInfo.InvariantCulture)
                             Else
                                 ' Single quotes are doubled to stay inside the SQL string literal.
                                 Sql += " '" & Replace(CStr(TableGrid.Item(ColumnInt, CurrentRowIndex).Value), "'", "''") & "'"
@@ -224,7 +224,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                             ElseIf Column_Type(ColumnInt) = 3 Then
                                 Sql += "  [" & Column_Text(ColumnInt) & "]  =  " & DateLiteral(TableGrid.Item(ColumnInt, CurrentRowIndex).Value) & " "
                             ElseIf Column_Type(ColumnInt) >= 1 Then
-                                Sql += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
+                                Sql += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " "
                             Else
                                 Sql += "  [" & Column_Text(ColumnInt) & "]  =  '" & CStr(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).Replace("'", "''") & "' "
                             End If
@@ -250,7 +250,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                             ElseIf Column_Type(ColumnInt - Column_CNT) = 3 Then
                                 PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  " & DateLiteral(TableGrid.Item(ColumnInt, CurrentRowIndex).Value) & " "
                             ElseIf Column_Type(ColumnInt - Column_CNT) >= 1 Then
-                                PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
+                                PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  " & Val(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " "
                             Else
                                 PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt - Column_CNT) & "]  =  '" & CStr(TableGrid.Item(ColumnInt, CurrentRowIndex).Value).Replace("'", "''") & "' "
                             End If
@@ -293,7 +293,7 @@ L0:     If Err.Number Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf
                     ElseIf Column_Type(ColumnInt) = 3 Then
                         PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  " & DateLiteral(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value) & " "
                     ElseIf Column_Type(ColumnInt) >= 1 Then
-                        PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value).ToString & " "
+                        PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  " & Val(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value).ToString(System.Globalization.CultureInfo.InvariantCulture) & " "
                     Else
                         PrimaryColumnWhereStr += "  [" & Column_Text(ColumnInt) & "]  =  '" & CStr(DeleteGridView.Item(ColumnInt, CurrentRowIndex).Value).Replace("'", "''") & "' "
                     End If
@@ -413,7 +413,7 @@ L0:
                     If Column_Type(ColumnCnt) = 3 AndAlso mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value IsNot Nothing Then
                         OneRowSql += DateLiteral(mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value)
                     ElseIf Column_Type(ColumnCnt) >= 1 Then
-                        OneRowSql += Val(mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value).ToString
+                        OneRowSql += Val(mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value).ToString(System.Globalization.CultureInfo.InvariantCulture)
                     Else
                         ' An empty text cell is stored as an empty string, not NULL.
                         If mysheet.Cells((XCntr + 2), ColumnCnt + 1).Value Is Nothing Then

@@ -69,6 +69,7 @@ ErrHandle:
         Cursor = Cursors.WaitCursor
         Dim IsData As Integer
         Dim J_LOOP, LOOP1, K_LOOP As Integer
+        Dim Trans As System.Data.OleDb.OleDbTransaction = Nothing
         Dim Sql_Str As String
         Sql_Str = "INSERT INTO 백업테이블 ( 백업내용, 날짜, 테이블명, 컴퓨터명, "
         For J_LOOP = 1 To IIf(d_table.Columns.Count > 40, 40, d_table.Columns.Count)
@@ -96,10 +97,11 @@ ErrHandle:
         Dim myquery As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
         myquery.Parameters.AddWithValue("@Content", NonName.Text)
         myquery.ExecuteNonQuery()
-        Sql = " DELETE FROM " & Table_Name(cboTableName.SelectedIndex)
-        myquery = New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
+        Trans = PROJECT_CNN.BeginTransaction()
+        Sql = " DELETE FROM [" & Table_Name(cboTableName.SelectedIndex) & "]"
+        myquery = New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN, Trans)
         myquery.ExecuteNonQuery()
-        Sql_Str = "INSERT INTO " & Table_Name(cboTableName.SelectedIndex) & " ( "
+        Sql_Str = "INSERT INTO [" & Table_Name(cboTableName.SelectedIndex) & "] ( "
         For J_LOOP = 0 To d_table.Columns.Count - 1
             If Table_Name(cboTableName.SelectedIndex) = "정보목록" And (J_LOOP = 1 Or J_LOOP = 2) Then Continue For
             Sql_Str = Sql_Str + " [" & Column_Text(J_LOOP) & "]"
@@ -144,11 +146,14 @@ ErrHandle:
                         End If
                     End If
                     If Table_Name(cboTableName.SelectedIndex) = "정보목록" And (LOOP1 = 1 Or LOOP1 = 2) Then Continue For
-                    If Column_Type(LOOP1) >= 1 Then
-                        ' Types 1–3 are written into the SQL text through Val, which keeps only
+                    If Column_Type(LOOP1) = 1 Or Column_Type(LOOP1) = 2 Then
+                        ' Types 1 and 2 are written into the SQL text through Val, which keeps only
                         ' the leading number. For example, "12.5kW" becomes 12.5 and non-numeric
-                        ' text becomes 0. Only text columns go in as parameters.
-                        tmp_str += Val(TableGrid.Item(LOOP1, K_LOOP).Value).ToString
+                        ' text becomes 0. Date and text columns go in as parameters.
+                        tmp_str += Val(TableGrid.Item(LOOP1, K_LOOP).Value).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                    ElseIf Column_Type(LOOP1) = 3 Then
+                        tmp_str += " ?"
+                        Param_Values.Add(Date_Param(TableGrid.Item(LOOP1, K_LOOP).Value))
                     Else
                         tmp_str += " ?"
                         Param_Values.Add(Convert.ToString(TableGrid.Item(LOOP1, K_LOOP).Value))
@@ -160,7 +165,7 @@ ErrHandle:
                 Next LOOP1
                 tmp_str += ") "
                 Sql = tmp_str
-                Dim myquery2 As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
+                Dim myquery2 As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN, Trans)
                 ' OleDb binds ? placeholders by order, not by name. The values must therefore be
                 ' added in the same order their ? marks were appended, so the shared "@Value" name
                 ' does no harm.
@@ -170,17 +175,25 @@ ErrHandle:
                 myquery2.ExecuteNonQuery()
             End If
         Next
+        Trans.Commit()
         MsgBox("저장되었습니다")
         ' The Excel import button is enabled again only by the next export.
         FROMEXCELL.Enabled = False
         Cursor = Cursors.Arrow
 ErrHandle:
         If Err.Number <> 0 Then
+            If Trans IsNot Nothing AndAlso Trans.Connection IsNot Nothing Then Trans.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                    "[에러내용]:[" & Err.Description & "]" & vbCrLf & _
                    "" & Sql_Str & "")
         End If
     End Sub
+
+    Private Function Date_Param(ByVal Value As Object) As Object
+        If Value Is Nothing OrElse IsDBNull(Value) OrElse CStr(Value) = "" Then Return DBNull.Value
+        Dim D As Date = CDate(Value)
+        Return New Date(D.Year, D.Month, D.Day, D.Hour, D.Minute, D.Second)
+    End Function
 
     Private Sub frm_TableEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frm_CurveManager.GRID_AUTOSIZE_MONO(Me)
@@ -225,17 +238,20 @@ ErrHandle:
         Dim LOOP1, LOOP2 As Integer
         Dim IsData As Integer
         Dim Sql_Str As String
+        Dim Trans As System.Data.OleDb.OleDbTransaction = Nothing
         If NonName.Text = "" Then
             MsgBox("변경내용을 입력하세요")
+            ExcelApp.DisplayAlerts = True
+            Cursor = Cursors.Arrow
             Exit Sub
         End If
         ExcelApp.Visible = False
         Sql_Str = "INSERT INTO 백업테이블 ( 백업내용, 날짜, 테이블명, 컴퓨터명, "
-        ' Unlike the grid save, this list has no 40-column cap.
-        For LOOP1 = 1 To d_table.Columns.Count
+        ' As in the grid save, this list is capped at 40 columns.
+        For LOOP1 = 1 To IIf(d_table.Columns.Count > 40, 40, d_table.Columns.Count)
             If Table_Name(cboTableName.SelectedIndex) = "정보목록" And (LOOP1 = 2 Or LOOP1 = 3) Then Continue For
             Sql_Str += " 필드" & IIf(LOOP1 < 10, "0" & LOOP1.ToString, LOOP1)
-            If LOOP1 < d_table.Columns.Count Then Sql_Str = Sql_Str & ", "
+            If LOOP1 < IIf(d_table.Columns.Count > 40, 40, d_table.Columns.Count) Then Sql_Str = Sql_Str & ", "
         Next LOOP1
         Sql_Str = Sql_Str + ") "
         Sql = Sql_Str
@@ -243,18 +259,19 @@ ErrHandle:
         Sql = Sql + " '" & Now & "', "
         Sql = Sql + " '" & Table_Name(cboTableName.SelectedIndex) & "', "
         Sql = Sql + " '" & System.Net.Dns.GetHostName & "', "
-        For LOOP1 = 0 To d_table.Columns.Count - 1
+        For LOOP1 = 0 To IIf(d_table.Columns.Count > 40, 40, d_table.Columns.Count) - 1
             If Table_Name(cboTableName.SelectedIndex) = "정보목록" And (LOOP1 = 1 Or LOOP1 = 2) Then Continue For
             Sql = Sql + " [" & Column_Text(LOOP1) & "]"
-            If LOOP1 < d_table.Columns.Count - 1 Then Sql = Sql & ", "
+            If LOOP1 < IIf(d_table.Columns.Count > 40, 40, d_table.Columns.Count) - 1 Then Sql = Sql & ", "
         Next LOOP1
 
         Sql = Sql + " FROM [" & Table_Name(cboTableName.SelectedIndex) & "]"
         Dim myquery As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
         myquery.Parameters.AddWithValue("@Content", NonName.Text)
         myquery.ExecuteNonQuery()
+        Trans = PROJECT_CNN.BeginTransaction()
         Sql = " DELETE FROM [" & Table_Name(cboTableName.SelectedIndex) & "]"
-        myquery = New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
+        myquery = New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN, Trans)
         myquery.ExecuteNonQuery()
 
         Sql_Str = "INSERT INTO [" & Table_Name(cboTableName.SelectedIndex) & "] ( "
@@ -290,8 +307,11 @@ ErrHandle:
             If IsData = 1 Then
                 For LOOP2 = 0 To d_table.Columns.Count - 1
                     If Table_Name(cboTableName.SelectedIndex) = "정보목록" And (LOOP2 = 1 Or LOOP2 = 2) Then Continue For
-                    If Column_Type(LOOP2) >= 1 Then
-                        TMP_STR += Val(mysheet.Cells(LOOP1 + 2, LOOP2 + 1).Value).ToString
+                    If Column_Type(LOOP2) = 1 Or Column_Type(LOOP2) = 2 Then
+                        TMP_STR += Val(mysheet.Cells(LOOP1 + 2, LOOP2 + 1).Value).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                    ElseIf Column_Type(LOOP2) = 3 Then
+                        TMP_STR += " ?"
+                        Param_Values.Add(Date_Param(mysheet.Cells(LOOP1 + 2, LOOP2 + 1).Value))
                     Else
                         TMP_STR += " ?"
                         Param_Values.Add(Convert.ToString(mysheet.Cells(LOOP1 + 2, LOOP2 + 1).Value))
@@ -300,13 +320,16 @@ ErrHandle:
                 Next LOOP2
                 TMP_STR += ") "
                 Sql = TMP_STR
-                Dim myquery2 As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN)
+                Dim myquery2 As New System.Data.OleDb.OleDbCommand(Sql, PROJECT_CNN, Trans)
                 For Each Param_Value As Object In Param_Values
                     myquery2.Parameters.AddWithValue("@Value", Param_Value)
                 Next
                 myquery2.ExecuteNonQuery()
+            Else
+                Err.Raise(vbObjectError + 1, , "첫 열 값이 숫자가 아닙니다: " & (LOOP1 + 2) & "행")
             End If
         Next
+        Trans.Commit()
         MsgBox("저장되었습니다")
         FROMEXCELL.Enabled = False
         ' DisplayAlerts was turned off earlier, so Excel closes without asking to save the
@@ -315,6 +338,7 @@ ErrHandle:
         Cursor = Cursors.Arrow
 ErrHandle:
         If Err.Number <> 0 Then
+            If Trans IsNot Nothing AndAlso Trans.Connection IsNot Nothing Then Trans.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                    "[에러내용]:[" & Err.Description & "]")
         End If
