@@ -65,7 +65,7 @@ Public Class frm_외장_DWG_SIZE
         A_TEXT.Text = _GS_DATA_Define._분리형_계산자료_CAL.A
         F_TEXT.Text = _GS_DATA_Define._분리형_계산자료_CAL.F
         H_TEXT.Text = _GS_DATA_Define._분리형_계산자료_CAL.H
-        C_TEXT_1.Text = _GS_DATA_Define._분리형_계산자료_CAL.A
+        C_TEXT_1.Text = _GS_DATA_Define._분리형_계산자료_CAL.C
 
         FB_TEXT.Text = _GS_DATA_Define._분리형_계산자료_CAL.FB
         B_TEXT.Text = _GS_DATA_Define._분리형_계산자료_CAL.B
