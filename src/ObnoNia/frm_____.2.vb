@@ -198,7 +198,10 @@ L1:
             lbP_CODE.Text = Me.TreeView.SelectedNode.Tag
         End If
 
-        CMD = New System.Data.OleDb.OleDbCommand(SQL, CNN())
+        Dim TCN As System.Data.OleDb.OleDbConnection = CNN()
+        Dim TX As System.Data.OleDb.OleDbTransaction = Nothing
+        TX = TCN.BeginTransaction()
+        CMD = New System.Data.OleDb.OleDbCommand(SQL, TCN, TX)
         If Me.TreeView.SelectedNode.Tag IsNot Nothing AndAlso Me.TreeView.SelectedNode.Tag <> "@@" Then
             CMD.Parameters.AddWithValue("?", CStr(Me.TreeView.SelectedNode.Tag))
         End If
@@ -221,7 +224,7 @@ L1:
             SQL = SQL & "? )"
 
             SQL = INSERT & SQL
-            CMD = New System.Data.OleDb.OleDbCommand(SQL, CNN())
+            CMD = New System.Data.OleDb.OleDbCommand(SQL, TCN, TX)
             CMD.Parameters.AddWithValue("?", lbP_CODE.Text)
             CMD.Parameters.AddWithValue("?", TableGrid.Item(0, i).Value & "")
             CMD.Parameters.AddWithValue("?", TableGrid.Item(1, i).Value & "")
@@ -234,6 +237,8 @@ L1:
             CMD.Parameters.AddWithValue("?", COMBI_NAME.Text & "-" & TableGrid.Item(1, i).Value)
             CMD.ExecuteNonQuery()
         Next
+        TX.Commit()
+        TX = Nothing
 
         Dim P_CODE As String
 
@@ -243,10 +248,11 @@ L1:
         Call FIND_TREVIEW(Me.TreeView, P_CODE)
 
 ' The normal path also reaches this line with Err.Number at zero. After a failure, statements that
-' already ran are not undone.
+' already ran are not undone, except the child code rows, which are rolled back together.
 L0:
 
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        If TX IsNot Nothing Then TX.Rollback()
 
     End Sub
 
@@ -280,7 +286,8 @@ L0:
         Dim P_CODE As String = ""
         ' If no row matches, P_CODE stays empty and the parent lookup uses "".
         If DR.Read Then
-            P_CODE = DR("P_CODE")
+            P_CODE = DR("P_CODE") & ""
+            If P_CODE = "" Then P_CODE = "-"
         End If
         DR.Close()
 
