@@ -255,21 +255,23 @@ Public Class MyDataTreeVIew
         Dim SQL As String = "UPDATE [" & 자료_T & "] SET PROP1 = ?"
         For i As Integer = 2 To 20 : SQL = SQL & ", PROP" & i & " = ?" : Next
         Dim SAVE_NAME As String = ""
+        Dim OLD_FILE As String = 문서폴더() & "\" & TableGrid.CurrentRow.Cells(1).Value.ToString
         If FILE_NAME <> "" AndAlso MsgBox("화일을 대체하겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Dim OLD_FILE As String = 문서폴더() & "\" & TableGrid.CurrentRow.Cells(1).Value.ToString
-            If IO.File.Exists(OLD_FILE) Then IO.File.Delete(OLD_FILE)
             SAVE_NAME = 화일저장(FILE_CODE)
             SQL = SQL & ", FILE_NAME = ?, FILE_EXT = ?"
         End If
-        SQL = SQL & " WHERE FILE_CODE = ?"
+        SQL = SQL & " WHERE [" & CODE_COLUMN() & "] = ? AND SEQ_NO = ?"
         Dim CMD As New OleDbCommand(SQL, GS_금성외부만적용.CNN())
         PROP_PARAMS(CMD)
         If SAVE_NAME <> "" Then
             CMD.Parameters.AddWithValue("@FILE_NAME", SAVE_NAME)
             CMD.Parameters.AddWithValue("@FILE_EXT", IO.Path.GetExtension(FILE_NAME).TrimStart("."c))
         End If
-        CMD.Parameters.AddWithValue("@FILE_CODE", FILE_CODE)
+        CMD.Parameters.AddWithValue("@CODE", CODE)
+        CMD.Parameters.AddWithValue("@SEQ_NO", TableGrid.CurrentRow.Cells(0).Value)
         CMD.ExecuteNonQuery()
+        ' The old file goes only once the row names the new one.
+        If SAVE_NAME <> "" AndAlso String.Compare(OLD_FILE, 문서폴더() & "\" & SAVE_NAME, True) <> 0 AndAlso IO.File.Exists(OLD_FILE) Then IO.File.Delete(OLD_FILE)
         FILE_NAME = ""
         DISP_GRID()
         MsgBox("정상등록 되었습니다.")

@@ -234,11 +234,7 @@ ERR_SUCE:
                 DATACMD.Parameters.AddWithValue("@PROP" & CStr(i), Doc_Rec.PROP(i))
             End If
         Next i
-        ' The row is written before the file is copied. If the copy fails, the row stays in DOC_T
-        ' without its file.
-        DATACMD.ExecuteNonQuery()
-        DISP_GRID(True)
-
+        ' The file is copied before the row is written, so a failed copy leaves no row in DOC_T.
         SAVE_FILENAME = App_Path & "\DOC\문서\" & Doc_Rec.DOC_CODE & "\" & Doc_Rec.FILE_NAME
 
         ' CopyFile does not overwrite, so an existing file with the same name is removed first.
@@ -249,6 +245,9 @@ ERR_SUCE:
         End If
 
         FileIO.FileSystem.CopyFile(tbFILE_NAME.Text, SAVE_FILENAME)
+
+        DATACMD.ExecuteNonQuery()
+        DISP_GRID(True)
 
         MsgBox("정상등록 되었습니다.")
 err_sub:
@@ -283,6 +282,7 @@ err_sub:
         If TypeOf (DataGridView.Item(0, DataGridView.CurrentRow.Index).Value) Is System.DBNull Then Exit Sub
         Dim i As Integer
         Dim FILE_REPLACE_OK As Boolean = False
+        Dim OLD_FILENAME As String = ""
         ' FILE_CHK is set by Button1 and not reset here, so once a file has been picked every
         ' update asks about replacing it.
         If FILE_CHK = True Then
@@ -311,8 +311,8 @@ err_sub:
 
         Doc_Rec.DOC_CODE = lbP_CODE.Text
         Doc_Rec.SEQ_NO = DataGridView.Item(0, DataGridView.CurrentRow.Index).Value
-        ' FILE_CODE is recomputed as DOC_CODE & SEQ_NO, which is how Button3 stores it, and the
-        ' WHERE clause finds the row by this value.
+        ' FILE_CODE is recomputed as DOC_CODE & SEQ_NO, which is how Button3 stores it. The
+        ' WHERE clause finds the row by DOC_CODE and SEQ_NO.
         Doc_Rec.FILE_CODE = Doc_Rec.DOC_CODE & Doc_Rec.SEQ_NO
         ' Without replacement, FILE_NAME and FILE_EXT are left out of the UPDATE.
         If FILE_REPLACE_OK = True Then
@@ -337,27 +337,24 @@ err_sub:
             End If
         Next i
 
-        SQL = SQL & " WHERE  FILE_CODE = ? "
+        SQL = SQL & " WHERE  DOC_CODE = ? AND SEQ_NO = ? "
         '---------------------------------------------
         '이전화일삭제 새화일등록...!
         '---------------------------------------------
         If FILE_REPLACE_OK = True Then
 
-            ' Column 1 is the stored file name. The old file is deleted first because the new name
-            ' may differ in extension, or match it exactly, which CopyFile would refuse to
-            ' overwrite. The files change before the UPDATE runs.
-            SAVE_FILENAME = App_Path & "\DOC\문서\" & Doc_Rec.DOC_CODE & "\" & DataGridView.Item(1, DataGridView.CurrentRow.Index).Value
-            If FileIO.FileSystem.GetFileInfo(SAVE_FILENAME).Exists = True Then
-                FileIO.FileSystem.DeleteFile(SAVE_FILENAME)
-            End If
+            ' Column 1 is the stored file name. The new file is copied first, overwriting a file
+            ' of the same name, and the old file is deleted only after the UPDATE succeeds and
+            ' only when its name differs from the new one.
+            OLD_FILENAME = App_Path & "\DOC\문서\" & Doc_Rec.DOC_CODE & "\" & DataGridView.Item(1, DataGridView.CurrentRow.Index).Value
 
             SAVE_FILENAME = App_Path & "\DOC\문서\" & Doc_Rec.DOC_CODE & "\" & Doc_Rec.FILE_NAME
-            FileIO.FileSystem.CopyFile(tbFILE_NAME.Text, SAVE_FILENAME)
+            FileIO.FileSystem.CopyFile(tbFILE_NAME.Text, SAVE_FILENAME, True)
         End If
 
 
         ' Parameters are positional: the SET values come first in SET order, and the WHERE
-        ' FILE_CODE value comes last.
+        ' DOC_CODE and SEQ_NO values come last.
         Dim DATACMD As New OleDb.OleDbCommand(SQL, GS_금성외부만적용.CNN())
         DATACMD.Parameters.AddWithValue("@DOC_CODE", Doc_Rec.DOC_CODE)
         DATACMD.Parameters.AddWithValue("@SEQ_NO", Doc_Rec.SEQ_NO)
@@ -373,8 +370,14 @@ err_sub:
                 DATACMD.Parameters.AddWithValue("@PROP" & CStr(i), Doc_Rec.PROP(i))
             End If
         Next i
-        DATACMD.Parameters.AddWithValue("@WHERE_FILE_CODE", Doc_Rec.FILE_CODE)
+        DATACMD.Parameters.AddWithValue("@WHERE_DOC_CODE", Doc_Rec.DOC_CODE)
+        DATACMD.Parameters.AddWithValue("@WHERE_SEQ_NO", Doc_Rec.SEQ_NO)
         DATACMD.ExecuteNonQuery()
+        If FILE_REPLACE_OK = True AndAlso String.Compare(OLD_FILENAME, SAVE_FILENAME, True) <> 0 Then
+            If FileIO.FileSystem.GetFileInfo(OLD_FILENAME).Exists = True Then
+                FileIO.FileSystem.DeleteFile(OLD_FILENAME)
+            End If
+        End If
 
         DISP_GRID(True)
         MsgBox("정상등록 되었습니다.")
@@ -396,8 +399,9 @@ err_sub:
                 Exit For
             End If
         Next i
-        ' Strips through every '.', leaving the text after the last one, so "C:\a\report.v2.docx"
-        ' gives "docx". A name without a dot leaves the whole path.
+        File_EXT(1) = If(InStr(File_EXT(0), ".") > 0, File_EXT(0), "")
+        ' Strips the file name through every '.', leaving the text after the last one, so
+        ' "C:\a\report.v2.docx" gives "docx". A name without a dot gives an empty extension.
         For i = 0 To 100 Step 1
             If InStr(File_EXT(1), ".") > 0 Then
                 File_EXT(1) = Mid(File_EXT(1), InStr(File_EXT(1), ".") + 1, Len(File_EXT(1)))
