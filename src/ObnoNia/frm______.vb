@@ -4,7 +4,7 @@ Public Class frm_담당자복사
     Public 거래처명_DEST As String
     Public 담당자명 As String
 
-    Public OK As Boolean = True
+    Public OK As Boolean = False
 
 
     Private Sub frm_담당자복사_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
