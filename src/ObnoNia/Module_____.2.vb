@@ -83,13 +83,6 @@ Partial Public Class frm_작업지시서관리
         Dim BIGO_TEXT As Boolean
 
 
-        ' First data row of each page. Pages start 40 sheet rows apart, so at most 11 pages fit. A
-        ' PAGE_COUNT above 10 raises an index error, which goes to seterr.
-        Dim ROW(10)
-
-        ROW(0) = 5 : ROW(1) = 45 : ROW(2) = 85 : ROW(3) = 125 : ROW(4) = 165 : ROW(5) = 205
-        ROW(6) = 245 : ROW(7) = 285 : ROW(8) = 325 : ROW(9) = 365 : ROW(10) = 405
-
         ' 중첩 출력 
         Dim old_page, page_no As Integer, PAGE_COUNT As Integer
         Dim I As Integer, J As Integer
@@ -164,8 +157,9 @@ Partial Public Class frm_작업지시서관리
                 page_no = 0
 
             End If
-            ' Example: PAGE_COUNT 1 and page_no 3 give row 45 + 6 = 51.
-            ROWS = ROW(PAGE_COUNT) + (page_no * 2)
+            ' Pages start 40 sheet rows apart, the first data row at 5. Example: PAGE_COUNT 1 and
+            ' page_no 3 give row 45 + 6 = 51.
+            ROWS = 5 + (PAGE_COUNT * 40) + (page_no * 2)
 
             ' The page letter goes 4 rows and the date 3 rows above the page's first data row.
             If HEAD_FLAG = True Or page_no = 0 Then

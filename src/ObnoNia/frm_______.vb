@@ -51,8 +51,7 @@ Partial Public Class frm_출고대장관리
         H_Count = False
         PERSON_COUNT_MAX = 18
         ' Each page block starts 40 rows after the previous one and holds 18 two-row slots. The
-        ' row is pos_y(Y1) + X_Count * 2; for example, page 2, slot 3 is row 45 + 6 = 51.
-        Dim pos_y() As Object = {5, 45, 85, 125, 165, 205, 245, 285, 325, 365, 405}
+        ' row is 5 + Y1 * 40 + X_Count * 2; for example, page 2, slot 3 is row 45 + 6 = 51.
         PERSON_COUNT_MAX = 18
         ReDim ORS_LIST(P)
         WORK_ORDER_LIST_GRID(ORS_LIST, DataGridView)
@@ -107,7 +106,7 @@ Partial Public Class frm_출고대장관리
             ' A page break resets the slot, and H_Count forces every column to print in full
             ' instead of as a ditto.
             If H_Count = True Then Y1 = Y1 + 1 : X_Count = 0
-            Yposition = pos_y(Y1) + (X_Count * 2)
+            Yposition = 5 + (Y1 * 40) + (X_Count * 2)
             ' The first slot of each page writes the page label from ALPHABET(Y1 + 1) and the
             ' print date into the header rows above the block.
             If (H_Count = True Or X_Count = 0) Then
@@ -162,6 +161,7 @@ Partial Public Class frm_출고대장관리
             EXCELL_CELL_EDIT("G", Yposition, ors_Record.방향, ExcelApp, mysheet)
             ' Airflow and static pressure share one two-line cell.
             ors_Record.풍량 = ors_Record.풍량 & "        " & vbCrLf & StrConvert(ors_Record.정압, 14)
+            If P > 0 Then sav.풍량 = sav.풍량 & "        " & vbCrLf & StrConvert(sav.정압, 14)
             If ors_Record.풍량 <> sav.풍량 Or H_Count = True Or ors_Record.풍량 = "" Then
                 EXCELL_CELL_EDIT("H", Yposition, ors_Record.풍량, ExcelApp, mysheet)
             Else
