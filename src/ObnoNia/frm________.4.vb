@@ -34,9 +34,9 @@ Partial Public Class frm_작업지시서관리
         Dim date_temp As Date
         date_temp = DateTime.Now
         레코드.완료일자 = date_temp.ToString("yyyyMMdd")
-        ' Any 8-character text is offered in place of today's date. This matches the yyyyMMdd
-        ' length. Answering No keeps today's date.
-        If TB_DATE.Text.Length = 8 Then
+        ' Only 8-character text that is a valid yyyyMMdd date is offered in place of today's
+        ' date. Answering No keeps today's date.
+        If TB_DATE.Text.Length = 8 AndAlso Date.TryParseExact(TB_DATE.Text, "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, date_temp) Then
             If MsgBox("입력하신 날짜 " & TB_DATE.Text & "로 작업완료를 실행하시겠습니까?" & vbCrLf & strSQL, vbYesNo) = vbYes Then
                 레코드.완료일자 = TB_DATE.Text
             End If
