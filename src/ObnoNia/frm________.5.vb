@@ -398,7 +398,7 @@ Public Class frm_작업지시서작성
                                 If LIST(LIST_COUNT) = DATA(번호).출고대장번호 Then
                                     DataGridWorkList(DataGridWorkList.Columns("출고대장번호").Index, Tj).Style.BackColor = Color.Yellow
 
-                                    MsgBox("출고대장번호 (" & 출고번호 & ") 가 중복되어 있습니다. " & vbCrLf & "해당번호를 삭제후 추가하세요.")
+                                    MsgBox("출고대장번호 (" & LIST(LIST_COUNT) & ") 가 중복되어 있습니다. " & vbCrLf & "해당번호를 삭제후 추가하세요.")
 
                                     출고대장_중복체크 = True
 
@@ -884,7 +884,7 @@ myErr:
             Call Grid_Data(DATA.도면번호, DataGridWorkList, "도면번호", Ti)
             Call Grid_Data(DATA.작업진행, DataGridWorkList, "작업진행", Ti)
 
-            Call Grid_Data(Temp, DataGridView, "명판각인", Ti)
+            Call Grid_Data(Temp, DataGridWorkList, "명판각인", Ti)
 
             If UCase(Temp) = "TRUE" Then
                 DATA.명판각인 = 1
@@ -892,7 +892,7 @@ myErr:
                 DATA.명판각인 = 0
             End If
 
-            Call Grid_Data(Temp, DataGridView, "도면검토", Ti)
+            Call Grid_Data(Temp, DataGridWorkList, "도면검토", Ti)
 
             If UCase(Temp) = "TRUE" Then
                 DATA.도면검토 = 1
