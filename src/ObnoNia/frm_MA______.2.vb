@@ -279,7 +279,7 @@ Public Class frm_MA_발주서관리
     Private Sub 줄삭제ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 줄삭제ToolStripMenuItem.Click
         ' The last grid row is the new-row placeholder and has no table row behind it.
         If DataGridView발주리스트.CurrentRow.Index >= DataGridView발주리스트.Rows.Count - 1 Then Exit Sub
-        발주리스트_table.Rows(DataGridView발주리스트.CurrentRow.Index).Delete()
+        DirectCast(DataGridView발주리스트.CurrentRow.DataBoundItem, System.Data.DataRowView).Delete()
         DataGridView발주리스트.Update()
 
     End Sub

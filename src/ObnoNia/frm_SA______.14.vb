@@ -531,11 +531,11 @@ EROOR_PRO:
     End Sub
     Private Sub 줄삭제ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 줄삭제ToolStripMenuItem.Click
         With Me.DataGridViewList
-            ' The last grid row cannot be deleted. Grid row index is used directly as the
-            ' LIST_table row index, so both must be in the same order.
+            ' The last grid row cannot be deleted. The row is taken from the grid's bound item, so
+            ' it stays right after earlier deletes.
             If .CurrentRow.Index >= .Rows.Count - 1 Then Exit Sub
 
-            LIST_table.Rows(.CurrentRow.Index).Delete()
+            DirectCast(.CurrentRow.DataBoundItem, System.Data.DataRowView).Delete()
             .Update()
 
 

@@ -348,9 +348,9 @@ EROOR_PRO:
         COM.ExecuteNonQuery()
 
         MsgBox("삭제되었습니다.")
-        ' Removes the row from the loaded table instead of querying again. This relies on the grid
-        ' row index matching the DATA_table row index.
-        DATA_table.Rows(DataGridView.CurrentRow.Index).Delete()
+        ' Removes the row from the loaded table instead of querying again. The row is taken from the
+        ' grid's bound item, so it stays correct after earlier deletes or sorting.
+        DirectCast(DataGridView.CurrentRow.DataBoundItem, System.Data.DataRowView).Delete()
         DataGridView.DataSource = DATA_table
         Exit Sub
 EROOR_PRO:
