@@ -373,7 +373,7 @@ Module ModListView
 
                                 비고 = WORKING_ARR1(j).Substring(0, 7)
                                 제목 = WORKING_ARR1(j).Substring(8)
-                                temp_rec.출고대장번호 = "," & WORKING_ARR1(j)
+                                temp_rec.출고대장번호 = temp_rec.출고대장번호 & "," & WORKING_ARR1(j)
                             End If
                         End If
                     Next
@@ -432,6 +432,8 @@ Module ModListView
                 If temp_rec1.비고 Is Nothing Then temp_rec1.비고 = ""
                 WORKING_ARR = temp_rec1.비고.ToString.Split(Chr(13))
                 If WORKING_ARR.GetUpperBound(0) > 6 Then
+                    앞부분 = ""
+                    뒷부분 = ""
 
                     For j = 0 To WORKING_ARR.GetUpperBound(0)
                         WORKING_ARR(j).Replace(vbCrLf, "")
@@ -968,6 +970,7 @@ Module ModListView
 ' Errors are shown in a message box and the sub then returns normally, so the array may be only
 ' partly filled.
 ERR_Renamed:
+        If Not DR Is Nothing AndAlso Not DR.IsClosed Then DR.Close()
 
         MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                         "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "WORK_ITEM_CODE_T_REC_INIT")
