@@ -23,9 +23,11 @@ Partial Module Mod_Upgrade
     Public DWG_MAX As Integer = 100
     Public 도면작성() As Integer
     Public GetFileFromUrl_DownLoad(1) As Double
+    Private ReadOnly DWG_QUE_LOCK As New Object
     Public Sub DWG_THREAD_START()
         ' While a worker is running, a request is only stored in the next queue slot and flagged
         ' with 1.
+        SyncLock DWG_QUE_LOCK
         If THREAD_PROCESS = 1 Then
             자동생성도면_ARRAY(도면QUE_NO) = _GS_DATA_Define.자동생성도면
             도면내용변환내용_ARRAY(도면QUE_NO) = _GS_DATA_Define.도면내용변환내용
@@ -52,10 +54,12 @@ Partial Module Mod_Upgrade
             DWGMAIN.Start()
             System.Threading.Thread.Sleep(500)
         End If
+        End SyncLock
     End Sub
     Public Sub DWG_THREAD()
-        On Error GoTo ERROR_DWG_THREAD
+        On Error Resume Next
         Dim 도면내용변환_TMP As _GS_DATA_Define._도면내용변환내용 = Nothing, 자동생성도면_TMP As New _GS_DATA_Define._자동생성도면, I As Object
+DWG_SCAN:
         For I = 0 To DWG_MAX
             If 도면작성(I) = 1 Then
                 자동생성도면_TMP = 자동생성도면_ARRAY(I)
@@ -65,13 +69,21 @@ Partial Module Mod_Upgrade
                 I = -1
             End If
         Next
+        Monitor.Enter(DWG_QUE_LOCK)
+        For I = 0 To DWG_MAX
+            If 도면작성(I) = 1 Then
+                Monitor.Exit(DWG_QUE_LOCK)
+                GoTo DWG_SCAN
+            End If
+        Next
         _DWG_BATCH_JOB = False
         _DWG_BATCH_JOB_CNT = 0
-' Any error also lands here and clears THREAD_PROCESS, so the next DWG_THREAD_START re-creates the
-' queue arrays and starts a new thread.
+' THREAD_PROCESS is cleared here only once no request is pending, so the next DWG_THREAD_START
+' re-creates the queue arrays and starts a new thread.
 ERROR_DWG_THREAD:
         If Err.Number <> 0 Then Err.Clear()
         THREAD_PROCESS = 0
+        Monitor.Exit(DWG_QUE_LOCK)
     End Sub
     Public Function DWG_NAME(ByVal 자동생성도면_TMP As _GS_DATA_Define._자동생성도면) As String
         DWG_NAME = 자동생성도면_TMP.도면번호 &
@@ -98,7 +110,7 @@ ERROR_DWG_THREAD:
             ' Entities on layer DATA are never changed.
             If LAYER_TEXT <> "DATA" Then
                 If 단위TEXT.Contains("DIMENSION") Then
-                    Dim vbnObj As Autodesk.AutoCAD.Interop.Common.AcadDimRotated = CType(AcadSheetModelSpace.Item(I), Autodesk.AutoCAD.Interop.Common.AcadDimRotated)
+                    Dim vbnObj As Autodesk.AutoCAD.Interop.Common.AcadDimension = CType(AcadSheetModelSpace.Item(I), Autodesk.AutoCAD.Interop.Common.AcadDimension)
                     단위TEXT = vbnObj.TextOverride
                     ' Only an override of exactly "A" to "F" or "H" is replaced, and the match is
                     ' case-sensitive.

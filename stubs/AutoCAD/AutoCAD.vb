@@ -261,9 +261,13 @@ Namespace Autodesk.AutoCAD.Interop.Common
     End Class
 
     ' Only found in drawings that are opened; the program rewrites its text.
-    Public Class AcadDimRotated
+    Public MustInherit Class AcadDimension
         Inherits AcadEntity
         Public TextOverride As String
+    End Class
+
+    Public Class AcadDimRotated
+        Inherits AcadDimension
 
         Public Overrides ReadOnly Property EntityName As String
             Get
