@@ -137,7 +137,7 @@ PROC_ERR:
 
     Private Sub BTN_DELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_DELETE.Click
         On Error GoTo ERROR_PROC
-        If DataGridView.RowCount < 0 Then Exit Sub
+        If DataGridView.RowCount <= 0 Or DataGridView.CurrentRow Is Nothing = True Then Exit Sub
         If MsgBox("선택한 자료를 삭제하시겠습니까?", vbYesNo, "삭제") = vbNo Then Exit Sub
 
         Grid_Data(DataGridView, ERROR_NO, "ERROR_NO", -1)

@@ -203,7 +203,7 @@ Label1_DblClick_Error:
 
         On Error GoTo Label1_DblClick_Error
 
-        If QA_FEG_T.RowCount < 0 Then Exit Sub
+        If QA_FEG_T.RowCount <= 0 Or QA_FEG_T.CurrentRow Is Nothing = True Then Exit Sub
 
         If MsgBox("선택한 자료를 삭제하시겠습니까?", MsgBoxStyle.YesNo, "삭제") <> vbYes Then Exit Sub
 
