@@ -42,6 +42,7 @@ Partial Module _GS_DATA_Define
         'Create a custom dotted/dashed style
         GridPen.Brush = Brushes.Black
         ' Grid lines and text are drawn black, replacing the blue pen and white brush set above.
+        GridBrush.Dispose()
         GridBrush = Brushes.Black
 
 
@@ -162,6 +163,9 @@ Partial Module _GS_DATA_Define
 
         graphic.DrawLine(myPen, CSng(pbGraph_Width + X_SHIFT), 0 + Y_SHIFT, CSng(pbGraph_Width + X_SHIFT), CSng(pbGraph_Height + Y_SHIFT - 8)) 'RIGHT
 
+        myPen.Dispose()
+        GridPen.Dispose()
+        G_ResultFont.Dispose()
 
         Exit Sub
 ErrorHandler:
@@ -208,6 +212,10 @@ ErrorHandler:
         graphic.DrawString(CStr(CurveGrid.Y1_VALUE(0)), G_ResultFont, GridBrush, CurveGrid.X_POS(0) - LenTemp.Width, CurveGrid.Y1_POS(0) - LenTemp.Height)
         LenTemp = graphic.MeasureString(CStr(CurveGrid.Y1_VALUE(1)), G_ResultFont)
         graphic.DrawString(CStr(CurveGrid.Y1_VALUE(1)), G_ResultFont, GridBrush, CurveGrid.X_POS(0) - LenTemp.Width, CurveGrid.Y1_POS(1))
+
+        GridPen.Dispose()
+        GridBrush.Dispose()
+        G_ResultFont.Dispose()
 
         Exit Sub
 ErrorHandler:
