@@ -184,7 +184,7 @@ Partial Module _GS_DATA_Define
         HOST_IP = IP_ADDR(0).ToString()
         If Int(Val(IP_ADDR(0).ToString())) = 192 Then
             HOST_IP = IP_ADDR(0).ToString()
-        ElseIf Int(Val(IP_ADDR(1).ToString())) = 192 Then
+        ElseIf IP_ADDR.Length > 1 AndAlso Int(Val(IP_ADDR(1).ToString())) = 192 Then
             HOST_IP = IP_ADDR(1).ToString()
         End If
 ' Reached on success too; Err.Number is 0 then and the found address is kept.
@@ -250,6 +250,8 @@ ERR_RTN:
         End If
 ERR_RTN:
         ' Runs on every exit path, so MY_CON is always Nothing after this function returns.
+        If DR IsNot Nothing AndAlso Not DR.IsClosed Then DR.Close()
+        If MY_CON IsNot Nothing Then MY_CON.Close()
         MY_CON = Nothing
         If Err.Number <> 0 Then
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", MsgBoxStyle.OkOnly, "_GS_DATA_DAT_READ")
