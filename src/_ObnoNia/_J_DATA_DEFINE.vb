@@ -118,6 +118,7 @@ ERROR_PROC:
 ERROR_PROC:
         Const METHOD_NAME As String = "ETC_FAN_DATA_INIT"
         If Err.Number Then
+            If DR_RESULT IsNot Nothing AndAlso Not DR_RESULT.IsClosed Then DR_RESULT.Close()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]", , METHOD_NAME)
         End If
@@ -162,8 +163,8 @@ ERROR_PROC:
             _COST_REC(i).단가구분 = IIf(TypeOf (DR_RESULT("단가구분")) Is DBNull, "", DR_RESULT("단가구분"))
             _COST_REC(i).FanName = IIf(TypeOf (DR_RESULT("FanName")) Is DBNull, "", DR_RESULT("FanName"))
             _COST_REC(i).FanDName = IIf(TypeOf (DR_RESULT("FanDName")) Is DBNull, "", DR_RESULT("FanDName"))
-            _COST_REC(i).FanAsmName = IIf(TypeOf (DR_RESULT("FanAsmName")) Is DBNull, 0, DR_RESULT("FanAsmName"))
-            _COST_REC(i).사이즈 = IIf(TypeOf (DR_RESULT("사이즈")) Is DBNull, "", DR_RESULT("사이즈"))
+            _COST_REC(i).FanAsmName = IIf(TypeOf (DR_RESULT("FanAsmName")) Is DBNull, "", DR_RESULT("FanAsmName"))
+            _COST_REC(i).사이즈 = IIf(TypeOf (DR_RESULT("사이즈")) Is DBNull, 0, DR_RESULT("사이즈"))
             ReDim _COST_REC(i).금액(1)
             _COST_REC(i).금액(0) = IIf(TypeOf (DR_RESULT("견적가")) Is DBNull, 0, DR_RESULT("견적가"))
             _COST_REC(i).금액(1) = IIf(TypeOf (DR_RESULT("실행가")) Is DBNull, 0, DR_RESULT("실행가"))
@@ -179,6 +180,7 @@ ERROR_PROC:
 ERROR_PROC:
         Const METHOD_NAME As String = "ETC_FAN_DATA_INIT"
         If Err.Number Then
+            If DR_RESULT IsNot Nothing AndAlso Not DR_RESULT.IsClosed Then DR_RESULT.Close()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]", , METHOD_NAME)
         End If
@@ -262,6 +264,7 @@ ERROR_PROC:
 ERROR_PROC:
         Const METHOD_NAME As String = "ETC_FAN_DATA_INIT"
         If Err.Number Then
+            If DR_RESULT IsNot Nothing AndAlso Not DR_RESULT.IsClosed Then DR_RESULT.Close()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]", , METHOD_NAME)
         End If
@@ -329,6 +332,7 @@ ERROR_PROC:
 ERROR_PROC:
         Const METHOD_NAME As String = "송풍기자동검색_INIT"
         If Err.Number Then
+            If DR_RESULT IsNot Nothing AndAlso Not DR_RESULT.IsClosed Then DR_RESULT.Close()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & _
                     "[에러내용]:[" & Err.Description & "]", , METHOD_NAME)
         End If
