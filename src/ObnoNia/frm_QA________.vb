@@ -279,6 +279,7 @@ ERR_Renamed:
     End Sub
 
     Private Sub BT_보증서열기_Click(sender As Object, e As System.EventArgs) Handles BT_보증서열기.Click
+        On Error GoTo ERR_Renamed
         If _성적서_T.RowCount <= 0 Then Exit Sub
         Dim 첨부화일_서버등록 As String, Value As String
 
@@ -292,6 +293,11 @@ ERR_Renamed:
         End If
 
         Call Process.Start(첨부화일_서버등록 & "\" & Value)
+        Exit Sub
+ERR_Renamed:
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
     End Sub
 
     Private Sub bt검색_Click(sender As Object, e As System.EventArgs) Handles bt검색.Click

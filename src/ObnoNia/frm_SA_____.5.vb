@@ -311,6 +311,7 @@ Err_trap:
     End Sub
 
     Private Sub BT_보증서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_보증서열기.Click
+        On Error GoTo ErrorHandle
         Dim pA As String
         Dim 화일명 As String
 
@@ -325,7 +326,11 @@ Err_trap:
             Exit Sub
         End If
         Diagnostics.Process.Start(pA & "\" & 화일명)
-
+        Exit Sub
+ErrorHandle:
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
     End Sub
 
     Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click

@@ -300,6 +300,7 @@ ERR_RTN:
     End Sub
 
     Private Sub BT_보증서열기_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_보증서열기.Click
+        On Error GoTo ErrorHandle
         If Me._보증증권_T.RowCount <= 0 Then Exit Sub
 
         Dim 서버_PATH As String
@@ -316,6 +317,11 @@ ERR_RTN:
             Exit Sub
         End If
         Process.Start(서버_PATH & "\" & 첨부화일_FILE_NAME)
+        Exit Sub
+ErrorHandle:
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
     End Sub
 
     Private Sub bt검색_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt검색.Click

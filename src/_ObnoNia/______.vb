@@ -342,6 +342,7 @@ ErrorHandle:
     End Sub
 
     Private Sub BT_보증서열기_Click(sender As Object, e As EventArgs) Handles BT_인증서열기.Click
+        On Error GoTo ErrorHandle
         Dim FileDirectory_Name, FILE_NAME As String
         If QA_LICENCE_T.RowCount <= 0 Then Exit Sub
         FileDirectory_Name = App_Path & "\DOC\인증서"
@@ -354,6 +355,11 @@ ErrorHandle:
 
         ' Opens the file with whatever program the shell associates with its extension.
         System.Diagnostics.Process.Start(FileDirectory_Name & "\" & FILE_NAME)
+        Exit Sub
+ErrorHandle:
+        If Err.Number <> 0 Then
+            MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
+        End If
     End Sub
 
 End Class
