@@ -308,7 +308,7 @@ ERR_Renamed:
             제목 = "[견적서] ㈜soldanor <송풍기 견적을 보내드립니다.>"
         End If
 
-        홈페이지주소 = "mailto:" & TB고객이메일.Text & "?subject=" & 제목 & ".&body=" & 내용
+        홈페이지주소 = "mailto:" & TB고객이메일.Text & "?subject=" & Uri.EscapeDataString(제목 & ".") & "&body=" & Uri.EscapeDataString(내용)
         Process.Start(홈페이지주소)
     End Sub
     Private Sub TB메일_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
