@@ -17,11 +17,11 @@ Public Class frm_DE_도면자동생성_주문서
     Dim FAN_NO As Integer
 
     ''' <summary>
-    ''' Any failing statement jumps to ERR_, which ignores the error and skips every statement after
-    ''' it. A new ALTER added at the end only runs when all earlier ones succeed.
+    ''' Any failing statement is ignored and execution continues with the next one, so a new ALTER
+    ''' added at the end still runs when earlier ones fail.
     ''' </summary>
     Public Sub ALTER_TABLE()
-        On Error GoTo ERR_
+        On Error Resume Next
 
         Dim SqlString As String
 
@@ -326,7 +326,7 @@ ERR_:
         If Cb담당자검색_1.Text <> "" Then
             If ii > 0 Then filter = filter & vbCrLf & filter1
             filter = filter & "[작성자] like ?  "
-            검색값.Add(Cb담당자검색_1.Text)
+            검색값.Add("%" & Cb담당자검색_1.Text & "%")
             ii += 1
         End If
 
@@ -661,7 +661,7 @@ ERR_:
         If 표준도면.Length > 16 Then
             적용도면_New = 표준도면.Substring(0, 13) & Format(Val(토출), "00") & 모터방향 & 표준도면.Substring(16, 1)
         Else
-            적용도면_New = 표준도면.Substring(0, 13) & Format(Val(토출), "00") & 모터방향 & 방진코드
+            적용도면_New = Mid(표준도면, 1, 13) & Format(Val(토출), "00") & 모터방향 & 방진코드
         End If
         DataGridViewList(DataGridViewList.Columns("표준도면").Index, INDEX_NO).Value = 적용도면_New
         표준도면 = 적용도면_New
