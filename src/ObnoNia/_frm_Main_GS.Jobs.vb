@@ -254,6 +254,7 @@ Partial Public Class _frm_Main_GS
             If FileIO.FileSystem.FileExists(App_Path & "\DOC\승인서류\" & FILE_NAME) Then FileIO.FileSystem.MoveFile(App_Path & "\DOC\승인서류\" & FILE_NAME, NEW_DIR_NAME & "\" & FILE_NAME, True)
         Next
 ErrorMessage:
+        If Err.Number <> 0 Then MY_MSGBOX("Error Modul Name" & vbCrLf & "APPROVAL_DOC_주문서" & vbCrLf & Err.Description, "", "")
     End Sub
 
 #Region "데이터시트"

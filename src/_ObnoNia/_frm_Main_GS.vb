@@ -51,7 +51,7 @@ Partial Public Class _frm_Main_GS
     Sub CAPACITY_CHANGE_CMM()
         If CMM_CHANGE Or DATA_LOAD Then Exit Sub
         If IsNumeric(tbCapacityM.Text) = False Then
-            tbCapacityH.Focus()
+            tbCapacityM.Focus()
             Exit Sub
         End If
         If MainLoadOK = False Then Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class _frm_Main_GS
                 SearchData(SEQ_NO).VSplineData(PRT_LOOP_CNT) = TempMA(PRT_LOOP_CNT)
             End If
         Next
-        _MODELINFO_CURVE_READ = False
+        _MODELINFO_CURVE_READ = True
 ErrorMessage:
         If Err.Number <> 0 Then
             MY_MSGBOX("Error Modul Name" & vbCrLf & TAB_NAME, "", "")
@@ -192,7 +192,7 @@ ErrorMessage:
         PrintDocument1.DocumentName = NEW_DATA_SHEET_FILENAME
         PrintDocument1.Print()
 
-        If CurFanInfo.FanNo >= 1000 Then Exit Sub
+        If CurFanInfo.FanNo < 1000 Then
         Dim FormPrint As New frm_MA_성능곡선
         FormPrint.BaseRPM = SearchRPM
         FormPrint.SettingRPM = RESULTINFO.회전수수정
@@ -202,6 +202,7 @@ ErrorMessage:
 
         FormPrint.PrintDocument1.DocumentName = NEW_DATA_CURVE_FILENAME
         FormPrint.PrintDocument1.Print()
+        End If
         Thread.Sleep(1000)
         NEW_DATA_SHEET_FILENAME = NEW_DIR_NAME & "\" & QUOTE_NO & "_DATA_SHEET.PDF"
         OLD_DIR_NAME = App_Path & "\DOC\승인서류\"
@@ -217,6 +218,7 @@ ErrorMessage:
 
 ErrorMessage:
         If Err.Number <> 0 Then
+            MY_MSGBOX("Error Modul Name" & vbCrLf & "APPROVAL_DOC" & vbCrLf & Err.Description, "", "")
         End If
     End Sub
     Sub UPDATEFILE_PROCESS(Optional ByVal UPDATE_TIMER As Boolean = False)
@@ -291,6 +293,7 @@ ErrorMessage:
                     UpdateFtp.DownloadFile_(_DOWNLOAD_REC(IDX).DownLoad_FILE, _DOWNLOAD_REC(IDX).LOCAL_FILE)
                 End If
             End If
+            IDX = IDX + 1
         End While
         Dr_PG.Close()
         If EXT_UPDATE_YN Then
@@ -300,6 +303,7 @@ ErrorMessage:
         End If
 ErrorMessage:
         If Err.Number <> 0 Then
+            If Dr_PG IsNot Nothing AndAlso Not Dr_PG.IsClosed Then Dr_PG.Close()
         End If
         Err.Clear()
     End Sub
@@ -428,6 +432,7 @@ ErrorMessage:
 
 ErrorMessage:
         If Err.Number <> 0 Then
+            If Dr_PG IsNot Nothing AndAlso Not Dr_PG.IsClosed Then Dr_PG.Close()
             MY_MSGBOX("Error Modul Name" & vbCrLf & TAB_NAME & vbCrLf & vbCrLf & Err.Description, "", "")
         End If
     End Sub
