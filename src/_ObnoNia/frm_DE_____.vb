@@ -112,7 +112,7 @@ ERR_Renamed:
     Private Sub 내용복사BTN_Click(sender As System.Object, e As System.EventArgs)
         ' Values are copied from the row above the current one, so the first row has nothing to
         ' copy.
-        If DataGridView.CurrentRow.Index < 1 Then Exit Sub
+        If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.Index < 1 Then Exit Sub
 
         ' DB_LOAD stays False for the whole fill and is only set back at the end. An exception
         ' midway leaves it False.
