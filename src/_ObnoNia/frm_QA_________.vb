@@ -90,7 +90,7 @@ Partial Public Class frm_QA_암카카다로그생성
             EXCELL_CELL_EDIT("BM", 10, TB_CLASS2.Text + " rpm", ExcelApp, mysheet)
 
             If CB_AMCA_PRINT.Checked Then
-                EXCELL_CELL_EDIT("E", 80, "", ExcelApp, mysheet)
+                EXCELL_CELL_EDIT("E", 74, "", ExcelApp, mysheet)
             Else
                 EXCELL_CELL_EDIT("E", 74, "'- The sound pressure level(SPL) is the value calculated on the assumption of the sound power level(PWL) value on the free-field in sound source at " + TB_SOUND_DIST.Text + "m distance.", ExcelApp, mysheet)
             End If
