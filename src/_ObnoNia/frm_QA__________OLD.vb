@@ -96,10 +96,16 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
         End If
 
 ' Reached on normal completion as well as on error, so the graph positions and cursor are always
-' restored. Only NOW_EXCELL_MAKE_CHK is reset here; the other batch flags keep whatever value they
-' had when the error occurred.
+' restored. NOW_EXCELL_MAKE_CHK is always reset here; the other batch flags are reset when an error
+' occurred during the batch export.
 ErrTrap:
         NOW_EXCELL_MAKE_CHK = False
+        If Err.Number <> 0 And MsgResult = MsgBoxResult.Yes Then
+            ALL_CATALOG_MAKE = False
+            NOW_CHART_MAKE_CHK = False
+            LOADING_DATA = False
+            CATALOG_MASTER_DISPLAY = False
+        End If
         pbGraph_Total.Location = New Size(0, 0)
         pbGraph_Total_SHP.Location = New Size(0, 0)
         pbGraph_Total_SOUND.Location = New Size(0, 0)
@@ -237,6 +243,7 @@ ErrTrap:
         Call Draw_Data()
         LOADING_DATA = False
         CATALOG_MASTER_DISPLAY = False
+        NOW_EXCELL_MAKE_CHK = False
 
         If CreateCancel = False Then
             TOTAL_CATALOG_MAKE_LABEL.Text = "엑셀 전체(" & CATGRID_T.RowCount & ") 작성시간(" & StartTime & " ~ " & Date.Now.ToString("yyyy.MM.dd_HH:mm:ss") & ")"
@@ -274,17 +281,17 @@ ErrTrap:
 
                 ' mysheet must already reference a live worksheet. Being late-bound, a wrong
                 ' member only fails at run time and goes to ErrTrap.
-                mysheet.Cells(k, 선번호 + 2).Value = i
-                mysheet.Cells(k, 선번호 + 3).Value = Format(AMCA_DATA.RPM, "0")
-                mysheet.Cells(k, 선번호 + 4).Value = Format(AMCA_DATA.Pt, "0.0")
-                mysheet.Cells(k, 선번호 + 5).Value = Format(AMCA_DATA.Q, "0.0")
-                mysheet.Cells(k, 선번호 + 6).Value = Format(AMCA_DATA.BKw, "0.000")
-                mysheet.Cells(k, 선번호 + 7).Value = Format(AMCA_DATA.etat * 100, "0.0")
+                mysheet.Cells(k + i - 1, 선번호 + 2).Value = i
+                mysheet.Cells(k + i - 1, 선번호 + 3).Value = Format(AMCA_DATA.RPM, "0")
+                mysheet.Cells(k + i - 1, 선번호 + 4).Value = Format(AMCA_DATA.Pt, "0.0")
+                mysheet.Cells(k + i - 1, 선번호 + 5).Value = Format(AMCA_DATA.Q, "0.0")
+                mysheet.Cells(k + i - 1, 선번호 + 6).Value = Format(AMCA_DATA.BKw, "0.000")
+                mysheet.Cells(k + i - 1, 선번호 + 7).Value = Format(AMCA_DATA.etat * 100, "0.0")
                 ' The noise written adds the curve row index, for example row 3 adds 3 dB.
-                mysheet.Cells(k, 선번호 + 8).Value = Format(AMCA_DATA.dB + i, "0.0")
+                mysheet.Cells(k + i - 1, 선번호 + 8).Value = Format(AMCA_DATA.dB + i, "0.0")
             Next
-            If RPM_INDEX Mod 2 = 0 And RPM_INDEX > 0 Then
-                k = k + 1
+            If RPM_INDEX Mod 2 = 1 Then
+                k = k + 6
             End If
         Next
 
