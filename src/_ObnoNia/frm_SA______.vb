@@ -167,7 +167,7 @@ Partial Public Class frm_SA_주문서관리
             End If
 
 
-            If str_출하일자 <> "" And str_입고일자 <> "" Then
+            If str_출하일자 <> "" Or str_입고일자 <> "" Then
                 strSQL = strSQL & vbCrLf & " WHERE 주문서번호 = ? and NO = ?"
                 Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN)
                 cmdWO_Update.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
@@ -191,7 +191,7 @@ Partial Public Class frm_SA_주문서관리
             End If
 
 
-            If str_출하일자 <> "" And str_입고일자 <> "" Then
+            If str_출하일자 <> "" Or str_입고일자 <> "" Then
                 strSQL = strSQL & vbCrLf & " WHERE (주문서번호 = ? and NO = ? ) OR "
                 strSQL = strSQL & vbCrLf & "       (출고대장번호_LIST LIKE ? ) "
                 Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN)
