@@ -135,8 +135,8 @@ ERR_RTN:
         검색값.Add(거래처입력.Text)
 
 
-        ' An empty box lists every row, with no parameters.
-        If 거래처입력.Text = "" Then
+        ' An empty or blank box lists every row, with no parameters.
+        If 거래처입력.Text.Trim() = "" Then
             문자열 = "SELECT * FROM [_CUST_T_E] order by 거래처명 "
             검색값.Clear()
         Else
@@ -174,7 +174,7 @@ ERR_RTN:
 
         ' This reuses 문자열1 and 검색값 built for the ERP query, so both grids filter on the same
         ' words. It must stay after that block.
-        If 거래처입력.Text = "" Then
+        If 거래처입력.Text.Trim() = "" Then
             문자열 = "SELECT IDX, 거래처명, 제품그룹, 영업담당, 관리등급, 사업자등록번호, 주소, 대표자  FROM [CUST_T] order by 거래처명 "
         Else
             If 거래처입력.Text.Contains(" ") Then
