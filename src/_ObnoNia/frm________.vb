@@ -264,52 +264,6 @@ ErrorHandler:
         Data.출고대장번호_LIST = 출고대장번호_LIST.Text
         Data.방향_LIST = 방향_LIST.Text
 
-        ' The grid row is written before either UPDATE runs. If a statement below fails, the grid
-        ' shows values the tables do not hold.
-        Call List_Grid_Set_Data(Data.작업지시서번호, DataGridView, "작업지시서번호", -1)
-        Call List_Grid_Set_Data(Data.출고대장번호, DataGridView, "출고대장번호", -1)
-        Call List_Grid_Set_Data(Data.주문서번호, DataGridView, "주문서번호", -1)
-        Call List_Grid_Set_Data(Data.NO, DataGridView, "NO", -1)
-        Call List_Grid_Set_Data(Data.현장명, DataGridView, "현장명", -1)
-        Call List_Grid_Set_Data(Data.납품처, DataGridView, "납품처", -1)
-        Call List_Grid_Set_Data(Data.장단축, DataGridView, "장단축", -1)
-        Call List_Grid_Set_Data(Data.제품코드, DataGridView, "제품코드", -1)
-        Call List_Grid_Set_Data(Data.품명, DataGridView, "품명", -1)
-        Call List_Grid_Set_Data(Data.도면, DataGridView, "도면", -1)
-        Call List_Grid_Set_Data(Data.비표준, DataGridView, "비표준", -1)
-        Call List_Grid_Set_Data(Data.수량, DataGridView, "수량", -1)
-        Call List_Grid_Set_Data(Data.방향, DataGridView, "방향", -1)
-
-        Call List_Grid_Set_Data(Data.풍량, DataGridView, "풍량", -1)
-        Call List_Grid_Set_Data(Data.정압, DataGridView, "정압", -1)
-        Call List_Grid_Set_Data(Data.온도, DataGridView, "온도", -1)
-        Call List_Grid_Set_Data(Data.철판, DataGridView, "철판", -1)
-        Call List_Grid_Set_Data(Data.형강, DataGridView, "형강", -1)
-        Call List_Grid_Set_Data(Data.MOTOR, DataGridView, "MOTOR", -1)
-        Call List_Grid_Set_Data(Data.SER번호, DataGridView, "SER번호", -1)
-        Call List_Grid_Set_Data(Data.케이싱, DataGridView, "케이싱", -1)
-        Call List_Grid_Set_Data(Data.임펠라, DataGridView, "임펠라", -1)
-        Call List_Grid_Set_Data(Data.축, DataGridView, "축", -1)
-        Call List_Grid_Set_Data(Data.베어링, DataGridView, "베어링", -1)
-        Call List_Grid_Set_Data(Data.펜풀리, DataGridView, "펜풀리", -1)
-        Call List_Grid_Set_Data(Data.모터풀리, DataGridView, "모터풀리", -1)
-        Call List_Grid_Set_Data(Data.벨트, DataGridView, "벨트", -1)
-        Call List_Grid_Set_Data(Data.RPM, DataGridView, "RPM", -1)
-        Call List_Grid_Set_Data(Data.발주일, DataGridView, "발주일", -1)
-        Call List_Grid_Set_Data(Data.납품예정, DataGridView, "납품예정", -1)
-        Call List_Grid_Set_Data(Data.완료일자, DataGridView, "완료일자", -1)
-        Call List_Grid_Set_Data(Data.출하일자, DataGridView, "출하일자", -1)
-        Call List_Grid_Set_Data(Data.도면번호, DataGridView, "도면번호", -1)
-        Call List_Grid_Set_Data(Data.작업진행, DataGridView, "작업진행", -1)
-        Call List_Grid_Set_Data(Data.명판각인, DataGridView, "명판각인", -1)
-        Call List_Grid_Set_Data(Data.도면검토, DataGridView, "도면검토", -1)
-        Call List_Grid_Set_Data(Data.비고, DataGridView, "비고", -1)
-
-        Call List_Grid_Set_Data(Data.장비번호, DataGridView, "장비번호", -1)
-        Call List_Grid_Set_Data(Data.장비번호_LIST, DataGridView, "장비번호_LIST", -1)
-        Call List_Grid_Set_Data(Data.출고대장번호_LIST, DataGridView, "출고대장번호_LIST", -1)
-        Call List_Grid_Set_Data(Data.방향_LIST, DataGridView, "방향_LIST", -1)
-
         ' Only the final UPDATE_MAKE call passes True. A new column must go before it, or take
         ' over that flag.
         szSQL = " UPDATE WORKING_ORDER_LIST_T SET "
@@ -386,6 +340,51 @@ ErrorHandler:
             CMD.ExecuteNonQuery()
 
         Next
+
+        ' The grid row is written only after both UPDATEs have run.
+        Call List_Grid_Set_Data(Data.작업지시서번호, DataGridView, "작업지시서번호", -1)
+        Call List_Grid_Set_Data(Data.출고대장번호, DataGridView, "출고대장번호", -1)
+        Call List_Grid_Set_Data(Data.주문서번호, DataGridView, "주문서번호", -1)
+        Call List_Grid_Set_Data(Data.NO, DataGridView, "NO", -1)
+        Call List_Grid_Set_Data(Data.현장명, DataGridView, "현장명", -1)
+        Call List_Grid_Set_Data(Data.납품처, DataGridView, "납품처", -1)
+        Call List_Grid_Set_Data(Data.장단축, DataGridView, "장단축", -1)
+        Call List_Grid_Set_Data(Data.제품코드, DataGridView, "제품코드", -1)
+        Call List_Grid_Set_Data(Data.품명, DataGridView, "품명", -1)
+        Call List_Grid_Set_Data(Data.도면, DataGridView, "도면", -1)
+        Call List_Grid_Set_Data(Data.비표준, DataGridView, "비표준", -1)
+        Call List_Grid_Set_Data(Data.수량, DataGridView, "수량", -1)
+        Call List_Grid_Set_Data(Data.방향, DataGridView, "방향", -1)
+
+        Call List_Grid_Set_Data(Data.풍량, DataGridView, "풍량", -1)
+        Call List_Grid_Set_Data(Data.정압, DataGridView, "정압", -1)
+        Call List_Grid_Set_Data(Data.온도, DataGridView, "온도", -1)
+        Call List_Grid_Set_Data(Data.철판, DataGridView, "철판", -1)
+        Call List_Grid_Set_Data(Data.형강, DataGridView, "형강", -1)
+        Call List_Grid_Set_Data(Data.MOTOR, DataGridView, "MOTOR", -1)
+        Call List_Grid_Set_Data(Data.SER번호, DataGridView, "SER번호", -1)
+        Call List_Grid_Set_Data(Data.케이싱, DataGridView, "케이싱", -1)
+        Call List_Grid_Set_Data(Data.임펠라, DataGridView, "임펠라", -1)
+        Call List_Grid_Set_Data(Data.축, DataGridView, "축", -1)
+        Call List_Grid_Set_Data(Data.베어링, DataGridView, "베어링", -1)
+        Call List_Grid_Set_Data(Data.펜풀리, DataGridView, "펜풀리", -1)
+        Call List_Grid_Set_Data(Data.모터풀리, DataGridView, "모터풀리", -1)
+        Call List_Grid_Set_Data(Data.벨트, DataGridView, "벨트", -1)
+        Call List_Grid_Set_Data(Data.RPM, DataGridView, "RPM", -1)
+        Call List_Grid_Set_Data(Data.발주일, DataGridView, "발주일", -1)
+        Call List_Grid_Set_Data(Data.납품예정, DataGridView, "납품예정", -1)
+        Call List_Grid_Set_Data(Data.완료일자, DataGridView, "완료일자", -1)
+        Call List_Grid_Set_Data(Data.출하일자, DataGridView, "출하일자", -1)
+        Call List_Grid_Set_Data(Data.도면번호, DataGridView, "도면번호", -1)
+        Call List_Grid_Set_Data(Data.작업진행, DataGridView, "작업진행", -1)
+        Call List_Grid_Set_Data(Data.명판각인, DataGridView, "명판각인", -1)
+        Call List_Grid_Set_Data(Data.도면검토, DataGridView, "도면검토", -1)
+        Call List_Grid_Set_Data(Data.비고, DataGridView, "비고", -1)
+
+        Call List_Grid_Set_Data(Data.장비번호, DataGridView, "장비번호", -1)
+        Call List_Grid_Set_Data(Data.장비번호_LIST, DataGridView, "장비번호_LIST", -1)
+        Call List_Grid_Set_Data(출고대장번호_LIST.Text, DataGridView, "출고대장번호_LIST", -1)
+        Call List_Grid_Set_Data(Data.방향_LIST, DataGridView, "방향_LIST", -1)
 
         ' Reached only when every statement succeeded. An error jumps past it to the handler.
         MsgBox("수정등록이 완료되었습니다.")
