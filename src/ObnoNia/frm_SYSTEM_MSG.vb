@@ -47,7 +47,7 @@ Public Class frm_SYSTEM_MSG
             LIST_QUERY &= " ? <= DATE_START "
             SEARCH_CMD.Parameters.AddWithValue("?", DATE_START_SEARCH.Text)
         ElseIf DATE_END_SEARCH.Text <> "" Then
-            LIST_QUERY &= " DATE_END <= ?"
+            LIST_QUERY &= " DATE_END <= ? AND MSG_NO NOT LIKE '삭제%'"
             SEARCH_CMD.Parameters.AddWithValue("?", DATE_END_SEARCH.Text)
         Else
             ' With no date criteria, rows from the first of the previous month onward are shown.
@@ -171,6 +171,8 @@ ERROR_PROC:
                 IMAGE_VIEW(SPATH)
             End If
 
+        Else
+            IMAGE_VIEW("")
         End If
 
         If MSG_FILE.Text <> "" Then
@@ -326,6 +328,7 @@ ERROR_PROC:
         ' The number is taken again at insert time, not from the box, so a stale value from 화면정리
         ' is not reused.
         MSG_NO.Text = GET_MAX_NO()
+        If MSG_NO.Text = "" Then Exit Sub
         IMAGE_UPLOAD()
         ' The audience flag for this form's mode is forced on, so the saved notice appears in this
         ' mode's list.
