@@ -9,7 +9,7 @@ Partial Public Class frm_DE_도면관리
 
         ' The copy takes its values from the row above the current one, so the first row (index 0)
         ' has nothing to copy and the click is ignored.
-        If DataGridView.CurrentRow.Index < 1 Then Exit Sub
+        If DataGridView.CurrentRow Is Nothing OrElse DataGridView.CurrentRow.Index < 1 Then Exit Sub
         ' DB_LOAD stays False for the whole copy and is set back to True only at the end.
         DB_LOAD = False
 
