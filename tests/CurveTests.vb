@@ -202,6 +202,18 @@ Public Class CurveTests
         Assert.Equal("SIROCCO", T.Rows(0)("Name"))
     End Sub
 
+    <Fact> Public Sub ReferenceTableKeepsItsRowsWhenTheSheetHasABadKey()
+        Execute(PROJECT_CNN(), "INSERT INTO FAN (FanType, Name, TYPENAME) VALUES (5, 'AIR FOIL', 'AF'), (6, 'SIROCCO', 'SR')")
+        Dim F = Shown(New frm_TableEdit)
+        Dim TableBox = Find(Of ComboBox)(F, "cboTableName")
+        TableBox.SelectedIndex = TableBox.Items.IndexOf("FAN")
+        Press(F, "TOEXCELL")
+        Dim Excel As Object = F.GetType.GetField("ExcelApp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+        Excel.ActiveWorkbook.Sheets(1).Cells(3, 1).Value = "X"
+        Press(F, "FROMEXCELL")
+        Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM FAN").Rows.Count)
+    End Sub
+
     <Fact> Public Sub InformationListModelIsAdded()
         Execute(PROJECT_CNN(), "INSERT INTO FANInfo (FanName, FanID, FanDName, FanNo, FanDNo) VALUES ('TEST FAN', 1, '편흡입', 7, 1)")
         Dim F = Shown(New frm_DB_정보목록관리)
@@ -235,6 +247,7 @@ Public Class CurveTests
         Find(Of Control)(F, "OPTION_NO").Text = "OPT-9"
         Find(Of Control)(F, "OPTION_NAME").Text = "SUS 사양"
         Find(Of Control)(F, "Material_Casing").Text = "SUS304"
+        Find(Of Control)(F, "Material_IsolatorBase").Text = "STS304"
         Press(F, "BT_ADD")
 
         Dim T = Rows(CNN(), "SELECT OPTION_NAME, Material_Casing FROM FANOption WHERE OPTION_NO = 'OPT-9'")
@@ -243,6 +256,12 @@ Public Class CurveTests
         ' The IDC server gets its own copy; the list shows the row once.
         Assert.Equal(1, Rows(CNN_IDC(), "SELECT * FROM FANOption").Rows.Count)
         Assert.Equal(1, Find(Of DataGridView)(F, "DataGridView").Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
+        ' Chosen again while Common is shown, the saved Sole isolator keeps its own base.
+        Dim Grid = Find(Of DataGridView)(F, "DataGridView")
+        Find(Of ComboBox)(F, "Material_isolator").Text = "Common"
+        Grid.CurrentCell = Nothing
+        Grid.CurrentCell = Grid.Rows(0).Cells("OPTION_NO")
+        Assert.Equal("STS304", Find(Of Control)(F, "Material_IsolatorBase").Text)
     End Sub
 
     <Fact> Public Sub AmcaTestRecordIsSavedWithItsSearchTables()

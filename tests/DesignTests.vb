@@ -303,12 +303,16 @@ Public Class DesignTests
 
     <Fact> Public Sub OrderDrawingIsAskedForAgain()
         ' An order with one line (150 CMM at 50 mmAq), its drawing number given and its drawing made once.
-        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '20261201', '20261231')")
+        Execute(CNN(), "INSERT INTO [주문서] ([주문서번호], [발주처], [현장명], [작성자], [접수일], [요청납기]) VALUES ('26120010', '가나상사', '현장A', '김영업', '20261201', '20261231')")
         Execute(CNN(), "INSERT INTO [주문서리스트] ([주문서번호], [NO], [품명], [수량], [풍량], [정압], [온도], [P], [V], [HZ], [단가], [주문취소]) VALUES ('26120010', '1', 'SIROCCO', 1, '150', '50', '20', '3', '380', '60', 1000000, 0)")
         Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_MASTER_T] ([주문서번호], [설계담당자], [작성일], [도면수량], [자동생성], [시트생성]) VALUES ('26120010', '김설계', '20261201', 1, 2, 0)")
         Execute(CNN(), "INSERT INTO [_AUTO_주문서_DWG_LIST_T] ([주문서번호], [NO], [도면번호], [장비번호], [표준도면], [자동생성], [FanName], [FanDName], [FanAsmName], [FAN_NO]) VALUES ('26120010', '1', '26120001', 'EF-1', 'SRC  050 000', 0, 'SIROCCO', '편흡입', '전동기분리형', 1)")
 
         Dim ChildWin = Shown(New _ObnoNia.frm_DE_도면자동생성_주문서)
+        ' Part of the author's name finds the order.
+        ChildWin.Cb담당자검색_1.Text = "영업"
+        ChildWin.BT_자동생성검색.PerformClick()
+        Assert.Equal("26120010", ChildWin.LA_주문서번호.Text)
         ChildWin.TB주문서번호검색_1.Text = "26120010"
         ChildWin.BT_자동생성검색.PerformClick()
         Assert.Equal("26120010", ChildWin.LA_주문서번호.Text)

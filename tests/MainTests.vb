@@ -376,6 +376,7 @@ Public Class MainTests
         Assert.Equal("530", Size.A_TEXT.Text)
         Assert.Equal("225", Size.B_TEXT.Text)
         Assert.Equal("475", Size.C_TEXT.Text)
+        Assert.Equal("475", Size.C_TEXT_1.Text)
         Assert.Equal("162.5", Size.H_TEXT.Text)
         Assert.Equal("20", Size.GAP.Text)
     End Sub

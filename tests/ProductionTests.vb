@@ -116,6 +116,11 @@ Public Class ProductionTests
         Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
         Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
         Assert.Equal("작성자", Rows(CNN(), "SELECT [PROP1] FROM [폼목속성] WHERE [P_CODE] = 'A'").Rows(0)(0))
+        ' A top class copies the names of the top level, stored under '-'.
+        Execute(CNN(), "INSERT INTO [폼목속성] (P_CODE, PROP1) VALUES ('-', '분류자')")
+        ChildWin.TreeView.SelectedNode = ChildWin.TreeView.Nodes(0).Nodes(0)
+        ChildWin.Button1.PerformClick()
+        Assert.Equal("분류자", ChildWin.tbBOX01.Text)
     End Sub
 
     <Fact> Public Sub SupplierIsSavedWithItsContacts()
@@ -293,6 +298,12 @@ Public Class ProductionTests
         Opened.AddRange(Shows)
         Assert.Equal("서버 점검", Shows.Single().MSG_TITLE.Text)
         Assert.Equal("오후 6시부터 점검합니다.", Shows.Single().MSG_CONTENTS.Text)
+        ' Deleted, the notice is left out of a search by its end date alone too.
+        ChildWin.BT_DELETE.PerformClick()
+        ChildWin.DATE_START_SEARCH.Text = ""
+        ChildWin.DATE_END_SEARCH.Text = Format(Today, "yyyyMMdd")
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(0, DataRows(ChildWin.DataGridView))
     End Sub
 
 
@@ -445,10 +456,13 @@ Public Class ProductionTests
         Assert.Equal("PDF", IO.File.ReadAllText(App_Path & "\DOC\문서\A01\A011.PDF"))
         Assert.Equal(1, DataRows(ChildWin.DataGridView))
 
+        ' A document of class A0 whose code and number also join to "A011" is left alone.
+        Execute(CNN(), "INSERT INTO [DOC_T] (DOC_CODE, SEQ_NO, FILE_CODE, PROP1) VALUES ('A0', 11, 'A011', '박민수')")
         ChildWin.DataGridView.CurrentCell = ChildWin.DataGridView.Rows(0).Cells(0)
         ChildWin.tbBOX01.Text = "이영희"
         ChildWin.Button2.PerformClick()
         Assert.Equal("이영희", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T]").Rows(0)(0))
+        Assert.Equal("박민수", Rows(CNN(), "SELECT [PROP1] FROM [DOC_T] WHERE [DOC_CODE] = 'A0'").Rows(0)(0))
     End Sub
 
     Private Shared Sub Classes(ByVal Table As String)
@@ -477,6 +491,14 @@ Public Class ProductionTests
         Assert.Equal("A02", T.Rows(1)("COMBI_CODE"))
         Assert.Equal("도면-배치도", T.Rows(1)("COMBI_NAME"))
         Assert.Equal("배치도 ( A02 )", Tree.TreeView.Nodes(0).Nodes(0).Nodes(1).Text)
+        ' A cleared code drops its own row only; the rows after it are saved again.
+        A = Tree.TreeView.Nodes(0).Nodes(0)
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Tree.TreeView, {New TreeNodeMouseClickEventArgs(A, MouseButtons.Left, 2, 0, 0)})
+        ChildWin = Application.OpenForms.OfType(Of frm_TREE_CODE등록)().Single()
+        Opened.Add(ChildWin)
+        ChildWin.TableGrid.Item(0, 0).Value = DBNull.Value
+        ChildWin.btSAVE.PerformClick()
+        Assert.Equal({"02"}, Rows(CNN(), "SELECT [C_CODE] FROM [DOC_C] WHERE [P_CODE] = 'A'").Rows.Cast(Of DataRow).Select(Function(R) R(0).ToString))
     End Sub
 
     <Fact> Public Sub DocumentClassGetsItsPropertyNames()
@@ -546,12 +568,19 @@ Public Class ProductionTests
 
     <Fact> Public Sub WorkOrderListIsPrintedToTheSheet()
         Dim 번호 As String = Format(Now, "yyyyMMdd") & "01"
-        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [주문서번호], [NO], [현장명], [납품처], [품명], [수량], [작업진행], [작성일]) VALUES (?, 'S-1', '2612001', '1', '현장A', '가나건설', '시로코팬', 2, 1, ?)", 번호, Format(Now, "yyyyMMdd") & "_00")
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [출고대장번호_LIST], [주문서번호], [NO], [현장명], [납품처], [품명], [수량], [작업진행], [작성일]) VALUES (?, 'S-1', 'S261201-1,S261201-2,S261202-1', '2612001', '1', '현장A', '가나건설', '시로코팬', 2, 1, ?)", 번호, Format(Now, "yyyyMMdd") & "_00")
+        ' 200 entries fill eleven pages of 18 and go on to a twelfth.
+        For i As Integer = 2 To 200
+            Execute(CNN(), "INSERT INTO [WORKING_ORDER_LIST_T] ([작업지시서번호], [출고대장번호], [주문서번호], [현장명], [작업진행], [작성일]) VALUES (?, ?, ?, ?, 1, ?)", 번호, "S-" & i, CStr(2612000 + i), "현장" & i, Format(Now, "yyyyMMdd") & "_" & Format(i, "000"))
+        Next
         Dim ChildWin = Shown(New frm_작업지시서관리)
         ChildWin.bt검색.PerformClick()
+        ' Dispatch numbers are grouped by their first 7 characters; each group stays in the list.
+        Assert.Equal("S261201" & vbCrLf & "1-2,S261202-1", Find(Of ListView)(ChildWin, "OUTPUT_EXCELL").Items(0).Text)
         ChildWin.BT_EXCELL.PerformClick()
         Dim Sheet As String = IO.File.ReadAllText(App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS")
         Assert.Contains("현장A", Sheet)
+        Assert.Contains("현장200", Sheet)
         Assert.Contains("가나건설", Sheet)
         Assert.Contains("시로코팬", Sheet)
         Assert.Contains(Mid(번호, 1, 4) & " 년 " & Mid(번호, 5, 2) & " 월 " & Mid(번호, 7, 2) & " 일", Sheet)

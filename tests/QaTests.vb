@@ -231,6 +231,13 @@ Public Class QaTests
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("KARSE", T.Rows(0)("LICENCE_TYPE"))
         Assert.Equal("L-100", T.Rows(0)("LICENCE_NO"))
+
+        ' Its scan, uploaded and then gone from this machine's folder: opening it is told of, not a crash.
+        FileToChoose = IO.Path.GetTempFileName()
+        Press(ChildWin.BT_UPLOAD)
+        IO.File.Delete(App_Path & "\DOC\인증서\" & Rows(PROJECT_CNN(), "SELECT [FILE_NAME] FROM [QA_LICENCE_T]").Rows(0)(0))
+        Press(ChildWin.BT_인증서열기)
+        Assert.StartsWith("[에러번호]", Boxes.Last)
     End Sub
 
     ''' <summary>The live test form for 가나상사 (FAN_08 1.2, FAN_11 0.5, FAN_12 20, FAN_20 as given, shaft power logic

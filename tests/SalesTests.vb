@@ -92,8 +92,12 @@ Public Class SalesTests
         Press(F, "bt검색")
         Assert.Equal({"SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
         F.TB현장명.Text = "현장2"
+        ' A shipping date alone on a line moves its work order on to shipped.
+        Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([주문서번호], [NO], [작업진행]) VALUES (?, '1', 1)", NO)
+        G("출하일자", 0).Value = "240301"
         Press(F, "BT수정등록")
         Assert.Equal("현장2", Rows(PROJECT_CNN(), "SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
+        Assert.Equal({"240301", "3"}, Rows(CNN(), "SELECT [출하일자], [작업진행] FROM [WORKING_ORDER_T]").Rows(0).ItemArray.Select(Function(V) V.ToString))
         Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
 
         ' The second line copied, then pasted into a line inserted above the first.
@@ -102,6 +106,12 @@ Public Class SalesTests
         G.CurrentCell = G(0, 0)
         F.줄삽입후붙여넣기ToolStripMenuItem.PerformClick()
         Assert.Equal({"AXF-0500", "SRF-0450", "AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
+        ' The second line deleted twice over (줄삭제): the line that moved up goes too.
+        G.CurrentCell = G(0, 1)
+        F.줄삭제ToolStripMenuItem.PerformClick()
+        G.CurrentCell = G(0, 1)
+        F.줄삭제ToolStripMenuItem.PerformClick()
+        Assert.Equal({"AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
         F.Close()
     End Sub
 
@@ -424,6 +434,11 @@ Public Class SalesTests
         F.DataGridView.CurrentCell = F.DataGridView(1, 0)
         Press(F, "BTN_DELETE")
         Assert.Equal(1, Rows(PROJECT_CNN(), "SELECT * FROM [담당자별_일정]").Rows.Count)
+        ' The second delete takes the row left in the list, not the deleted one.
+        F.DataGridView.CurrentCell = Nothing
+        F.DataGridView.CurrentCell = F.DataGridView(1, 0)
+        Press(F, "BTN_DELETE")
+        Assert.Equal(0, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         F.Close()
     End Sub
 
@@ -442,6 +457,7 @@ Public Class SalesTests
         F.거래처.Text = "활동상사"
         F.담당자.Text = "홍길동"
         F.목표.Text = "신규 수주"
+        F.활동장소.Text = "본사 회의실"
         Press(F, "BT신규등록")
         ' The first plan: number 1, saved and shown.
         Dim NO As Object = Rows(PROJECT_CNN(), "SELECT [DOC_NO] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "활동상사").Rows(0)(0)
@@ -472,10 +488,17 @@ Public Class SalesTests
         Boxes.Clear()
         Press(F, "bt_엑셀출력")
         Assert.Empty(Boxes)
-        Dim SAVED As String = File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & F.DOC_NO.Text)
+        Dim SAVED As String = File.ReadAllText(_GS_DATA_Define.App_Path & "\DOC\영업활동계획\" & Mid(F.DOC_NO.Text, 3, 4) & "\" & F.DOC_NO.Text & ".XLS")
         Assert.Contains("[활동계획서]", SAVED)
         Assert.Contains("활동상사", SAVED)
         Assert.Contains("제품 설명회", SAVED)
+
+        ' A plan registered after the screen is cleared keeps nothing of the one shown before.
+        Press(F, "화면정리")
+        F.거래처.Text = "새활동상사"
+        F.담당자.Text = "홍길동"
+        Press(F, "BT신규등록")
+        Assert.Equal("", Rows(PROJECT_CNN(), "SELECT [활동장소] FROM [__SALES_ACTION_T] WHERE [거래처] = ?", "새활동상사").Rows(0)(0))
         F.Close()
     End Sub
 
@@ -557,6 +580,10 @@ Public Class SalesTests
         Assert.Equal(1, F.DataGridViewList.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
         Press(F, "BTN_출력")
         Assert.Equal({"SRF", "시로코팬", "450"}, {5, 6, 7}.Select(Function(C) Sheet(F, 1).Cells(4, C).Value.ToString))
+        ' Again without 풍량: the summary sheet is written too, its detail name from its own columns (no 호수).
+        F.풍량.Checked = False
+        Press(F, "BTN_QRY") : Press(F, "BT_검색") : Press(F, "BTN_출력")
+        Assert.StartsWith("=CONCATENATE(F4, ""-#"",G4,", CStr(Sheet(F, 2).Cells(4, 13).Value))
         F.Close()
     End Sub
 
@@ -579,6 +606,12 @@ Public Class SalesTests
         Shown(F)
         Press(F, "BT_신규추가")
         Assert.Equal("한대표", Rows(PROJECT_CNN(), "SELECT [대표자] FROM [CUST_T] WHERE [거래처명] = '새코드상사' AND [ERP_NO] = 'C200'").Rows(0)(0))
+
+        ' Spaces alone in the search box list every ERP customer.
+        F = Shown(New _ObnoNia.frm_SA_거래처코드등록)
+        F.거래처입력.Text = "  "
+        Press(F, "BT_SEARCH")
+        Assert.Equal(2, F.DataGridView.Rows.Cast(Of DataGridViewRow).Count(Function(R) Not R.IsNewRow))
     End Sub
 
     <Fact> Public Sub ErpCustomerCheckCopiesTheErpDetails()
