@@ -511,14 +511,14 @@ Public Class frm_DE_주간업무
         ExcelApp.Range("A1:E2").Select()
 
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
             .MergeCells = False
         End With
 
@@ -532,7 +532,7 @@ Public Class frm_DE_주간업무
             .Subscript = False
             .OutlineFont = False
             .Shadow = False
-            .Underline = _VALVALIX_Define.xlUnderlineStyleNone
+            .Underline = _GS_DATA_Define.xlUnderlineStyleNone
             .ThemeColor = 2
             .TintAndShade = 0
             .ThemeFont = 2
@@ -541,14 +541,14 @@ Public Class frm_DE_주간업무
 
         ExcelApp.Range("A3:A4").Select()
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
             .MergeCells = False
         End With
 
@@ -557,13 +557,13 @@ Public Class frm_DE_주간업무
 
         ExcelApp.Range("B3:B4").Select()
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
             .MergeCells = False
         End With
 
@@ -571,14 +571,14 @@ Public Class frm_DE_주간업무
 
         ExcelApp.Range("C3:D3").Select()
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
             .MergeCells = False
         End With
 
@@ -586,14 +586,14 @@ Public Class frm_DE_주간업무
 
         ExcelApp.Range("E3:E4").Select()
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
             .MergeCells = False
         End With
 
@@ -602,47 +602,47 @@ Public Class frm_DE_주간업무
         ' The borders cover from the header down to the totals row.
         ExcelApp.Range("A3:E" & i).Select()
 
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlDiagonalDown)
-            .LineStyle = _VALVALIX_Define.xlNone
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlDiagonalDown)
+            .LineStyle = _GS_DATA_Define.xlNone
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlDiagonalUp)
-            .LineStyle = _VALVALIX_Define.xlNone
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlDiagonalUp)
+            .LineStyle = _GS_DATA_Define.xlNone
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlEdgeLeft)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlEdgeLeft)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlEdgeTop)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlEdgeTop)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlEdgeBottom)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlEdgeBottom)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlEdgeRight)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlEdgeRight)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlInsideVertical)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlInsideVertical)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
-        With ExcelApp.Selection.Borders(_VALVALIX_Define.xlInsideHorizontal)
-            .LineStyle = _VALVALIX_Define.xlContinuous
+        With ExcelApp.Selection.Borders(_GS_DATA_Define.xlInsideHorizontal)
+            .LineStyle = _GS_DATA_Define.xlContinuous
             .ColorIndex = 0
             .TintAndShade = 0
-            .Weight = _VALVALIX_Define.xlThin
+            .Weight = _GS_DATA_Define.xlThin
         End With
 
 
@@ -653,13 +653,13 @@ Public Class frm_DE_주간업무
         mysheet.Cells.EntireRow.AutoFit()
 
         With ExcelApp.Selection
-            .HorizontalAlignment = _VALVALIX_Define.xlCenter
-            .VerticalAlignment = _VALVALIX_Define.xlCenter
+            .HorizontalAlignment = _GS_DATA_Define.xlCenter
+            .VerticalAlignment = _GS_DATA_Define.xlCenter
             .Orientation = 0
             .AddIndent = False
             .IndentLevel = 0
             .ShrinkToFit = False
-            .ReadingOrder = _VALVALIX_Define.xlContext
+            .ReadingOrder = _GS_DATA_Define.xlContext
         End With
 
         mysheet.Cells.EntireColumn.AutoFit()

@@ -17,8 +17,8 @@ Partial Public Class frm_DE_NS_DESIGN
         ' The first four characters of the design number name the subfolder, e.g. "2024-001" goes
         ' to DOC\NS_DESIGN\2024\2024-001.XLS. A number shorter than four characters throws here.
         FILE_NAME.Text = App_Path & "\DOC\NS_DESIGN\" & Me.설계서번호.Text.Substring(0, 4) & "\" & Me.설계서번호.Text & ".XLS"
-        FileIO.FileSystem.CreateDirectory(_VALVALIX_Define.App_Path & "\DOC\NS_DESIGN")
-        FileIO.FileSystem.CreateDirectory(_VALVALIX_Define.App_Path & "\DOC\NS_DESIGN\" & Me.설계서번호.Text.Substring(0, 4))
+        FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC\NS_DESIGN")
+        FileIO.FileSystem.CreateDirectory(_GS_DATA_Define.App_Path & "\DOC\NS_DESIGN\" & Me.설계서번호.Text.Substring(0, 4))
 
         If FileIO.FileSystem.GetFileInfo(FILE_NAME.Text).Exists Then
             If MsgBox("화일이 등록되어 있습니다." & vbCrLf & "다시 작성하시겠습니까?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then

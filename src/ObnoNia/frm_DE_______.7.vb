@@ -62,7 +62,7 @@ Partial Public Class frm_DE_표준도면등록
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents LabelMSG As System.Windows.Forms.Label
 
-    Private 표준도면 As _VALVALIX_Define._표준도면생성
+    Private 표준도면 As _GS_DATA_Define._표준도면생성
     ''' <summary>
     ''' Declared As Object, so AutoCAD members are late-bound. A misspelled member or wrong argument
     ''' count compiles and only fails at run time.
@@ -94,7 +94,7 @@ Partial Public Class frm_DE_표준도면등록
     ''' </summary>
     Public App_Path_STD_DWG As String = Application.StartupPath + "\STD_DWG"
 
-    Private 표준도면명 As _VALVALIX_Define._자동생성도면
+    Private 표준도면명 As _GS_DATA_Define._자동생성도면
     Private FILE_DATE As String = ""
 
     Private FOLDER_FIRST As Boolean = True

@@ -25,7 +25,7 @@ Partial Public Class frm_DE_표준도면등록
         Dim dbcb As DbCommandBuilder
         Dim dttab1 As DataTable
         Dim dttab As DataTable
-        Dim sbErpCode As VALVALIX_Define._ERPCODE
+        Dim sbErpCode As _GS_DATA_Define._ERPCODE
         Dim Rows As Integer
 
         dttab1 = New DataTable

@@ -3,7 +3,7 @@ Imports System.Globalization
 Imports System.IO
 
 Imports ICSharpCode.SharpZipLib.Zip.ZipFile
-Imports _VALVALIX_Define
+Imports _GS_DATA_Define
 Imports GS_금성외부만적용
 Imports System.Net
 

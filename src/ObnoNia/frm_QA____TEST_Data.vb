@@ -1,7 +1,7 @@
 Imports SkyCombo.DataGridView.Initialize
 Imports System.Drawing.Drawing2D
 Imports System.IO.Path
-Imports _VALVALIX_Define
+Imports _GS_DATA_Define
 Imports System.Data.OleDb
 Imports System.Data.Common
 Namespace ObnoNia

@@ -1,4 +1,4 @@
-Imports _VALVALIX_Define
+Imports _GS_DATA_Define
 Imports ZALMEREX_ACCESS
 
 Namespace ObnoNia
@@ -123,95 +123,95 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             Call mysheet.Range("A5:B6").Select()
 
             With ExcelApp.Selection.Borders(xlDiagonalDown)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlDiagonalUp)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeLeft)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeTop)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeBottom)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeRight)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideVertical)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             ' Grid column J is pasted into sheet column ALPHABET(J + 1), so
             ' ALPHABET(Columns.Count) is the last data column.
-            mysheet.Columns("C:" & _VALVALIX_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count)).ColumnWidth = 2.75
+            mysheet.Columns("C:" & _GS_DATA_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count)).ColumnWidth = 2.75
 
-            Call mysheet.Range("C5:" & _VALVALIX_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & "6").Select()
+            Call mysheet.Range("C5:" & _GS_DATA_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & "6").Select()
 
             With ExcelApp.Selection.Interior
                 .ColorIndex = 34
-                .Pattern = _VALVALIX_Define.xlSolid
+                .Pattern = _GS_DATA_Define.xlSolid
             End With
 
             With ExcelApp.Selection.Borders(xlDiagonalDown)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlDiagonalUp)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeLeft)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
             With ExcelApp.Selection.Borders(xlEdgeTop)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeBottom)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeRight)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
             With ExcelApp.Selection.Borders(xlInsideVertical)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideHorizontal)
 
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             Dim L_대기여력수 As Object
@@ -228,7 +228,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
 
             With ExcelApp.Selection.Interior
                 .ColorIndex = 34
-                .Pattern = _VALVALIX_Define.xlSolid
+                .Pattern = _GS_DATA_Define.xlSolid
             End With
 
             Call mysheet.Range("A7:B" & 6 + L_대기여력수).Select()
@@ -237,95 +237,95 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             ExcelApp.ActiveWindow.SmallScroll(Down:=9)
 
             With ExcelApp.Selection.Borders(xlDiagonalDown)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlDiagonalUp)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeLeft)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeTop)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeBottom)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeRight)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideVertical)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideHorizontal)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
-            Call mysheet.Range("C7:" & _VALVALIX_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & 6 + L_대기여력수).Select()
+            Call mysheet.Range("C7:" & _GS_DATA_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & 6 + L_대기여력수).Select()
 
             With ExcelApp.Selection.Borders(xlDiagonalDown)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
             With ExcelApp.Selection.Borders(xlDiagonalUp)
-                .LineStyle = _VALVALIX_Define.xlNone
+                .LineStyle = _GS_DATA_Define.xlNone
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeLeft)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeTop)
-                .LineStyle = _VALVALIX_Define.xlDouble
-                .Weight = _VALVALIX_Define.xlThick
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlDouble
+                .Weight = _GS_DATA_Define.xlThick
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeBottom)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlEdgeRight)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlThin
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlThin
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideVertical)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             With ExcelApp.Selection.Borders(xlInsideHorizontal)
-                .LineStyle = _VALVALIX_Define.xlContinuous
-                .Weight = _VALVALIX_Define.xlHairline
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .LineStyle = _GS_DATA_Define.xlContinuous
+                .Weight = _GS_DATA_Define.xlHairline
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
-            Call mysheet.Range("A5:" & _VALVALIX_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & 6 + L_대기여력수).Select()
+            Call mysheet.Range("A5:" & _GS_DATA_Define.ALPHABET(DataGridCatalog_SHEET_T.Columns.Count) & 6 + L_대기여력수).Select()
 
             With ExcelApp.Selection.Font
                 .Name = "Arial Narrow"
@@ -336,8 +336,8 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 .Subscript = False
                 .OutlineFont = False
                 .Shadow = False
-                .Underline = _VALVALIX_Define.xlUnderlineStyleNone
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .Underline = _GS_DATA_Define.xlUnderlineStyleNone
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             Call mysheet.Range("A5:B6").Select()
@@ -351,8 +351,8 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 .Subscript = False
                 .OutlineFont = False
                 .Shadow = False
-                .Underline = _VALVALIX_Define.xlUnderlineStyleNone
-                .ColorIndex = _VALVALIX_Define.xlAutomatic
+                .Underline = _GS_DATA_Define.xlUnderlineStyleNone
+                .ColorIndex = _GS_DATA_Define.xlAutomatic
             End With
 
             Dim J As Integer
@@ -362,11 +362,11 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
             ' header.
             For I = 2 To DataGridCatalog_SHEET_T.Columns.Count - 1 Step 2
 
-                Call mysheet.Range(_VALVALIX_Define.ALPHABET(I + 1) & "5:" & _VALVALIX_Define.ALPHABET(I + 2) & "5").Select()
+                Call mysheet.Range(_GS_DATA_Define.ALPHABET(I + 1) & "5:" & _GS_DATA_Define.ALPHABET(I + 2) & "5").Select()
 
                 With ExcelApp.Selection
-                    .HorizontalAlignment = _VALVALIX_Define.xlCenter
-                    .VerticalAlignment = _VALVALIX_Define.xlCenter
+                    .HorizontalAlignment = _GS_DATA_Define.xlCenter
+                    .VerticalAlignment = _GS_DATA_Define.xlCenter
                     .WrapText = False
                     .Orientation = 0
                     .AddIndent = False
@@ -385,11 +385,11 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 mysheet.Cells(6, 1 + I).Value = "RPM"
                 mysheet.Cells(6, 2 + I).Value = "Bkw"
 
-                Call mysheet.Range(_VALVALIX_Define.ALPHABET(I + 1) & "6" & ":" & _VALVALIX_Define.ALPHABET(I + 2) & "6").Select()
+                Call mysheet.Range(_GS_DATA_Define.ALPHABET(I + 1) & "6" & ":" & _GS_DATA_Define.ALPHABET(I + 2) & "6").Select()
 
                 With ExcelApp.Selection
-                    .HorizontalAlignment = _VALVALIX_Define.xlCenter
-                    .VerticalAlignment = _VALVALIX_Define.xlCenter
+                    .HorizontalAlignment = _GS_DATA_Define.xlCenter
+                    .VerticalAlignment = _GS_DATA_Define.xlCenter
                     .WrapText = False
                     .Orientation = 0
                     .AddIndent = False
@@ -399,13 +399,13 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                     .MergeCells = False
                 End With
 
-                Call mysheet.Range(_VALVALIX_Define.ALPHABET(I + 1) & "7" & ":" & _VALVALIX_Define.ALPHABET(I + 1) & 6 + L_대기여력수).Select()
+                Call mysheet.Range(_GS_DATA_Define.ALPHABET(I + 1) & "7" & ":" & _GS_DATA_Define.ALPHABET(I + 1) & 6 + L_대기여력수).Select()
 
                 ' RPM shows whole numbers and Bkw two decimals. Bkw cells of 100 or more are
                 ' switched to one decimal after the paste.
                 ExcelApp.Selection.NumberFormatLocal = "0_);(0)"
 
-                Call mysheet.Range(_VALVALIX_Define.ALPHABET(I + 2) & "7" & ":" & _VALVALIX_Define.ALPHABET(I + 2) & 6 + L_대기여력수).Select()
+                Call mysheet.Range(_GS_DATA_Define.ALPHABET(I + 2) & "7" & ":" & _GS_DATA_Define.ALPHABET(I + 2) & 6 + L_대기여력수).Select()
 
                 ExcelApp.Selection.NumberFormatLocal = "0.00_);(0.00)"
             Next
@@ -438,7 +438,7 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                                 If CDbl(DataGridCatalog_SHEET_T.Item(J, I).Value) >= 100 Then
                                     BBXXX = Val(Format(CDbl(DataGridCatalog_SHEET_T.Item(J, I).Value), "0.0"))
 
-                                    ATA1 = ATA1 & _VALVALIX_Define.ALPHABET(J + 1) & (I + 7) & ","
+                                    ATA1 = ATA1 & _GS_DATA_Define.ALPHABET(J + 1) & (I + 7) & ","
                                 Else
                                     BBXXX = Format(Val(DataGridCatalog_SHEET_T.Item(J, I).Value), "0.00")
                                 End If
@@ -464,8 +464,8 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
                 ExcelApp.ActiveSheet.Paste()
 
                 With ExcelApp.Selection
-                    .HorizontalAlignment = _VALVALIX_Define.xlCenter
-                    .VerticalAlignment = _VALVALIX_Define.xlCenter
+                    .HorizontalAlignment = _GS_DATA_Define.xlCenter
+                    .VerticalAlignment = _GS_DATA_Define.xlCenter
                     .WrapText = False
                     .Orientation = 0
                     .AddIndent = False
@@ -499,14 +499,14 @@ Partial Public Class frm_QA_암카카다로그생성_OLD
 
                 그림위치 = L_대기여력수 + 8
 
-                mysheet.Range(_VALVALIX_Define.ALPHABET(1) & 그림위치).Select()
+                mysheet.Range(_GS_DATA_Define.ALPHABET(1) & 그림위치).Select()
 
                 mysheet.Pictures.Insert(SAVE_화일명칭).Select()
 
                 ' Both axes use the same factor, which keeps the drawing's aspect ratio. msoFalse
                 ' scales from the current size.
-                ExcelApp.Selection.ShapeRange.ScaleWidth(6.67, _VALVALIX_Define.msoFalse, _VALVALIX_Define.msoScaleFromTopLeft)
-                ExcelApp.Selection.ShapeRange.ScaleHeight(6.67, _VALVALIX_Define.msoFalse, _VALVALIX_Define.msoScaleFromTopLeft)
+                ExcelApp.Selection.ShapeRange.ScaleWidth(6.67, _GS_DATA_Define.msoFalse, _GS_DATA_Define.msoScaleFromTopLeft)
+                ExcelApp.Selection.ShapeRange.ScaleHeight(6.67, _GS_DATA_Define.msoFalse, _GS_DATA_Define.msoScaleFromTopLeft)
             End If
         End If
 

@@ -59,17 +59,17 @@ Partial Class frm_QA_암카카다로그생성_OLD
     Dim 풍량SORT(0) As Double
     Dim GUGAN_CMM(1) As Integer
     Dim MAX_효율(2) As Double
-    Dim CatalogSpline_TEMP(30) As VALVALIXDefine.베지어스플라인정보
-    Dim CatalogSpline(30) As VALVALIXDefine.베지어스플라인정보
-    Dim CatalogSpline_PT(1, 20) As VALVALIXDefine.베지어스플라인정보
-    Dim RPMSpline(30) As VALVALIXDefine.베지어스플라인정보
+    Dim CatalogSpline_TEMP(30) As _GS_DATA_Define.베지어스플라인정보
+    Dim CatalogSpline(30) As _GS_DATA_Define.베지어스플라인정보
+    Dim CatalogSpline_PT(1, 20) As _GS_DATA_Define.베지어스플라인정보
+    Dim RPMSpline(30) As _GS_DATA_Define.베지어스플라인정보
     Dim MAX_FAN_NO As Integer = 0
     Dim CATALOG_MASTER_DISPLAY As Boolean = False
     Dim STD_FAN_EXIST As Boolean = False
-    Dim SplineData(2, 30) As VALVALIXDefine.베지어스플라인정보
+    Dim SplineData(2, 30) As _GS_DATA_Define.베지어스플라인정보
     Dim FanDNo(30) As Integer
-    Dim T_VGraphData(4, 30) As VALVALIXDefine.베지어스플라인정보
-    Dim Sort_Data(50) As VALVALIXDefine.베지어스플라인정보
+    Dim T_VGraphData(4, 30) As _GS_DATA_Define.베지어스플라인정보
+    Dim Sort_Data(50) As _GS_DATA_Define.베지어스플라인정보
     Dim ScaleX As Double = 1
     Dim ScaleY As Double = 1
     Dim OrgX As Double = 0

@@ -222,6 +222,6 @@ Partial Public Class frm_SA_주문서관리
 	''' <summary>
 	''' Nothing until sized or assigned, like the other unbounded arrays above.
 	''' </summary>
-	Private ERP_CODE() As _VALVALIX_Define._ERPCODE
+	Private ERP_CODE() As _GS_DATA_Define._ERPCODE
 End Class
 End Namespace

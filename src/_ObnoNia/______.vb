@@ -1,7 +1,7 @@
 Imports System.Windows.Forms.DataGridView
 Imports System.Data.OleDb
 Imports System.IO
-Imports _JalraLix
+Imports _GS_DATA_Define
 Imports _QuabeRia
 
 Namespace _ObnoNia

@@ -391,11 +391,11 @@ ERR_:
         Call Grid_Data(표준모터사양, DataGridViewList, "HP", NO)
         Call Grid_Data(motor_p, DataGridViewList, "P", NO)
         '모터사양 체크
-        For i = 0 To _JalraLix._ERPCODE_REC.GetUpperBound(0)
+        For i = 0 To _GS_DATA_Define._ERPCODE_REC.GetUpperBound(0)
             ' Val compares numerically, so "7.5" and "7.50" match. The 모터구분 = "" guard keeps the
             ' first matching code.
-            If Val(표준모터사양) = Val(_JalraLix._ERPCODE_REC(i).참고1) And Val(motor_p) = Val(_JalraLix._ERPCODE_REC(i).참고3) And 모터구분 = "" Then
-                모터구분 = _JalraLix._ERPCODE_REC(i).CODE
+            If Val(표준모터사양) = Val(_GS_DATA_Define._ERPCODE_REC(i).참고1) And Val(motor_p) = Val(_GS_DATA_Define._ERPCODE_REC(i).참고3) And 모터구분 = "" Then
+                모터구분 = _GS_DATA_Define._ERPCODE_REC(i).CODE
             End If
         Next
 

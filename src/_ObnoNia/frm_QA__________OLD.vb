@@ -307,17 +307,17 @@ ErrTrap:
     Public Function GET_BKW_DISP(ByVal BKW As Double) As Double
         GET_BKW_DISP = 0
         Dim i As Integer
-        For i = 0 To _JalraLix.LOG_ARRAY_축동력.GetUpperBound(0) - 1
+        For i = 0 To _GS_DATA_Define.LOG_ARRAY_축동력.GetUpperBound(0) - 1
             ' Comparisons are strict, so a BKW equal to a table entry or outside the table's range
             ' leaves the result at 0.
-            If _JalraLix.LOG_ARRAY_축동력(i) < BKW And _JalraLix.LOG_ARRAY_축동력(i + 1) > BKW Then
+            If _GS_DATA_Define.LOG_ARRAY_축동력(i) < BKW And _GS_DATA_Define.LOG_ARRAY_축동력(i + 1) > BKW Then
                 ' Nearness is measured against the form-level AMCA_DATA.BKw, not the BKW argument,
                 ' so AMCA_DATA must already hold a result.
-                If Math.Abs(_JalraLix.LOG_ARRAY_축동력(i) - AMCA_DATA.BKw) > Math.Abs(_JalraLix.LOG_ARRAY_축동력(i + 1) - AMCA_DATA.BKw) Then
-                    GET_BKW_DISP = _JalraLix.LOG_ARRAY_축동력(i + 1)
+                If Math.Abs(_GS_DATA_Define.LOG_ARRAY_축동력(i) - AMCA_DATA.BKw) > Math.Abs(_GS_DATA_Define.LOG_ARRAY_축동력(i + 1) - AMCA_DATA.BKw) Then
+                    GET_BKW_DISP = _GS_DATA_Define.LOG_ARRAY_축동력(i + 1)
                     Exit Function
                 Else
-                    GET_BKW_DISP = _JalraLix.LOG_ARRAY_축동력(i)
+                    GET_BKW_DISP = _GS_DATA_Define.LOG_ARRAY_축동력(i)
                     Exit Function
                 End If
             End If
