@@ -1822,8 +1822,8 @@ ERROR_:
         EXCELL_ROW = 2
         EXCELL_APP.Range("A2:G2").Select()
         With EXCELL_APP.Selection
-            .HorizontalAlignment = -4108
-            .VerticalAlignment = -4108
+            .HorizontalAlignment = xlCenter
+            .VerticalAlignment = xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
@@ -1834,8 +1834,8 @@ ERROR_:
         End With
         EXCELL_APP.Selection.Merge()
         With EXCELL_APP.Selection
-            .HorizontalAlignment = -4131
-            .VerticalAlignment = -4108
+            .HorizontalAlignment = xlLeft
+            .VerticalAlignment = xlCenter
             .WrapText = False
             .Orientation = 0
             .AddIndent = False
@@ -1845,7 +1845,7 @@ ERROR_:
             .MergeCells = True
         End With
         With EXCELL_APP.Selection
-            .HorizontalAlignment = -4131
+            .HorizontalAlignment = xlLeft
             .VerticalAlignment = -4160
             .WrapText = False
             .Orientation = 0
@@ -1863,7 +1863,7 @@ ERROR_:
             .Subscript = False
             .OutlineFont = False
             .Shadow = False
-            .Underline = -4142
+            .Underline = xlUnderlineStyleNone
             .ThemeColor = 2
             .TintAndShade = 0
             .ThemeFont = 0

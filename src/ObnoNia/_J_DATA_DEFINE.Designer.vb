@@ -35,8 +35,8 @@ Partial Module _J_DATA_DEFINE
             'UPGRADE_WARNING: Couldn't resolve default property of object xlApp.Range. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             xlApp.Range("A2:" & _GS_DATA_Define.ALPHABET(DataGridView.Columns.Count + 1) & "2").Select
             With xlApp.Selection
-                .HorizontalAlignment = -4108
-                .VerticalAlignment = -4108
+                .HorizontalAlignment = xlCenter
+                .VerticalAlignment = xlCenter
                 .WrapText = False
                 .Orientation = 0
                 .AddIndent = False
@@ -48,8 +48,8 @@ Partial Module _J_DATA_DEFINE
             'UPGRADE_WARNING: Couldn't resolve default property of object xlApp.Selection. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             xlApp.Selection.merge()
             With xlApp.Selection
-                .HorizontalAlignment = -4131
-                .VerticalAlignment = -4108
+                .HorizontalAlignment = xlLeft
+                .VerticalAlignment = xlCenter
                 .WrapText = False
                 .Orientation = 0
                 .AddIndent = False
@@ -59,7 +59,7 @@ Partial Module _J_DATA_DEFINE
                 .MergeCells = True
             End With
             With xlApp.Selection
-                .HorizontalAlignment = -4131
+                .HorizontalAlignment = xlLeft
                 .VerticalAlignment = -4160
                 .WrapText = False
                 .Orientation = 0
@@ -77,7 +77,7 @@ Partial Module _J_DATA_DEFINE
                 .Subscript = False
                 .OutlineFont = False
                 .Shadow = False
-                .Underline = -4142
+                .Underline = xlUnderlineStyleNone
                 .ThemeColor = 2
                 .TintAndShade = 0
                 .ThemeFont = 0

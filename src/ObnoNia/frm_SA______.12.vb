@@ -243,7 +243,7 @@ Partial Public Class frm_SA_주문서관리
             ' are Excel's xlCenter and xlContext.
             mysheet.Range("A1:R1").Select()
             With ExcelApp.Selection
-                .HorizontalAlignment = -4108
+                .HorizontalAlignment = xlCenter
                 .WrapText = False
                 .Orientation = 0
                 .AddIndent = False
@@ -450,8 +450,8 @@ Partial Public Class frm_SA_주문서관리
                     .OutlineFont = False
                     .Shadow = False
                     ' -4142 is xlUnderlineStyleNone and -4105 is xlColorIndexAutomatic.
-                    .Underline = -4142
-                    .ColorIndex = -4105
+                    .Underline = xlUnderlineStyleNone
+                    .ColorIndex = xlAutomatic
                 End With
 
                 mysheet.Range("L" & ROW).Select()

@@ -186,7 +186,7 @@ Partial Class frm_SA_주문서_종합검색
             mysheet.Range("A1:R1").Select()
             With ExcelApp.Selection
                 ' -4108 is Excel's xlCenter and -5002 is xlContext.
-                .HorizontalAlignment = -4108
+                .HorizontalAlignment = xlCenter
                 .WrapText = False
                 .Orientation = 0
                 .AddIndent = False
@@ -340,8 +340,8 @@ Partial Class frm_SA_주문서_종합검색
                     .OutlineFont = False
                     .Shadow = False
                     ' -4142 is no underline and -4105 is the automatic colour.
-                    .Underline = -4142
-                    .ColorIndex = -4105
+                    .Underline = xlUnderlineStyleNone
+                    .ColorIndex = xlAutomatic
                 End With
                 mysheet.Range("L" & a).Select()
                 ExcelApp.ActiveCell.FormulaR1C1 = "0"
