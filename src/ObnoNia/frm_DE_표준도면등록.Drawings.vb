@@ -8,8 +8,8 @@ Imports GS_금성외부만적용
 Imports System.Net
 
 Imports System.Data.Common
-Imports MyWin32.ICSharpCode
-Imports MyWin32.ICSharpCode.SharpZipLib.Zip
+Imports ICSharpCode
+Imports ICSharpCode.SharpZipLib.Zip
 
 Namespace ObnoNia
 Partial Public Class frm_DE_표준도면등록
