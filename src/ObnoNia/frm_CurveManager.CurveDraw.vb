@@ -8,10 +8,10 @@ Partial Public Class frm_CurveManager
 
     ''' <summary>
     ''' Members share values, so AMCA, Q_PS and 0 compare equal, as do STD, Q_PT and 1, and so on.
-    ''' CURVE_TYPE___NAME is indexed by this value, so a CURVE_TYPE must stay within that array's
+    ''' CURVE_TYPE_NAME is indexed by this value, so a CURVE_TYPE must stay within that array's
     ''' bounds.
     ''' </summary>
-    Public Enum CURVE_TYPE___
+    Public Enum CURVE_TYPE_구분
         AMCA = 0
         STD = 1
         TEST = 2
@@ -27,7 +27,7 @@ Partial Public Class frm_CurveManager
     ''' entries as CURVE.
     ''' </summary>
     Private Structure _CURVE_MANAGER_RECORD
-        Dim CURVE_TYPE As CURVE_TYPE___
+        Dim CURVE_TYPE As CURVE_TYPE_구분
 
         Dim AMCA_NO As String
         Dim TEST_NO As String
@@ -68,10 +68,10 @@ Partial Public Class frm_CurveManager
             With _CURVE_MANAGER_REC(i)
                 PTS.Clear()
                 Select Case .CURVE_TYPE
-                    Case CURVE_TYPE___.AMCA
+                    Case CURVE_TYPE_구분.AMCA
                         cmd = New OleDb.OleDbCommand("SELECT Q, Ps, Pt, Pv, H, etat, etas FROM AMCA_성능_T WHERE AMCA_NO = ? ORDER BY Q", PROJECT_CNN)
                         cmd.Parameters.AddWithValue("?", .AMCA_NO)
-                    Case CURVE_TYPE___.STD
+                    Case CURVE_TYPE_구분.STD
                         cmd = New OleDb.OleDbCommand("SELECT 풍량, 정압, 축동력 FROM CURVE WHERE FANTYPE = ? AND MODEL = ? ORDER BY 풍량", PROJECT_CNN)
                         cmd.Parameters.AddWithValue("?", Val(.FanType))
                         cmd.Parameters.AddWithValue("?", .FanModel)
@@ -83,11 +83,11 @@ Partial Public Class frm_CurveManager
                 While dr.Read
                     PT = New _GS_DATA_Define.베지어스플라인정보
                     PT.풍량 = Val(dr.GetValue(0) & "") : PT.정압 = Val(dr.GetValue(1) & "") : PT.축동력 = Val(dr.GetValue(2) & "")
-                    If .CURVE_TYPE = CURVE_TYPE___.AMCA Then
+                    If .CURVE_TYPE = CURVE_TYPE_구분.AMCA Then
                         PT.전압 = Val(dr.GetValue(2) & "") : PT.동압 = Val(dr.GetValue(3) & "") : PT.축동력 = Val(dr.GetValue(4) & "")
                         PT.전압효율 = Val(dr.GetValue(5) & "") * 100 : PT.정압효율 = Val(dr.GetValue(6) & "") * 100
                     Else
-                        If .CURVE_TYPE = CURVE_TYPE___.STD Then
+                        If .CURVE_TYPE = CURVE_TYPE_구분.STD Then
                             PT.동압 = CalcDynamicPress(PT.풍량, .X, .Y)
                             If .DIA > 0 Then PT.동압 = CalcDynamicPress(PT.풍량, 0.785 * (.DIA / 1000) ^ 2)
                             PT.전압 = PT.정압 + PT.동압
@@ -142,7 +142,7 @@ Partial Public Class frm_CurveManager
             With _CURVE_MANAGER_REC(i)
                 If .CURVE Is Nothing OrElse .CURVE.Length = 0 Then Continue For
                 .aPen = New Pen(Color.FromName(.COLOR), 2) : .tPen = New Pen(Color.FromName(.COLOR), 1) : .tPen.DashStyle = Drawing2D.DashStyle.Dash
-                For Each C As CURVE_TYPE___ In New CURVE_TYPE___() {CURVE_TYPE___.Q_PS, CURVE_TYPE___.Q_PT, CURVE_TYPE___.Q_H, CURVE_TYPE___.Q_NT, CURVE_TYPE___.Q_NS}
+                For Each C As CURVE_TYPE_구분 In New CURVE_TYPE_구분() {CURVE_TYPE_구분.Q_PS, CURVE_TYPE_구분.Q_PT, CURVE_TYPE_구분.Q_H, CURVE_TYPE_구분.Q_NT, CURVE_TYPE_구분.Q_NS}
                     If Not CK(C).Checked Then Continue For
                     Dim PTS(.CURVE.GetUpperBound(0)) As PointF, UP(.CURVE.GetUpperBound(0)) As PointF, DN(.CURVE.GetUpperBound(0)) As PointF
                     For k = 0 To .CURVE.GetUpperBound(0)
@@ -151,7 +151,7 @@ Partial Public Class frm_CurveManager
                         Dim B() As Double = {.CURVE_CMM(k).정압_TOLL_DOWN(1), .CURVE_CMM(k).전압_TOLL_DOWN(1), .CURVE(k).축동력, .CURVE(k).전압효율_톨러런스, .CURVE(k).정압효율_톨러런스}
                         PTS(k) = New PointF(.CURVE(k).풍량, V(C)) : UP(k) = New PointF(.CURVE(k).풍량, T(C)) : DN(k) = New PointF(.CURVE(k).풍량, B(C))
                     Next
-                    Dim MY As Double = IIf(C <= CURVE_TYPE___.Q_PT, MAX정압, IIf(C = CURVE_TYPE___.Q_H, MAX축동력, MAX효율))
+                    Dim MY As Double = IIf(C <= CURVE_TYPE_구분.Q_PT, MAX정압, IIf(C = CURVE_TYPE_구분.Q_H, MAX축동력, MAX효율))
                     LINES.Add(Tuple.Create(.aPen, PTS, MY))
                     If CB_Tolerance.Checked Then LINES.Add(Tuple.Create(.tPen, UP, MY)) : LINES.Add(Tuple.Create(.tPen, DN, MY))
                 Next
@@ -298,14 +298,14 @@ Partial Public Class frm_CurveManager
 
             ' C-NO is 1-based and matches the C-NO of the same curve in the point table.
             Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("A", rowi, i + 1, ExcelApp, mysheet)
-            Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("B", rowi, CURVE_TYPE___NAME(_CURVE_MANAGER_REC(i).CURVE_TYPE), ExcelApp, mysheet)
+            Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("B", rowi, CURVE_TYPE_NAME(_CURVE_MANAGER_REC(i).CURVE_TYPE), ExcelApp, mysheet)
 
 
-            If _CURVE_MANAGER_REC(i).CURVE_TYPE = CURVE_TYPE___.AMCA Then
+            If _CURVE_MANAGER_REC(i).CURVE_TYPE = CURVE_TYPE_구분.AMCA Then
                 ' The leading apostrophe makes Excel keep the value as text rather than converting
                 ' it to a number.
                 Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("C", rowi, "'" & _CURVE_MANAGER_REC(i).AMCA_NO, ExcelApp, mysheet)
-            ElseIf _CURVE_MANAGER_REC(i).CURVE_TYPE = CURVE_TYPE___.STD Then
+            ElseIf _CURVE_MANAGER_REC(i).CURVE_TYPE = CURVE_TYPE_구분.STD Then
                 Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("C", rowi, _CURVE_MANAGER_REC(i).MODEL_NAME, ExcelApp, mysheet)
             Else
                 Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("C", rowi, _CURVE_MANAGER_REC(i).TEST_NO, ExcelApp, mysheet)
@@ -368,7 +368,7 @@ Partial Public Class frm_CurveManager
         For i = 0 To _CURVE_MANAGER_REC.GetUpperBound(0)
 
             Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("A", rowi, i + 1, ExcelApp, mysheet)
-            Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("B", rowi, CURVE_TYPE___NAME(_CURVE_MANAGER_REC(i).CURVE_TYPE), ExcelApp, mysheet)
+            Call _J_DATA_DEFINE.EXCELL_CELL_EDIT("B", rowi, CURVE_TYPE_NAME(_CURVE_MANAGER_REC(i).CURVE_TYPE), ExcelApp, mysheet)
             rowi = rowi + 1
             For l = 0 To _CURVE_MANAGER_REC(i).CURVE.GetUpperBound(0)
 

@@ -193,7 +193,7 @@ Error_Renamed:
         ' the array's last index.
         LV_NO = _CURVE_MANAGER_REC.GetUpperBound(0)
 
-        LV_ITEM = LV_CURVE.Items.Add(CURVE_TYPE___NAME(_CURVE_MANAGER_REC(LV_NO).CURVE_TYPE))
+        LV_ITEM = LV_CURVE.Items.Add(CURVE_TYPE_NAME(_CURVE_MANAGER_REC(LV_NO).CURVE_TYPE))
         LV_ITEM.SubItems.Add(_CURVE_MANAGER_REC(LV_NO).MODEL_NAME)
         LV_ITEM.SubItems.Add(_CURVE_MANAGER_REC(LV_NO).RPM)
         LV_ITEM.SubItems.Add(_CURVE_MANAGER_REC(LV_NO).RPM_EDIT)
@@ -237,7 +237,7 @@ Error_Renamed:
         End If
 
         Call ADD__CURVE_MANAGER_REC()
-        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE___.AMCA
+        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE_구분.AMCA
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).AMCA_NO = AMCA_NO_성능
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).TEST_NO = ""
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).FanType = ""
@@ -286,7 +286,7 @@ Error_Renamed:
         Call ADD__CURVE_MANAGER_REC()
         ' Only STD records take FanType, FanModel, Model_Size, DIA, X and Y from the grid. Test
         ' and AMCA records leave these at their defaults or blank.
-        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE___.STD
+        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE_구분.STD
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).AMCA_NO = ""
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).TEST_NO = ""
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).FanType = FanDNo(cboFanDetail.SelectedIndex)
@@ -350,7 +350,7 @@ Error_Renamed:
         End If
 
         Call ADD__CURVE_MANAGER_REC()
-        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE___.TEST
+        _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).CURVE_TYPE = CURVE_TYPE_구분.TEST
         _CURVE_MANAGER_REC(_CURVE_MANAGER_REC.GetUpperBound(0)).AMCA_NO = ""
         ' TEST_NO comes from the selected test row, and AMCA_NO is blanked, so each record carries
         ' only the key of its own source.

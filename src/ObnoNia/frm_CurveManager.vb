@@ -125,7 +125,7 @@ Partial Public Class frm_CurveManager
     ''' The order is fixed: any curve type code used as an index must stay within 0 to 2, and AMCA,
     ''' STD and TEST map to 0, 1 and 2 in that order.
     ''' </summary>
-    Private CURVE_TYPE___NAME() As String = {"AMCA", "STD", "TEST"}
+    Private CURVE_TYPE_NAME() As String = {"AMCA", "STD", "TEST"}
 
     ''' <summary>
     ''' No bounds are given, so this stays Nothing until it is first sized; reading its Length
