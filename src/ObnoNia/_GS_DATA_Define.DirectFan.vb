@@ -6,7 +6,11 @@ Partial Module _GS_DATA_Define
 
     Public DEFAULT_OPTION_REC() As _OPTION_RECORD
 
+    '환경설정 GRID LINE COLOR
     Public GRID_LINE_정압() As GRID_LINE_RECORD
+    ''' <summary>
+    ''' Like GRID_LINE_정압, these stay Nothing until sized with ReDim.
+    ''' </summary>
     Public GRID_LINE_축동력() As GRID_LINE_RECORD
     Public GRID_LINE_풍량() As GRID_LINE_RECORD
     Public GRID_LINE_풍량_그래프() As GRID_LINE_RECORD

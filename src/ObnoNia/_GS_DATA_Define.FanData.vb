@@ -389,6 +389,7 @@ Partial Module _GS_DATA_Define
     End Sub
 #Region "Noise"
 
+    '오디오하물
     Private SOUND_IDX_CHECK As Integer
 
     Public Sub UpdateNoiseDB(ByVal Data() As Double, ByVal Band As String, Optional ByVal AMCA As Boolean = False)

@@ -821,6 +821,9 @@ L1:
 
     End Class
 
+    ''' <summary>
+    ''' Unsized arrays; they stay Nothing until ReDim gives them bounds.
+    ''' </summary>
     Public FAN_DIRECTION_MOTOR_REC() As FAN_DIRECTION_MOTOR_RECORD
     Partial Public Class _LOAD_LIST_PROPERTY
         Public PROPERTY_LIST() As String
