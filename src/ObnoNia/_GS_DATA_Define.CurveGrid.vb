@@ -8,13 +8,6 @@ Partial Module _GS_DATA_Define
 
     Public 정압단위비율 As Double
     ''' <summary>
-    ''' Added to every x coordinate drawn here, so the whole chart can be moved as one block.
-    ''' </summary>
-
-    ''' <summary>
-    ''' Multiplier applied to the 26 x 27 watermark image size.
-    ''' </summary>
-    ''' <summary>
     ''' Draws the static chart layer only: grid, three left-hand scales (efficiency, shaft power,
     ''' pressure), the airflow scale, captions and design-point markers. In print mode the passed
     ''' size is ignored. Any runtime error shows a message box and stops drawing, so later parts
