@@ -6,7 +6,8 @@
 ' CREATE TABLE of a table that an earlier file made adds the columns that it lacks, and an ALTER
 ' TABLE ADD of a column that is there is passed over, so the parts that share a table each name
 ' their own columns. Data Source hosts are never dialled.
-' All connections to one file share one SQLite connection.
+' All connections to one file share one SQLite connection; those of the files of a folder that
+' DB_FOLDER no longer names are closed when a catalog of the new folder is opened.
 
 Namespace System.Data.OleDb
 
@@ -90,6 +91,7 @@ Namespace System.Data.OleDb
             Dim file As String
             If b.ContainsKey("Initial Catalog") Then
                 Catalog = CStr(b("Initial Catalog")).ToLowerInvariant()
+                UseFolder(DataFolder)
                 Dim name As String = Nothing
                 If Not ServerCopies.TryGetValue(If(b.ContainsKey("Data Source"), CStr(b("Data Source")), "") & "|" & Catalog, name) Then name = Catalog
                 file = Path.Combine(DataFolder, name & ".db")
@@ -117,6 +119,22 @@ Namespace System.Data.OleDb
         ''' catalogs' own files, never this copy.
         ''' </summary>
         Private Shared ReadOnly ServerCopies As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {{"db.example|dorrivio", "dorrivio_idc"}}
+
+        ''' <summary>The folder of the catalog files open now.</summary>
+        Private Shared OpenFolder As String
+
+        ''' <summary>Closes the catalog files of the folder open before, when DB_FOLDER names another one.</summary>
+        Private Shared Sub UseFolder(folder As String)
+            SyncLock Files
+                If folder = OpenFolder Then Return
+                For Each file In Files.Keys.Where(Function(f) Path.GetDirectoryName(f) = OpenFolder).ToList()
+                    Files(file).Dispose()
+                    Files.Remove(file)
+                    Attached.RemoveWhere(Function(k) k.StartsWith(file & "|"))
+                Next
+                OpenFolder = folder
+            End SyncLock
+        End Sub
 
         ''' <summary>The shared SQLite connection of a file; a missing file is made from its catalog's scripts.</summary>
         Private Shared Function OpenFile(file As String, catalog As String) As SqliteConnection
