@@ -165,6 +165,7 @@ ERROR_MESSAGE:
 
     Private Sub BTN_DELETE_Click_시정조치(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_DELETE_시정조치.Click
         If DELETE_일련번호(TABLE_NAME_시정조치, "시정조치번호 = '" & Replace(시정조치번호.Text, "'", "''") & "'", True) = True Then
+            Call SSEARCH_DATA_GRID_시정조치()
             Call DISP_T_시정조치()
         End If
     End Sub

@@ -205,7 +205,7 @@ ERR_Renamed:
     End Sub
 
     Private Sub BTN_DELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_DELETE.Click
-        If DELETE_일련번호(TABLE_NAME, "부적합번호 = '" + Replace(부적합번호.Text, "'", "''") + "'", True) Then Call DISP_T_부적합()
+        If DELETE_일련번호(TABLE_NAME, "부적합번호 = '" + Replace(부적합번호.Text, "'", "''") + "'", True) Then Call SSEARCH_DATA_GRID_부적합() : Call DISP_T_부적합()
     End Sub
     Private Sub BT_EXCELL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_EXCELL.Click
         엑셀출력_GRID("", DataGridView부적합, Nothing)

@@ -137,7 +137,7 @@ ERR_:
     End Sub
 
     Private Sub BTN_DELETE_Click(sender As Object, e As EventArgs) Handles BTN_DELETE.Click
-        If DELETE_일련번호(TABLE_NAME, "관리번호 = '" & Replace(관리번호.Text, "'", "''") & "'", True) = True Then DISP_T()
+        If DELETE_일련번호(TABLE_NAME, "관리번호 = '" & Replace(관리번호.Text, "'", "''") & "'", True) = True Then SSEARCH_DATA_GRID() : DISP_T()
     End Sub
 
     Private Sub BT_EXCELL_Click(sender As Object, e As EventArgs) Handles BT_EXCELL.Click
