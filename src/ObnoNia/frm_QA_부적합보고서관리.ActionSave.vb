@@ -125,7 +125,7 @@ Partial Public Class frm_QA_부적합보고서관리
             Call SSEARCH_DATA_GRID_시정조치()
         Else
             Call Grid_Set_Data(DataGridView시정조치, 시정조치번호.Text, "시정조치번호")
-            Call Grid_Set_Data(DataGridView시정조치, 부적합번호.Text, "부적합번호")
+            Call Grid_Set_Data(DataGridView시정조치, 시정_부적합번호.Text, "부적합번호")
             Call Grid_Set_Data(DataGridView시정조치, 제목.Text, "제목")
             Call Grid_Set_Data(DataGridView시정조치, 책임부서.Text, "책임부서")
             Call Grid_Set_Data(DataGridView시정조치, 조치기한.Text, "조치기한")
