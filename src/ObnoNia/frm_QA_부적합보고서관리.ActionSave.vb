@@ -171,7 +171,7 @@ ERROR_MESSAGE:
     End Sub
 
     Private Sub BT_EXCELL_Click_시정조치(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT_EXCELL_시정조치.Click
-        Call 엑셀출력_GRID("", DataGridView부적합, Nothing)
+        Call 엑셀출력_GRID("", DataGridView시정조치, Nothing)
     End Sub
 
     Private Sub DataGridView부적합_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView부적합.CellContentClick
