@@ -194,6 +194,18 @@ Public Class QaTests
         Assert.Equal(Format(Today, "yyMMdd") & "01", T.Rows(0)("관리번호"))
     End Sub
 
+    <Fact> Public Sub DeletedResearchProjectLeavesTheList()
+        Dim ChildWin = Shown(New frm_QA_연구소과제관리)
+        ChildWin.과제명.Text = "저소음 날개"
+        Press(ChildWin.btADD)
+        ChildWin.과제명.Text = "고효율 팬"
+        Press(ChildWin.btADD)
+        ChildWin.GridViewList.CurrentCell = ChildWin.GridViewList.Rows(0).Cells(0)
+        Press(ChildWin.BTN_DELETE)
+        Assert.Equal({"고효율 팬"}, ChildWin.GridViewList.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("과제명").Value)))
+        Assert.Equal("고효율 팬", ChildWin.과제명.Text)
+    End Sub
+
     <Fact> Public Sub TestReportShipmentGetsTheMonthsFirstNumber()
         Dim ChildWin = Shown(New frm_QA_성적서출하대장)
         ChildWin.TB_납품처.Text = "가나상사"
@@ -219,6 +231,50 @@ Public Class QaTests
         Dim A = Rows(PROJECT_CNN(), "SELECT [부적합번호], [제목] FROM [_QA_시정조치_T]")
         Assert.Equal(1, A.Rows.Count)
         Assert.Equal(T.Rows(0)("부적합번호"), A.Rows(0)("부적합번호"))
+    End Sub
+
+    <Fact> Public Sub DeletedNonConformanceReportLeavesTheList()
+        Dim ChildWin = Shown(New frm_QA_부적합보고서관리)
+        ChildWin.품명.Text = "SIROCCO #3"
+        Press(ChildWin.btADD)
+        ChildWin.품명.Text = "TURBO #5"
+        Press(ChildWin.btADD)
+        ChildWin.DataGridView부적합.CurrentCell = ChildWin.DataGridView부적합.Rows(0).Cells(0)
+        Press(ChildWin.BTN_DELETE)
+        Assert.Equal({"TURBO #5"}, ChildWin.DataGridView부적합.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("품명").Value)))
+    End Sub
+
+    ''' <summary>A corrective action for report 2512001 added on the form, while the report tab shows another report.</summary>
+    Private Function CorrectiveAction(ByVal 제목 As String) As frm_QA_부적합보고서관리
+        Dim ChildWin = Shown(New frm_QA_부적합보고서관리)
+        ChildWin.품명.Text = "SIROCCO #3"
+        Press(ChildWin.btADD)
+        Front(ChildWin.btADD_시정조치)
+        ChildWin.시정_부적합번호.Text = "2512001"
+        ChildWin.제목.Text = 제목
+        Press(ChildWin.btADD_시정조치)
+        Return ChildWin
+    End Function
+
+    <Fact> Public Sub UpdatedCorrectiveActionKeepsItsReportNumberInTheList()
+        Dim ChildWin = CorrectiveAction("용접 불량")
+        ChildWin.DataGridView시정조치.CurrentCell = ChildWin.DataGridView시정조치.Rows(0).Cells(0)
+        ChildWin.제목.Text = "용접 불량 재발"
+        Press(ChildWin.BT_UPDATE_시정조치)
+        Assert.Equal("2512001", ChildWin.DataGridView시정조치.Rows(0).Cells("부적합번호").Value)
+    End Sub
+
+    <Fact> Public Sub CorrectiveActionsAreExportedAndDeletedFromTheList()
+        Dim ChildWin = CorrectiveAction("용접 불량")
+        ChildWin.시정_부적합번호.Text = "2512002"
+        ChildWin.제목.Text = "도장 불량"
+        Press(ChildWin.btADD_시정조치)
+        Press(ChildWin.BT_EXCELL_시정조치)
+        Assert.Contains(",용접 불량,", IO.File.ReadAllText(IO.Directory.GetFiles(App_Path & "\DOC\엑셀출력").Single))
+
+        ChildWin.DataGridView시정조치.CurrentCell = ChildWin.DataGridView시정조치.Rows(0).Cells(0)
+        Press(ChildWin.BTN_DELETE_시정조치)
+        Assert.Equal({"도장 불량"}, ChildWin.DataGridView시정조치.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CStr(R.Cells("제목").Value)))
     End Sub
 
     <Fact> Public Sub CertificateIsRegistered()
