@@ -339,7 +339,7 @@ Public Class frm_MA_발주서관리
         Dim mycommand As OleDbCommand
 
         CB_거래처.Items.Clear()
-        Dim mysql = "SELECT distinct [거래처] FROM [__구매_거래처_T] WHERE 발주품목 = '" & CB_발주품목_검색.Text.Replace("'", "''") & "'"
+        Dim mysql = "SELECT distinct [거래처] FROM [__구매_거래처_T] WHERE 발주품목 = '" & CB_발주품목.Text.Replace("'", "''") & "'"
         mycommand = New OleDbCommand(mysql, PROJECT_CNN)
         myreader = mycommand.ExecuteReader()
         While myreader.Read
