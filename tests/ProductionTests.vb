@@ -548,13 +548,15 @@ Public Class ProductionTests
         ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)
         ChildWin.TB_납기일자.Text = "20270115"
         ChildWin.CB_담당자.Text = "김부장"
+        ChildWin.TB_특기사항.Text = "포장주의"
         Dim LIST = ChildWin.DataGridView발주리스트
         LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
         ChildWin.BT_등록.PerformClick()
 
-        Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
+        Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자], [특기사항] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
         Assert.Equal("20270115", T.Rows(0)("납기일자"))
         Assert.Equal("김부장", T.Rows(0)("담당자"))
+        Assert.Equal("포장주의", T.Rows(0)("특기사항"))
         T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal(12L, CLng(T.Rows(0)("수량")))

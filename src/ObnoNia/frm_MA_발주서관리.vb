@@ -443,7 +443,7 @@ Public Class frm_MA_발주서관리
         납기일자 = TB_납기일자.Text
         거래처 = CB_거래처.Text
         발주품목 = CB_발주품목.Text
-        특기사항 = TB특이사항.Text
+        특기사항 = TB_특기사항.Text
         납기일수 = TB_납기일수.Text
         담당자 = CB_담당자.Text
         Dim mysql As String
