@@ -209,7 +209,7 @@ Partial Public Class _frm_Main_GS
 
     ''' <summary>Batch quotation test: searches record i and, when asked, draws it; TMP_20 gets the model that was chosen.</summary>
     Public Sub _견적일괄등록_도면작성_테스트(ByVal i As Integer, ByRef TMP_20 As String, ByVal 도면작성_ As Boolean)
-        Dim REC As _견적서일괄등록_테스트 = _J_DATA_DEFINE._견적서일괄_테스트_REC(i)
+        Dim REC As _J_DATA_DEFINE._견적서_자동검색 = _J_DATA_DEFINE._견적서_자동검색_REC(i)
         If REC.CMM_UNIT <> "" Then cboCMH.Text = REC.CMM_UNIT
         If REC.MMAQ_UNIT <> "" Then cbommAq.Text = REC.MMAQ_UNIT
         tbCapacityH.Text = REC.CMM_INPUT
