@@ -282,6 +282,17 @@ Public Class CurveTests
         Assert.NotNull(F.pbGraph.BackgroundImage)
     End Sub
 
+    <Fact> Public Sub AmcaPointsAreKeptWhenAnUpdateFails()
+        SeedAmcaRecord()
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', 1, 85, 5, 80, 100, 3, 1, 0.72, 0.68), ('2026010101', 2, 60, 10, 50, 150, 3.5, 1, 0.7, 0.6)")
+        Dim F = Shown(New frm_QA_암카_TEST_Data)
+        ' A cleared point number does not fit the record's number column: the update stops with an error box, and the points stay.
+        F.TB풍량시작_PT.Text = ""
+        Press(F.Button1)
+        Assert.StartsWith("[에러번호]", Boxes.Last)
+        Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_성능_T WHERE AMCA_NO = '2026010101'").Rows.Count)
+    End Sub
+
     <Fact> Public Sub AmcaRecordWithoutPointsIsSavedWithoutErrorBox()
         Dim F = Shown(New frm_QA_암카_TEST_Data)
         F.TBMODEL.Text = "AF-700"

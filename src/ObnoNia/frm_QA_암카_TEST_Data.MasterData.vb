@@ -174,6 +174,7 @@ ErrorHandle:
         Dim i As Integer
         Dim PARAMS As New List(Of Object)
         Dim PARAM As Object
+        Dim Tran As OleDb.OleDbTransaction = Nothing
         DrawGraph_ALL(False)
 
         If INSERT_BOOL = True Then
@@ -214,8 +215,10 @@ ErrorHandle:
             If MsgBox("수정등록 하시겠습니까?", MsgBoxStyle.YesNo, "수정등록") = MsgBoxResult.No Then Return
 
             AMCA_NO = AMCA_MASTER_T(AMCA_MASTER_T.Columns("AMCA_NO").Index, AMCA_MASTER_T.CurrentRow.Index).Value
+            ' The rows deleted from here on come back by the rollback below if a later step fails.
+            Tran = PROJECT_CNN.BeginTransaction()
             SQL = "DELETE FROM AMCA_성능_T WHERE AMCA_NO = '" & AMCA_NO & "'"
-            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
+            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN, Tran)
             cmd.ExecuteNonQuery()
 
             SQL = " UPDATE [AMCA_MASTER_T] SET "
@@ -240,7 +243,7 @@ ErrorHandle:
 
         End If
 
-        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
+        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN, Tran)
         For Each PARAM In PARAMS
             ' OleDb ignores the "?" name and binds by position.
             cmd.Parameters.AddWithValue("?", PARAM)
@@ -250,11 +253,11 @@ ErrorHandle:
         ' Detail rows are replaced wholesale: all rows for the key are deleted, then every grid
         ' row is inserted again.
         SQL = "DELETE FROM AMCA_성능_T WHERE AMCA_NO = '" & AMCA_NO & "' "
-        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
+        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN, Tran)
         cmd.ExecuteNonQuery()
 
         SQL = "DELETE FROM AMCA_소음_T WHERE AMCA_NO = '" & AMCA_NO & "' "
-        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
+        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN, Tran)
         cmd.ExecuteNonQuery()
 
         SQL = "INSERT INTO AMCA_성능_T ( "
@@ -291,7 +294,7 @@ ErrorHandle:
             DATA = DATA & " '" & AMCA_NO & "') "
 
             DATA = SQL & DATA
-            cmd = New OleDb.OleDbCommand(DATA, PROJECT_CNN)
+            cmd = New OleDb.OleDbCommand(DATA, PROJECT_CNN, Tran)
             For Each PARAM In PARAMS
                 cmd.Parameters.AddWithValue("?", PARAM)
             Next
@@ -327,7 +330,7 @@ ErrorHandle:
             DATA = DATA & " '" & AMCA_NO & "') "
 
             DATA = SQL & DATA
-            cmd = New OleDb.OleDbCommand(DATA, PROJECT_CNN)
+            cmd = New OleDb.OleDbCommand(DATA, PROJECT_CNN, Tran)
             For Each PARAM In PARAMS
                 cmd.Parameters.AddWithValue("?", PARAM)
             Next
@@ -335,6 +338,7 @@ ErrorHandle:
         Next
 
 #End Region
+        If Tran IsNot Nothing Then Tran.Commit()
 
         Call INSEART_CATALOG_CURVE()
         Call INSEART_CATALOG_SEARCH()
@@ -346,6 +350,7 @@ ErrorHandle:
 
 
 ErrorHandle:
+        If Err.Number <> 0 AndAlso Tran IsNot Nothing Then Tran.Rollback()
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
 
     End Sub
