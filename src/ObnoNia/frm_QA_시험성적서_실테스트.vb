@@ -177,6 +177,7 @@ L0:
         Dim Code_Name As String
         Dim cmd As OleDb.OleDbCommand
         Dim record As Integer
+        Dim Tran As OleDb.OleDbTransaction = Nothing
 
         Dim new_and_save As Boolean
 
@@ -231,19 +232,21 @@ L0:
             Test_Date.Text = Format(Now.Year, "0000") & Format(Now.Month, "00") & Format(Now.Day, "00")
         Else
             ' An overwrite deletes the project and all its measurement rows, then writes them
-            ' again under the same number.
+            ' again under the same number, in one transaction: a failure on the way rolls the
+            ' deletes back.
+            Tran = PROJECT_CNN().BeginTransaction()
             SQL = "DELETE FROM [Test_Project] WHERE [Project_No] = '" & Replace(Jcom_No, "'", "''") & "'"
-            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN(), Tran)
             record = cmd.ExecuteNonQuery
             SQL = "DELETE FROM [Test_Fan_Data] WHERE [Project_No] = '" & Replace(Jcom_No, "'", "''") & "'"
-            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN(), Tran)
             record = cmd.ExecuteNonQuery
         End If
 
         ' The row is inserted with only its key first, so the UPDATE below can set every column by
         ' name.
         SQL = "INSERT INTO [Test_Project] ( [Project_No] ) VALUES ( '" & Replace(Jcom_No, "'", "''") & "')"
-        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN(), Tran)
         record = cmd.ExecuteNonQuery
 
         SQL = " UPDATE [Test_Project] SET "
@@ -287,7 +290,7 @@ L0:
 
 
         SQL = SQL & " WHERE  [Project_No] = '" & Replace(Jcom_No, "'", "''") & "' "
-        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+        cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN(), Tran)
         record = cmd.ExecuteNonQuery
 
         For ii = 0 To lvModel.Items.Count - 1
@@ -303,15 +306,17 @@ L0:
                 SQL = SQL & ", '" & Replace(lvModel.Items.Item(ii).SubItems(i).Text, "'", "''") & "' "
             Next
             SQL = SQL & " )"
-            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN())
+            cmd = New OleDb.OleDbCommand(SQL, PROJECT_CNN(), Tran)
             record = cmd.ExecuteNonQuery
         Next
+        If Tran IsNot Nothing Then Tran.Commit()
         ' The number is shown only after every statement succeeded; SAVE_Test_CURVE reads it.
         TestNo.Text = Jcom_No
         SAVE_Test_CURVE()
         MsgBox("정상적으로 저장되었습니다.")
 L0:
         If Err.Number Then
+            If Tran IsNot Nothing Then Tran.Rollback()
             MsgBox("[에러]" & vbCrLf & SQL & "]" & vbCrLf & "혹시 네트웍이 끊어졌을지도 모르니 다시 시도하세요.", MsgBoxStyle.OkOnly, "저장오류")
             MY_CON = Nothing
         End If
