@@ -100,8 +100,7 @@ Public Class frm_DE_LOAD_LIST
 
         If TB현장명검색.Text <> "" Then
             ' Spaces and commas both separate site names, and each piece adds its own LIKE
-            ' condition. Two separators in a row give an empty piece whose %% pattern matches
-            ' every name.
+            ' condition. Two separators in a row give an empty piece, which adds none.
             Dim vartx_BLKSIZE2() As String = TB현장명검색.Text.Split(" ")
             Dim i, j As Integer
 
@@ -111,6 +110,7 @@ Public Class frm_DE_LOAD_LIST
                 Dim vartx_CODES() As String = vartx_BLKSIZE2(i).Split(",")
                 For j = 0 To vartx_CODES.GetUpperBound(0)
                     vartx_CODES(j) = Trim(vartx_CODES(j))
+                    If vartx_CODES(j) = "" Then Continue For
 
                     If where_and > 0 Then
                         WHERE_CDN = WHERE_CDN & field_name
