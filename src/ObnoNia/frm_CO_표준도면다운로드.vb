@@ -160,7 +160,7 @@ ExceptionFail:
         Dim aNewFileName() As String
 
         Dim 파일명 As String = ""
-        Dim FLD_DEST As String = _GS_DATA_Define.App_Path
+        Dim FLD_DEST As String = IIf(ListBoxDIR.SelectedIndex = 1, "D:\(주)샘플산업", _GS_DATA_Define.App_Path)
         Dim streamWriter As FileStream = Nothing
         Dim currentDepthPath As String
 
