@@ -236,10 +236,10 @@ Partial Public Class frm_DE_도면관리
 
         ' The row is found by the drawing number and revision as they stand in the text boxes when
         ' saving. The SET part writes those same two values back, so together they act as the key
-        ' of the row.
+        ' of the row. When no row has them, nothing is saved and the user is told so.
         SQL = SQL & " WHERE  [도면번호] = '" & TB도면번호.Text.Replace("'", "''") & "' AND [REVISION] = " & Val(TBREVISION.Text)
         Dim READ_CMD As New System.Data.OleDb.OleDbCommand(SQL, GS_금성외부만적용.PROJECT_CNN())
-        Call READ_CMD.ExecuteNonQuery()
+        If READ_CMD.ExecuteNonQuery() = 0 Then MsgBox("도면번호 " & TB도면번호.Text & " REV " & Val(TBREVISION.Text) & " 인 도면이 없어 저장하지 못했습니다.") : Exit Sub
         ' The stored drawing file is replaced only when a new file path was chosen. Otherwise only
         ' the database row changes.
         If TB도면.Text <> "" Then
