@@ -28,6 +28,13 @@ Public Class DesignTests
         ChildWin.TB규격.Text = "#3"
         ChildWin.BT수정등록.PerformClick()
         Assert.Equal("#3", Rows(PROJECT_CNN(), "SELECT [규격] FROM [제작도면] WHERE [도면번호] = ?", 년월 & "0001").Rows(0)(0))
+        ' A revision that no row has (as a failed 신규등록 leaves it in its box) saves nothing, and says so.
+        ChildWin.TBREVISION.Text = "1"
+        ChildWin.TB규격.Text = "#4"
+        ChildWin.BT수정등록.PerformClick()
+        Assert.Contains("저장하지 못했습니다", Boxes.Last)
+        Assert.Equal("#3", Rows(PROJECT_CNN(), "SELECT [규격] FROM [제작도면] WHERE [도면번호] = ?", 년월 & "0001").Rows(0)(0))
+        ChildWin.TBREVISION.Text = "0"
 
         ChildWin.BT도면삭제.PerformClick()
         Dim T = Rows(PROJECT_CNN(), "SELECT [도면번호] FROM [제작도면]")
@@ -103,6 +110,11 @@ Public Class DesignTests
             ' Opened by no menu entry (표준도면다운받기 opens the download page in a browser).
             Dim Download = Shown(New frm_CO_표준도면다운로드)
             Download.ListBoxFan.SetSelected(0, True)
+            ' The second folder of the list, D:\(주)샘플산업\STD_DWG, leaves the program's folder alone.
+            Download.ListBoxDIR.SelectedIndex = 1
+            Download.CMD_DOWN.PerformClick()
+            Assert.False(Directory.Exists(App_Path & "\STD_DWG"))
+            Download.ListBoxDIR.SelectedIndex = 0
             Download.CMD_DOWN.PerformClick()
         Finally
             Http.Kill()
@@ -445,6 +457,15 @@ Public Class DesignTests
         Assert.Equal("가나상사", T.Rows(0)("발주처"))
         Assert.Equal("EQUIPNO,A,Model,B,ModelName,C,풍량,D,정압,E", T.Rows(0)("EXCELL_PROPERTY"))
         ChildWin.Cb거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, ChildWin.DataGridView.RowCount)
+
+        ' Site names separated by a comma and a space find only those sites.
+        Const 목록 As String = "INSERT INTO [__LOAD_LIST_MASTER_T] ([접수번호], [발주처], [현장명]) VALUES (?, ?, ?)"
+        Execute(PROJECT_CNN(), 목록, "26120001", "가나상사", "현장A")
+        Execute(PROJECT_CNN(), 목록, "26120002", "다라상사", "현장B")
+        ChildWin.Cb거래처_검색.Text = ""
+        ChildWin.TB현장명검색.Text = "현장A, 현장C"
         ChildWin.bt검색.PerformClick()
         Assert.Equal(1, ChildWin.DataGridView.RowCount)
     End Sub
