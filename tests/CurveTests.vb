@@ -293,6 +293,15 @@ Public Class CurveTests
         Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM AMCA_성능_T WHERE AMCA_NO = '2026010101'").Rows.Count)
     End Sub
 
+    <Fact> Public Sub AmcaRecordWithOnePointOpensAndShowsIt()
+        SeedAmcaRecord()
+        Execute(PROJECT_CNN(), "INSERT INTO AMCA_성능_T (AMCA_NO, NO, Pt, Pv, Ps, Q, H, Kp, etat, etas) VALUES ('2026010101', 1, 85, 5, 80, 100, 3, 1, 0.72, 0.68)")
+        Dim F = Shown(New frm_QA_암카_TEST_Data)
+        Assert.Empty(Boxes)
+        Assert.Equal("1", F.LBL_MAX_PT.Text)
+        Assert.NotNull(F.pbGraph.BackgroundImage)
+    End Sub
+
     <Fact> Public Sub AmcaRecordWithoutPointsIsSavedWithoutErrorBox()
         Dim F = Shown(New frm_QA_암카_TEST_Data)
         F.TBMODEL.Text = "AF-700"

@@ -659,7 +659,7 @@ ErrorHandle:
         For i = 0 To S_CNT
             Dim X As Double = Q0 + (Q1 - Q0) * i / S_CNT, k As Integer = 1
             Do While k < Q.Count - 1 AndAlso Q(k) < X : k += 1 : Loop
-            pt_GUGAN_CMM(i) = New PointF(X, IIf(Q.Count < 2, PS(0), PS(k - 1) + (PS(k) - PS(k - 1)) * (X - Q(k - 1)) / Math.Max(Q(k) - Q(k - 1), 0.000001)))
+            pt_GUGAN_CMM(i) = New PointF(X, If(Q.Count < 2, PS(0), PS(k - 1) + (PS(k) - PS(k - 1)) * (X - Q(k - 1)) / Math.Max(Q(k) - Q(k - 1), 0.000001)))
         Next
         Dim LINES As New List(Of Tuple(Of Pen, PointF(), Double)) From {
             Tuple.Create(New Pen(Color.Black, 2), pt정압, MAX정압), Tuple.Create(New Pen(Color.Blue, 2), pt전압, MAX정압),
