@@ -315,6 +315,15 @@ Public Class MainTests
         Assert.Equal({"B", "D", "B1"}, Main.tbFan_DType.AutoCompleteCustomSource.Cast(Of String).ToArray)
     End Sub
 
+    <Fact> Public Sub FanNoOptionListsTakesTheOptionOfTheFirstDoubleInletFan()
+        ' The one option lists only the double-inlet fan (DISP_SEQ 2, the second fan record), not the sirocco fan (1).
+        Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK) VALUES (2, 2, 'AIRFOIL', 2, '양흡입', 1, '전동기분리형', 1, 1)")
+        Execute(CNN(), "UPDATE FANOption SET Faninfo_No = '2', Material_Boss = 'SCM440'")
+        _FAN_INFO_REC_INIT()
+        SelectFan()
+        Assert.Equal("SCM440", Main.tbMatlBoss.Text)
+    End Sub
+
     ''' <summary>A new main window with the catalogue fan WALL FAN (its models put in by ModelsSql) picked for 9000 CMH.</summary>
     Private Function CatalogueFanWindow(ByVal ModelsSql As String) As _frm_Main_GS
         Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")

@@ -38,8 +38,9 @@ Partial Public Class _frm_Main_GS
 
     ''' <summary>
     ''' Returns the index of the first default-option record whose Faninfo_No_ARRAY contains
-    ''' DISP_SEQ. Otherwise it returns the index of the first "양흡입" (double-inlet) entry in
-    ''' _FAN_INFO_REC. The result is 0 when neither search matches or the defaults cannot be loaded.
+    ''' DISP_SEQ. Otherwise it returns the index of the record that lists the first "양흡입"
+    ''' (double-inlet) entry of _FAN_INFO_REC. The result is 0 when neither search matches or the
+    ''' defaults cannot be loaded.
     ''' </summary>
     Public Function GET_DEFAULT_VALUE_NO(ByVal DISP_SEQ As Integer) As Integer
         Dim i As Integer
@@ -67,11 +68,10 @@ Partial Public Class _frm_Main_GS
                 Next
             Next
 
-            ' This index is taken from the fan-info records but is used by callers to index
-            ' DEFAULT_OPTION_REC.
+            ' The record is looked up by the DISP_SEQ of that fan, unless DISP_SEQ is already its own.
             For i = 0 To _J_DATA_DEFINE._FAN_INFO_REC.GetUpperBound(0)
                 If _J_DATA_DEFINE._FAN_INFO_REC(i).FanDName = "양흡입" Then
-                    GET_DEFAULT_VALUE_NO = i
+                    If _J_DATA_DEFINE._FAN_INFO_REC(i).DISP_SEQ <> DISP_SEQ Then GET_DEFAULT_VALUE_NO = GET_DEFAULT_VALUE_NO(_J_DATA_DEFINE._FAN_INFO_REC(i).DISP_SEQ)
                     GoTo OK_OUT
                 End If
             Next
