@@ -324,6 +324,14 @@ Public Class MainTests
         Assert.Equal("SCM440", Main.tbMatlBoss.Text)
     End Sub
 
+    <Fact> Public Sub OptionListingNoFanIsPassedOver()
+        ' An option saved with no fan picked, ahead of the sirocco fan's.
+        Execute(CNN(), "UPDATE FANOption SET Faninfo_No = NULL")
+        Execute(CNN(), "INSERT INTO FANOption (Faninfo_No, Material_Boss) VALUES ('1', 'SCM440')")
+        SelectFan()
+        Assert.Equal("SCM440", Main.tbMatlBoss.Text)
+    End Sub
+
     ''' <summary>A new main window with the catalogue fan WALL FAN (its models put in by ModelsSql) picked for 9000 CMH.</summary>
     Private Function CatalogueFanWindow(ByVal ModelsSql As String) As _frm_Main_GS
         Execute(CNN(), "INSERT INTO FANInfo (FanNo, DISP_SEQ, FanName, FanDNo, FanDName, FanAsmNo, FanAsmName, ShaftNo, USE_OK, TOCHUL, tooltip) VALUES (1001, 2, 'WALL FAN', 1, '벽부형', 1, '벽부형', 1, 1, 0, '벽부형 환풍기')")

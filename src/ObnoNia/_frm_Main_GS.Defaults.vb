@@ -57,7 +57,8 @@ Partial Public Class _frm_Main_GS
         If _GS_DATA_Define.DEFAULT_OPTION_REC Is Nothing Then
         Else
             For i = 0 To _GS_DATA_Define.DEFAULT_OPTION_REC.GetUpperBound(0)
-                ' Every record needs a non-null Faninfo_No_ARRAY, or GetUpperBound throws.
+                ' A record saved with no fan listed has no Faninfo_No_ARRAY and is passed over.
+                If _GS_DATA_Define.DEFAULT_OPTION_REC(i).Faninfo_No_ARRAY Is Nothing Then Continue For
                 For k = 0 To _GS_DATA_Define.DEFAULT_OPTION_REC(i).Faninfo_No_ARRAY.GetUpperBound(0)
                     If _GS_DATA_Define.DEFAULT_OPTION_REC(i).Faninfo_No_ARRAY(k) = DISP_SEQ Then
                         GET_DEFAULT_VALUE_NO = i
