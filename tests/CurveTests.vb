@@ -132,6 +132,15 @@ Public Class CurveTests
         Assert.Equal({"0/75", "20/50", "30.5556/56.6667", "50/30", "80/20"}, Points)
     End Sub
 
+    <Fact> Public Sub PointsOutOfOrderAreSortedByAirflow()
+        Dim F = Shown(New frm_Curve생성2)
+        F.DataGrid.Item(0, 0).Value = 90
+        Press(F.Button1)
+        Press(F.BT_미세조정)
+        Assert.DoesNotContain(Boxes, Function(B) B.Contains("에러"))
+        Assert.Equal({20.0, 50.0, 80.0, 90.0}, F.DataGrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDbl(R.Cells(0).Value)).ToArray)
+    End Sub
+
     <Fact> Public Sub ProductSpecShowsTheOutlineImageOfThePickedFan()
         Execute(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, ImageName) VALUES (1001, 7, 'TEST FAN', '1001_outline.png'), (1002, 8, 'SR FAN', '')")
         IO.Directory.CreateDirectory(APP_PATH_FAN_IMAGE)

@@ -94,6 +94,7 @@ Public Class frm_Curve생성2
         ' The grid's last row is the new-row placeholder, so only RowCount-1 rows are read.
         ReDim SplineData(Me.DataGrid.RowCount - 2)
         Dim i, k As Integer
+        Dim Swap As 베지어스플라인정보
         i = 0
         ' Reading stops at the first row holding DBNull or a non-numeric cell. MAX_PT counts the
         ' valid rows before it.
@@ -118,17 +119,17 @@ Public Class frm_Curve생성2
         For i = 0 To MAX_PT - 2
             For k = i + 1 To MAX_PT - 1
                 If SplineData(i).X_PT > SplineData(k).X_PT Then '작은것 옮기기.
-                    SplineData(50).X_PT = SplineData(i).X_PT
-                    SplineData(50).Y_PT = SplineData(i).Y_PT
-                    SplineData(50).Y1_PT = SplineData(i).Y1_PT
+                    Swap.X_PT = SplineData(i).X_PT
+                    Swap.Y_PT = SplineData(i).Y_PT
+                    Swap.Y1_PT = SplineData(i).Y1_PT
 
                     SplineData(i).X_PT = SplineData(k).X_PT
                     SplineData(i).Y_PT = SplineData(k).Y_PT
                     SplineData(i).Y1_PT = SplineData(k).Y1_PT
 
-                    SplineData(k).X_PT = SplineData(50).X_PT
-                    SplineData(k).Y_PT = SplineData(50).Y_PT
-                    SplineData(k).Y1_PT = SplineData(50).Y1_PT
+                    SplineData(k).X_PT = Swap.X_PT
+                    SplineData(k).Y_PT = Swap.Y_PT
+                    SplineData(k).Y1_PT = Swap.Y1_PT
                 End If
             Next
         Next
