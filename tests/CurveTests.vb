@@ -141,6 +141,15 @@ Public Class CurveTests
         Assert.Equal({20.0, 50.0, 80.0, 90.0}, F.DataGrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDbl(R.Cells(0).Value)).ToArray)
     End Sub
 
+    <Fact> Public Sub PointsPastedFromTheGridMenuReplaceTheGridsPoints()
+        Dim F = Shown(New frm_Curve생성2)
+        Clipboard.SetText("10" & vbTab & "70" & vbTab & "3" & vbLf & "30" & vbTab & "50" & vbTab & "4" & vbLf & "60" & vbTab & "25" & vbTab & "5")
+        F.붙여넣기ToolStripMenuItem.PerformClick()
+        Assert.DoesNotContain(Boxes, Function(B) B.Contains("에러"))
+        ' The table the grid shows holds the pasted points alone (Mono's grid shows one row fewer after its table was emptied).
+        Assert.Equal({"10/70", "30/50", "60/25"}, CType(F.DataGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CDbl(R(0)) & "/" & CDbl(R(1))).ToArray)
+    End Sub
+
     <Fact> Public Sub ProductSpecShowsTheOutlineImageOfThePickedFan()
         Execute(CNN(), "INSERT INTO FANInfo (DISP_SEQ, FanNo, FanName, ImageName) VALUES (1001, 7, 'TEST FAN', '1001_outline.png'), (1002, 8, 'SR FAN', '')")
         IO.Directory.CreateDirectory(APP_PATH_FAN_IMAGE)

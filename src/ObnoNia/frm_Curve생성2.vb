@@ -145,7 +145,8 @@ err_debug:
     End Sub
 
     Private Sub 붙여넣기ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 붙여넣기ToolStripMenuItem.Click
-        d_table = New DataTable
+        ' The paste goes into the table the grid shows, as the paste button's does.
+        d_table = Me.DataGrid.DataSource
         Call PASTE_GRID_DATA(Me.DataGrid, d_table)
         Call DrawGraph_ALL()
     End Sub
