@@ -32,6 +32,7 @@ Partial Public Class frm_CurveManager
         While dr.Read
             cboFan.Items.Add(dr.GetValue(0))
         End While
+        dr.Close()
         If cboFan.Items.Count > 0 Then cboFan.SelectedIndex = 0
         FORM_LOAD = True
         Call AMCA_DATA_DISPLAY()
@@ -72,6 +73,7 @@ Partial Public Class frm_CurveManager
             FanDNo(i) = dr.GetValue(1)
             i = i + 1
         End While
+        dr.Close()
 
         ' Items.Clear resets SelectedIndex to -1, so each assignment here fires FAN_DATA_DISPLAY.
         ' Index 1 needs at least two variants and index 2 needs at least three, or the assignment
