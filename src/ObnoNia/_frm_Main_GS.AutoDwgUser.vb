@@ -6,7 +6,8 @@ Partial Public Class _frm_Main_GS
     Inherits System.Windows.Forms.Form
 
     Public Sub RUNAutoDWG_USER()
-        ' Any error jumps to the end, and the remaining projects are not processed.
+        ' Any error jumps to the end, and the remaining projects are not processed; the status bar
+        ' shows the error.
         On Error GoTo ErrorProc
 
         자동생성도면.주문서번호 = ""
@@ -90,6 +91,7 @@ Partial Public Class _frm_Main_GS
 ErrorProc:
         If Not myDataReader Is Nothing AndAlso Not myDataReader.IsClosed Then myDataReader.Close()
         If Err.Number <> 0 Then
+            ToolStripStatusLabel2.Text = Err.Description
         End If
     End Sub
 
