@@ -117,4 +117,13 @@ Public Class AutoDrawingTests
         Assert.True(IO.Directory.Exists(App_Path & "\DOC\승인서류\26120010"))
     End Sub
 
+    <Fact> Public Sub ProjectsQueuedFromTheProjectWindowAreEachTriedUnderTheirOwnUser()
+        Dim Main = Shown(New _frm_Main_GS), User As String = USER_INFO.USER_ID
+        ' The first project was saved with no user id, the second by kim.
+        Execute(PROJECT_CNN(), "INSERT INTO _PrjInfo (PrjNo, USER_ID, DWG_STD_FILE_NAME, AUTO_DWG) VALUES (7, '', 'SRC\050\SRC  050 000', 1), (8, 'kim', 'SRC\050\SRC  050 000', 1)")
+        Main.RUNAutoDWG_USER()
+        USER_INFO.USER_ID = User
+        Assert.Equal(0L, Rows(PROJECT_CNN(), "SELECT COUNT(*) FROM _PrjInfo WHERE AUTO_DWG = 1").Rows(0)(0))
+    End Sub
+
 End Class

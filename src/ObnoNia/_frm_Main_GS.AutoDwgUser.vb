@@ -48,7 +48,8 @@ Partial Public Class _frm_Main_GS
                 AutoDwgIDX_Text = AutoDwgIDX_Text & PrjNoText
 
                 Call DATA_READ_DB(myDataReader, "USER_ID", DWG_STD_FILE_NAME)
-                If AutoUserID_Text <> "" Then AutoUserID_Text = AutoUserID_Text & ","
+                ' Every project's user but the first's follows a comma, an empty USER_ID too.
+                If AutoDwgIDX_Text <> PrjNoText Then AutoUserID_Text = AutoUserID_Text & ","
                 AutoUserID_Text = AutoUserID_Text & DWG_STD_FILE_NAME
             End If
 
