@@ -316,7 +316,7 @@ L0:
         MsgBox("정상적으로 저장되었습니다.")
 L0:
         If Err.Number Then
-            If Tran IsNot Nothing Then Tran.Rollback()
+            If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then Tran.Rollback()
             MsgBox("[에러]" & vbCrLf & SQL & "]" & vbCrLf & "혹시 네트웍이 끊어졌을지도 모르니 다시 시도하세요.", MsgBoxStyle.OkOnly, "저장오류")
             MY_CON = Nothing
         End If

@@ -350,7 +350,7 @@ ErrorHandle:
 
 
 ErrorHandle:
-        If Err.Number <> 0 AndAlso Tran IsNot Nothing Then Tran.Rollback()
+        If Err.Number <> 0 AndAlso Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then Tran.Rollback()
         If Err.Number <> 0 Then MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]")
 
     End Sub
