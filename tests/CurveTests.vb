@@ -110,11 +110,15 @@ Public Class CurveTests
         F.CB_CURVE_NAME.SelectedIndex = F.CB_CURVE_NAME.Items.IndexOf("AF-500")
         Assert.Equal("1450", F.TB_RPM.Text)
         F.CB_CURVE_NAME.Text = "AF-500 2"
+        F.TB_RPM.Text = "1600"
+        Press(F.BT_SAVE)
+        ' Saved again under the same name, after the box asks, the curve's rows are replaced.
         F.TB_RPM.Text = "1750"
         Press(F.BT_SAVE)
 
         Dim T = Rows(PROJECT_CNN(), "SELECT RPM, 풍량, 정압, 축동력 FROM CURVE_IMSI WHERE CURVE_NAME = 'AF-500 2' ORDER BY 풍량")
         Assert.Equal(4, T.Rows.Count)
+        Assert.Equal("이미 커브명칭이 있습니다." & vbCrLf & "재저장하시겠습니까?", Boxes.Last)
         Assert.Equal(1750.0, CDbl(T.Rows(0)(0)))
         Assert.Equal(30.0, CDbl(T.Rows(2)(2)))
     End Sub

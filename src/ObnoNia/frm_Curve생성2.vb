@@ -775,7 +775,7 @@ err_debug:
         End If
 
         SQL = "SELECT TOP 1 CURVE_NAME, RPM, 풍량 AS X_축, 정압 AS Y_축, 축동력 AS Y1_축 FROM CURVE_IMSI " & _
-        "WHERE FANNAME = ?"
+        "WHERE CURVE_NAME = ?"
         Dim SQL_CMD As New OleDb.OleDbCommand(SQL, PROJECT_CNN)
         SQL_CMD.Parameters.AddWithValue("?", Me.CB_CURVE_NAME.Text)
         Dim DataReader As OleDb.OleDbDataReader = SQL_CMD.ExecuteReader()
@@ -786,7 +786,7 @@ err_debug:
                 DataReader.Close()
                 Exit Sub
             Else
-                SQL = "DELETE FROM [CURVE_IMSI] WHERE FANNAME = ?"
+                SQL = "DELETE FROM [CURVE_IMSI] WHERE CURVE_NAME = ?"
                 SQL_CMD = New OleDb.OleDbCommand(SQL, PROJECT_CNN)
                 SQL_CMD.Parameters.AddWithValue("?", Me.CB_CURVE_NAME.Text)
                 SQL_CMD.ExecuteNonQuery()
