@@ -126,10 +126,15 @@ Public Class CurveTests
     <Fact> Public Sub FineAdjustmentPutsAPointAddedOnTheGraphIntoTheCurve()
         Dim F = Shown(New frm_Curve생성2)
         Press(F.Button1)
+        F.btBezierPathPoints.Checked = True
         ' A click at pixel (300, 150) adds a point at X 30.56, Y 56.67 (calibration 80..800 = 0..100, 320..20 = 0..100).
         Dim Raise = Sub(Name As String, Button As MouseButtons) GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.pbGraph, {New MouseEventArgs(Button, 1, 300, 150, 0)})
         Raise("OnMouseMove", MouseButtons.None)
         Raise("OnMouseDown", MouseButtons.Left)
+        ' The path-points curve shows the Bezier spline's path through the five points: each point and two control points between.
+        Dim Curve = Function(Name As String) CType(GetType(frm_Curve생성2).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), Polygon).DrawPath
+        Assert.Equal(13, Curve("_BezierPathPoints").PointCount)
+        Assert.Equal(Curve("_BezierSpline").PathPoints, Curve("_BezierPathPoints").PathPoints)
         Press(F.BT_미세조정)
 
         Dim Points = F.DataGrid.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) CDbl(R.Cells(0).Value) & "/" & CDbl(R.Cells(1).Value)).ToArray

@@ -336,7 +336,8 @@ err_debug:
         For i As Integer = 0 To _SupportPoints.Count - 1
             PathPts(i) = _SupportPoints(i).Location
         Next
-        ' Support point locations are pushed to every curve except _BezierPathPoints.
+        ' Support point locations are pushed to every curve except _BezierPathPoints, which gets the
+        ' Bezier spline's path points, its control points included.
         For Each CS As Polygon In _CurveDic.Values
             If CS IsNot _BezierPathPoints Then
                 CS.UpdatePath(PathPts)
@@ -349,6 +350,7 @@ err_debug:
                 PathPts = New PointF(-1) {}
             End If
         End With
+        _BezierPathPoints.UpdatePath(PathPts)
     End Sub
 
     '서포트 포인트들 중에서 마우스 커서가 올라간 포인트를 확인(Highlight) 합니다.
