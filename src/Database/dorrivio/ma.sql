@@ -42,7 +42,7 @@ CREATE TABLE IF NOT EXISTS [__구매_거래처_T] ([거래처] TEXT, [발주품�
 -- Supplier contacts as written
 CREATE TABLE IF NOT EXISTS [__구매_거래처_담당자_T] ([거래처] TEXT, [담당자] TEXT, [담당업무] TEXT, [전화번호] TEXT, [팩스번호] TEXT, [핸드폰] TEXT, [문자여부] INTEGER DEFAULT 0, [비고] TEXT);
 -- Purchase order lines as 발주서관리 inserts them and the work orders read them (CNN); columns in the order its revision copy (INSERT ... SELECT) takes them
-CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT, [품목코드] TEXT, [단가] REAL);
+CREATE TABLE IF NOT EXISTS [__구매_발주_LIST_T] ([발주번호] TEXT, [REVISION] TEXT, [일련번호] INTEGER DEFAULT 0, [주문서번호] TEXT, [품명] TEXT, [규격] TEXT, [수량] INTEGER DEFAULT 0, [전압] TEXT, [방향] TEXT, [금액] REAL, [입고수량] INTEGER DEFAULT 0, [납기일자] TEXT, [납품처] TEXT, [비고] TEXT, [품목코드] TEXT, [단가] TEXT);
 -- Purchase orders (frm_MA_발주서관리, 발주서_입고관리; the revision number is read through CNN, the rest through PROJECT_CNN; columns in the order its revision copy takes them; 발주취소 a bit, read back as a Boolean as the revision's guard tests it)
 CREATE TABLE IF NOT EXISTS [__구매_발주_MASTER_T] ([발주번호] TEXT, [REVISION] TEXT, [작성자] TEXT, [발주일자] TEXT, [납기일자] TEXT, [거래처] TEXT, [발주품목] TEXT, [특기사항] TEXT, [주문서번호] TEXT, [납기일수] TEXT, [담당자] TEXT, [발주취소] BIT DEFAULT 0);
 -- Home-page library (frm_US_홈페이지자료다운받기)
