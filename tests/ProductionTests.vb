@@ -165,8 +165,11 @@ Public Class ProductionTests
         ' The order's supplier has no contact.
         Execute(CNN(), "INSERT INTO [__구매_거래처_T] ([거래처], [발주품목]) VALUES ('가나금속', '모타')")
         Dim ChildWin = Shown(New frm_MA_발주서관리)
-        ChildWin.cbAND검색.Checked = True
+        ' In OR mode the working-copy clause narrows the filter too: the other supplier's order stays out.
         ChildWin.CB_거래처_검색.Text = "가나"
+        ChildWin.bt검색.PerformClick()
+        Assert.Equal(1, DataRows(ChildWin.DataGridView발주마스터))
+        ChildWin.cbAND검색.Checked = True
         ChildWin.bt검색.PerformClick()
         Assert.Equal(1, DataRows(ChildWin.DataGridView발주마스터))
         ChildWin.DataGridView발주마스터.CurrentCell = ChildWin.DataGridView발주마스터.Rows(0).Cells(0)

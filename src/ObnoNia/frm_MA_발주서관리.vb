@@ -121,8 +121,9 @@ Public Class frm_MA_발주서관리
             ' so the default filter below applies only when the box is checked and every field is
             ' empty.
             If CB_REVISION_검색.Checked = False Then
-                If MAXCNT > 0 Then CHK_DATA &= 조건
-                ' This clause is joined with the same AND/OR connector as the user's filters.
+                ' The user's filters are bracketed and this clause is AND-ed to them, so it narrows
+                ' them in OR mode too.
+                If MAXCNT > 0 Then CHK_DATA = "(" & CHK_DATA & ") and "
                 CHK_DATA &= vbCrLf & "[REVISION] = '' "
                 MAXCNT += 1
             End If
