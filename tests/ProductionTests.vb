@@ -554,16 +554,23 @@ Public Class ProductionTests
         ChildWin.TB_특기사항.Text = "포장주의"
         Dim LIST = ChildWin.DataGridView발주리스트
         LIST.Item(LIST.Columns("수량").Index, 0).Value = 12
+        ' The line is copied and pasted into a line inserted above it.
+        LIST.CurrentCell = LIST.Rows(0).Cells(0)
+        ChildWin.복사ToolStripMenuItem.PerformClick()
+        ChildWin.줄삽입후붙여넣기ToolStripMenuItem.PerformClick()
         ChildWin.BT_등록.PerformClick()
 
         Dim T = Rows(PROJECT_CNN(), "SELECT [납기일자], [담당자], [특기사항] FROM [__구매_발주_MASTER_T] WHERE [발주번호] = ?", 년월 & "0001")
         Assert.Equal("20270115", T.Rows(0)("납기일자"))
         Assert.Equal("김부장", T.Rows(0)("담당자"))
         Assert.Equal("포장주의", T.Rows(0)("특기사항"))
-        T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T]")
-        Assert.Equal(1, T.Rows.Count)
-        Assert.Equal(12L, CLng(T.Rows(0)("수량")))
-        Assert.Equal("20270115", T.Rows(0)("납기일자"))
+        T = Rows(PROJECT_CNN(), "SELECT [수량], [납기일자], [품명] FROM [__구매_발주_LIST_T] ORDER BY [일련번호]")
+        Assert.Equal(2, T.Rows.Count)
+        For Each R As DataRow In T.Rows
+            Assert.Equal(12L, CLng(R("수량")))
+            Assert.Equal("20270115", R("납기일자"))
+            Assert.Equal("모터 7.5kW", R("품명"))
+        Next
         Dim Sheet As String = IO.File.ReadAllText(_J_DATA_DEFINE.발주서_FILE_(년월 & "0001", ""))
         Assert.Contains("발주번호 : " & 년월 & "0001", Sheet)
         Assert.Contains("TEL ☎: 02-123-4567", Sheet)

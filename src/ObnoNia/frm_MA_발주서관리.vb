@@ -300,9 +300,11 @@ Public Class frm_MA_발주서관리
     End Sub
     ''' <summary>
     ''' Inserts a blank line above the current row by adding a table row and shifting values down.
-    ''' Example: with A,B,C and the cursor on B, the result is A,(blank),B,C.
+    ''' Example: with A,B,C and the cursor on B, the result is A,(blank),B,C. A copied row at or
+    ''' below the cursor moves down one, and 복사줄 follows it.
     ''' </summary>
     Sub LINE_INSERT()
+        If 복사줄 >= DataGridView발주리스트.CurrentRow.Index Then 복사줄 += 1
         발주리스트_table.NewRow()
 
         Dim DR As DataRow
