@@ -589,6 +589,9 @@ Public Class ProductionTests
         ChildWin.bt검색.PerformClick()
         ' Dispatch numbers are grouped by their first 7 characters; each group stays in the list.
         Assert.Equal("S261201" & vbCrLf & "1-2,S261202-1", Find(Of ListView)(ChildWin, "OUTPUT_EXCELL").Items(0).Text)
+        ' The display given no list to fill shows nothing, and the form's list stays.
+        _ObnoNia.ModListView.ORDER_LIST_VIEW_DISP(ChildWin.DataGridView, Nothing, True)
+        Assert.Equal(200, Find(Of ListView)(ChildWin, "OUTPUT_EXCELL").Items.Count)
         ChildWin.BT_EXCELL.PerformClick()
         Dim Sheet As String = IO.File.ReadAllText(App_Path & "\DOC\작업지시서\" & Mid(번호, 1, 6) & "\" & Mid(번호, 1, 8) & ".XLS")
         Assert.Contains("현장A", Sheet)

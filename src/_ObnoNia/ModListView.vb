@@ -147,8 +147,8 @@ Module ModListView
     Public Sub ORDER_LIST_VIEW_DISP(ByVal DataGridView As DataGridView, ByRef OUTPUT_EXCELL As SKYENList, Optional ByVal 작업지시서 As Boolean = False, Optional ByVal LINE As Integer = -1)
 
 
-        ' An empty grid leaves the list untouched.
-        If DataGridView.RowCount <= 0 Then Exit Sub
+        ' An empty grid leaves the list untouched, and with no list there is nothing to show.
+        If DataGridView.RowCount <= 0 Or OUTPUT_EXCELL Is Nothing Then Exit Sub
         Dim LABEL_NAME_ARRAY(,) As String
         Dim PAGE_REC_CNT As Integer
         Dim WORKING_ARR() As String
