@@ -117,6 +117,22 @@ Public Class AutoDrawingTests
         Assert.True(IO.Directory.Exists(App_Path & "\DOC\승인서류\26120010"))
     End Sub
 
+    <Fact> Public Sub DrawingsQueuedForTheDrawingThreadAreMadeAndOneWithoutItsStandardDrawingIsReported()
+        Dim Main = Shown(New _frm_Main_GS)
+        ' Its duty point on the standard drawing of size 050; then one of a size that has no standard drawing.
+        For Each 도면 As String() In {New String() {"26120001", "050"}, New String() {"26120002", "063"}}
+            자동생성도면.도면번호 = 도면(0) : 자동생성도면.저장폴더 = "2612" : 자동생성도면.표준도면명 = "SRC\" & 도면(1) & "\SRC  " & 도면(1) & " 000.DWG"
+            도면내용변환내용.B = "150" : 도면내용변환내용.C = "50"
+            DWG_THREAD_START()
+            Dim Until As Date = Now.AddSeconds(30)
+            Do While THREAD_PROCESS = 1 And Now < Until
+                Application.DoEvents()
+            Loop
+        Next
+        Assert.Contains(Drawn("26120001"), Function(L) L.Contains("TextString=150" & vbTab))
+        Assert.Equal({"SRC\063\SRC  063 000.DWG 도면생성오류"}, Boxes)
+    End Sub
+
     <Fact> Public Sub ProjectsQueuedFromTheProjectWindowAreEachTriedUnderTheirOwnUser()
         Dim Main = Shown(New _frm_Main_GS), User As String = USER_INFO.USER_ID
         ' The first project was saved with no user id, the second by kim.

@@ -65,9 +65,9 @@ Partial Module Mod_Upgrade
         End If
 
 
-        ' From here on every failed AutoCAD call is skipped silently and execution continues. Only
-        ' a failure in the folder or file copying above jumps straight to ERR_PROC and leaves
-        ' before AutoCAD is touched.
+        ' From here on every failed AutoCAD call is skipped and execution continues; the error is
+        ' reported at ERR_PROC. Only a failure in the folder or file copying above jumps straight
+        ' to ERR_PROC and leaves before AutoCAD is touched.
         On Error Resume Next
         ' In a batch, the first drawing starts AutoCAD and later ones attach to the running
         ' instance. The counter therefore has to be reset before a new batch starts.
@@ -390,8 +390,10 @@ Partial Module Mod_Upgrade
         ' the output folder.
         If (FileSystem.GetFileInfo(CTLFILE).Exists) Then FileSystem.DeleteFile(CTLFILE)
 ERR_PROC:
-        ' Any error ends the sub quietly, with no message to the user.
+        ' Any error ends the sub with the message a failed open gives, so the drawing is not
+        ' taken as made.
         If Err.Number <> 0 Then
+            MsgBox(자동생성도면_TMP.표준도면명 + " 도면생성오류", MsgBoxStyle.OkOnly, "도면 자동생성오류")
             Err.Clear()
             Exit Sub
         End If
