@@ -123,7 +123,7 @@ Public Class QaTests
     End Sub
 
     <Fact> Public Sub AuditPlanIsPrintedWithItsTeamsAndNotes()
-        Execute(PROJECT_CNN(), "INSERT INTO [_QA_내부감사_MASTER_T] ([년도], [팀명], [_3월], [감사적용]) VALUES ('2025', '영업팀', 1, '정기감사'), ('2025', '품질팀', 0, '')")
+        Execute(PROJECT_CNN(), "INSERT INTO [_QA_내부감사_MASTER_T] ([년도], [팀명], [_3월], [감사적용]) VALUES ('2025', '영업팀', 1, '정기감사'), ('2025', '품질팀', 0, ''), ('2025', '설계팀', 0, '수시감사')")
         Dim 문서 As String = App_Path & "\DOC\감사절차서\2025.xls"
         Dim ChildWin = Shown(New frm_QA_내부감사)
         ChildWin.감사계획서_년도.SelectedIndex = ChildWin.감사계획서_년도.Items.IndexOf("2025")
@@ -134,6 +134,15 @@ Public Class QaTests
         Assert.StartsWith("영업팀,", Sheet(Top + 6))
         Assert.EndsWith(",정기감사", Sheet(Top + 6))
         Assert.StartsWith("품질팀,", Sheet(Top + 8))
+        Assert.StartsWith("설계팀,", Sheet(Top + 10))
+
+        ' The user removes the last team and prints the year again into the same workbook.
+        CType(ChildWin.DataGridView감사년도.DataSource, DataTable).Rows(2).Delete()
+        Press(ChildWin.BT_감사계획출력)
+        Sheet = IO.File.ReadAllLines(문서)
+        Assert.StartsWith("품질팀,", Sheet(Top + 8))
+        Assert.DoesNotContain("설계팀", String.Join(vbLf, Sheet))
+        Assert.DoesNotContain("수시감사", String.Join(vbLf, Sheet))
     End Sub
 
     <Fact> Public Sub ErrorRegisterEntryKeepsItsCostsAsNumbers()

@@ -175,8 +175,18 @@ ERR_SECTION:
             ' The 감사적용 note goes in column N of the team's row.
             EXCELL_CELL_EDIT("N", k, str, Nothing)
         Next
-        ' Only rows for the current teams are written. Sheet rows past the last team keep whatever
-        ' an earlier print left there.
+        ' Rows an earlier print wrote for teams past the last one are cleared, name, note and month
+        ' marks, up to the first row with no team name.
+        k = 6 + (i * 2)
+        EXCELL_CELL_GET("A", k, str)
+        Do While str <> ""
+            EXCELL_CELL_EDIT("A", k, "", Nothing)
+            EXCELL_CELL_EDIT("N", k, "", Nothing)
+            mysheet.Range("B" & k & ":M" & k).Select()
+            ExcelApp.Selection.Borders(xlEdgeBottom).LineStyle = xlNone
+            k = k + 2
+            EXCELL_CELL_GET("A", k, str)
+        Loop
         ExcelApp.ActiveWorkbook.Save()
 
         MsgBox("감사계획서 출력이 완료되었습니다." & vbCrLf & "확인 바랍니다")
