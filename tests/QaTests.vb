@@ -91,6 +91,22 @@ Public Class QaTests
         Assert.Equal(1, T.Rows.Count)
         Assert.Equal("2026-04-10", T.Rows(0)("감사일자"))
         Assert.Equal("전 부서", T.Rows(0)("감사범위"))
+
+        ' The report is printed with three recommendations, then again after the last was removed.
+        Dim 권고 = CType(ChildWin.DataGridView감사결과_LIST.DataSource, DataTable).Clone
+        권고.Rows.Add("교육 기록 보완", "260630", "", 0, 1)
+        권고.Rows.Add("계측기 교정", "260731", "", 0, 0)
+        권고.Rows.Add("문서 폐기 절차", "260831", "", 1, 1)
+        ChildWin.DataGridView감사결과_LIST.DataSource = 권고
+        Press(ChildWin.BT_감사결과출력)
+        Dim 문서 As String = App_Path & "\DOC\감사절차서\" & ChildWin.감사결과_년도.Text & ".xls"
+        Assert.Contains("문서 폐기 절차", IO.File.ReadAllText(문서))
+        권고.Rows(2).Delete()
+        Press(ChildWin.BT_감사결과출력)
+        Dim Sheet = IO.File.ReadAllLines(문서)
+        Dim Top = Array.IndexOf(Sheet, "[감사보고서_1]")
+        Assert.StartsWith("2,계측기 교정,", Sheet(Top + 13))
+        Assert.DoesNotContain("문서 폐기 절차", String.Join(vbLf, Sheet))
     End Sub
 
     <Fact> Public Sub ComplaintLooksUpTheOrderLinePickedInTheOrderSearch()

@@ -230,7 +230,8 @@ ERR_RTN:
         xlBook = ExcelApp.Workbooks
 
         ' Each result number gets its own sheet, cloned from the 감사보고서 template sheet. If that
-        ' sheet already exists, it is reused and its cells are overwritten.
+        ' sheet already exists, it is reused: its cells are overwritten, and the rows of an earlier,
+        ' longer print are cleared below.
         If EXCELL_SHEET_EXIST(ExcelApp, "감사보고서_" + 감사결과번호.Text) = False Then
 
             ExcelApp.Sheets("감사보고서").Select()
@@ -321,6 +322,20 @@ ERR_RTN:
                 End If
             End If
         Next
+        ' Rows an earlier print numbered past the last recommendation are cleared.
+        Call EXCELL_CELL_GET("A", 10 + N * 3, BUF)
+        Do While BUF = CStr(N + 1)
+            START_LINE = 10 + N * 3
+            Call EXCELL_CELL_EDIT("A", START_LINE, "")
+            Call EXCELL_CELL_EDIT("B", START_LINE, "")
+            Call EXCELL_CELL_EDIT("H", START_LINE, "")
+            Call EXCELL_CELL_EDIT("K", START_LINE, "")
+            Call EXCELL_CELL_EDIT("N", START_LINE, "")
+            Call EXCELL_CELL_EDIT("Q", START_LINE, "")
+            Call EXCELL_CELL_EDIT("S", START_LINE, "")
+            N = N + 1
+            Call EXCELL_CELL_GET("A", 10 + N * 3, BUF)
+        Loop
 
         ' The workbook is saved but left open in the visible Excel window.
         ExcelApp.ActiveWorkbook.Save()
