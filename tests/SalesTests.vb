@@ -112,6 +112,13 @@ Public Class SalesTests
         G.CurrentCell = G(0, 1)
         F.줄삭제ToolStripMenuItem.PerformClick()
         Assert.Equal({"AXF-0500"}, G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("품명").Value))
+
+        ' A line the database refuses (as SQL Server refuses a name longer than its column): the saved lines stay.
+        Dim SAVED As Object() = Rows(PROJECT_CNN(), "SELECT [품명] FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Cast(Of DataRow).Select(Function(R) R(0)).ToArray
+        Execute(CNN(), "CREATE TRIGGER [품명길이] BEFORE INSERT ON [주문서리스트] WHEN LENGTH(NEW.[품명]) > 50 BEGIN SELECT RAISE(ABORT, 'String or binary data would be truncated.'); END")
+        G("품명", 0).Value = New String("A"c, 60)
+        Press(F, "DB등록")
+        Assert.Equal(SAVED, Rows(PROJECT_CNN(), "SELECT [품명] FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Cast(Of DataRow).Select(Function(R) R(0)))
         F.Close()
     End Sub
 

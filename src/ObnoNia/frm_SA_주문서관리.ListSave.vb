@@ -21,22 +21,26 @@ Partial Public Class frm_SA_주문서관리
         Dim str바코드 As String
         Dim 기존작업진행 As Int32
         Dim bLastColumn As Boolean
+        Dim Tran As System.Data.OleDb.OleDbTransaction = Nothing
 
         기존작업진행 = 0
 
+        ' The old lines are deleted and the new ones written in one transaction on CNN, where the
+        ' lines are written: an error on the way rolls it back, so the saved lines stay as they were.
+        Tran = CNN.BeginTransaction
         strSQL = "DELETE FROM [주문서리스트] WHERE [주문서번호] = ? "
-        Dim cmdDelete As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, PROJECT_CNN)
+        Dim cmdDelete As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN, Tran)
         cmdDelete.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
         cmdDelete.ExecuteNonQuery()
 
         strSQL = "DELETE FROM 주문서리스트_SUM WHERE [주문서번호] = ? "
-        Dim cmdDelete1 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, PROJECT_CNN)
+        Dim cmdDelete1 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN, Tran)
         cmdDelete1.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
         cmdDelete1.ExecuteNonQuery()
 
         REG_고객전화번호(TB발주처.Text, TB고객담당자.Text, TB직급.Text, TBTEL.Text, TBFAX.Text, TBHP.Text, TB메일.Text, TB고객부서.Text)
 
-        If DataGridViewList.RowCount < 2 Then Exit Function
+        If DataGridViewList.RowCount < 2 Then Tran.Commit() : Exit Function
 
         Dim strColum As String
         strColum = "INSERT INTO [주문서리스트] ( [주문서번호], "
@@ -91,7 +95,7 @@ Partial Public Class frm_SA_주문서관리
             Next
 
 
-            Dim cmdWO As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strColum & strSQL, CNN)
+            Dim cmdWO As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strColum & strSQL, CNN, Tran)
             cmdWO.ExecuteNonQuery()
 
             '==============================================================================================================================
@@ -169,7 +173,7 @@ Partial Public Class frm_SA_주문서관리
 
             If str_출하일자 <> "" Or str_입고일자 <> "" Then
                 strSQL = strSQL & vbCrLf & " WHERE 주문서번호 = ? and NO = ?"
-                Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN)
+                Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN, Tran)
                 cmdWO_Update.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
                 cmdWO_Update.Parameters.AddWithValue("@NO", str_NO)
                 cmdWO_Update.ExecuteNonQuery()
@@ -194,7 +198,7 @@ Partial Public Class frm_SA_주문서관리
             If str_출하일자 <> "" Or str_입고일자 <> "" Then
                 strSQL = strSQL & vbCrLf & " WHERE (주문서번호 = ? and NO = ? ) OR "
                 strSQL = strSQL & vbCrLf & "       (출고대장번호_LIST LIKE ? ) "
-                Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN)
+                Dim cmdWO_Update As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN, Tran)
                 cmdWO_Update.Parameters.AddWithValue("@주문서번호", TB주문서번호.Text)
                 cmdWO_Update.Parameters.AddWithValue("@NO", str_NO)
                 cmdWO_Update.Parameters.AddWithValue("@출고대장번호_LIST", "%" & TB주문서번호.Text & "-" & str_NO & "%")
@@ -238,17 +242,19 @@ Partial Public Class frm_SA_주문서관리
             strSQL = strColum & strSQL
 
             If Val(str_주문취소) = 0 Then
-                Dim cmdWO1 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN)
+                Dim cmdWO1 As System.Data.OleDb.OleDbCommand = New System.Data.OleDb.OleDbCommand(strSQL, CNN, Tran)
                 cmdWO1.ExecuteNonQuery()
             End If
 
         Next
+        Tran.Commit()
         DataGridViewList_ColorChange()
 
 ERROR_RTN:
 
         If Err.Number <> 0 Then
             주문서리스트_등록 = False
+            If Tran IsNot Nothing AndAlso Tran.Connection IsNot Nothing Then Tran.Rollback()
             MsgBox("[에러번호]:[" & Err.Number & "]" & vbCrLf & "[에러내용]:[" & Err.Description & "]", vbOKOnly, "주문서리스트_DB등록오류")
         End If
     End Function
