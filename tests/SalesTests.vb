@@ -95,10 +95,17 @@ Public Class SalesTests
         ' A shipping date alone on a line moves its work order on to shipped.
         Execute(CNN(), "INSERT INTO [WORKING_ORDER_T] ([주문서번호], [NO], [작업진행]) VALUES (?, '1', 1)", NO)
         G("출하일자", 0).Value = "240301"
+        ' A price on the first line goes into the order's receivables.
+        G("단가", 0).Value = 1000.0
+        Execute(PROJECT_CNN(), "INSERT INTO [_수금_T] ([주문서번호]) VALUES (?)", NO)
+        ' The order's sheet can't be written here (no template, as with the sheet held open in Excel).
+        _GS_DATA_Define.App_Path = Path.Combine(Folder, "app")
         Press(F, "BT수정등록")
         Assert.Equal("현장2", Rows(PROJECT_CNN(), "SELECT [현장명] FROM [주문서] WHERE [주문서번호] = ?", NO).Rows(0)(0))
         Assert.Equal({"240301", "3"}, Rows(CNN(), "SELECT [출하일자], [작업진행] FROM [WORKING_ORDER_T]").Rows(0).ItemArray.Select(Function(V) V.ToString))
         Assert.Equal(2, Rows(PROJECT_CNN(), "SELECT * FROM [주문서리스트] WHERE [주문서번호] = ?", NO).Rows.Count)
+        Assert.Contains(Boxes, Function(B) B.StartsWith("자료는 저장되었으나 엑셀작성에 실패하였습니다."))
+        Assert.Equal(2200.0, CDbl(Rows(PROJECT_CNN(), "SELECT [계약금액] FROM [_수금_T] WHERE [주문서번호] = ?", NO).Rows(0)(0)), 6)
 
         ' The second line copied, then pasted into a line inserted above the first.
         G.CurrentCell = G(0, 1)

@@ -102,6 +102,9 @@ Partial Public Class frm_SA_주문서관리
             FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\주문서")
             FileIO.FileSystem.CreateDirectory(App_Path & "\DOC\주문서\" & TB_주문서폴더)
 
+            ' A sheet that can't be replaced (still open in Excel) gets the failure message below, and
+            ' the receivables totals are still updated.
+            On Error Resume Next
             If FileIO.FileSystem.GetFileInfo(OPEN_주문서화일).Exists = True Then
                 FileIO.FileSystem.DeleteFile(OPEN_주문서화일)
             End If
@@ -113,7 +116,7 @@ Partial Public Class frm_SA_주문서관리
             Else
                 FileIO.FileSystem.CopyFile(App_Path & "\DOC\주문서-공조건설용_120913.xls", OPEN_주문서화일)
             End If
-            If EXCELL_OPEN() = False Then
+            If Err.Number <> 0 OrElse EXCELL_OPEN() = False Then
                 Dim MSGBOX_STRING As String = ""
                 MSGBOX_STRING = "자료는 저장되었으나 엑셀작성에 실패하였습니다." & Chr(13) & Chr(10)
                 MSGBOX_STRING = MSGBOX_STRING & "엑셀화일을 정상적으로 작성하시려면 엑셀을 종료하시고 수정등록 하시기 바랍니다."
@@ -127,6 +130,7 @@ Partial Public Class frm_SA_주문서관리
                 MsgBox(MSGBOX_STRING)
             End If
             Me.Activate()
+            On Error GoTo L0
         Else
             MsgBox("정상등록되었습니다.")
         End If
